@@ -1,0 +1,105 @@
+Imports System
+Imports System.Net
+Imports System.Net.Mail
+
+Module MODCapturaErrores
+    Public ERRCAP As String = ""
+    Private FSize As Size = Screen.PrimaryScreen.Bounds.Size
+    ''' <summary>
+    ''' The bitmap is sized once, from the primary screen at module load, and reused for every
+    ''' capture.
+    ''' </summary>
+    Private Bm As New Bitmap(FSize.Width, FSize.Height)
+    Private Gf As Graphics
+    Private ScreenCap As Image
+
+    Public Sub capturapantalla()
+        Gf = Graphics.FromImage(Bm)
+        Gf.CopyFromScreen(0, 0, 0, 0, FSize)
+        ScreenCap = Bm
+        Dim rutaimg As String = Application.StartupPath + "\" + "IMGErr.jpg"
+        ScreenCap.Save(rutaimg)
+        EnvioError.PictureBox1.BackgroundImage = Image.FromFile(rutaimg.ToString)
+        If EnvioError.TextBox1.Text = "" Then
+            EnvioError.TextBox1.Text = ERRCAP
+        Else
+            EnvioError.TextBox1.Text = EnvioError.TextBox1.Text & vbNewLine & ERRCAP
+        End If
+        ' Sending is enabled only when trial is "1".
+        If trial = "1" Then
+            EnvioError.Button1.Enabled = True
+        Else : EnvioError.Button1.Enabled = False
+        End If
+
+    End Sub
+
+    Sub enviamailerror()
+        EnvioError.Panel1.Visible = True
+        monestatus()
+        ' Refresh forces the status panel to paint now, because Send blocks the UI thread until
+        ' the mail is delivered or fails.
+        EnvioError.Refresh()
+        Try
+            Dim smtp As String = "mail.errores.example"
+            Dim usuario_gmail As String = "sender@errores.example"
+            Dim password As String = "SMTP_PASSWORD"
+
+            Dim tomailfrom As String = "info@soporte.example"
+            Dim tomailcopy As String = "copia@soporte.example"
+            Dim asunto As String
+            Dim msg As String = EnvioError.TextBox1.Text
+            asunto = "Error FentaTec V." & VERSIONSYS & " Fecha: " & DateTime.Now
+            '/////////////// CUERPO INFO DE ERROR
+            Dim strerr As String
+            Dim puerto As Integer
+            puerto = Integer.Parse(587)
+            strerr = ""
+            strerr = strerr & vbNewLine & "Cajero: " & UsuarioName
+            strerr = strerr & vbNewLine & "Empresa: " & tnombre
+            strerr = strerr & vbNewLine & "Direccion: " & tdireccion
+            strerr = strerr & vbNewLine & "Colonia: " & tcolonia
+            strerr = strerr & vbNewLine & "Ciudad: " & tciudad
+            strerr = strerr & vbNewLine & "Estado: " & testado
+            strerr = strerr & vbNewLine & "Telefono: " & ttelefono
+            msg = msg & vbNewLine & strerr
+            Dim email As MailMessage = New MailMessage
+            email.From = New MailAddress(usuario_gmail)
+            email.Subject = asunto
+            email.To.Add(tomailfrom)
+            email.To.Add(tomailcopy)
+            email.Body = msg
+            Dim smtpGm As New SmtpClient
+            smtpGm.Host = smtp
+            smtpGm.Port = puerto
+            ' Port 587 with EnableSsl upgrades the connection through STARTTLS.
+            smtpGm.EnableSsl = True
+            smtpGm.Credentials = New System.Net.NetworkCredential(usuario_gmail, password)
+            Try
+                ' This attaches the screenshot saved by capturapantalla; if it cannot be read,
+                ' nothing is sent.
+                Dim archivo As Attachment = New Attachment(Application.StartupPath + "\" + "IMGErr.jpg")
+                email.Attachments.Add(archivo)
+            Catch ex As Exception
+                EnvioError.Panel1.Visible = False
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                Exit Sub
+            End Try
+            smtpGm.Send(email)
+        Catch ex As Exception
+            EnvioError.Panel1.Visible = False
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
+        ' The form is disposed only after a successful send; on any failure it stays open with the
+        ' panel hidden, so the user can retry.
+        EnvioError.Dispose()
+        MsgBox("Se ha enviado el reporte correctamente", MsgBoxStyle.Information)
+    End Sub
+
+    Public Sub capturadorcall()
+        ERRCAP = ""
+        capturapantalla()
+        EnvioError.Show()
+    End Sub
+
+End Module
