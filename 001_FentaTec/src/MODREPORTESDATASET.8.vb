@@ -8,7 +8,7 @@ Imports System.Data.SqlClient
 Imports System.Math
 Imports System.Windows.Forms
 
-Module MODREPORTESDATASET
+Partial Module MODREPORTESDATASET
 
 
     Sub SETreportOCDETALLE()

@@ -2,16 +2,7 @@
 ''' Payment checks for the PagosMIXPV form. Both routines read the same five amount boxes and differ
 ''' only in which box they clear when the sale total is exceeded.
 ''' </summary>
-Module MODventas
-    ''' <summary>
-    ''' These fields hold the last amounts that passed every check. They are written only at the end
-    ''' of a successful run, so a rejected entry leaves the previous values in place.
-    ''' </summary>
-    Public efectivo As Decimal
-    Public tcredito As Decimal
-    Public credito As Decimal
-    Public cheque As Decimal
-    Public monederov As Decimal
+Partial Module MODventas
     '******************************************************************************
     '************************** VENTA TCREDITO ***********************************
     '******************************************************************************

@@ -1,5 +1,4 @@
-Module MODventas
-    Public efectivo, tcredito, credito, cheque, monederov As Decimal
+Partial Module MODventas
 #Region "credito cliente en mixto"
     Sub creditocliDO()
         Dim vnc, efectivoL, monL, tdcL, chequeL, crecliL, creditocliXX, pmonto, TotalP, pcambio As Decimal

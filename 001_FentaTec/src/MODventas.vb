@@ -22,6 +22,10 @@ Partial Module MODventas
     Public comisionactiva As Integer = 0
     Public desglob As String = 0
     Public descli As String = 0
+    ''' <summary>
+    ''' These fields hold the last amounts that passed every check. They are written only at the end
+    ''' of a successful run, so a rejected entry leaves the previous values in place.
+    ''' </summary>
     Public efectivo As Decimal = 0
     Public tcredito As Decimal = 0
     Public credito As Decimal = 0

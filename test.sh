@@ -1,0 +1,32 @@
+#!/usr/bin/env bash
+# Builds every project that compiles and runs every test project under Mono and Xvfb.
+# Last line: "N passed, N failed".
+set -u
+cd "$(dirname "$0")"
+export MONO_IOMAP=all
+PROJECTS="
+003_TimbradoCFDIInvoiceWEB/src/TimbradoCFDIInvoiceWEB.vbproj
+"
+TESTS="
+"
+XUNIT=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
+passed=0; failed=0; buildfail=0
+for p in $PROJECTS $TESTS; do
+  echo "== build $p"
+  dotnet build "$p" -nologo -v q -clp:ErrorsOnly || buildfail=$((buildfail+1))
+done
+for t in $TESTS; do
+  dll=$(dirname "$t")/bin/Debug/net48/$(basename "${t%.*}").dll
+  echo "== test $dll"
+  out=$(xvfb-run -a -s "-screen 0 1280x1024x24" mono "$XUNIT" "$dll" -parallel none 2>&1); echo "$out"
+  line=$(echo "$out" | grep -E "Total: [0-9]+" | tail -1)
+  if [ -z "$line" ]; then failed=$((failed+1)); continue; fi
+  tot=$(echo "$line" | sed -E 's/.*Total: ([0-9]+).*/\1/')
+  err=$(echo "$line" | sed -E 's/.*Errors: ([0-9]+).*/\1/')
+  fl=$(echo "$line" | sed -E 's/.*Failed: ([0-9]+).*/\1/')
+  sk=$(echo "$line" | sed -E 's/.*Skipped: ([0-9]+).*/\1/')
+  passed=$((passed+tot-err-fl-sk)); failed=$((failed+err+fl))
+done
+failed=$((failed+buildfail))
+echo "$passed passed, $failed failed"
+[ "$failed" -eq 0 ]
