@@ -564,7 +564,7 @@ Partial Public Class DATAREPORTS
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub AddREPArticulosRow(ByVal row As REPArticulosRow)
+        Public Overloads Sub AddREPArticulosRow(ByVal row As REPArticulosRow)
             Me.Rows.Add(row)
         End Sub
         
