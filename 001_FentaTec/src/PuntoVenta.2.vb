@@ -164,7 +164,7 @@ Partial Public Class PuntoVenta
      
     End Sub
   
-    Private Sub Button14_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button14_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         agregasaldomone.Show()
         ' Disables this whole form while agregasaldomone is open; nothing in this handler enables
         ' it again.
