@@ -5,6 +5,7 @@ set -u
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
 PROJECTS="
+stubs/XPExplorerBar/XPExplorerBar.vbproj
 003_TimbradoCFDIInvoiceWEB/src/TimbradoCFDIInvoiceWEB.vbproj
 "
 TESTS="
