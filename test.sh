@@ -6,6 +6,7 @@ cd "$(dirname "$0")"
 export MONO_IOMAP=all
 PROJECTS="
 stubs/XPExplorerBar/XPExplorerBar.vbproj
+stubs/Stimulsoft/Stimulsoft.vbproj
 003_TimbradoCFDIInvoiceWEB/src/TimbradoCFDIInvoiceWEB.vbproj
 "
 TESTS="
