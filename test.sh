@@ -7,6 +7,7 @@ export MONO_IOMAP=all
 PROJECTS="
 stubs/XPExplorerBar/XPExplorerBar.vbproj
 stubs/Stimulsoft/Stimulsoft.vbproj
+stubs/Excel/Excel.vbproj
 003_TimbradoCFDIInvoiceWEB/src/TimbradoCFDIInvoiceWEB.vbproj
 "
 TESTS="
