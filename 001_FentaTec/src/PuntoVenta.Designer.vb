@@ -991,7 +991,6 @@ Partial Class PuntoVenta
         'TimerCOD
         '
         Me.TimerCOD.Interval = 50
-        Me.TimerCOD.Name = "TimerCOD"
         '
         'PrintCashDrawer
         '
