@@ -121,7 +121,7 @@ Public Class FACT_TIMB_Y_CAN
             Dim CLASSd As New CLASS_DATOS
 
             ' The status text is compared as a number, so a non-numeric value throws into the
-            ' catch. Status 3 is moved to 1 and status 6 is moved to 3. Any other status does
+            ' catch. Status 3 is moved to 1 and status 6 is moved to 4. Any other status does
             ' nothing and shows no message.
             If ESTATUS_Facturas = 3 Then
                 If MsgBox("¿Estas seguro de enviar nuevamente la factura: " & FolioFact & " a Timbrar?", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
@@ -137,7 +137,7 @@ Public Class FACT_TIMB_Y_CAN
 
             ElseIf ESTATUS_Facturas = 6 Then
                 If MsgBox("¿Estas seguro de enviar nuevamente la factura: " & FolioFact & " a Cancelar?", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
-                    If CLASSd.MoverEstatusFacturaCFDI(FolioFact, 3) = True Then
+                    If CLASSd.MoverEstatusFacturaCFDI(FolioFact, EstatusCFID.CANCELADAS) = True Then
                         MsgBox("Enviado Nuevamente a Cancelar", MsgBoxStyle.Information)
                         LlenarGrid()
                     Else

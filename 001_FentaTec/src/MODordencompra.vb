@@ -1,0 +1,315 @@
+Imports System.Data.SqlClient
+Imports System.Data.OleDb
+
+''' <summary>
+''' Purchase orders and expenses: the list for the chosen dates, loading an order for editing, and
+''' the number bookkeeping around saveGAnew (MODGastos). The last order number issued is Num of
+''' row ID '4' of t_ids; orders and expenses share that counter.
+''' </summary>
+Module MODordencompra
+    ''' <summary>
+    ''' The order or expense being edited or saved; 0 when none is open.
+    ''' </summary>
+    Public OCdid As Integer
+
+    ''' <summary>
+    ''' Lists the orders and expenses bought between the two pickers of ordencompra, newest first.
+    ''' The last column reads N/A for an expense (GYO other than 1), which sends the edit to GAfill.
+    ''' </summary>
+    Public Sub OClist()
+        Dim dt As New DataTable
+
+        If TIPCON = 1 Then
+            Dim olecmd As New OleDbCommand
+            Dim oleda As New OleDbDataAdapter
+            olecmd.CommandText = "SELECT * from c_OC1 where FechaCompra >= ? AND FechaCompra <= ? ORDER BY IDAUTO DESC"
+            olecmd.Parameters.AddWithValue("?", ordencompra.DateTimePicker1.Text)
+            olecmd.Parameters.AddWithValue("?", ordencompra.DateTimePicker2.Text)
+            olecmd.Connection = DBACC
+            oleda = New OleDbDataAdapter(olecmd)
+            oleda.Fill(dt)
+        Else
+            Dim sqlcomando As New SqlCommand
+            Dim sqladap As New SqlDataAdapter
+            sqlcomando.CommandText = "SELECT * from c_OC1 where FechaCompra >= @desde AND FechaCompra <= @hasta ORDER BY IDAUTO DESC"
+            sqlcomando.Parameters.AddWithValue("@desde", ordencompra.DateTimePicker1.Text)
+            sqlcomando.Parameters.AddWithValue("@hasta", ordencompra.DateTimePicker2.Text)
+            sqlcomando.Connection = BDEXP
+            sqladap = New SqlDataAdapter(sqlcomando)
+            sqladap.Fill(dt)
+        End If
+
+        ordencompra.ListView1.Clear()
+        Dim ancho As Integer = ordencompra.Width
+        Dim titulos() As String = {"ID", "Tipo", "Proveedor", "Fecha", "Moneda", "Total", "Pagada", "Cancelada", "Mercancia Recibida"}
+        Dim anchos() As Double = {15, 10.71, 4, 9.37, 10.71, 9.37, 12, 12, 9.37}
+        ordencompra.ListView1.Columns.Clear()
+        For i As Integer = 0 To titulos.Length - 1
+            Dim ch As New ColumnHeader
+            ch.Text = titulos(i)
+            ch.Width = ancho / anchos(i)
+            ordencompra.ListView1.Columns.Add(ch)
+        Next
+        ordencompra.ListView1.View = View.Details
+        ordencompra.ListView1.Items.Clear()
+
+        For Each renglon As DataRow In dt.Rows
+            Dim tipo, moneda, pagada, cancelada, recibida As String
+            ' Only "1" reads SI; any other value, empty included, reads NO.
+            pagada = If(renglon.Item("Pagada").ToString = "1", "SI", "NO")
+            cancelada = If(renglon.Item("Cancelada").ToString = "1", "SI", "NO")
+            ' Monedapago 0 is pesos, as in MODrecibepago.
+            moneda = If(renglon.Item("Monedapago").ToString = "0", "PESOS", "DOLARES")
+            If renglon.Item("GYO").ToString = "1" Then
+                tipo = "ORDEN"
+                recibida = If(renglon.Item("Mercrecibida").ToString = "1", "SI", "NO")
+            Else
+                tipo = "GASTO"
+                recibida = "N/A"
+            End If
+            ordencompra.ListView1.Items.Add(New ListViewItem(New String() {renglon.Item("ID").ToString,
+                                                                           tipo,
+                                                                           renglon.Item("Nombre").ToString,
+                                                                           renglon.Item("FechaCompra").ToString,
+                                                                           moneda,
+                                                                           FormatCurrency(Val(renglon.Item("Neto").ToString)),
+                                                                           pagada,
+                                                                           cancelada,
+                                                                           recibida}))
+        Next
+        ordencompra.TextBox1.Text = ""
+        ordencompra.TextBox2.Text = ""
+    End Sub
+
+    ''' <summary>
+    ''' Opens the purchase order chosen in ordencompra in ordencompraalta, read-only, with its lines
+    ''' from c_OCREG. From there it can be printed (SETPRINTOC) or cancelled (cancelacompraprov).
+    ''' </summary>
+    Public Sub OCfill()
+        Dim dt3 As New DataTable
+        ' Val of an empty selection gives 0, which stops before any query runs, as in GAfill.
+        OCdid = (Val(ordencompra.TextBox1.Text))
+        If OCdid = 0 Then
+            MsgBox("Selecciona una Orden de Compra", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+
+        If TIPCON = 1 Then
+            Dim olecmd As New OleDbCommand
+            Dim oleda As New OleDbDataAdapter
+            olecmd.CommandText = "SELECT * from c_OC1 where ID = ?"
+            olecmd.Parameters.AddWithValue("?", CStr(OCdid))
+            olecmd.Connection = DBACC
+            oleda = New OleDbDataAdapter(olecmd)
+            oleda.Fill(dt3)
+        Else
+            Dim sqlcomando As New SqlCommand
+            Dim sqladap As New SqlDataAdapter
+            sqlcomando.CommandText = "SELECT * from c_OC1 where ID = @id"
+            sqlcomando.Parameters.AddWithValue("@id", CStr(OCdid))
+            sqlcomando.Connection = BDEXP
+            sqladap = New SqlDataAdapter(sqlcomando)
+            sqladap.Fill(dt3)
+        End If
+
+        Dim stand As String = ""
+        Dim stream As String = ""
+        Dim recibida As String = ""
+        For Each renglon As DataRow In dt3.Rows
+            stand = renglon.Item("Cancelada").ToString
+            stream = renglon.Item("Monedapago").ToString
+            recibida = renglon.Item("Mercrecibida").ToString
+            ordencompraalta.TextBox6.Text = renglon.Item("ID").ToString
+            ordencompraalta.ComboBox1.Text = renglon.Item("Nombre").ToString
+            ordencompraalta.Label30.Text = renglon.Item("IDProv").ToString
+            ordencompraalta.Label33.Text = renglon.Item("IDSucursal").ToString
+            ordencompraalta.DateTimePicker1.Text = renglon.Item("FechaCompra").ToString
+            ordencompraalta.TextBox1.Text = renglon.Item("Observaciones").ToString
+            ordencompraalta.TextBox5.Text = renglon.Item("FormaPago").ToString
+            ordencompraalta.TextBox2.Text = FormatCurrency(Val(renglon.Item("Subtotal").ToString))
+            ordencompraalta.TextBox3.Text = FormatCurrency(Val(renglon.Item("Impuesto").ToString))
+            ordencompraalta.TextBox4.Text = FormatCurrency(Val(renglon.Item("Neto").ToString))
+        Next
+
+        ' Monedapago "0" is pesos; cancelacompraprov gives a credit note in pesos when
+        ' RadioButton1 is checked.
+        If stream = "0" Then
+            ordencompraalta.RadioButton1.Checked = True
+        Else
+            ordencompraalta.RadioButton2.Checked = True
+        End If
+        ' Stock can only go back when the goods were received.
+        ordencompraalta.CheckBox3.Enabled = (recibida = "1")
+        ordencompraalta.CheckBox3.Checked = False
+        ordencompraalta.CheckBox2.Checked = False
+        ordencompraalta.Button1.Visible = (stand <> "1")
+
+        dt3 = New DataTable
+        If TIPCON = 1 Then
+            Dim olecmd As New OleDbCommand
+            Dim oleda As New OleDbDataAdapter
+            olecmd.CommandText = "SELECT * from c_OCREG where ID = ?"
+            olecmd.Parameters.AddWithValue("?", CStr(OCdid))
+            olecmd.Connection = DBACC
+            oleda = New OleDbDataAdapter(olecmd)
+            oleda.Fill(dt3)
+        Else
+            Dim sqlcomando As New SqlCommand
+            Dim sqladap As New SqlDataAdapter
+            sqlcomando.CommandText = "SELECT * from c_OCREG where ID = @id"
+            sqlcomando.Parameters.AddWithValue("@id", CStr(OCdid))
+            sqlcomando.Connection = BDEXP
+            sqladap = New SqlDataAdapter(sqlcomando)
+            sqladap.Fill(dt3)
+        End If
+        ordencompraalta.ListView1.Items.Clear()
+        For Each renglon As DataRow In dt3.Rows
+            ordencompraalta.ListView1.Items.Add(New ListViewItem(New String() {renglon.Item("codigo").ToString,
+                                                                               renglon.Item("descripcion").ToString,
+                                                                               renglon.Item("cantidad").ToString,
+                                                                               FormatCurrency(Val(renglon.Item("precio").ToString)),
+                                                                               FormatCurrency(Val(renglon.Item("subtotal").ToString)),
+                                                                               renglon.Item("iva").ToString,
+                                                                               FormatCurrency(Val(renglon.Item("neto").ToString))}))
+        Next
+
+        MainMenu.Button1.Enabled = False
+        MainMenu.Button2.Enabled = False
+        MainMenu.Button3.Enabled = False
+        MainMenu.Button4.Enabled = False
+
+        ordencompra.Hide()
+        ordencompraalta.MdiParent = MainMenu
+        ordencompraalta.StartPosition = "0,0"
+        ordencompraalta.Left = 0
+        ordencompraalta.Top = 0
+        ordencompraalta.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Closes an order or expense screen (the caller disposes it) and goes back to the list with
+    ''' the toolbar as m31_Click leaves it.
+    ''' </summary>
+    Public Sub regresaOClist()
+        OCdid = 0
+        MainMenu.TextBox1.Text = "ordencompra"
+        MainMenu.Button1.Enabled = True
+        MainMenu.Button2.Enabled = True
+        MainMenu.Button3.Enabled = False
+        MainMenu.Button4.Enabled = True
+        ordencompra.MdiParent = MainMenu
+        ordencompra.StartPosition = "0,0"
+        ordencompra.Left = 0
+        ordencompra.Top = 0
+        ordencompra.Show()
+        ordencompra.WindowState = FormWindowState.Maximized
+        OClist()
+    End Sub
+
+    ''' <summary>
+    ''' Sets OCdid to the next order number: Num of t_ids row '4' plus 1, or 1 when the row is not
+    ''' there yet. Nothing is written; actualizaOCid stores the number once the order is saved.
+    ''' </summary>
+    Public Sub newOCload()
+        Dim dt As New DataTable
+        If TIPCON = 1 Then
+            Dim olecmd As New OleDbCommand
+            Dim oleda As New OleDbDataAdapter
+            olecmd.CommandText = "SELECT * from t_ids where ID = ?"
+            olecmd.Parameters.AddWithValue("?", "4")
+            olecmd.Connection = DBACC
+            oleda = New OleDbDataAdapter(olecmd)
+            oleda.Fill(dt)
+        Else
+            Dim sqlcomando As New SqlCommand
+            Dim sqladap As New SqlDataAdapter
+            sqlcomando.CommandText = "SELECT * from t_ids where ID = @id"
+            sqlcomando.Parameters.AddWithValue("@id", "4")
+            sqlcomando.Connection = BDEXP
+            sqladap = New SqlDataAdapter(sqlcomando)
+            sqladap.Fill(dt)
+        End If
+        OCdid = 1
+        For Each renglon As DataRow In dt.Rows
+            OCdid = Val(renglon.Item("Num").ToString) + 1
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Stores OCdid as the last order number issued, adding the counter row the first time.
+    ''' </summary>
+    Public Sub actualizaOCid()
+        Dim cambios As Integer
+        If TIPCON = 1 Then
+            Dim olecmd As New OleDbCommand
+            olecmd.Connection = DBACC
+            olecmd.CommandText = "UPDATE t_ids SET Num = ? where ID = ?"
+            olecmd.Parameters.AddWithValue("?", CStr(OCdid))
+            olecmd.Parameters.AddWithValue("?", "4")
+            cambios = olecmd.ExecuteNonQuery()
+            If cambios = 0 Then
+                olecmd.Parameters.Clear()
+                olecmd.CommandText = "INSERT INTO t_ids ([ID],[Num]) Values (?, ?)"
+                olecmd.Parameters.AddWithValue("?", "4")
+                olecmd.Parameters.AddWithValue("?", CStr(OCdid))
+                olecmd.ExecuteNonQuery()
+            End If
+        Else
+            Dim sqlcomando As New SqlCommand
+            sqlcomando.Connection = BDEXP
+            sqlcomando.CommandText = "UPDATE t_ids SET Num = @num where ID = @id"
+            sqlcomando.Parameters.AddWithValue("@num", CStr(OCdid))
+            sqlcomando.Parameters.AddWithValue("@id", "4")
+            cambios = sqlcomando.ExecuteNonQuery()
+            If cambios = 0 Then
+                sqlcomando.Parameters.Clear()
+                sqlcomando.CommandText = "INSERT INTO t_ids ([ID],[Num]) Values (@id, @num)"
+                sqlcomando.Parameters.AddWithValue("@id", "4")
+                sqlcomando.Parameters.AddWithValue("@num", CStr(OCdid))
+                sqlcomando.ExecuteNonQuery()
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Moves every temporary line of this register to OCdid, the number the order is saved under,
+    ''' so that the copy into t_OCREG finds them all.
+    ''' </summary>
+    Public Sub updateidsREG()
+        If TIPCON = 1 Then
+            Dim olecmd As New OleDbCommand
+            olecmd.Connection = DBACC
+            olecmd.CommandText = "UPDATE t_OCREGTemp SET ID = ? where Caja = ?"
+            olecmd.Parameters.AddWithValue("?", CStr(OCdid))
+            olecmd.Parameters.AddWithValue("?", SERIAL & "")
+            olecmd.ExecuteNonQuery()
+        Else
+            Dim sqlcomando As New SqlCommand
+            sqlcomando.Connection = BDEXP
+            sqlcomando.CommandText = "UPDATE t_OCREGTemp SET ID = @id where Caja = @caja"
+            sqlcomando.Parameters.AddWithValue("@id", CStr(OCdid))
+            sqlcomando.Parameters.AddWithValue("@caja", SERIAL & "")
+            sqlcomando.ExecuteNonQuery()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Removes this register's temporary order lines: after a save, and before a new expense
+    ''' starts so that saveGAnew's totals cover only its own lines.
+    ''' </summary>
+    Public Sub deleteidsreg()
+        If TIPCON = 1 Then
+            Dim olecmd As New OleDbCommand
+            olecmd.Connection = DBACC
+            olecmd.CommandText = "DELETE FROM t_OCREGTemp where Caja = ?"
+            olecmd.Parameters.AddWithValue("?", SERIAL & "")
+            olecmd.ExecuteNonQuery()
+        Else
+            Dim sqlcomando As New SqlCommand
+            sqlcomando.Connection = BDEXP
+            sqlcomando.CommandText = "DELETE FROM t_OCREGTemp where Caja = @caja"
+            sqlcomando.Parameters.AddWithValue("@caja", SERIAL & "")
+            sqlcomando.ExecuteNonQuery()
+        End If
+    End Sub
+End Module

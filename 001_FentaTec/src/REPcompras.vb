@@ -1,0 +1,22 @@
+''' <summary>
+''' Purchase reports (MainMenu "Compras"): orders and expenses of this register for the dates, or
+''' those of one supplier.
+''' </summary>
+Public Class REPcompras
+
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+        provsrepsearch()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        SETreportOCDETALLE()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        If Label6.Text = "" Then
+            MsgBox("Selecciona un proveedor", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        SETreportOCPROVDETALLE()
+    End Sub
+End Class

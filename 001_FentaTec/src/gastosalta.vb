@@ -1,0 +1,42 @@
+''' <summary>
+''' An expense (gasto): a new one from ordencompra's GroupBox2, or a saved one opened by GAfill,
+''' which shows it read-only with Imprimir and Cancelar Gasto.
+''' </summary>
+Public Class gastosalta
+
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+        fillcliGA()
+    End Sub
+
+    ''' <summary>
+    ''' addprodGA reads the subtotal through FormatCurrency, which throws on text that is not a
+    ''' number, so the line is refused here first.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If IsNumeric(TextBox16.Text) And IsNumeric(ComboBox4.Text) Then
+            addprodGA()
+            ComboBox3.Text = ""
+            TextBox16.Text = ""
+            ComboBox3.Focus()
+        Else
+            MsgBox("Favor de escribir solo valores Numericos en el subtotal y el IVA")
+        End If
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        saveGAnew()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        SETPRINTOC()
+    End Sub
+
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        cancelaGVprov()
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        Me.Dispose()
+        regresaOClist()
+    End Sub
+End Class

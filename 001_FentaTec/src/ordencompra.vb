@@ -1,0 +1,55 @@
+''' <summary>
+''' List of purchase orders and expenses (MainMenu "OC. & Gastos"). The toolbar's New shows
+''' GroupBox2 and its Edit opens the row held in TextBox1: GAfill when TextBox2 reads N/A (an
+''' expense), OCfill otherwise.
+''' </summary>
+Public Class ordencompra
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        OClist()
+    End Sub
+
+    ''' <summary>
+    ''' TextBox1 and TextBox2 are hidden and hold the ID and the last column of the chosen row.
+    ''' </summary>
+    Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
+        Try
+            TextBox1.Text = ListView1.Items(ListView1.FocusedItem.Index).SubItems(0).Text
+            TextBox2.Text = ListView1.Items(ListView1.FocusedItem.Index).SubItems(8).Text
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub ListView1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseDoubleClick
+        editarclick()
+    End Sub
+
+    ''' <summary>
+    ''' A new expense: its lines are kept under the next order number until saveGAnew stores it,
+    ''' and lines left on this register by an unsaved expense are dropped first.
+    ''' </summary>
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        deleteidsreg()
+        newOCload()
+        MainMenu.Button1.Enabled = False
+        MainMenu.Button2.Enabled = False
+        MainMenu.Button3.Enabled = False
+        MainMenu.Button4.Enabled = False
+        Me.Hide()
+        combocliGA()
+        GAestruclista()
+        gastosalta.TextBox19.Text = OCdid
+        gastosalta.MdiParent = MainMenu
+        gastosalta.StartPosition = "0,0"
+        gastosalta.Left = 0
+        gastosalta.Top = 0
+        gastosalta.Show()
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        GroupBox2.Visible = False
+        GroupBox1.Enabled = True
+        ListView1.Enabled = True
+    End Sub
+End Class
