@@ -4,8 +4,12 @@
 ''' </summary>
 Public Class gastosalta
 
+    ''' <summary>
+    ''' Only a supplier picked from the list is loaded; clearing the list (combocliGA) is not a
+    ''' choice.
+    ''' </summary>
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
-        fillcliGA()
+        If ComboBox1.SelectedIndex >= 0 Then fillcliGA()
     End Sub
 
     ''' <summary>

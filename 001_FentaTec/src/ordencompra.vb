@@ -36,6 +36,9 @@ Public Class ordencompra
         MainMenu.Button2.Enabled = False
         MainMenu.Button3.Enabled = False
         MainMenu.Button4.Enabled = False
+        GroupBox2.Visible = False
+        GroupBox1.Enabled = True
+        ListView1.Enabled = True
         Me.Hide()
         combocliGA()
         GAestruclista()
