@@ -1,0 +1,5 @@
+''' <summary>
+''' Opened from the main menu; a plain window.
+''' </summary>
+Public Class ControlRemoto
+End Class
