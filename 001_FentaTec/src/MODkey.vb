@@ -33,8 +33,12 @@ Module MODkey
     Public Sub dupsystem()
         SerialSET()
         cod()
-        SERIALMACHINE = SerialCaja
-        SERIAL = SerialCaja
+        ' With the USB key the terminal is the key's machine; without it, the serial SerialSET took
+        ' from the network card stays, so an evaluation terminal can be registered and found.
+        If PRUEBAOLLAVE = 1 Then
+            SERIALMACHINE = SerialCaja
+            SERIAL = SerialCaja
+        End If
         Try
             regstart()
         Catch ex As Exception
@@ -1022,6 +1026,7 @@ Module MODkey
                     idticket = DTWS.Rows(0)("idticket").ToString
                     idsucursal = DTWS.Rows(0)("Sucursal").ToString
                     usuariolastmaquina = DTWS.Rows(0)("Lastuser").ToString
+                    SERIAL = MAQUINA
                 End If
 
 
