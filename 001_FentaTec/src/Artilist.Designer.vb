@@ -142,7 +142,7 @@ Partial Class Artilist
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(800, 500)
+        Me.ClientSize = New System.Drawing.Size(800, 530)
         Me.ControlBox = False
         Me.Controls.Add(Me.ListView1)
         Me.Controls.Add(Me.GroupBox1)

@@ -53,7 +53,7 @@ Partial Class IMPORTARERR
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(640, 420)
+        Me.ClientSize = New System.Drawing.Size(640, 450)
         Me.ControlBox = False
         Me.Controls.Add(Me.ListView1)
         Me.Controls.Add(Me.Button1)

@@ -190,7 +190,7 @@ Partial Class ImportarArt
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1000, 620)
+        Me.ClientSize = New System.Drawing.Size(1000, 650)
         Me.ControlBox = False
         Me.Controls.Add(Me.ListView1)
         Me.Controls.Add(Me.GroupBox1)

@@ -32,13 +32,13 @@ Partial Class Importarinfo
         Me.Label1.Location = New System.Drawing.Point(20, 20)
         Me.Label1.Name = "Label1"
         Me.Label1.AutoSize = False
-        Me.Label1.Size = New System.Drawing.Size(580, 310)
+        Me.Label1.Size = New System.Drawing.Size(580, 340)
         Me.Label1.TabIndex = 0
         Me.Label1.Text = "Importacion de articulos desde un libro de Excel (.xls)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Cada renglon de la hoja es un articulo, desde la fila 1; la lectura termina en la primera celda vacia de la columna A. Columnas:" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "A  Codigo" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "B  Descripcion" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "C  Tipo (S servicio, I inventariable, NI no inventariable, G granel)" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "D  Categoria" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "E  Medida" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "F  Costo" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "G  Precio en pesos" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "H  Precio en dolares" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "I  Impuesto %" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "J  Comision" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "K  Proveedor" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "L  Punto de reorden" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "M  Stock" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Los renglones con errores se muestran aparte y no se importan."
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(370, 345)
+        Me.Button1.Location = New System.Drawing.Point(370, 385)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(115, 40)
         Me.Button1.TabIndex = 1
@@ -47,7 +47,7 @@ Partial Class Importarinfo
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(490, 345)
+        Me.Button2.Location = New System.Drawing.Point(490, 385)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(115, 40)
         Me.Button2.TabIndex = 2
@@ -58,7 +58,7 @@ Partial Class Importarinfo
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(620, 400)
+        Me.ClientSize = New System.Drawing.Size(620, 470)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Button1)

@@ -129,7 +129,7 @@ Partial Class SUCArtiMOD
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(480, 210)
+        Me.ClientSize = New System.Drawing.Size(480, 240)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.TextBox1)

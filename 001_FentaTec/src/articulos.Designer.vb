@@ -256,7 +256,7 @@ Partial Class articulos
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1000, 650)
+        Me.ClientSize = New System.Drawing.Size(1000, 680)
         Me.ControlBox = False
         Me.Controls.Add(Me.ListView1)
         Me.Controls.Add(Me.GroupBox1)

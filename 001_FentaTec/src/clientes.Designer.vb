@@ -85,7 +85,7 @@ Partial Class clientes
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(898, 634)
+        Me.ClientSize = New System.Drawing.Size(898, 664)
         Me.ControlBox = False
         Me.Controls.Add(Me.ListView1)
         Me.Controls.Add(Me.GroupBox1)
