@@ -6,6 +6,14 @@ Public Class inicio
         TextBox1.Focus()
     End Sub
 
+    ''' <summary>
+    ''' The user list is read again each time the login opens, so users added since the start
+    ''' can log in after "Cambio de Usuario".
+    ''' </summary>
+    Private Sub inicio_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Me.Visible Then loadlogin()
+    End Sub
+
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         login()
     End Sub

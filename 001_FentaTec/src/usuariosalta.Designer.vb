@@ -62,7 +62,7 @@ Partial Class usuariosalta
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(150, 420)
+        Me.TextBox1.Location = New System.Drawing.Point(500, 20)
         Me.TextBox1.Size = New System.Drawing.Size(100, 20)
         Me.TextBox1.Visible = False
         Me.TextBox1.Name = "TextBox1"
@@ -154,8 +154,8 @@ Partial Class usuariosalta
         Me.GroupBox1.Controls.Add(Me.CheckBox5)
         Me.GroupBox1.Controls.Add(Me.CheckBox6)
         Me.GroupBox1.Controls.Add(Me.CheckBox7)
-        Me.GroupBox1.Location = New System.Drawing.Point(20, 175)
-        Me.GroupBox1.Size = New System.Drawing.Size(280, 240)
+        Me.GroupBox1.Location = New System.Drawing.Point(20, 160)
+        Me.GroupBox1.Size = New System.Drawing.Size(280, 205)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.TabIndex = 11
         Me.GroupBox1.Text = "Secciones del menú"
@@ -163,7 +163,7 @@ Partial Class usuariosalta
         'CheckBox1
         '
         Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Location = New System.Drawing.Point(15, 25)
+        Me.CheckBox1.Location = New System.Drawing.Point(15, 22)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.TabIndex = 0
         Me.CheckBox1.Text = "Compañía"
@@ -171,7 +171,7 @@ Partial Class usuariosalta
         'CheckBox2
         '
         Me.CheckBox2.AutoSize = True
-        Me.CheckBox2.Location = New System.Drawing.Point(15, 54)
+        Me.CheckBox2.Location = New System.Drawing.Point(15, 47)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.TabIndex = 1
         Me.CheckBox2.Text = "Ventas"
@@ -179,7 +179,7 @@ Partial Class usuariosalta
         'CheckBox3
         '
         Me.CheckBox3.AutoSize = True
-        Me.CheckBox3.Location = New System.Drawing.Point(15, 83)
+        Me.CheckBox3.Location = New System.Drawing.Point(15, 72)
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.TabIndex = 2
         Me.CheckBox3.Text = "Proveedores"
@@ -187,7 +187,7 @@ Partial Class usuariosalta
         'CheckBox4
         '
         Me.CheckBox4.AutoSize = True
-        Me.CheckBox4.Location = New System.Drawing.Point(15, 112)
+        Me.CheckBox4.Location = New System.Drawing.Point(15, 97)
         Me.CheckBox4.Name = "CheckBox4"
         Me.CheckBox4.TabIndex = 3
         Me.CheckBox4.Text = "Artículos"
@@ -195,7 +195,7 @@ Partial Class usuariosalta
         'CheckBox5
         '
         Me.CheckBox5.AutoSize = True
-        Me.CheckBox5.Location = New System.Drawing.Point(15, 141)
+        Me.CheckBox5.Location = New System.Drawing.Point(15, 122)
         Me.CheckBox5.Name = "CheckBox5"
         Me.CheckBox5.TabIndex = 4
         Me.CheckBox5.Text = "Configuración"
@@ -203,7 +203,7 @@ Partial Class usuariosalta
         'CheckBox6
         '
         Me.CheckBox6.AutoSize = True
-        Me.CheckBox6.Location = New System.Drawing.Point(15, 170)
+        Me.CheckBox6.Location = New System.Drawing.Point(15, 147)
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.TabIndex = 5
         Me.CheckBox6.Text = "Ayuda"
@@ -211,7 +211,7 @@ Partial Class usuariosalta
         'CheckBox7
         '
         Me.CheckBox7.AutoSize = True
-        Me.CheckBox7.Location = New System.Drawing.Point(15, 199)
+        Me.CheckBox7.Location = New System.Drawing.Point(15, 172)
         Me.CheckBox7.Name = "CheckBox7"
         Me.CheckBox7.TabIndex = 6
         Me.CheckBox7.Text = "Reportes"
@@ -226,8 +226,8 @@ Partial Class usuariosalta
         Me.GroupBox2.Controls.Add(Me.CheckBox13)
         Me.GroupBox2.Controls.Add(Me.CheckBox14)
         Me.GroupBox2.Controls.Add(Me.CheckBox15)
-        Me.GroupBox2.Location = New System.Drawing.Point(320, 175)
-        Me.GroupBox2.Size = New System.Drawing.Size(300, 270)
+        Me.GroupBox2.Location = New System.Drawing.Point(320, 160)
+        Me.GroupBox2.Size = New System.Drawing.Size(300, 230)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.TabIndex = 12
         Me.GroupBox2.Text = "Punto de venta"
@@ -235,7 +235,7 @@ Partial Class usuariosalta
         'CheckBox8
         '
         Me.CheckBox8.AutoSize = True
-        Me.CheckBox8.Location = New System.Drawing.Point(15, 25)
+        Me.CheckBox8.Location = New System.Drawing.Point(15, 22)
         Me.CheckBox8.Name = "CheckBox8"
         Me.CheckBox8.TabIndex = 0
         Me.CheckBox8.Text = "Descuento por producto"
@@ -243,7 +243,7 @@ Partial Class usuariosalta
         'CheckBox9
         '
         Me.CheckBox9.AutoSize = True
-        Me.CheckBox9.Location = New System.Drawing.Point(15, 54)
+        Me.CheckBox9.Location = New System.Drawing.Point(15, 47)
         Me.CheckBox9.Name = "CheckBox9"
         Me.CheckBox9.TabIndex = 1
         Me.CheckBox9.Text = "Descuento general"
@@ -251,7 +251,7 @@ Partial Class usuariosalta
         'CheckBox10
         '
         Me.CheckBox10.AutoSize = True
-        Me.CheckBox10.Location = New System.Drawing.Point(15, 83)
+        Me.CheckBox10.Location = New System.Drawing.Point(15, 72)
         Me.CheckBox10.Name = "CheckBox10"
         Me.CheckBox10.TabIndex = 2
         Me.CheckBox10.Text = "Clientes (F6)"
@@ -259,7 +259,7 @@ Partial Class usuariosalta
         'CheckBox11
         '
         Me.CheckBox11.AutoSize = True
-        Me.CheckBox11.Location = New System.Drawing.Point(15, 112)
+        Me.CheckBox11.Location = New System.Drawing.Point(15, 97)
         Me.CheckBox11.Name = "CheckBox11"
         Me.CheckBox11.TabIndex = 3
         Me.CheckBox11.Text = "Monedero (F6)"
@@ -267,7 +267,7 @@ Partial Class usuariosalta
         'CheckBox12
         '
         Me.CheckBox12.AutoSize = True
-        Me.CheckBox12.Location = New System.Drawing.Point(15, 141)
+        Me.CheckBox12.Location = New System.Drawing.Point(15, 122)
         Me.CheckBox12.Name = "CheckBox12"
         Me.CheckBox12.TabIndex = 4
         Me.CheckBox12.Text = "Productos (F6)"
@@ -275,7 +275,7 @@ Partial Class usuariosalta
         'CheckBox13
         '
         Me.CheckBox13.AutoSize = True
-        Me.CheckBox13.Location = New System.Drawing.Point(15, 170)
+        Me.CheckBox13.Location = New System.Drawing.Point(15, 147)
         Me.CheckBox13.Name = "CheckBox13"
         Me.CheckBox13.TabIndex = 5
         Me.CheckBox13.Text = "Cortes de caja (F6)"
@@ -283,7 +283,7 @@ Partial Class usuariosalta
         'CheckBox14
         '
         Me.CheckBox14.AutoSize = True
-        Me.CheckBox14.Location = New System.Drawing.Point(15, 199)
+        Me.CheckBox14.Location = New System.Drawing.Point(15, 172)
         Me.CheckBox14.Name = "CheckBox14"
         Me.CheckBox14.TabIndex = 6
         Me.CheckBox14.Text = "Cancelar apartados"
@@ -291,14 +291,14 @@ Partial Class usuariosalta
         'CheckBox15
         '
         Me.CheckBox15.AutoSize = True
-        Me.CheckBox15.Location = New System.Drawing.Point(15, 228)
+        Me.CheckBox15.Location = New System.Drawing.Point(15, 197)
         Me.CheckBox15.Name = "CheckBox15"
         Me.CheckBox15.TabIndex = 7
         Me.CheckBox15.Text = "Ver lista de ventas"
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(20, 460)
+        Me.Button3.Location = New System.Drawing.Point(20, 400)
         Me.Button3.Size = New System.Drawing.Size(120, 36)
         Me.Button3.UseVisualStyleBackColor = True
         Me.Button3.Name = "Button3"
@@ -307,7 +307,7 @@ Partial Class usuariosalta
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(500, 460)
+        Me.Button1.Location = New System.Drawing.Point(500, 400)
         Me.Button1.Size = New System.Drawing.Size(120, 36)
         Me.Button1.UseVisualStyleBackColor = True
         Me.Button1.Name = "Button1"
@@ -316,7 +316,7 @@ Partial Class usuariosalta
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(370, 460)
+        Me.Button2.Location = New System.Drawing.Point(370, 400)
         Me.Button2.Size = New System.Drawing.Size(120, 36)
         Me.Button2.UseVisualStyleBackColor = True
         Me.Button2.Name = "Button2"
@@ -327,7 +327,7 @@ Partial Class usuariosalta
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(640, 510)
+        Me.ClientSize = New System.Drawing.Size(640, 445)
         Me.Controls.Add(Me.TextBox1)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.TextBox2)
