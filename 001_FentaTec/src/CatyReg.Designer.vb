@@ -67,7 +67,7 @@ Partial Class CatyReg
         Me.Panel2.Controls.Add(Me.TextBox3)
         Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel2.Location = New System.Drawing.Point(10, 10)
-        Me.Panel2.Size = New System.Drawing.Size(280, 110)
+        Me.Panel2.Size = New System.Drawing.Size(250, 115)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.TabIndex = 0
         '
@@ -82,8 +82,8 @@ Partial Class CatyReg
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(5, 30)
-        Me.Button1.Size = New System.Drawing.Size(85, 28)
+        Me.Button1.Location = New System.Drawing.Point(5, 28)
+        Me.Button1.Size = New System.Drawing.Size(76, 28)
         Me.Button1.UseVisualStyleBackColor = True
         Me.Button1.Name = "Button1"
         Me.Button1.TabIndex = 1
@@ -91,8 +91,8 @@ Partial Class CatyReg
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(95, 30)
-        Me.Button2.Size = New System.Drawing.Size(85, 28)
+        Me.Button2.Location = New System.Drawing.Point(85, 28)
+        Me.Button2.Size = New System.Drawing.Size(76, 28)
         Me.Button2.UseVisualStyleBackColor = True
         Me.Button2.Name = "Button2"
         Me.Button2.TabIndex = 2
@@ -100,8 +100,8 @@ Partial Class CatyReg
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(185, 30)
-        Me.Button3.Size = New System.Drawing.Size(85, 28)
+        Me.Button3.Location = New System.Drawing.Point(165, 28)
+        Me.Button3.Size = New System.Drawing.Size(76, 28)
         Me.Button3.UseVisualStyleBackColor = True
         Me.Button3.Name = "Button3"
         Me.Button3.TabIndex = 3
@@ -109,16 +109,16 @@ Partial Class CatyReg
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(5, 70)
-        Me.TextBox2.Size = New System.Drawing.Size(50, 20)
+        Me.TextBox2.Location = New System.Drawing.Point(5, 62)
+        Me.TextBox2.Size = New System.Drawing.Size(45, 20)
         Me.TextBox2.ReadOnly = True
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.TabIndex = 4
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(60, 70)
-        Me.TextBox3.Size = New System.Drawing.Size(210, 20)
+        Me.TextBox3.Location = New System.Drawing.Point(55, 62)
+        Me.TextBox3.Size = New System.Drawing.Size(186, 20)
         Me.TextBox3.ReadOnly = True
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.TabIndex = 5
@@ -130,8 +130,8 @@ Partial Class CatyReg
         Me.ListView2.MultiSelect = False
         Me.ListView2.UseCompatibleStateImageBehavior = False
         Me.ListView2.View = System.Windows.Forms.View.Details
-        Me.ListView2.Location = New System.Drawing.Point(10, 125)
-        Me.ListView2.Size = New System.Drawing.Size(280, 400)
+        Me.ListView2.Location = New System.Drawing.Point(10, 130)
+        Me.ListView2.Size = New System.Drawing.Size(250, 400)
         Me.ListView2.Name = "ListView2"
         Me.ListView2.TabIndex = 1
         '
@@ -144,8 +144,8 @@ Partial Class CatyReg
         Me.Panel3.Controls.Add(Me.TextBox4)
         Me.Panel3.Controls.Add(Me.TextBox5)
         Me.Panel3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel3.Location = New System.Drawing.Point(300, 10)
-        Me.Panel3.Size = New System.Drawing.Size(280, 110)
+        Me.Panel3.Location = New System.Drawing.Point(270, 10)
+        Me.Panel3.Size = New System.Drawing.Size(250, 115)
         Me.Panel3.Name = "Panel3"
         Me.Panel3.TabIndex = 2
         '
@@ -160,8 +160,8 @@ Partial Class CatyReg
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(5, 30)
-        Me.Button4.Size = New System.Drawing.Size(85, 28)
+        Me.Button4.Location = New System.Drawing.Point(5, 28)
+        Me.Button4.Size = New System.Drawing.Size(76, 28)
         Me.Button4.UseVisualStyleBackColor = True
         Me.Button4.Name = "Button4"
         Me.Button4.TabIndex = 1
@@ -169,8 +169,8 @@ Partial Class CatyReg
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(95, 30)
-        Me.Button5.Size = New System.Drawing.Size(85, 28)
+        Me.Button5.Location = New System.Drawing.Point(85, 28)
+        Me.Button5.Size = New System.Drawing.Size(76, 28)
         Me.Button5.UseVisualStyleBackColor = True
         Me.Button5.Name = "Button5"
         Me.Button5.TabIndex = 2
@@ -178,8 +178,8 @@ Partial Class CatyReg
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(185, 30)
-        Me.Button6.Size = New System.Drawing.Size(85, 28)
+        Me.Button6.Location = New System.Drawing.Point(165, 28)
+        Me.Button6.Size = New System.Drawing.Size(76, 28)
         Me.Button6.UseVisualStyleBackColor = True
         Me.Button6.Name = "Button6"
         Me.Button6.TabIndex = 3
@@ -187,16 +187,16 @@ Partial Class CatyReg
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(5, 70)
-        Me.TextBox4.Size = New System.Drawing.Size(50, 20)
+        Me.TextBox4.Location = New System.Drawing.Point(5, 62)
+        Me.TextBox4.Size = New System.Drawing.Size(45, 20)
         Me.TextBox4.ReadOnly = True
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.TabIndex = 4
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(60, 70)
-        Me.TextBox5.Size = New System.Drawing.Size(210, 20)
+        Me.TextBox5.Location = New System.Drawing.Point(55, 62)
+        Me.TextBox5.Size = New System.Drawing.Size(186, 20)
         Me.TextBox5.ReadOnly = True
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.TabIndex = 5
@@ -208,8 +208,8 @@ Partial Class CatyReg
         Me.ListView3.MultiSelect = False
         Me.ListView3.UseCompatibleStateImageBehavior = False
         Me.ListView3.View = System.Windows.Forms.View.Details
-        Me.ListView3.Location = New System.Drawing.Point(300, 125)
-        Me.ListView3.Size = New System.Drawing.Size(280, 400)
+        Me.ListView3.Location = New System.Drawing.Point(270, 130)
+        Me.ListView3.Size = New System.Drawing.Size(250, 400)
         Me.ListView3.Name = "ListView3"
         Me.ListView3.TabIndex = 3
         '
@@ -225,8 +225,8 @@ Partial Class CatyReg
         Me.Panel4.Controls.Add(Me.RadioButton2)
         Me.Panel4.Controls.Add(Me.RadioButton3)
         Me.Panel4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel4.Location = New System.Drawing.Point(590, 10)
-        Me.Panel4.Size = New System.Drawing.Size(280, 110)
+        Me.Panel4.Location = New System.Drawing.Point(530, 10)
+        Me.Panel4.Size = New System.Drawing.Size(250, 115)
         Me.Panel4.Name = "Panel4"
         Me.Panel4.TabIndex = 4
         '
@@ -241,8 +241,8 @@ Partial Class CatyReg
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(5, 30)
-        Me.Button7.Size = New System.Drawing.Size(85, 28)
+        Me.Button7.Location = New System.Drawing.Point(5, 28)
+        Me.Button7.Size = New System.Drawing.Size(76, 28)
         Me.Button7.UseVisualStyleBackColor = True
         Me.Button7.Name = "Button7"
         Me.Button7.TabIndex = 1
@@ -250,8 +250,8 @@ Partial Class CatyReg
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(95, 30)
-        Me.Button8.Size = New System.Drawing.Size(85, 28)
+        Me.Button8.Location = New System.Drawing.Point(85, 28)
+        Me.Button8.Size = New System.Drawing.Size(76, 28)
         Me.Button8.UseVisualStyleBackColor = True
         Me.Button8.Name = "Button8"
         Me.Button8.TabIndex = 2
@@ -259,8 +259,8 @@ Partial Class CatyReg
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(185, 30)
-        Me.Button9.Size = New System.Drawing.Size(85, 28)
+        Me.Button9.Location = New System.Drawing.Point(165, 28)
+        Me.Button9.Size = New System.Drawing.Size(76, 28)
         Me.Button9.UseVisualStyleBackColor = True
         Me.Button9.Name = "Button9"
         Me.Button9.TabIndex = 3
@@ -268,16 +268,16 @@ Partial Class CatyReg
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(5, 70)
-        Me.TextBox6.Size = New System.Drawing.Size(50, 20)
+        Me.TextBox6.Location = New System.Drawing.Point(5, 62)
+        Me.TextBox6.Size = New System.Drawing.Size(45, 20)
         Me.TextBox6.ReadOnly = True
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.TabIndex = 4
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(60, 70)
-        Me.TextBox7.Size = New System.Drawing.Size(210, 20)
+        Me.TextBox7.Location = New System.Drawing.Point(55, 62)
+        Me.TextBox7.Size = New System.Drawing.Size(186, 20)
         Me.TextBox7.ReadOnly = True
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.TabIndex = 5
@@ -285,7 +285,7 @@ Partial Class CatyReg
         'RadioButton1
         '
         Me.RadioButton1.AutoSize = True
-        Me.RadioButton1.Location = New System.Drawing.Point(90, 5)
+        Me.RadioButton1.Location = New System.Drawing.Point(5, 88)
         Me.RadioButton1.Checked = True
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.TabIndex = 6
@@ -294,7 +294,7 @@ Partial Class CatyReg
         'RadioButton2
         '
         Me.RadioButton2.AutoSize = True
-        Me.RadioButton2.Location = New System.Drawing.Point(160, 5)
+        Me.RadioButton2.Location = New System.Drawing.Point(85, 88)
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.TabIndex = 7
         Me.RadioButton2.Text = "Estados"
@@ -302,7 +302,7 @@ Partial Class CatyReg
         'RadioButton3
         '
         Me.RadioButton3.AutoSize = True
-        Me.RadioButton3.Location = New System.Drawing.Point(225, 5)
+        Me.RadioButton3.Location = New System.Drawing.Point(160, 88)
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.TabIndex = 8
         Me.RadioButton3.Text = "Países"
@@ -314,8 +314,8 @@ Partial Class CatyReg
         Me.ListView4.MultiSelect = False
         Me.ListView4.UseCompatibleStateImageBehavior = False
         Me.ListView4.View = System.Windows.Forms.View.Details
-        Me.ListView4.Location = New System.Drawing.Point(590, 125)
-        Me.ListView4.Size = New System.Drawing.Size(280, 400)
+        Me.ListView4.Location = New System.Drawing.Point(530, 130)
+        Me.ListView4.Size = New System.Drawing.Size(250, 400)
         Me.ListView4.Name = "ListView4"
         Me.ListView4.TabIndex = 5
         '
@@ -323,7 +323,7 @@ Partial Class CatyReg
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(880, 540)
+        Me.ClientSize = New System.Drawing.Size(790, 540)
         Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.ListView2)
         Me.Controls.Add(Me.Panel3)

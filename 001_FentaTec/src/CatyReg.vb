@@ -54,7 +54,8 @@ Public Class CatyReg
     ''' The radio buttons choose which kind of region REGIlist shows.
     ''' </summary>
     Private Sub RadioButtons_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged, RadioButton2.CheckedChanged, RadioButton3.CheckedChanged
-        If CType(sender, RadioButton).Checked Then
+        ' The designer checks RadioButton1 while the form is being made; the lists load once it is shown.
+        If Me.Visible AndAlso CType(sender, RadioButton).Checked Then
             TextBox6.Clear()
             TextBox7.Clear()
             REGIlist()

@@ -8,7 +8,8 @@ Public Class Licencias
     End Sub
 
     Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
-        Licenciaslist()
+        ' The designer checks RadioButton1 while the form is being made; the list loads once it is shown.
+        If Me.Visible Then Licenciaslist()
     End Sub
 
     Private Sub ListView1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.Click
