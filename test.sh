@@ -11,6 +11,7 @@ stubs/Excel/Excel.vbproj
 003_TimbradoCFDIInvoiceWEB/src/TimbradoCFDIInvoiceWEB.vbproj
 "
 TESTS="
+001_FentaTec/tests/FentaTec.Tests.vbproj
 "
 XUNIT=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 passed=0; failed=0; buildfail=0
@@ -21,7 +22,9 @@ done
 for t in $TESTS; do
   dll=$(dirname "$t")/bin/Debug/net48/$(basename "${t%.*}").dll
   echo "== test $dll"
-  out=$(xvfb-run -a -s "-screen 0 1280x1024x24" mono "$XUNIT" "$dll" -parallel none 2>&1); echo "$out"
+  # a copy of the runner beside the tests makes Application.StartupPath their folder
+  runner=$(dirname "$dll")/xunit.console.exe; [ -f "$runner" ] || runner=$XUNIT
+  out=$(xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" "$dll" -parallel none 2>&1); echo "$out"
   line=$(echo "$out" | grep -E "Total: [0-9]+" | tail -1)
   if [ -z "$line" ]; then failed=$((failed+1)); continue; fi
   tot=$(echo "$line" | sed -E 's/.*Total: ([0-9]+).*/\1/')
