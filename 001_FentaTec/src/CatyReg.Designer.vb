@@ -294,7 +294,7 @@ Partial Class CatyReg
         'RadioButton2
         '
         Me.RadioButton2.AutoSize = True
-        Me.RadioButton2.Location = New System.Drawing.Point(85, 88)
+        Me.RadioButton2.Location = New System.Drawing.Point(95, 88)
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.TabIndex = 7
         Me.RadioButton2.Text = "Estados"
@@ -302,7 +302,7 @@ Partial Class CatyReg
         'RadioButton3
         '
         Me.RadioButton3.AutoSize = True
-        Me.RadioButton3.Location = New System.Drawing.Point(160, 88)
+        Me.RadioButton3.Location = New System.Drawing.Point(175, 88)
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.TabIndex = 8
         Me.RadioButton3.Text = "Países"

@@ -44,7 +44,7 @@ Partial Class Licencias
         Me.GroupBox1.Controls.Add(Me.TextBox1)
         Me.GroupBox1.Dock = System.Windows.Forms.DockStyle.Top
         Me.GroupBox1.Location = New System.Drawing.Point(0, 0)
-        Me.GroupBox1.Size = New System.Drawing.Size(900, 60)
+        Me.GroupBox1.Size = New System.Drawing.Size(800, 60)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.Text = "Buscar"
@@ -52,14 +52,14 @@ Partial Class Licencias
         'txtbusq
         '
         Me.txtbusq.Location = New System.Drawing.Point(12, 24)
-        Me.txtbusq.Size = New System.Drawing.Size(250, 20)
+        Me.txtbusq.Size = New System.Drawing.Size(220, 20)
         Me.txtbusq.Name = "txtbusq"
         Me.txtbusq.TabIndex = 0
         '
         'RadioButton1
         '
         Me.RadioButton1.AutoSize = True
-        Me.RadioButton1.Location = New System.Drawing.Point(275, 25)
+        Me.RadioButton1.Location = New System.Drawing.Point(245, 25)
         Me.RadioButton1.Checked = True
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.TabIndex = 1
@@ -68,14 +68,14 @@ Partial Class Licencias
         'RadioButton2
         '
         Me.RadioButton2.AutoSize = True
-        Me.RadioButton2.Location = New System.Drawing.Point(370, 25)
+        Me.RadioButton2.Location = New System.Drawing.Point(345, 25)
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.TabIndex = 2
         Me.RadioButton2.Text = "Código de sistema"
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(700, 20)
+        Me.Button1.Location = New System.Drawing.Point(600, 20)
         Me.Button1.Size = New System.Drawing.Size(180, 28)
         Me.Button1.UseVisualStyleBackColor = True
         Me.Button1.Name = "Button1"
@@ -84,8 +84,8 @@ Partial Class Licencias
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(520, 24)
-        Me.TextBox1.Size = New System.Drawing.Size(100, 20)
+        Me.TextBox1.Location = New System.Drawing.Point(500, 24)
+        Me.TextBox1.Size = New System.Drawing.Size(80, 20)
         Me.TextBox1.Visible = False
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.TabIndex = 4
@@ -99,7 +99,7 @@ Partial Class Licencias
         Me.ListView1.UseCompatibleStateImageBehavior = False
         Me.ListView1.View = System.Windows.Forms.View.Details
         Me.ListView1.Location = New System.Drawing.Point(0, 66)
-        Me.ListView1.Size = New System.Drawing.Size(900, 434)
+        Me.ListView1.Size = New System.Drawing.Size(800, 434)
         Me.ListView1.Name = "ListView1"
         Me.ListView1.TabIndex = 1
         '
@@ -107,7 +107,7 @@ Partial Class Licencias
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(900, 500)
+        Me.ClientSize = New System.Drawing.Size(800, 500)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.ListView1)
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
