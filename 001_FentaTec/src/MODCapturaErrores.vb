@@ -18,8 +18,12 @@ Module MODCapturaErrores
         Gf.CopyFromScreen(0, 0, 0, 0, FSize)
         ScreenCap = Bm
         Dim rutaimg As String = Application.StartupPath + "\" + "IMGErr.jpg"
-        ScreenCap.Save(rutaimg)
-        EnvioError.PictureBox1.BackgroundImage = Image.FromFile(rutaimg.ToString)
+        ' The image is written and read through managed streams: libgdiplus (Mono) would take the
+        ' "\" of the path as part of the file name.
+        Using archivoimg As New IO.FileStream(rutaimg, IO.FileMode.Create)
+            ScreenCap.Save(archivoimg, Imaging.ImageFormat.Jpeg)
+        End Using
+        EnvioError.PictureBox1.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(rutaimg)))
         If EnvioError.TextBox1.Text = "" Then
             EnvioError.TextBox1.Text = ERRCAP
         Else

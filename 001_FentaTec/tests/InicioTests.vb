@@ -90,6 +90,9 @@ Public Class InicioTests
         getaccesspath()
         Forms.RED.TextBox1.Text = other
         setaccesspath()
+        ' sistemaoff ended the program with Application.Exit; its quit message is taken here, so that
+        ' the next tests' windows and message boxes still run.
+        Application.DoEvents()
         Assert.Equal("Se cerrara el Sistema, vuelva a Iniciar...", Dialogs.Texts.Single())
         Assert.Equal(other, Query("DB", "SELECT Direccion FROM t_path WHERE ID = '1'").Rows(0)(0))
 
@@ -99,5 +102,21 @@ Public Class InicioTests
         Assert.Equal(other, wp)
         Assert.Equal("Sucursal Norte", tnombre)
         Forms.RED = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' The error report goes to the SMTP server that the settings name (the tests' App.config names a
+    ''' local one), with the screenshot attached.
+    ''' </summary>
+    <Fact>
+    Public Sub ErrorReport_IsMailedToTheServerOfTheSettings_WithTheScreenshot()
+        Using sink As New SmtpSink(25250)
+            ERRCAP = "Falla de prueba"
+            capturapantalla()
+            enviamailerror()
+            Assert.Equal("Se ha enviado el reporte correctamente", Dialogs.Texts.Single())
+            Assert.Contains("Subject: Error FentaTec V.3.1", sink.Messages.Single())
+            Assert.Contains("IMGErr.jpg", sink.Messages.Single())
+        End Using
     End Sub
 End Class
