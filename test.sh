@@ -9,9 +9,13 @@ stubs/XPExplorerBar/XPExplorerBar.vbproj
 stubs/Stimulsoft/Stimulsoft.vbproj
 stubs/Excel/Excel.vbproj
 003_TimbradoCFDIInvoiceWEB/src/TimbradoCFDIInvoiceWEB.vbproj
+stubs/QRCode/QRCode.csproj
+stubs/ReportViewer/ReportViewer.csproj
+002_DllTimbreCFDI/src/DllTimbreCFDI.csproj
 "
 TESTS="
 001_FentaTec/tests/FentaTec.Tests.vbproj
+002_DllTimbreCFDI/tests/DllTimbreCFDI.Tests.csproj
 "
 XUNIT=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 passed=0; failed=0; buildfail=0
