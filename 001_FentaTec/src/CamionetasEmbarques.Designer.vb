@@ -62,9 +62,9 @@ Partial Class CamionetasEmbarques
         Me.GroupBox1.Controls.Add(Me.RadioButton2)
         Me.GroupBox1.Controls.Add(Me.ListView2)
         Me.GroupBox1.Controls.Add(Me.Button5)
-        Me.GroupBox1.Location = New System.Drawing.Point(120, 100)
+        Me.GroupBox1.Location = New System.Drawing.Point(90, 80)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(660, 360)
+        Me.GroupBox1.Size = New System.Drawing.Size(640, 360)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Selecciona la camioneta (doble click)"
@@ -90,6 +90,7 @@ Partial Class CamionetasEmbarques
         Me.RadioButton1.AutoSize = True
         Me.RadioButton1.Location = New System.Drawing.Point(340, 28)
         Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.Size = New System.Drawing.Size(95, 20)
         Me.RadioButton1.TabIndex = 3
         Me.RadioButton1.Text = "Empieza con"
         Me.RadioButton1.Checked = True
@@ -100,6 +101,7 @@ Partial Class CamionetasEmbarques
         Me.RadioButton2.AutoSize = True
         Me.RadioButton2.Location = New System.Drawing.Point(450, 28)
         Me.RadioButton2.Name = "RadioButton2"
+        Me.RadioButton2.Size = New System.Drawing.Size(76, 20)
         Me.RadioButton2.TabIndex = 4
         Me.RadioButton2.Text = "Contiene"
         Me.RadioButton2.UseVisualStyleBackColor = True
@@ -108,7 +110,7 @@ Partial Class CamionetasEmbarques
         '
         Me.ListView2.Location = New System.Drawing.Point(15, 60)
         Me.ListView2.Name = "ListView2"
-        Me.ListView2.Size = New System.Drawing.Size(630, 240)
+        Me.ListView2.Size = New System.Drawing.Size(610, 240)
         Me.ListView2.TabIndex = 5
         Me.ListView2.FullRowSelect = True
         Me.ListView2.MultiSelect = False
@@ -117,7 +119,7 @@ Partial Class CamionetasEmbarques
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(535, 308)
+        Me.Button5.Location = New System.Drawing.Point(515, 308)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(110, 40)
         Me.Button5.TabIndex = 6
@@ -136,9 +138,9 @@ Partial Class CamionetasEmbarques
         Me.GroupBox3.Controls.Add(Me.TextBox5)
         Me.GroupBox3.Controls.Add(Me.TextBox7)
         Me.GroupBox3.Controls.Add(Me.Button1)
-        Me.GroupBox3.Location = New System.Drawing.Point(12, 8)
+        Me.GroupBox3.Location = New System.Drawing.Point(8, 4)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(876, 105)
+        Me.GroupBox3.Size = New System.Drawing.Size(814, 95)
         Me.GroupBox3.TabIndex = 7
         Me.GroupBox3.TabStop = False
         Me.GroupBox3.Text = "Embarque"
@@ -146,80 +148,80 @@ Partial Class CamionetasEmbarques
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(15, 28)
+        Me.Label1.Location = New System.Drawing.Point(12, 25)
         Me.Label1.Name = "Label1"
         Me.Label1.TabIndex = 8
         Me.Label1.Text = "N° Embarque:"
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(110, 25)
+        Me.TextBox4.Location = New System.Drawing.Point(100, 22)
         Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(80, 21)
+        Me.TextBox4.Size = New System.Drawing.Size(70, 21)
         Me.TextBox4.TabIndex = 9
         Me.TextBox4.ReadOnly = True
         '
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(210, 28)
+        Me.Label2.Location = New System.Drawing.Point(185, 25)
         Me.Label2.Name = "Label2"
         Me.Label2.TabIndex = 10
         Me.Label2.Text = "Usuario:"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(270, 25)
+        Me.TextBox2.Location = New System.Drawing.Point(245, 22)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(150, 21)
+        Me.TextBox2.Size = New System.Drawing.Size(140, 21)
         Me.TextBox2.TabIndex = 11
         Me.TextBox2.ReadOnly = True
         '
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(440, 28)
+        Me.Label3.Location = New System.Drawing.Point(400, 25)
         Me.Label3.Name = "Label3"
         Me.Label3.TabIndex = 12
         Me.Label3.Text = "Fecha:"
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(490, 25)
+        Me.TextBox3.Location = New System.Drawing.Point(450, 22)
         Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(150, 21)
+        Me.TextBox3.Size = New System.Drawing.Size(140, 21)
         Me.TextBox3.TabIndex = 13
         Me.TextBox3.ReadOnly = True
         '
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(15, 65)
+        Me.Label4.Location = New System.Drawing.Point(12, 60)
         Me.Label4.Name = "Label4"
         Me.Label4.TabIndex = 14
         Me.Label4.Text = "Camioneta:"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(110, 62)
+        Me.TextBox5.Location = New System.Drawing.Point(100, 57)
         Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(80, 21)
+        Me.TextBox5.Size = New System.Drawing.Size(70, 21)
         Me.TextBox5.TabIndex = 15
         Me.TextBox5.ReadOnly = True
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(200, 62)
+        Me.TextBox7.Location = New System.Drawing.Point(180, 57)
         Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(300, 21)
+        Me.TextBox7.Size = New System.Drawing.Size(280, 21)
         Me.TextBox7.TabIndex = 16
         Me.TextBox7.ReadOnly = True
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(520, 55)
+        Me.Button1.Location = New System.Drawing.Point(480, 50)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(170, 38)
+        Me.Button1.Size = New System.Drawing.Size(170, 36)
         Me.Button1.TabIndex = 17
         Me.Button1.Text = "Seleccionar Camioneta"
         Me.Button1.Visible = False
@@ -228,31 +230,31 @@ Partial Class CamionetasEmbarques
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(12, 125)
+        Me.Label5.Location = New System.Drawing.Point(8, 110)
         Me.Label5.Name = "Label5"
         Me.Label5.TabIndex = 18
         Me.Label5.Text = "Codigo del articulo:"
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(150, 122)
+        Me.TextBox1.Location = New System.Drawing.Point(140, 107)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(250, 21)
+        Me.TextBox1.Size = New System.Drawing.Size(220, 21)
         Me.TextBox1.TabIndex = 19
         '
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(410, 125)
+        Me.Label6.Location = New System.Drawing.Point(370, 110)
         Me.Label6.Name = "Label6"
         Me.Label6.TabIndex = 20
         Me.Label6.Text = "Escribe el codigo y presiona Enter."
         '
         'ListView1
         '
-        Me.ListView1.Location = New System.Drawing.Point(12, 155)
+        Me.ListView1.Location = New System.Drawing.Point(8, 135)
         Me.ListView1.Name = "ListView1"
-        Me.ListView1.Size = New System.Drawing.Size(700, 390)
+        Me.ListView1.Size = New System.Drawing.Size(640, 360)
         Me.ListView1.TabIndex = 21
         Me.ListView1.FullRowSelect = True
         Me.ListView1.MultiSelect = False
@@ -265,7 +267,7 @@ Partial Class CamionetasEmbarques
         Me.GroupBox2.Controls.Add(Me.Button3)
         Me.GroupBox2.Controls.Add(Me.Button4)
         Me.GroupBox2.Controls.Add(Me.Button7)
-        Me.GroupBox2.Location = New System.Drawing.Point(722, 150)
+        Me.GroupBox2.Location = New System.Drawing.Point(656, 130)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(166, 250)
         Me.GroupBox2.TabIndex = 22
@@ -314,7 +316,7 @@ Partial Class CamionetasEmbarques
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(900, 560)
+        Me.ClientSize = New System.Drawing.Size(830, 530)
         Me.ControlBox = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Controls.Add(Me.GroupBox1)

@@ -60,9 +60,9 @@ Partial Class CamionetasRecepcion
         Me.GroupBox1.Controls.Add(Me.RadioButton1)
         Me.GroupBox1.Controls.Add(Me.RadioButton2)
         Me.GroupBox1.Controls.Add(Me.ListView2)
-        Me.GroupBox1.Location = New System.Drawing.Point(12, 8)
+        Me.GroupBox1.Location = New System.Drawing.Point(8, 4)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(876, 300)
+        Me.GroupBox1.Size = New System.Drawing.Size(814, 290)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Embarques por recibir (doble click para seleccionar)"
@@ -87,6 +87,7 @@ Partial Class CamionetasRecepcion
         Me.RadioButton1.AutoSize = True
         Me.RadioButton1.Location = New System.Drawing.Point(405, 28)
         Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.Size = New System.Drawing.Size(95, 20)
         Me.RadioButton1.TabIndex = 3
         Me.RadioButton1.Text = "Empieza con"
         Me.RadioButton1.Checked = True
@@ -97,6 +98,7 @@ Partial Class CamionetasRecepcion
         Me.RadioButton2.AutoSize = True
         Me.RadioButton2.Location = New System.Drawing.Point(515, 28)
         Me.RadioButton2.Name = "RadioButton2"
+        Me.RadioButton2.Size = New System.Drawing.Size(76, 20)
         Me.RadioButton2.TabIndex = 4
         Me.RadioButton2.Text = "Contiene"
         Me.RadioButton2.UseVisualStyleBackColor = True
@@ -105,7 +107,7 @@ Partial Class CamionetasRecepcion
         '
         Me.ListView2.Location = New System.Drawing.Point(15, 60)
         Me.ListView2.Name = "ListView2"
-        Me.ListView2.Size = New System.Drawing.Size(846, 230)
+        Me.ListView2.Size = New System.Drawing.Size(784, 220)
         Me.ListView2.TabIndex = 5
         Me.ListView2.FullRowSelect = True
         Me.ListView2.MultiSelect = False
@@ -127,9 +129,9 @@ Partial Class CamionetasRecepcion
         Me.GroupBox2.Controls.Add(Me.TextBox8)
         Me.GroupBox2.Controls.Add(Me.Label6)
         Me.GroupBox2.Controls.Add(Me.TextBox9)
-        Me.GroupBox2.Location = New System.Drawing.Point(12, 8)
+        Me.GroupBox2.Location = New System.Drawing.Point(8, 4)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(876, 105)
+        Me.GroupBox2.Size = New System.Drawing.Size(814, 95)
         Me.GroupBox2.TabIndex = 6
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Recepcion"
@@ -137,22 +139,22 @@ Partial Class CamionetasRecepcion
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(15, 28)
+        Me.Label1.Location = New System.Drawing.Point(12, 25)
         Me.Label1.Name = "Label1"
         Me.Label1.TabIndex = 7
         Me.Label1.Text = "Camioneta:"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(100, 25)
+        Me.TextBox2.Location = New System.Drawing.Point(95, 22)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(70, 21)
+        Me.TextBox2.Size = New System.Drawing.Size(60, 21)
         Me.TextBox2.TabIndex = 8
         Me.TextBox2.ReadOnly = True
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(180, 25)
+        Me.TextBox7.Location = New System.Drawing.Point(160, 22)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(220, 21)
         Me.TextBox7.TabIndex = 9
@@ -161,112 +163,112 @@ Partial Class CamionetasRecepcion
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(420, 28)
+        Me.Label2.Location = New System.Drawing.Point(395, 25)
         Me.Label2.Name = "Label2"
         Me.Label2.TabIndex = 10
         Me.Label2.Text = "Embarque N°:"
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(515, 25)
+        Me.TextBox1.Location = New System.Drawing.Point(490, 22)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(80, 21)
+        Me.TextBox1.Size = New System.Drawing.Size(70, 21)
         Me.TextBox1.TabIndex = 11
         Me.TextBox1.ReadOnly = True
         '
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(15, 63)
+        Me.Label3.Location = New System.Drawing.Point(12, 60)
         Me.Label3.Name = "Label3"
         Me.Label3.TabIndex = 12
         Me.Label3.Text = "Embarco:"
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(100, 60)
+        Me.TextBox4.Location = New System.Drawing.Point(95, 57)
         Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox4.Size = New System.Drawing.Size(110, 21)
         Me.TextBox4.TabIndex = 13
         Me.TextBox4.ReadOnly = True
         '
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(235, 63)
+        Me.Label4.Location = New System.Drawing.Point(215, 60)
         Me.Label4.Name = "Label4"
         Me.Label4.TabIndex = 14
         Me.Label4.Text = "Salida:"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(290, 60)
+        Me.TextBox5.Location = New System.Drawing.Point(265, 57)
         Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox5.Size = New System.Drawing.Size(100, 21)
         Me.TextBox5.TabIndex = 15
         Me.TextBox5.ReadOnly = True
         '
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(420, 63)
+        Me.Label5.Location = New System.Drawing.Point(380, 60)
         Me.Label5.Name = "Label5"
         Me.Label5.TabIndex = 16
         Me.Label5.Text = "Recibe:"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(515, 60)
+        Me.TextBox8.Location = New System.Drawing.Point(440, 57)
         Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox8.Size = New System.Drawing.Size(110, 21)
         Me.TextBox8.TabIndex = 17
         Me.TextBox8.ReadOnly = True
         '
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(650, 63)
+        Me.Label6.Location = New System.Drawing.Point(560, 60)
         Me.Label6.Name = "Label6"
         Me.Label6.TabIndex = 18
         Me.Label6.Text = "Entrada:"
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(715, 60)
+        Me.TextBox9.Location = New System.Drawing.Point(620, 57)
         Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox9.Size = New System.Drawing.Size(100, 21)
         Me.TextBox9.TabIndex = 19
         Me.TextBox9.ReadOnly = True
         '
         'Label7
         '
         Me.Label7.AutoSize = True
-        Me.Label7.Location = New System.Drawing.Point(12, 125)
+        Me.Label7.Location = New System.Drawing.Point(8, 110)
         Me.Label7.Name = "Label7"
         Me.Label7.TabIndex = 20
         Me.Label7.Text = "Codigo recibido:"
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(130, 122)
+        Me.TextBox3.Location = New System.Drawing.Point(120, 107)
         Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(250, 21)
+        Me.TextBox3.Size = New System.Drawing.Size(220, 21)
         Me.TextBox3.TabIndex = 21
         Me.TextBox3.Enabled = False
         '
         'Label8
         '
         Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(390, 125)
+        Me.Label8.Location = New System.Drawing.Point(350, 110)
         Me.Label8.Name = "Label8"
         Me.Label8.TabIndex = 22
         Me.Label8.Text = "Escribe el codigo y presiona Enter."
         '
         'ListView1
         '
-        Me.ListView1.Location = New System.Drawing.Point(12, 155)
+        Me.ListView1.Location = New System.Drawing.Point(8, 135)
         Me.ListView1.Name = "ListView1"
-        Me.ListView1.Size = New System.Drawing.Size(700, 390)
+        Me.ListView1.Size = New System.Drawing.Size(640, 360)
         Me.ListView1.TabIndex = 23
         Me.ListView1.FullRowSelect = True
         Me.ListView1.MultiSelect = False
@@ -275,7 +277,7 @@ Partial Class CamionetasRecepcion
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(722, 155)
+        Me.Button3.Location = New System.Drawing.Point(656, 135)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(166, 45)
         Me.Button3.TabIndex = 24
@@ -284,7 +286,7 @@ Partial Class CamionetasRecepcion
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(722, 210)
+        Me.Button1.Location = New System.Drawing.Point(656, 190)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(166, 45)
         Me.Button1.TabIndex = 25
@@ -293,7 +295,7 @@ Partial Class CamionetasRecepcion
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(722, 280)
+        Me.Button2.Location = New System.Drawing.Point(656, 260)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(166, 55)
         Me.Button2.TabIndex = 26
@@ -304,7 +306,7 @@ Partial Class CamionetasRecepcion
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(900, 560)
+        Me.ClientSize = New System.Drawing.Size(830, 530)
         Me.ControlBox = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Controls.Add(Me.GroupBox1)

@@ -57,7 +57,7 @@ Partial Class CamionetasRegistros
         Me.GroupBox1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GroupBox1.Location = New System.Drawing.Point(0, 0)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(900, 560)
+        Me.GroupBox1.Size = New System.Drawing.Size(830, 500)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Embarques recibidos (doble click para ver el detalle)"
@@ -107,9 +107,9 @@ Partial Class CamionetasRegistros
         '
         'ListView2
         '
-        Me.ListView2.Location = New System.Drawing.Point(15, 70)
+        Me.ListView2.Location = New System.Drawing.Point(15, 65)
         Me.ListView2.Name = "ListView2"
-        Me.ListView2.Size = New System.Drawing.Size(870, 475)
+        Me.ListView2.Size = New System.Drawing.Size(800, 425)
         Me.ListView2.TabIndex = 6
         Me.ListView2.FullRowSelect = True
         Me.ListView2.MultiSelect = False
@@ -119,22 +119,22 @@ Partial Class CamionetasRegistros
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(12, 20)
+        Me.Label3.Location = New System.Drawing.Point(8, 15)
         Me.Label3.Name = "Label3"
         Me.Label3.TabIndex = 7
         Me.Label3.Text = "Camioneta:"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(100, 17)
+        Me.TextBox2.Location = New System.Drawing.Point(90, 12)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(70, 21)
+        Me.TextBox2.Size = New System.Drawing.Size(60, 21)
         Me.TextBox2.TabIndex = 8
         Me.TextBox2.ReadOnly = True
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(180, 17)
+        Me.TextBox7.Location = New System.Drawing.Point(155, 12)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(220, 21)
         Me.TextBox7.TabIndex = 9
@@ -143,80 +143,80 @@ Partial Class CamionetasRegistros
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(420, 20)
+        Me.Label4.Location = New System.Drawing.Point(390, 15)
         Me.Label4.Name = "Label4"
         Me.Label4.TabIndex = 10
         Me.Label4.Text = "Embarque N°:"
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(515, 17)
+        Me.TextBox1.Location = New System.Drawing.Point(485, 12)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(80, 21)
+        Me.TextBox1.Size = New System.Drawing.Size(70, 21)
         Me.TextBox1.TabIndex = 11
         Me.TextBox1.ReadOnly = True
         '
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(12, 55)
+        Me.Label5.Location = New System.Drawing.Point(8, 45)
         Me.Label5.Name = "Label5"
         Me.Label5.TabIndex = 12
         Me.Label5.Text = "Embarco:"
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(100, 52)
+        Me.TextBox4.Location = New System.Drawing.Point(90, 42)
         Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox4.Size = New System.Drawing.Size(110, 21)
         Me.TextBox4.TabIndex = 13
         Me.TextBox4.ReadOnly = True
         '
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(235, 55)
+        Me.Label6.Location = New System.Drawing.Point(210, 45)
         Me.Label6.Name = "Label6"
         Me.Label6.TabIndex = 14
         Me.Label6.Text = "Salida:"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(290, 52)
+        Me.TextBox5.Location = New System.Drawing.Point(260, 42)
         Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox5.Size = New System.Drawing.Size(100, 21)
         Me.TextBox5.TabIndex = 15
         Me.TextBox5.ReadOnly = True
         '
         'Label7
         '
         Me.Label7.AutoSize = True
-        Me.Label7.Location = New System.Drawing.Point(420, 55)
+        Me.Label7.Location = New System.Drawing.Point(375, 45)
         Me.Label7.Name = "Label7"
         Me.Label7.TabIndex = 16
         Me.Label7.Text = "Consulta:"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(515, 52)
+        Me.TextBox8.Location = New System.Drawing.Point(440, 42)
         Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox8.Size = New System.Drawing.Size(110, 21)
         Me.TextBox8.TabIndex = 17
         Me.TextBox8.ReadOnly = True
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(645, 52)
+        Me.TextBox9.Location = New System.Drawing.Point(555, 42)
         Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox9.Size = New System.Drawing.Size(100, 21)
         Me.TextBox9.TabIndex = 18
         Me.TextBox9.ReadOnly = True
         '
         'ListView1
         '
-        Me.ListView1.Location = New System.Drawing.Point(12, 90)
+        Me.ListView1.Location = New System.Drawing.Point(8, 75)
         Me.ListView1.Name = "ListView1"
-        Me.ListView1.Size = New System.Drawing.Size(876, 400)
+        Me.ListView1.Size = New System.Drawing.Size(814, 370)
         Me.ListView1.TabIndex = 19
         Me.ListView1.FullRowSelect = True
         Me.ListView1.MultiSelect = False
@@ -225,9 +225,9 @@ Partial Class CamionetasRegistros
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(778, 500)
+        Me.Button2.Location = New System.Drawing.Point(712, 452)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(110, 45)
+        Me.Button2.Size = New System.Drawing.Size(110, 40)
         Me.Button2.TabIndex = 20
         Me.Button2.Text = "Regresar"
         Me.Button2.UseVisualStyleBackColor = True
@@ -236,7 +236,7 @@ Partial Class CamionetasRegistros
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(900, 560)
+        Me.ClientSize = New System.Drawing.Size(830, 530)
         Me.ControlBox = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Controls.Add(Me.GroupBox1)

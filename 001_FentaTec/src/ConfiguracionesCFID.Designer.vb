@@ -167,6 +167,7 @@ Partial Class ConfiguracionesCFID
         Me.CheckBox1.AutoSize = True
         Me.CheckBox1.Location = New System.Drawing.Point(15, 90)
         Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Size = New System.Drawing.Size(108, 20)
         Me.CheckBox1.TabIndex = 9
         Me.CheckBox1.Text = "Enviar correo"
         Me.CheckBox1.UseVisualStyleBackColor = True
@@ -176,6 +177,7 @@ Partial Class ConfiguracionesCFID
         Me.CheckBox2.AutoSize = True
         Me.CheckBox2.Location = New System.Drawing.Point(150, 90)
         Me.CheckBox2.Name = "CheckBox2"
+        Me.CheckBox2.Size = New System.Drawing.Size(141, 20)
         Me.CheckBox2.TabIndex = 10
         Me.CheckBox2.Text = "Recibir correo en:"
         Me.CheckBox2.UseVisualStyleBackColor = True
@@ -545,7 +547,7 @@ Partial Class ConfiguracionesCFID
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(760, 540)
+        Me.ClientSize = New System.Drawing.Size(760, 570)
         Me.ControlBox = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

@@ -76,6 +76,7 @@ Partial Class Etiquetas
         Me.RadioButton1.AutoSize = True
         Me.RadioButton1.Location = New System.Drawing.Point(15, 28)
         Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.Size = New System.Drawing.Size(56, 20)
         Me.RadioButton1.TabIndex = 2
         Me.RadioButton1.Text = "2 x 1"
         Me.RadioButton1.Checked = True
@@ -86,6 +87,7 @@ Partial Class Etiquetas
         Me.RadioButton2.AutoSize = True
         Me.RadioButton2.Location = New System.Drawing.Point(95, 28)
         Me.RadioButton2.Name = "RadioButton2"
+        Me.RadioButton2.Size = New System.Drawing.Size(56, 20)
         Me.RadioButton2.TabIndex = 3
         Me.RadioButton2.Text = "4 x 3"
         Me.RadioButton2.UseVisualStyleBackColor = True
@@ -95,6 +97,7 @@ Partial Class Etiquetas
         Me.RadioButton3.AutoSize = True
         Me.RadioButton3.Location = New System.Drawing.Point(175, 28)
         Me.RadioButton3.Name = "RadioButton3"
+        Me.RadioButton3.Size = New System.Drawing.Size(56, 20)
         Me.RadioButton3.TabIndex = 4
         Me.RadioButton3.Text = "3 x 2"
         Me.RadioButton3.UseVisualStyleBackColor = True
@@ -104,6 +107,7 @@ Partial Class Etiquetas
         Me.RadioButton4.AutoSize = True
         Me.RadioButton4.Location = New System.Drawing.Point(255, 28)
         Me.RadioButton4.Name = "RadioButton4"
+        Me.RadioButton4.Size = New System.Drawing.Size(56, 20)
         Me.RadioButton4.TabIndex = 5
         Me.RadioButton4.Text = "3 x 1"
         Me.RadioButton4.UseVisualStyleBackColor = True
@@ -148,7 +152,7 @@ Partial Class Etiquetas
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(760, 20)
+        Me.Button1.Location = New System.Drawing.Point(700, 20)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(120, 45)
         Me.Button1.TabIndex = 11

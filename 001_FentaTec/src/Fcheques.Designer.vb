@@ -105,7 +105,7 @@ Partial Class Fcheques
         'Label9
         '
         Me.Label9.AutoSize = True
-        Me.Label9.Location = New System.Drawing.Point(120, 12)
+        Me.Label9.Location = New System.Drawing.Point(105, 12)
         Me.Label9.Name = "Label9"
         Me.Label9.TabIndex = 3
         Me.Label9.Text = "$0.00"
@@ -121,7 +121,7 @@ Partial Class Fcheques
         'Label10
         '
         Me.Label10.AutoSize = True
-        Me.Label10.Location = New System.Drawing.Point(120, 37)
+        Me.Label10.Location = New System.Drawing.Point(105, 37)
         Me.Label10.Name = "Label10"
         Me.Label10.TabIndex = 5
         Me.Label10.Text = "$0.00"
@@ -137,7 +137,7 @@ Partial Class Fcheques
         'Label13
         '
         Me.Label13.AutoSize = True
-        Me.Label13.Location = New System.Drawing.Point(120, 62)
+        Me.Label13.Location = New System.Drawing.Point(105, 62)
         Me.Label13.Name = "Label13"
         Me.Label13.TabIndex = 7
         Me.Label13.Text = "$0.00"
@@ -145,7 +145,7 @@ Partial Class Fcheques
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(230, 12)
+        Me.Label4.Location = New System.Drawing.Point(175, 12)
         Me.Label4.Name = "Label4"
         Me.Label4.TabIndex = 8
         Me.Label4.Text = "Pendientes USD:"
@@ -153,7 +153,7 @@ Partial Class Fcheques
         'Label14
         '
         Me.Label14.AutoSize = True
-        Me.Label14.Location = New System.Drawing.Point(345, 12)
+        Me.Label14.Location = New System.Drawing.Point(275, 12)
         Me.Label14.Name = "Label14"
         Me.Label14.TabIndex = 9
         Me.Label14.Text = "$0.00"
@@ -161,7 +161,7 @@ Partial Class Fcheques
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(230, 37)
+        Me.Label5.Location = New System.Drawing.Point(175, 37)
         Me.Label5.Name = "Label5"
         Me.Label5.TabIndex = 10
         Me.Label5.Text = "Cobrados USD:"
@@ -169,7 +169,7 @@ Partial Class Fcheques
         'Label15
         '
         Me.Label15.AutoSize = True
-        Me.Label15.Location = New System.Drawing.Point(345, 37)
+        Me.Label15.Location = New System.Drawing.Point(275, 37)
         Me.Label15.Name = "Label15"
         Me.Label15.TabIndex = 11
         Me.Label15.Text = "$0.00"
@@ -177,7 +177,7 @@ Partial Class Fcheques
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(230, 62)
+        Me.Label6.Location = New System.Drawing.Point(175, 62)
         Me.Label6.Name = "Label6"
         Me.Label6.TabIndex = 12
         Me.Label6.Text = "Cancelados USD:"
@@ -185,52 +185,52 @@ Partial Class Fcheques
         'Label16
         '
         Me.Label16.AutoSize = True
-        Me.Label16.Location = New System.Drawing.Point(345, 62)
+        Me.Label16.Location = New System.Drawing.Point(275, 62)
         Me.Label16.Name = "Label16"
         Me.Label16.TabIndex = 13
         Me.Label16.Text = "$0.00"
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(470, 20)
+        Me.Button2.Location = New System.Drawing.Point(345, 20)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(100, 60)
+        Me.Button2.Size = New System.Drawing.Size(92, 60)
         Me.Button2.TabIndex = 14
         Me.Button2.Text = "Marcar Cobrados"
         Me.Button2.UseVisualStyleBackColor = True
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(578, 20)
+        Me.Button3.Location = New System.Drawing.Point(442, 20)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(100, 60)
+        Me.Button3.Size = New System.Drawing.Size(92, 60)
         Me.Button3.TabIndex = 15
         Me.Button3.Text = "Reimprimir Poliza"
         Me.Button3.UseVisualStyleBackColor = True
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(686, 20)
+        Me.Button4.Location = New System.Drawing.Point(539, 20)
         Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(100, 60)
+        Me.Button4.Size = New System.Drawing.Size(92, 60)
         Me.Button4.TabIndex = 16
         Me.Button4.Text = "Comentarios"
         Me.Button4.UseVisualStyleBackColor = True
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(794, 20)
+        Me.Button5.Location = New System.Drawing.Point(636, 20)
         Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(100, 60)
+        Me.Button5.Size = New System.Drawing.Size(92, 60)
         Me.Button5.TabIndex = 17
         Me.Button5.Text = "Exportar a Excel"
         Me.Button5.UseVisualStyleBackColor = True
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(902, 20)
+        Me.Button6.Location = New System.Drawing.Point(733, 20)
         Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(90, 60)
+        Me.Button6.Size = New System.Drawing.Size(92, 60)
         Me.Button6.TabIndex = 18
         Me.Button6.Text = "Imprimir Lista"
         Me.Button6.UseVisualStyleBackColor = True
@@ -309,6 +309,7 @@ Partial Class Fcheques
         Me.CheckBox1.AutoSize = True
         Me.CheckBox1.Location = New System.Drawing.Point(15, 65)
         Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Size = New System.Drawing.Size(141, 20)
         Me.CheckBox1.TabIndex = 26
         Me.CheckBox1.Text = "Mostrar cancelados"
         Me.CheckBox1.UseVisualStyleBackColor = True
@@ -318,15 +319,16 @@ Partial Class Fcheques
         Me.CheckBox2.AutoSize = True
         Me.CheckBox2.Location = New System.Drawing.Point(195, 65)
         Me.CheckBox2.Name = "CheckBox2"
+        Me.CheckBox2.Size = New System.Drawing.Size(128, 20)
         Me.CheckBox2.TabIndex = 27
         Me.CheckBox2.Text = "Mostrar cobrados"
         Me.CheckBox2.UseVisualStyleBackColor = True
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(740, 25)
+        Me.Button1.Location = New System.Drawing.Point(720, 25)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(110, 40)
+        Me.Button1.Size = New System.Drawing.Size(100, 40)
         Me.Button1.TabIndex = 28
         Me.Button1.Text = "Buscar"
         Me.Button1.UseVisualStyleBackColor = True

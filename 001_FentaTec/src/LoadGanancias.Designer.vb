@@ -54,7 +54,7 @@ Partial Class LoadGanancias
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(380, 130)
+        Me.ClientSize = New System.Drawing.Size(380, 150)
         Me.ControlBox = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

@@ -103,16 +103,14 @@ Module MODrecepcion
         If TIPCON = 1 Then
             '////////////////////////////////////////////////////////////conexion con access///////////////////////////////////////////////////////////////////////////
             CMD = New OleDbCommand
-            ' This statement filters on IDE, while the other statements on t_embarquesCamioneta
-            ' filter on ID.
-            CMD.CommandText = "UPDATE t_embarquesCamioneta SET Cantidad_Recibida = '0' where IDE = ?"
-            CMD.Parameters.AddWithValue("@IDE", idemb)
+            CMD.CommandText = "UPDATE t_embarquesCamioneta SET Cantidad_Recibida = '0' where ID = ?"
+            CMD.Parameters.AddWithValue("@ID", idemb)
             CMD.Connection = DBACC
             CMD.ExecuteNonQuery()
         Else
             CMD1 = New SqlCommand
-            CMD1.CommandText = "UPDATE t_embarquesCamioneta SET Cantidad_Recibida = '0' where IDE = @IDE"
-            CMD1.Parameters.AddWithValue("@IDE", idemb)
+            CMD1.CommandText = "UPDATE t_embarquesCamioneta SET Cantidad_Recibida = '0' where ID = @ID"
+            CMD1.Parameters.AddWithValue("@ID", idemb)
             CMD1.Connection = BDEXP
             CMD1.ExecuteNonQuery()
         End If

@@ -38,7 +38,7 @@ Partial Class Panel_Fac_Electronica
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(30, 25)
+        Me.Label1.Location = New System.Drawing.Point(30, 15)
         Me.Label1.Name = "Label1"
         Me.Label1.TabIndex = 0
         Me.Label1.Text = "Facturacion Electronica (CFDI)"
@@ -46,9 +46,9 @@ Partial Class Panel_Fac_Electronica
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(30, 80)
+        Me.Button1.Location = New System.Drawing.Point(30, 60)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(200, 90)
+        Me.Button1.Size = New System.Drawing.Size(200, 75)
         Me.Button1.TabIndex = 1
         Me.Button1.Text = "Enviar Facturas a Timbrar"
         Me.Button1.UseVisualStyleBackColor = True
@@ -56,16 +56,16 @@ Partial Class Panel_Fac_Electronica
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(245, 115)
+        Me.Label2.Location = New System.Drawing.Point(245, 90)
         Me.Label2.Name = "Label2"
         Me.Label2.TabIndex = 2
         Me.Label2.Text = "Manda las facturas elegidas a la consola de timbrado."
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(30, 180)
+        Me.Button2.Location = New System.Drawing.Point(30, 145)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(200, 90)
+        Me.Button2.Size = New System.Drawing.Size(200, 75)
         Me.Button2.TabIndex = 3
         Me.Button2.Text = "Enviar Facturas a Cancelar"
         Me.Button2.UseVisualStyleBackColor = True
@@ -73,16 +73,16 @@ Partial Class Panel_Fac_Electronica
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(245, 215)
+        Me.Label3.Location = New System.Drawing.Point(245, 175)
         Me.Label3.Name = "Label3"
         Me.Label3.TabIndex = 4
         Me.Label3.Text = "Manda facturas timbradas a la consola para su cancelacion."
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(30, 280)
+        Me.Button3.Location = New System.Drawing.Point(30, 230)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(200, 90)
+        Me.Button3.Size = New System.Drawing.Size(200, 75)
         Me.Button3.TabIndex = 5
         Me.Button3.Text = "Facturas Timbradas y Canceladas"
         Me.Button3.UseVisualStyleBackColor = True
@@ -90,16 +90,16 @@ Partial Class Panel_Fac_Electronica
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(245, 315)
+        Me.Label4.Location = New System.Drawing.Point(245, 260)
         Me.Label4.Name = "Label4"
         Me.Label4.TabIndex = 6
         Me.Label4.Text = "Consulta, PDF, XML, reenvio y reporte de las facturas."
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(30, 380)
+        Me.Button4.Location = New System.Drawing.Point(30, 315)
         Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(200, 90)
+        Me.Button4.Size = New System.Drawing.Size(200, 75)
         Me.Button4.TabIndex = 7
         Me.Button4.Text = "Configuracion"
         Me.Button4.UseVisualStyleBackColor = True
@@ -107,16 +107,16 @@ Partial Class Panel_Fac_Electronica
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(245, 415)
+        Me.Label5.Location = New System.Drawing.Point(245, 345)
         Me.Label5.Name = "Label5"
         Me.Label5.TabIndex = 8
         Me.Label5.Text = "Datos del emisor, certificados y carpeta de los XML."
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(30, 480)
+        Me.Button5.Location = New System.Drawing.Point(30, 400)
         Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(200, 90)
+        Me.Button5.Size = New System.Drawing.Size(200, 75)
         Me.Button5.TabIndex = 9
         Me.Button5.Text = "Abrir Consola de Timbrado"
         Me.Button5.UseVisualStyleBackColor = True
@@ -124,7 +124,7 @@ Partial Class Panel_Fac_Electronica
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(245, 515)
+        Me.Label6.Location = New System.Drawing.Point(245, 430)
         Me.Label6.Name = "Label6"
         Me.Label6.TabIndex = 10
         Me.Label6.Text = "Abre Timbrado\TimbradoCFDI.exe para timbrar y cancelar."
@@ -133,7 +133,7 @@ Partial Class Panel_Fac_Electronica
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(900, 600)
+        Me.ClientSize = New System.Drawing.Size(830, 530)
         Me.ControlBox = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Controls.Add(Me.Label1)

@@ -102,7 +102,7 @@ Partial Class PasswordCheques
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(460, 300)
+        Me.ClientSize = New System.Drawing.Size(460, 330)
         Me.ControlBox = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

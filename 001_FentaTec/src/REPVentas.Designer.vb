@@ -55,9 +55,9 @@ Partial Class REPVentas
         Me.GroupBox1.Controls.Add(Me.CheckBox1)
         Me.GroupBox1.Controls.Add(Me.CheckBox2)
         Me.GroupBox1.Controls.Add(Me.Button1)
-        Me.GroupBox1.Location = New System.Drawing.Point(12, 8)
+        Me.GroupBox1.Location = New System.Drawing.Point(8, 4)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(956, 105)
+        Me.GroupBox1.Size = New System.Drawing.Size(814, 100)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Opciones del reporte"
@@ -65,14 +65,14 @@ Partial Class REPVentas
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(15, 30)
+        Me.Label1.Location = New System.Drawing.Point(12, 28)
         Me.Label1.Name = "Label1"
         Me.Label1.TabIndex = 1
         Me.Label1.Text = "Del:"
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(50, 27)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(45, 25)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(130, 21)
         Me.DateTimePicker1.TabIndex = 2
@@ -82,14 +82,14 @@ Partial Class REPVentas
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(195, 30)
+        Me.Label2.Location = New System.Drawing.Point(185, 28)
         Me.Label2.Name = "Label2"
         Me.Label2.TabIndex = 3
         Me.Label2.Text = "Al:"
         '
         'DateTimePicker2
         '
-        Me.DateTimePicker2.Location = New System.Drawing.Point(225, 27)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(210, 25)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(130, 21)
         Me.DateTimePicker2.TabIndex = 4
@@ -99,37 +99,37 @@ Partial Class REPVentas
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(375, 30)
+        Me.Label3.Location = New System.Drawing.Point(355, 28)
         Me.Label3.Name = "Label3"
         Me.Label3.TabIndex = 5
         Me.Label3.Text = "Caja:"
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(420, 27)
+        Me.ComboBox3.Location = New System.Drawing.Point(395, 25)
         Me.ComboBox3.Name = "ComboBox3"
-        Me.ComboBox3.Size = New System.Drawing.Size(200, 24)
+        Me.ComboBox3.Size = New System.Drawing.Size(180, 24)
         Me.ComboBox3.TabIndex = 6
         '
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(15, 68)
+        Me.Label4.Location = New System.Drawing.Point(12, 65)
         Me.Label4.Name = "Label4"
         Me.Label4.TabIndex = 7
         Me.Label4.Text = "Usuario:"
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(80, 65)
+        Me.ComboBox1.Location = New System.Drawing.Point(75, 62)
         Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(200, 24)
+        Me.ComboBox1.Size = New System.Drawing.Size(180, 24)
         Me.ComboBox1.TabIndex = 8
         '
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(300, 68)
+        Me.Label5.Location = New System.Drawing.Point(270, 65)
         Me.Label5.Name = "Label5"
         Me.Label5.TabIndex = 9
         Me.Label5.Text = "Top:"
@@ -138,16 +138,17 @@ Partial Class REPVentas
         '
         Me.ComboBox2.FormattingEnabled = True
         Me.ComboBox2.Items.AddRange(New Object() {"10", "20", "50", "100"})
-        Me.ComboBox2.Location = New System.Drawing.Point(340, 65)
+        Me.ComboBox2.Location = New System.Drawing.Point(305, 62)
         Me.ComboBox2.Name = "ComboBox2"
-        Me.ComboBox2.Size = New System.Drawing.Size(80, 24)
+        Me.ComboBox2.Size = New System.Drawing.Size(70, 24)
         Me.ComboBox2.TabIndex = 10
         '
         'CheckBox1
         '
         Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Location = New System.Drawing.Point(650, 30)
+        Me.CheckBox1.Location = New System.Drawing.Point(600, 20)
         Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Size = New System.Drawing.Size(147, 20)
         Me.CheckBox1.TabIndex = 11
         Me.CheckBox1.Text = "Importar Estructura"
         Me.CheckBox1.Visible = False
@@ -156,8 +157,9 @@ Partial Class REPVentas
         'CheckBox2
         '
         Me.CheckBox2.AutoSize = True
-        Me.CheckBox2.Location = New System.Drawing.Point(650, 60)
+        Me.CheckBox2.Location = New System.Drawing.Point(600, 45)
         Me.CheckBox2.Name = "CheckBox2"
+        Me.CheckBox2.Size = New System.Drawing.Size(95, 20)
         Me.CheckBox2.TabIndex = 12
         Me.CheckBox2.Text = "Modo Editar"
         Me.CheckBox2.Visible = False
@@ -165,18 +167,18 @@ Partial Class REPVentas
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(820, 55)
+        Me.Button1.Location = New System.Drawing.Point(680, 52)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(125, 42)
+        Me.Button1.Size = New System.Drawing.Size(125, 40)
         Me.Button1.TabIndex = 13
         Me.Button1.Text = "Generar Reporte"
         Me.Button1.UseVisualStyleBackColor = True
         '
         'ListView1
         '
-        Me.ListView1.Location = New System.Drawing.Point(12, 120)
+        Me.ListView1.Location = New System.Drawing.Point(8, 110)
         Me.ListView1.Name = "ListView1"
-        Me.ListView1.Size = New System.Drawing.Size(956, 390)
+        Me.ListView1.Size = New System.Drawing.Size(814, 385)
         Me.ListView1.TabIndex = 14
         Me.ListView1.FullRowSelect = True
         Me.ListView1.MultiSelect = False
@@ -187,7 +189,7 @@ Partial Class REPVentas
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(980, 520)
+        Me.ClientSize = New System.Drawing.Size(830, 530)
         Me.ControlBox = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Controls.Add(Me.GroupBox1)

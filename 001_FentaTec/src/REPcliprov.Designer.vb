@@ -47,6 +47,7 @@ Partial Class REPcliprov
         Me.CheckBox1.AutoSize = True
         Me.CheckBox1.Location = New System.Drawing.Point(16, 16)
         Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Size = New System.Drawing.Size(147, 20)
         Me.CheckBox1.TabIndex = 1
         Me.CheckBox1.Text = "Importar Estructura"
         Me.CheckBox1.Visible = False
@@ -57,6 +58,7 @@ Partial Class REPcliprov
         Me.CheckBox2.AutoSize = True
         Me.CheckBox2.Location = New System.Drawing.Point(16, 43)
         Me.CheckBox2.Name = "CheckBox2"
+        Me.CheckBox2.Size = New System.Drawing.Size(95, 20)
         Me.CheckBox2.TabIndex = 2
         Me.CheckBox2.Text = "Modo Editar"
         Me.CheckBox2.Visible = False

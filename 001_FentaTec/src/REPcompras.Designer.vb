@@ -127,6 +127,7 @@ Partial Class REPcompras
         Me.CheckBox2.AutoSize = True
         Me.CheckBox2.Location = New System.Drawing.Point(470, 20)
         Me.CheckBox2.Name = "CheckBox2"
+        Me.CheckBox2.Size = New System.Drawing.Size(95, 20)
         Me.CheckBox2.TabIndex = 9
         Me.CheckBox2.Text = "Modo Editar"
         Me.CheckBox2.Visible = False

@@ -56,12 +56,12 @@ Partial Class gastosalta
         Me.ListView1 = New System.Windows.Forms.ListView()
         Me.Label9 = New System.Windows.Forms.Label()
         Me.TextBox8 = New System.Windows.Forms.TextBox()
-        Me.Label15 = New System.Windows.Forms.Label()
-        Me.TextBox11 = New System.Windows.Forms.TextBox()
         Me.RadioButton1 = New System.Windows.Forms.RadioButton()
         Me.RadioButton2 = New System.Windows.Forms.RadioButton()
         Me.Label16 = New System.Windows.Forms.Label()
         Me.TextBox21 = New System.Windows.Forms.TextBox()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.TextBox11 = New System.Windows.Forms.TextBox()
         Me.Label17 = New System.Windows.Forms.Label()
         Me.TextBox22 = New System.Windows.Forms.TextBox()
         Me.Label18 = New System.Windows.Forms.Label()
@@ -98,9 +98,9 @@ Partial Class gastosalta
         Me.GroupBox1.Controls.Add(Me.TextBox7)
         Me.GroupBox1.Controls.Add(Me.Label30)
         Me.GroupBox1.Controls.Add(Me.Label33)
-        Me.GroupBox1.Location = New System.Drawing.Point(12, 8)
+        Me.GroupBox1.Location = New System.Drawing.Point(8, 4)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(876, 160)
+        Me.GroupBox1.Size = New System.Drawing.Size(814, 135)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Proveedor"
@@ -108,29 +108,29 @@ Partial Class gastosalta
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(15, 28)
+        Me.Label1.Location = New System.Drawing.Point(12, 25)
         Me.Label1.Name = "Label1"
         Me.Label1.TabIndex = 1
         Me.Label1.Text = "Proveedor:"
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(100, 25)
+        Me.ComboBox1.Location = New System.Drawing.Point(90, 22)
         Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(300, 24)
+        Me.ComboBox1.Size = New System.Drawing.Size(280, 24)
         Me.ComboBox1.TabIndex = 2
         '
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(430, 28)
+        Me.Label2.Location = New System.Drawing.Point(390, 25)
         Me.Label2.Name = "Label2"
         Me.Label2.TabIndex = 3
         Me.Label2.Text = "Fecha:"
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(480, 25)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(440, 22)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(130, 21)
         Me.DateTimePicker1.TabIndex = 4
@@ -140,128 +140,128 @@ Partial Class gastosalta
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(640, 28)
+        Me.Label3.Location = New System.Drawing.Point(590, 25)
         Me.Label3.Name = "Label3"
         Me.Label3.TabIndex = 5
         Me.Label3.Text = "N°:"
         '
         'TextBox19
         '
-        Me.TextBox19.Location = New System.Drawing.Point(670, 25)
+        Me.TextBox19.Location = New System.Drawing.Point(620, 22)
         Me.TextBox19.Name = "TextBox19"
-        Me.TextBox19.Size = New System.Drawing.Size(80, 21)
+        Me.TextBox19.Size = New System.Drawing.Size(70, 21)
         Me.TextBox19.TabIndex = 6
         Me.TextBox19.ReadOnly = True
         '
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(15, 62)
+        Me.Label4.Location = New System.Drawing.Point(12, 55)
         Me.Label4.Name = "Label4"
         Me.Label4.TabIndex = 7
         Me.Label4.Text = "RFC:"
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(100, 59)
+        Me.TextBox1.Location = New System.Drawing.Point(90, 52)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(150, 21)
+        Me.TextBox1.Size = New System.Drawing.Size(140, 21)
         Me.TextBox1.TabIndex = 8
         '
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(270, 62)
+        Me.Label5.Location = New System.Drawing.Point(245, 55)
         Me.Label5.Name = "Label5"
         Me.Label5.TabIndex = 9
         Me.Label5.Text = "Direccion:"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(350, 59)
+        Me.TextBox2.Location = New System.Drawing.Point(315, 52)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(250, 21)
+        Me.TextBox2.Size = New System.Drawing.Size(220, 21)
         Me.TextBox2.TabIndex = 10
         '
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(620, 62)
+        Me.Label6.Location = New System.Drawing.Point(550, 55)
         Me.Label6.Name = "Label6"
         Me.Label6.TabIndex = 11
         Me.Label6.Text = "Colonia:"
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(690, 59)
+        Me.TextBox3.Location = New System.Drawing.Point(610, 52)
         Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(170, 21)
+        Me.TextBox3.Size = New System.Drawing.Size(190, 21)
         Me.TextBox3.TabIndex = 12
         '
         'Label7
         '
         Me.Label7.AutoSize = True
-        Me.Label7.Location = New System.Drawing.Point(15, 96)
+        Me.Label7.Location = New System.Drawing.Point(12, 85)
         Me.Label7.Name = "Label7"
         Me.Label7.TabIndex = 13
         Me.Label7.Text = "C.P.:"
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(100, 93)
+        Me.TextBox4.Location = New System.Drawing.Point(90, 82)
         Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(150, 21)
+        Me.TextBox4.Size = New System.Drawing.Size(140, 21)
         Me.TextBox4.TabIndex = 14
         '
         'Label8
         '
         Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(270, 96)
+        Me.Label8.Location = New System.Drawing.Point(245, 85)
         Me.Label8.Name = "Label8"
         Me.Label8.TabIndex = 15
         Me.Label8.Text = "Ciudad:"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(350, 93)
+        Me.TextBox5.Location = New System.Drawing.Point(315, 82)
         Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(250, 21)
+        Me.TextBox5.Size = New System.Drawing.Size(220, 21)
         Me.TextBox5.TabIndex = 16
         '
         'Label10
         '
         Me.Label10.AutoSize = True
-        Me.Label10.Location = New System.Drawing.Point(620, 96)
+        Me.Label10.Location = New System.Drawing.Point(550, 85)
         Me.Label10.Name = "Label10"
         Me.Label10.TabIndex = 17
         Me.Label10.Text = "Estado:"
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(690, 93)
+        Me.TextBox6.Location = New System.Drawing.Point(610, 82)
         Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Size = New System.Drawing.Size(170, 21)
+        Me.TextBox6.Size = New System.Drawing.Size(190, 21)
         Me.TextBox6.TabIndex = 18
         '
         'Label11
         '
         Me.Label11.AutoSize = True
-        Me.Label11.Location = New System.Drawing.Point(15, 130)
+        Me.Label11.Location = New System.Drawing.Point(12, 115)
         Me.Label11.Name = "Label11"
         Me.Label11.TabIndex = 19
         Me.Label11.Text = "Pais:"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(100, 127)
+        Me.TextBox7.Location = New System.Drawing.Point(90, 112)
         Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(150, 21)
+        Me.TextBox7.Size = New System.Drawing.Size(140, 21)
         Me.TextBox7.TabIndex = 20
         '
         'Label30
         '
         Me.Label30.AutoSize = True
-        Me.Label30.Location = New System.Drawing.Point(350, 130)
+        Me.Label30.Location = New System.Drawing.Point(315, 115)
         Me.Label30.Name = "Label30"
         Me.Label30.TabIndex = 21
         Me.Label30.Text = ""
@@ -270,7 +270,7 @@ Partial Class gastosalta
         'Label33
         '
         Me.Label33.AutoSize = True
-        Me.Label33.Location = New System.Drawing.Point(450, 130)
+        Me.Label33.Location = New System.Drawing.Point(400, 115)
         Me.Label33.Name = "Label33"
         Me.Label33.TabIndex = 22
         Me.Label33.Text = ""
@@ -285,9 +285,9 @@ Partial Class gastosalta
         Me.GroupBox4.Controls.Add(Me.Label14)
         Me.GroupBox4.Controls.Add(Me.ComboBox4)
         Me.GroupBox4.Controls.Add(Me.Button1)
-        Me.GroupBox4.Location = New System.Drawing.Point(12, 172)
+        Me.GroupBox4.Location = New System.Drawing.Point(8, 142)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(876, 70)
+        Me.GroupBox4.Size = New System.Drawing.Size(814, 58)
         Me.GroupBox4.TabIndex = 23
         Me.GroupBox4.TabStop = False
         Me.GroupBox4.Text = "Conceptos del gasto"
@@ -296,29 +296,29 @@ Partial Class gastosalta
         'Label12
         '
         Me.Label12.AutoSize = True
-        Me.Label12.Location = New System.Drawing.Point(15, 32)
+        Me.Label12.Location = New System.Drawing.Point(12, 27)
         Me.Label12.Name = "Label12"
         Me.Label12.TabIndex = 24
         Me.Label12.Text = "Concepto:"
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(90, 28)
+        Me.ComboBox3.Location = New System.Drawing.Point(80, 24)
         Me.ComboBox3.Name = "ComboBox3"
-        Me.ComboBox3.Size = New System.Drawing.Size(300, 24)
+        Me.ComboBox3.Size = New System.Drawing.Size(280, 24)
         Me.ComboBox3.TabIndex = 25
         '
         'Label13
         '
         Me.Label13.AutoSize = True
-        Me.Label13.Location = New System.Drawing.Point(405, 32)
+        Me.Label13.Location = New System.Drawing.Point(375, 27)
         Me.Label13.Name = "Label13"
         Me.Label13.TabIndex = 26
         Me.Label13.Text = "Subtotal:"
         '
         'TextBox16
         '
-        Me.TextBox16.Location = New System.Drawing.Point(470, 29)
+        Me.TextBox16.Location = New System.Drawing.Point(440, 24)
         Me.TextBox16.Name = "TextBox16"
         Me.TextBox16.Size = New System.Drawing.Size(100, 21)
         Me.TextBox16.TabIndex = 27
@@ -326,7 +326,7 @@ Partial Class gastosalta
         'Label14
         '
         Me.Label14.AutoSize = True
-        Me.Label14.Location = New System.Drawing.Point(590, 32)
+        Me.Label14.Location = New System.Drawing.Point(555, 27)
         Me.Label14.Name = "Label14"
         Me.Label14.TabIndex = 28
         Me.Label14.Text = "IVA %:"
@@ -335,7 +335,7 @@ Partial Class gastosalta
         '
         Me.ComboBox4.FormattingEnabled = True
         Me.ComboBox4.Items.AddRange(New Object() {"16", "11", "0"})
-        Me.ComboBox4.Location = New System.Drawing.Point(640, 28)
+        Me.ComboBox4.Location = New System.Drawing.Point(605, 24)
         Me.ComboBox4.Name = "ComboBox4"
         Me.ComboBox4.Size = New System.Drawing.Size(60, 24)
         Me.ComboBox4.TabIndex = 29
@@ -343,18 +343,18 @@ Partial Class gastosalta
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(740, 20)
+        Me.Button1.Location = New System.Drawing.Point(690, 14)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(110, 40)
+        Me.Button1.Size = New System.Drawing.Size(110, 36)
         Me.Button1.TabIndex = 30
         Me.Button1.Text = "Agregar"
         Me.Button1.UseVisualStyleBackColor = True
         '
         'ListView1
         '
-        Me.ListView1.Location = New System.Drawing.Point(12, 248)
+        Me.ListView1.Location = New System.Drawing.Point(8, 205)
         Me.ListView1.Name = "ListView1"
-        Me.ListView1.Size = New System.Drawing.Size(876, 205)
+        Me.ListView1.Size = New System.Drawing.Size(814, 170)
         Me.ListView1.TabIndex = 31
         Me.ListView1.FullRowSelect = True
         Me.ListView1.MultiSelect = False
@@ -364,40 +364,26 @@ Partial Class gastosalta
         'Label9
         '
         Me.Label9.AutoSize = True
-        Me.Label9.Location = New System.Drawing.Point(12, 465)
+        Me.Label9.Location = New System.Drawing.Point(8, 385)
         Me.Label9.Name = "Label9"
         Me.Label9.TabIndex = 32
         Me.Label9.Text = ""
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(130, 462)
+        Me.TextBox8.Location = New System.Drawing.Point(120, 382)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(150, 21)
         Me.TextBox8.TabIndex = 33
         Me.TextBox8.ReadOnly = True
         '
-        'Label15
-        '
-        Me.Label15.AutoSize = True
-        Me.Label15.Location = New System.Drawing.Point(12, 495)
-        Me.Label15.Name = "Label15"
-        Me.Label15.TabIndex = 34
-        Me.Label15.Text = "Observaciones:"
-        '
-        'TextBox11
-        '
-        Me.TextBox11.Location = New System.Drawing.Point(130, 492)
-        Me.TextBox11.Name = "TextBox11"
-        Me.TextBox11.Size = New System.Drawing.Size(400, 21)
-        Me.TextBox11.TabIndex = 35
-        '
         'RadioButton1
         '
         Me.RadioButton1.AutoSize = True
-        Me.RadioButton1.Location = New System.Drawing.Point(560, 463)
+        Me.RadioButton1.Location = New System.Drawing.Point(300, 383)
         Me.RadioButton1.Name = "RadioButton1"
-        Me.RadioButton1.TabIndex = 36
+        Me.RadioButton1.Size = New System.Drawing.Size(56, 20)
+        Me.RadioButton1.TabIndex = 34
         Me.RadioButton1.Text = "Pesos"
         Me.RadioButton1.Checked = True
         Me.RadioButton1.UseVisualStyleBackColor = True
@@ -405,74 +391,90 @@ Partial Class gastosalta
         'RadioButton2
         '
         Me.RadioButton2.AutoSize = True
-        Me.RadioButton2.Location = New System.Drawing.Point(640, 463)
+        Me.RadioButton2.Location = New System.Drawing.Point(400, 383)
         Me.RadioButton2.Name = "RadioButton2"
-        Me.RadioButton2.TabIndex = 37
+        Me.RadioButton2.Size = New System.Drawing.Size(69, 20)
+        Me.RadioButton2.TabIndex = 35
         Me.RadioButton2.Text = "Dolares"
         Me.RadioButton2.UseVisualStyleBackColor = True
         '
         'Label16
         '
         Me.Label16.AutoSize = True
-        Me.Label16.Location = New System.Drawing.Point(690, 495)
+        Me.Label16.Location = New System.Drawing.Point(600, 385)
         Me.Label16.Name = "Label16"
-        Me.Label16.TabIndex = 38
+        Me.Label16.TabIndex = 36
         Me.Label16.Text = "Subtotal:"
         '
         'TextBox21
         '
-        Me.TextBox21.Location = New System.Drawing.Point(768, 492)
+        Me.TextBox21.Location = New System.Drawing.Point(690, 382)
         Me.TextBox21.Name = "TextBox21"
-        Me.TextBox21.Size = New System.Drawing.Size(120, 21)
-        Me.TextBox21.TabIndex = 39
+        Me.TextBox21.Size = New System.Drawing.Size(130, 21)
+        Me.TextBox21.TabIndex = 37
         Me.TextBox21.ReadOnly = True
+        '
+        'Label15
+        '
+        Me.Label15.AutoSize = True
+        Me.Label15.Location = New System.Drawing.Point(8, 413)
+        Me.Label15.Name = "Label15"
+        Me.Label15.TabIndex = 38
+        Me.Label15.Text = "Observaciones:"
+        '
+        'TextBox11
+        '
+        Me.TextBox11.Location = New System.Drawing.Point(120, 410)
+        Me.TextBox11.Name = "TextBox11"
+        Me.TextBox11.Size = New System.Drawing.Size(400, 21)
+        Me.TextBox11.TabIndex = 39
         '
         'Label17
         '
         Me.Label17.AutoSize = True
-        Me.Label17.Location = New System.Drawing.Point(690, 522)
+        Me.Label17.Location = New System.Drawing.Point(600, 413)
         Me.Label17.Name = "Label17"
         Me.Label17.TabIndex = 40
         Me.Label17.Text = "Impuesto:"
         '
         'TextBox22
         '
-        Me.TextBox22.Location = New System.Drawing.Point(768, 519)
+        Me.TextBox22.Location = New System.Drawing.Point(690, 410)
         Me.TextBox22.Name = "TextBox22"
-        Me.TextBox22.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox22.Size = New System.Drawing.Size(130, 21)
         Me.TextBox22.TabIndex = 41
         Me.TextBox22.ReadOnly = True
         '
         'Label18
         '
         Me.Label18.AutoSize = True
-        Me.Label18.Location = New System.Drawing.Point(690, 549)
+        Me.Label18.Location = New System.Drawing.Point(600, 441)
         Me.Label18.Name = "Label18"
         Me.Label18.TabIndex = 42
         Me.Label18.Text = "Total:"
         '
         'TextBox23
         '
-        Me.TextBox23.Location = New System.Drawing.Point(768, 546)
+        Me.TextBox23.Location = New System.Drawing.Point(690, 438)
         Me.TextBox23.Name = "TextBox23"
-        Me.TextBox23.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox23.Size = New System.Drawing.Size(130, 21)
         Me.TextBox23.TabIndex = 43
         Me.TextBox23.ReadOnly = True
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(12, 545)
+        Me.Button3.Location = New System.Drawing.Point(8, 455)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(110, 42)
+        Me.Button3.Size = New System.Drawing.Size(110, 38)
         Me.Button3.TabIndex = 44
         Me.Button3.Text = "Guardar"
         Me.Button3.UseVisualStyleBackColor = True
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(130, 545)
+        Me.Button2.Location = New System.Drawing.Point(126, 455)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(110, 42)
+        Me.Button2.Size = New System.Drawing.Size(110, 38)
         Me.Button2.TabIndex = 45
         Me.Button2.Text = "Imprimir"
         Me.Button2.Visible = False
@@ -480,9 +482,9 @@ Partial Class gastosalta
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(248, 545)
+        Me.Button6.Location = New System.Drawing.Point(244, 455)
         Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(130, 42)
+        Me.Button6.Size = New System.Drawing.Size(130, 38)
         Me.Button6.TabIndex = 46
         Me.Button6.Text = "Cancelar Gasto"
         Me.Button6.Visible = False
@@ -490,9 +492,9 @@ Partial Class gastosalta
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(560, 545)
+        Me.Button5.Location = New System.Drawing.Point(470, 455)
         Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(110, 42)
+        Me.Button5.Size = New System.Drawing.Size(110, 38)
         Me.Button5.TabIndex = 47
         Me.Button5.Text = "Salir"
         Me.Button5.UseVisualStyleBackColor = True
@@ -501,7 +503,7 @@ Partial Class gastosalta
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(900, 600)
+        Me.ClientSize = New System.Drawing.Size(830, 530)
         Me.ControlBox = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Controls.Add(Me.GroupBox1)
@@ -509,12 +511,12 @@ Partial Class gastosalta
         Me.Controls.Add(Me.ListView1)
         Me.Controls.Add(Me.Label9)
         Me.Controls.Add(Me.TextBox8)
-        Me.Controls.Add(Me.Label15)
-        Me.Controls.Add(Me.TextBox11)
         Me.Controls.Add(Me.RadioButton1)
         Me.Controls.Add(Me.RadioButton2)
         Me.Controls.Add(Me.Label16)
         Me.Controls.Add(Me.TextBox21)
+        Me.Controls.Add(Me.Label15)
+        Me.Controls.Add(Me.TextBox11)
         Me.Controls.Add(Me.Label17)
         Me.Controls.Add(Me.TextBox22)
         Me.Controls.Add(Me.Label18)
@@ -569,12 +571,12 @@ Partial Class gastosalta
     Friend WithEvents ListView1 As System.Windows.Forms.ListView
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents TextBox8 As System.Windows.Forms.TextBox
-    Friend WithEvents Label15 As System.Windows.Forms.Label
-    Friend WithEvents TextBox11 As System.Windows.Forms.TextBox
     Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
     Friend WithEvents Label16 As System.Windows.Forms.Label
     Friend WithEvents TextBox21 As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents TextBox11 As System.Windows.Forms.TextBox
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents TextBox22 As System.Windows.Forms.TextBox
     Friend WithEvents Label18 As System.Windows.Forms.Label

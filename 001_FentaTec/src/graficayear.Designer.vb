@@ -56,6 +56,7 @@ Partial Class graficayear
         Me.RadioButton1.AutoSize = True
         Me.RadioButton1.Location = New System.Drawing.Point(210, 15)
         Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.Size = New System.Drawing.Size(56, 20)
         Me.RadioButton1.TabIndex = 2
         Me.RadioButton1.Text = "Pesos"
         Me.RadioButton1.Checked = True
@@ -66,6 +67,7 @@ Partial Class graficayear
         Me.RadioButton2.AutoSize = True
         Me.RadioButton2.Location = New System.Drawing.Point(210, 42)
         Me.RadioButton2.Name = "RadioButton2"
+        Me.RadioButton2.Size = New System.Drawing.Size(69, 20)
         Me.RadioButton2.TabIndex = 3
         Me.RadioButton2.Text = "Dolares"
         Me.RadioButton2.UseVisualStyleBackColor = True
@@ -104,7 +106,7 @@ Partial Class graficayear
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(380, 230)
+        Me.ClientSize = New System.Drawing.Size(380, 260)
         Me.ControlBox = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

@@ -44,6 +44,7 @@ Partial Class modifietiquetas
         Me.RadioButton1.AutoSize = True
         Me.RadioButton1.Location = New System.Drawing.Point(30, 55)
         Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.Size = New System.Drawing.Size(56, 20)
         Me.RadioButton1.TabIndex = 1
         Me.RadioButton1.Text = "2 x 1"
         Me.RadioButton1.Checked = True
@@ -54,6 +55,7 @@ Partial Class modifietiquetas
         Me.RadioButton2.AutoSize = True
         Me.RadioButton2.Location = New System.Drawing.Point(170, 55)
         Me.RadioButton2.Name = "RadioButton2"
+        Me.RadioButton2.Size = New System.Drawing.Size(56, 20)
         Me.RadioButton2.TabIndex = 2
         Me.RadioButton2.Text = "4 x 3"
         Me.RadioButton2.UseVisualStyleBackColor = True
@@ -63,6 +65,7 @@ Partial Class modifietiquetas
         Me.RadioButton3.AutoSize = True
         Me.RadioButton3.Location = New System.Drawing.Point(30, 90)
         Me.RadioButton3.Name = "RadioButton3"
+        Me.RadioButton3.Size = New System.Drawing.Size(56, 20)
         Me.RadioButton3.TabIndex = 3
         Me.RadioButton3.Text = "3 x 2"
         Me.RadioButton3.UseVisualStyleBackColor = True
@@ -72,6 +75,7 @@ Partial Class modifietiquetas
         Me.RadioButton4.AutoSize = True
         Me.RadioButton4.Location = New System.Drawing.Point(170, 90)
         Me.RadioButton4.Name = "RadioButton4"
+        Me.RadioButton4.Size = New System.Drawing.Size(56, 20)
         Me.RadioButton4.TabIndex = 4
         Me.RadioButton4.Text = "3 x 1"
         Me.RadioButton4.UseVisualStyleBackColor = True
@@ -98,7 +102,7 @@ Partial Class modifietiquetas
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(340, 210)
+        Me.ClientSize = New System.Drawing.Size(340, 240)
         Me.ControlBox = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

@@ -70,9 +70,9 @@ Partial Class ordencompraalta
         Me.GroupBox1.Controls.Add(Me.Label33)
         Me.GroupBox1.Controls.Add(Me.Label5)
         Me.GroupBox1.Controls.Add(Me.TextBox1)
-        Me.GroupBox1.Location = New System.Drawing.Point(12, 12)
+        Me.GroupBox1.Location = New System.Drawing.Point(8, 4)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(876, 140)
+        Me.GroupBox1.Size = New System.Drawing.Size(814, 125)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Orden de Compra"
@@ -80,48 +80,48 @@ Partial Class ordencompraalta
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(15, 30)
+        Me.Label1.Location = New System.Drawing.Point(12, 28)
         Me.Label1.Name = "Label1"
         Me.Label1.TabIndex = 1
         Me.Label1.Text = "N° Orden:"
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(100, 27)
+        Me.TextBox6.Location = New System.Drawing.Point(90, 25)
         Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Size = New System.Drawing.Size(90, 21)
+        Me.TextBox6.Size = New System.Drawing.Size(80, 21)
         Me.TextBox6.TabIndex = 2
         Me.TextBox6.ReadOnly = True
         '
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(210, 30)
+        Me.Label2.Location = New System.Drawing.Point(185, 28)
         Me.Label2.Name = "Label2"
         Me.Label2.TabIndex = 3
         Me.Label2.Text = "Proveedor:"
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(290, 27)
+        Me.ComboBox1.Location = New System.Drawing.Point(260, 25)
         Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(300, 24)
+        Me.ComboBox1.Size = New System.Drawing.Size(280, 24)
         Me.ComboBox1.TabIndex = 4
         Me.ComboBox1.Enabled = False
         '
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(620, 30)
+        Me.Label3.Location = New System.Drawing.Point(560, 28)
         Me.Label3.Name = "Label3"
         Me.Label3.TabIndex = 5
         Me.Label3.Text = "Fecha:"
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(670, 27)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(610, 25)
         Me.DateTimePicker1.Name = "DateTimePicker1"
-        Me.DateTimePicker1.Size = New System.Drawing.Size(130, 21)
+        Me.DateTimePicker1.Size = New System.Drawing.Size(120, 21)
         Me.DateTimePicker1.TabIndex = 6
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimePicker1.CustomFormat = "yyyy/MM/dd"
@@ -130,14 +130,14 @@ Partial Class ordencompraalta
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(15, 65)
+        Me.Label4.Location = New System.Drawing.Point(12, 61)
         Me.Label4.Name = "Label4"
         Me.Label4.TabIndex = 7
         Me.Label4.Text = "Forma de pago:"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(130, 62)
+        Me.TextBox5.Location = New System.Drawing.Point(120, 58)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(150, 21)
         Me.TextBox5.TabIndex = 8
@@ -146,8 +146,9 @@ Partial Class ordencompraalta
         'RadioButton1
         '
         Me.RadioButton1.AutoSize = True
-        Me.RadioButton1.Location = New System.Drawing.Point(310, 63)
+        Me.RadioButton1.Location = New System.Drawing.Point(290, 59)
         Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.Size = New System.Drawing.Size(56, 20)
         Me.RadioButton1.TabIndex = 9
         Me.RadioButton1.Text = "Pesos"
         Me.RadioButton1.UseVisualStyleBackColor = True
@@ -155,8 +156,9 @@ Partial Class ordencompraalta
         'RadioButton2
         '
         Me.RadioButton2.AutoSize = True
-        Me.RadioButton2.Location = New System.Drawing.Point(390, 63)
+        Me.RadioButton2.Location = New System.Drawing.Point(390, 59)
         Me.RadioButton2.Name = "RadioButton2"
+        Me.RadioButton2.Size = New System.Drawing.Size(69, 20)
         Me.RadioButton2.TabIndex = 10
         Me.RadioButton2.Text = "Dolares"
         Me.RadioButton2.UseVisualStyleBackColor = True
@@ -164,7 +166,7 @@ Partial Class ordencompraalta
         'Label30
         '
         Me.Label30.AutoSize = True
-        Me.Label30.Location = New System.Drawing.Point(620, 65)
+        Me.Label30.Location = New System.Drawing.Point(600, 61)
         Me.Label30.Name = "Label30"
         Me.Label30.TabIndex = 11
         Me.Label30.Text = ""
@@ -173,7 +175,7 @@ Partial Class ordencompraalta
         'Label33
         '
         Me.Label33.AutoSize = True
-        Me.Label33.Location = New System.Drawing.Point(700, 65)
+        Me.Label33.Location = New System.Drawing.Point(660, 61)
         Me.Label33.Name = "Label33"
         Me.Label33.TabIndex = 12
         Me.Label33.Text = ""
@@ -182,24 +184,24 @@ Partial Class ordencompraalta
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(15, 100)
+        Me.Label5.Location = New System.Drawing.Point(12, 94)
         Me.Label5.Name = "Label5"
         Me.Label5.TabIndex = 13
         Me.Label5.Text = "Observaciones:"
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(130, 97)
+        Me.TextBox1.Location = New System.Drawing.Point(120, 91)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(460, 21)
+        Me.TextBox1.Size = New System.Drawing.Size(420, 21)
         Me.TextBox1.TabIndex = 14
         Me.TextBox1.ReadOnly = True
         '
         'ListView1
         '
-        Me.ListView1.Location = New System.Drawing.Point(12, 160)
+        Me.ListView1.Location = New System.Drawing.Point(8, 133)
         Me.ListView1.Name = "ListView1"
-        Me.ListView1.Size = New System.Drawing.Size(876, 235)
+        Me.ListView1.Size = New System.Drawing.Size(814, 215)
         Me.ListView1.TabIndex = 15
         Me.ListView1.FullRowSelect = True
         Me.ListView1.MultiSelect = False
@@ -212,9 +214,9 @@ Partial Class ordencompraalta
         Me.GroupBox2.Controls.Add(Me.CheckBox3)
         Me.GroupBox2.Controls.Add(Me.CheckBox2)
         Me.GroupBox2.Controls.Add(Me.Button1)
-        Me.GroupBox2.Location = New System.Drawing.Point(12, 405)
+        Me.GroupBox2.Location = New System.Drawing.Point(8, 355)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(560, 110)
+        Me.GroupBox2.Size = New System.Drawing.Size(520, 100)
         Me.GroupBox2.TabIndex = 16
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Cancelacion"
@@ -222,8 +224,9 @@ Partial Class ordencompraalta
         'CheckBox3
         '
         Me.CheckBox3.AutoSize = True
-        Me.CheckBox3.Location = New System.Drawing.Point(15, 28)
+        Me.CheckBox3.Location = New System.Drawing.Point(12, 25)
         Me.CheckBox3.Name = "CheckBox3"
+        Me.CheckBox3.Size = New System.Drawing.Size(310, 20)
         Me.CheckBox3.TabIndex = 17
         Me.CheckBox3.Text = "Regresar la mercancia recibida al inventario"
         Me.CheckBox3.UseVisualStyleBackColor = True
@@ -231,15 +234,16 @@ Partial Class ordencompraalta
         'CheckBox2
         '
         Me.CheckBox2.AutoSize = True
-        Me.CheckBox2.Location = New System.Drawing.Point(15, 58)
+        Me.CheckBox2.Location = New System.Drawing.Point(12, 55)
         Me.CheckBox2.Name = "CheckBox2"
+        Me.CheckBox2.Size = New System.Drawing.Size(264, 20)
         Me.CheckBox2.TabIndex = 18
         Me.CheckBox2.Text = "Generar nota de credito por lo pagado"
         Me.CheckBox2.UseVisualStyleBackColor = True
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(400, 30)
+        Me.Button1.Location = New System.Drawing.Point(370, 28)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(140, 45)
         Me.Button1.TabIndex = 19
@@ -249,14 +253,14 @@ Partial Class ordencompraalta
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(600, 410)
+        Me.Label6.Location = New System.Drawing.Point(560, 362)
         Me.Label6.Name = "Label6"
         Me.Label6.TabIndex = 20
         Me.Label6.Text = "Subtotal:"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(680, 407)
+        Me.TextBox2.Location = New System.Drawing.Point(640, 359)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(120, 21)
         Me.TextBox2.TabIndex = 21
@@ -265,14 +269,14 @@ Partial Class ordencompraalta
         'Label7
         '
         Me.Label7.AutoSize = True
-        Me.Label7.Location = New System.Drawing.Point(600, 437)
+        Me.Label7.Location = New System.Drawing.Point(560, 389)
         Me.Label7.Name = "Label7"
         Me.Label7.TabIndex = 22
         Me.Label7.Text = "Impuesto:"
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(680, 434)
+        Me.TextBox3.Location = New System.Drawing.Point(640, 386)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(120, 21)
         Me.TextBox3.TabIndex = 23
@@ -281,14 +285,14 @@ Partial Class ordencompraalta
         'Label8
         '
         Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(600, 464)
+        Me.Label8.Location = New System.Drawing.Point(560, 416)
         Me.Label8.Name = "Label8"
         Me.Label8.TabIndex = 24
         Me.Label8.Text = "Total:"
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(680, 461)
+        Me.TextBox4.Location = New System.Drawing.Point(640, 413)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(120, 21)
         Me.TextBox4.TabIndex = 25
@@ -296,18 +300,18 @@ Partial Class ordencompraalta
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(680, 505)
+        Me.Button2.Location = New System.Drawing.Point(610, 455)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(95, 40)
+        Me.Button2.Size = New System.Drawing.Size(95, 38)
         Me.Button2.TabIndex = 26
         Me.Button2.Text = "Imprimir"
         Me.Button2.UseVisualStyleBackColor = True
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(785, 505)
+        Me.Button3.Location = New System.Drawing.Point(715, 455)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(95, 40)
+        Me.Button3.Size = New System.Drawing.Size(95, 38)
         Me.Button3.TabIndex = 27
         Me.Button3.Text = "Salir"
         Me.Button3.UseVisualStyleBackColor = True
@@ -316,7 +320,7 @@ Partial Class ordencompraalta
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(900, 560)
+        Me.ClientSize = New System.Drawing.Size(830, 530)
         Me.ControlBox = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Controls.Add(Me.GroupBox1)

@@ -94,22 +94,22 @@ Partial Class pagoprov
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(12, 15)
+        Me.Label1.Location = New System.Drawing.Point(8, 10)
         Me.Label1.Name = "Label1"
         Me.Label1.TabIndex = 0
         Me.Label1.Text = "Proveedor:"
         '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(90, 12)
+        Me.ComboBox1.Location = New System.Drawing.Point(85, 7)
         Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(350, 24)
+        Me.ComboBox1.Size = New System.Drawing.Size(330, 24)
         Me.ComboBox1.TabIndex = 1
         Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         '
         'idprov
         '
-        Me.idprov.Location = New System.Drawing.Point(460, 12)
+        Me.idprov.Location = New System.Drawing.Point(430, 7)
         Me.idprov.Name = "idprov"
         Me.idprov.Size = New System.Drawing.Size(60, 21)
         Me.idprov.TabIndex = 2
@@ -117,9 +117,9 @@ Partial Class pagoprov
         '
         'ListView1
         '
-        Me.ListView1.Location = New System.Drawing.Point(12, 45)
+        Me.ListView1.Location = New System.Drawing.Point(8, 38)
         Me.ListView1.Name = "ListView1"
-        Me.ListView1.Size = New System.Drawing.Size(600, 215)
+        Me.ListView1.Size = New System.Drawing.Size(560, 170)
         Me.ListView1.TabIndex = 3
         Me.ListView1.FullRowSelect = True
         Me.ListView1.MultiSelect = False
@@ -142,9 +142,9 @@ Partial Class pagoprov
         Me.GroupBox5.Controls.Add(Me.Label8)
         Me.GroupBox5.Controls.Add(Me.Label12)
         Me.GroupBox5.Controls.Add(Me.Label17)
-        Me.GroupBox5.Location = New System.Drawing.Point(625, 40)
+        Me.GroupBox5.Location = New System.Drawing.Point(576, 33)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(265, 220)
+        Me.GroupBox5.Size = New System.Drawing.Size(246, 175)
         Me.GroupBox5.TabIndex = 4
         Me.GroupBox5.TabStop = False
         Me.GroupBox5.Text = "Orden seleccionada"
@@ -152,7 +152,7 @@ Partial Class pagoprov
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(10, 25)
+        Me.Label2.Location = New System.Drawing.Point(10, 20)
         Me.Label2.Name = "Label2"
         Me.Label2.TabIndex = 5
         Me.Label2.Text = "N° Orden:"
@@ -160,7 +160,7 @@ Partial Class pagoprov
         'Label9
         '
         Me.Label9.AutoSize = True
-        Me.Label9.Location = New System.Drawing.Point(140, 25)
+        Me.Label9.Location = New System.Drawing.Point(130, 20)
         Me.Label9.Name = "Label9"
         Me.Label9.TabIndex = 6
         Me.Label9.Text = "0"
@@ -168,7 +168,7 @@ Partial Class pagoprov
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(10, 50)
+        Me.Label3.Location = New System.Drawing.Point(10, 41)
         Me.Label3.Name = "Label3"
         Me.Label3.TabIndex = 7
         Me.Label3.Text = "Tipo:"
@@ -176,7 +176,7 @@ Partial Class pagoprov
         'Label39
         '
         Me.Label39.AutoSize = True
-        Me.Label39.Location = New System.Drawing.Point(140, 50)
+        Me.Label39.Location = New System.Drawing.Point(130, 41)
         Me.Label39.Name = "Label39"
         Me.Label39.TabIndex = 8
         Me.Label39.Text = "-"
@@ -184,7 +184,7 @@ Partial Class pagoprov
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(10, 75)
+        Me.Label4.Location = New System.Drawing.Point(10, 62)
         Me.Label4.Name = "Label4"
         Me.Label4.TabIndex = 9
         Me.Label4.Text = "Moneda:"
@@ -192,7 +192,7 @@ Partial Class pagoprov
         'Label26
         '
         Me.Label26.AutoSize = True
-        Me.Label26.Location = New System.Drawing.Point(140, 75)
+        Me.Label26.Location = New System.Drawing.Point(130, 62)
         Me.Label26.Name = "Label26"
         Me.Label26.TabIndex = 10
         Me.Label26.Text = "-"
@@ -200,7 +200,7 @@ Partial Class pagoprov
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(10, 100)
+        Me.Label5.Location = New System.Drawing.Point(10, 83)
         Me.Label5.Name = "Label5"
         Me.Label5.TabIndex = 11
         Me.Label5.Text = "Subtotal:"
@@ -208,7 +208,7 @@ Partial Class pagoprov
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(140, 100)
+        Me.Label6.Location = New System.Drawing.Point(130, 83)
         Me.Label6.Name = "Label6"
         Me.Label6.TabIndex = 12
         Me.Label6.Text = "0"
@@ -216,7 +216,7 @@ Partial Class pagoprov
         'Label10
         '
         Me.Label10.AutoSize = True
-        Me.Label10.Location = New System.Drawing.Point(10, 125)
+        Me.Label10.Location = New System.Drawing.Point(10, 104)
         Me.Label10.Name = "Label10"
         Me.Label10.TabIndex = 13
         Me.Label10.Text = "Impuesto:"
@@ -224,7 +224,7 @@ Partial Class pagoprov
         'Label7
         '
         Me.Label7.AutoSize = True
-        Me.Label7.Location = New System.Drawing.Point(140, 125)
+        Me.Label7.Location = New System.Drawing.Point(130, 104)
         Me.Label7.Name = "Label7"
         Me.Label7.TabIndex = 14
         Me.Label7.Text = "0"
@@ -232,7 +232,7 @@ Partial Class pagoprov
         'Label11
         '
         Me.Label11.AutoSize = True
-        Me.Label11.Location = New System.Drawing.Point(10, 150)
+        Me.Label11.Location = New System.Drawing.Point(10, 125)
         Me.Label11.Name = "Label11"
         Me.Label11.TabIndex = 15
         Me.Label11.Text = "Total:"
@@ -240,7 +240,7 @@ Partial Class pagoprov
         'Label8
         '
         Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(140, 150)
+        Me.Label8.Location = New System.Drawing.Point(130, 125)
         Me.Label8.Name = "Label8"
         Me.Label8.TabIndex = 16
         Me.Label8.Text = "0"
@@ -248,7 +248,7 @@ Partial Class pagoprov
         'Label12
         '
         Me.Label12.AutoSize = True
-        Me.Label12.Location = New System.Drawing.Point(10, 175)
+        Me.Label12.Location = New System.Drawing.Point(10, 146)
         Me.Label12.Name = "Label12"
         Me.Label12.TabIndex = 17
         Me.Label12.Text = "Pagado con nota:"
@@ -256,7 +256,7 @@ Partial Class pagoprov
         'Label17
         '
         Me.Label17.AutoSize = True
-        Me.Label17.Location = New System.Drawing.Point(140, 175)
+        Me.Label17.Location = New System.Drawing.Point(130, 146)
         Me.Label17.Name = "Label17"
         Me.Label17.TabIndex = 18
         Me.Label17.Text = "0"
@@ -266,9 +266,9 @@ Partial Class pagoprov
         Me.GroupBox1.Controls.Add(Me.Label14)
         Me.GroupBox1.Controls.Add(Me.TextBox1)
         Me.GroupBox1.Controls.Add(Me.Button1)
-        Me.GroupBox1.Location = New System.Drawing.Point(12, 270)
+        Me.GroupBox1.Location = New System.Drawing.Point(8, 212)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(210, 150)
+        Me.GroupBox1.Size = New System.Drawing.Size(195, 130)
         Me.GroupBox1.TabIndex = 19
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Efectivo"
@@ -276,23 +276,23 @@ Partial Class pagoprov
         'Label14
         '
         Me.Label14.AutoSize = True
-        Me.Label14.Location = New System.Drawing.Point(10, 30)
+        Me.Label14.Location = New System.Drawing.Point(10, 28)
         Me.Label14.Name = "Label14"
         Me.Label14.TabIndex = 20
         Me.Label14.Text = "Monto:"
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(70, 27)
+        Me.TextBox1.Location = New System.Drawing.Point(60, 25)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(120, 21)
         Me.TextBox1.TabIndex = 21
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(10, 95)
+        Me.Button1.Location = New System.Drawing.Point(10, 80)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(180, 40)
+        Me.Button1.Size = New System.Drawing.Size(175, 38)
         Me.Button1.TabIndex = 22
         Me.Button1.Text = "Pagar en Efectivo"
         Me.Button1.UseVisualStyleBackColor = True
@@ -306,9 +306,9 @@ Partial Class pagoprov
         Me.GroupBox2.Controls.Add(Me.Label18)
         Me.GroupBox2.Controls.Add(Me.TextBox11)
         Me.GroupBox2.Controls.Add(Me.Button2)
-        Me.GroupBox2.Location = New System.Drawing.Point(230, 270)
+        Me.GroupBox2.Location = New System.Drawing.Point(208, 212)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(210, 150)
+        Me.GroupBox2.Size = New System.Drawing.Size(200, 130)
         Me.GroupBox2.TabIndex = 23
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Tarjeta de Credito"
@@ -316,53 +316,53 @@ Partial Class pagoprov
         'Label15
         '
         Me.Label15.AutoSize = True
-        Me.Label15.Location = New System.Drawing.Point(10, 28)
+        Me.Label15.Location = New System.Drawing.Point(10, 25)
         Me.Label15.Name = "Label15"
         Me.Label15.TabIndex = 24
         Me.Label15.Text = "Monto:"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(95, 25)
+        Me.TextBox2.Location = New System.Drawing.Point(95, 22)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(100, 21)
+        Me.TextBox2.Size = New System.Drawing.Size(95, 21)
         Me.TextBox2.TabIndex = 25
         '
         'Label16
         '
         Me.Label16.AutoSize = True
-        Me.Label16.Location = New System.Drawing.Point(10, 55)
+        Me.Label16.Location = New System.Drawing.Point(10, 50)
         Me.Label16.Name = "Label16"
         Me.Label16.TabIndex = 26
         Me.Label16.Text = "N° Tarjeta:"
         '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(95, 52)
+        Me.TextBox10.Location = New System.Drawing.Point(95, 47)
         Me.TextBox10.Name = "TextBox10"
-        Me.TextBox10.Size = New System.Drawing.Size(100, 21)
+        Me.TextBox10.Size = New System.Drawing.Size(95, 21)
         Me.TextBox10.TabIndex = 27
         '
         'Label18
         '
         Me.Label18.AutoSize = True
-        Me.Label18.Location = New System.Drawing.Point(10, 82)
+        Me.Label18.Location = New System.Drawing.Point(10, 75)
         Me.Label18.Name = "Label18"
         Me.Label18.TabIndex = 28
         Me.Label18.Text = "Autorizacion:"
         '
         'TextBox11
         '
-        Me.TextBox11.Location = New System.Drawing.Point(95, 79)
+        Me.TextBox11.Location = New System.Drawing.Point(95, 72)
         Me.TextBox11.Name = "TextBox11"
-        Me.TextBox11.Size = New System.Drawing.Size(100, 21)
+        Me.TextBox11.Size = New System.Drawing.Size(95, 21)
         Me.TextBox11.TabIndex = 29
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(10, 105)
+        Me.Button2.Location = New System.Drawing.Point(10, 98)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(185, 38)
+        Me.Button2.Size = New System.Drawing.Size(180, 28)
         Me.Button2.TabIndex = 30
         Me.Button2.Text = "Pagar con Tarjeta"
         Me.Button2.UseVisualStyleBackColor = True
@@ -381,9 +381,9 @@ Partial Class pagoprov
         Me.GroupBox3.Controls.Add(Me.DateTimePicker1)
         Me.GroupBox3.Controls.Add(Me.Label25)
         Me.GroupBox3.Controls.Add(Me.Button3)
-        Me.GroupBox3.Location = New System.Drawing.Point(448, 270)
+        Me.GroupBox3.Location = New System.Drawing.Point(413, 212)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(440, 150)
+        Me.GroupBox3.Size = New System.Drawing.Size(409, 130)
         Me.GroupBox3.TabIndex = 31
         Me.GroupBox3.TabStop = False
         Me.GroupBox3.Text = "Cheque"
@@ -391,23 +391,23 @@ Partial Class pagoprov
         'Label19
         '
         Me.Label19.AutoSize = True
-        Me.Label19.Location = New System.Drawing.Point(10, 28)
+        Me.Label19.Location = New System.Drawing.Point(10, 25)
         Me.Label19.Name = "Label19"
         Me.Label19.TabIndex = 32
         Me.Label19.Text = "Banco:"
         '
         'ComboBox3
         '
-        Me.ComboBox3.Location = New System.Drawing.Point(70, 25)
+        Me.ComboBox3.Location = New System.Drawing.Point(65, 22)
         Me.ComboBox3.Name = "ComboBox3"
-        Me.ComboBox3.Size = New System.Drawing.Size(150, 24)
+        Me.ComboBox3.Size = New System.Drawing.Size(140, 24)
         Me.ComboBox3.TabIndex = 33
         Me.ComboBox3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         '
         'Label20
         '
         Me.Label20.AutoSize = True
-        Me.Label20.Location = New System.Drawing.Point(235, 28)
+        Me.Label20.Location = New System.Drawing.Point(215, 25)
         Me.Label20.Name = "Label20"
         Me.Label20.TabIndex = 34
         Me.Label20.Text = "N° Cheque:"
@@ -415,7 +415,7 @@ Partial Class pagoprov
         'Label35
         '
         Me.Label35.AutoSize = True
-        Me.Label35.Location = New System.Drawing.Point(320, 28)
+        Me.Label35.Location = New System.Drawing.Point(295, 25)
         Me.Label35.Name = "Label35"
         Me.Label35.TabIndex = 35
         Me.Label35.Text = ""
@@ -423,7 +423,7 @@ Partial Class pagoprov
         'Label21
         '
         Me.Label21.AutoSize = True
-        Me.Label21.Location = New System.Drawing.Point(235, 53)
+        Me.Label21.Location = New System.Drawing.Point(215, 47)
         Me.Label21.Name = "Label21"
         Me.Label21.TabIndex = 36
         Me.Label21.Text = "N° Poliza:"
@@ -431,7 +431,7 @@ Partial Class pagoprov
         'Label37
         '
         Me.Label37.AutoSize = True
-        Me.Label37.Location = New System.Drawing.Point(320, 53)
+        Me.Label37.Location = New System.Drawing.Point(295, 47)
         Me.Label37.Name = "Label37"
         Me.Label37.TabIndex = 37
         Me.Label37.Text = ""
@@ -439,14 +439,14 @@ Partial Class pagoprov
         'Label22
         '
         Me.Label22.AutoSize = True
-        Me.Label22.Location = New System.Drawing.Point(10, 58)
+        Me.Label22.Location = New System.Drawing.Point(10, 52)
         Me.Label22.Name = "Label22"
         Me.Label22.TabIndex = 38
         Me.Label22.Text = "Monto:"
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(70, 55)
+        Me.TextBox3.Location = New System.Drawing.Point(65, 49)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(120, 21)
         Me.TextBox3.TabIndex = 39
@@ -454,14 +454,14 @@ Partial Class pagoprov
         'Label23
         '
         Me.Label23.AutoSize = True
-        Me.Label23.Location = New System.Drawing.Point(10, 88)
+        Me.Label23.Location = New System.Drawing.Point(10, 79)
         Me.Label23.Name = "Label23"
         Me.Label23.TabIndex = 40
         Me.Label23.Text = "Vence:"
         '
         'DateTimePicker1
         '
-        Me.DateTimePicker1.Location = New System.Drawing.Point(70, 85)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(65, 76)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(120, 21)
         Me.DateTimePicker1.TabIndex = 41
@@ -471,16 +471,16 @@ Partial Class pagoprov
         'Label25
         '
         Me.Label25.AutoSize = True
-        Me.Label25.Location = New System.Drawing.Point(10, 122)
+        Me.Label25.Location = New System.Drawing.Point(10, 106)
         Me.Label25.Name = "Label25"
         Me.Label25.TabIndex = 42
         Me.Label25.Text = ""
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(290, 95)
+        Me.Button3.Location = New System.Drawing.Point(280, 76)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(140, 40)
+        Me.Button3.Size = New System.Drawing.Size(120, 40)
         Me.Button3.TabIndex = 43
         Me.Button3.Text = "Pagar con Cheque"
         Me.Button3.UseVisualStyleBackColor = True
@@ -504,9 +504,9 @@ Partial Class pagoprov
         Me.GroupBox4.Controls.Add(Me.Label36)
         Me.GroupBox4.Controls.Add(Me.TextBox8)
         Me.GroupBox4.Controls.Add(Me.Button4)
-        Me.GroupBox4.Location = New System.Drawing.Point(12, 428)
+        Me.GroupBox4.Location = New System.Drawing.Point(8, 346)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(876, 150)
+        Me.GroupBox4.Size = New System.Drawing.Size(814, 150)
         Me.GroupBox4.TabIndex = 44
         Me.GroupBox4.TabStop = False
         Me.GroupBox4.Text = "Nota de Credito"
@@ -514,39 +514,39 @@ Partial Class pagoprov
         'Label24
         '
         Me.Label24.AutoSize = True
-        Me.Label24.Location = New System.Drawing.Point(10, 28)
+        Me.Label24.Location = New System.Drawing.Point(10, 25)
         Me.Label24.Name = "Label24"
         Me.Label24.TabIndex = 45
         Me.Label24.Text = "Nota:"
         '
         'ComboBox2
         '
-        Me.ComboBox2.Location = New System.Drawing.Point(60, 25)
+        Me.ComboBox2.Location = New System.Drawing.Point(55, 22)
         Me.ComboBox2.Name = "ComboBox2"
-        Me.ComboBox2.Size = New System.Drawing.Size(120, 24)
+        Me.ComboBox2.Size = New System.Drawing.Size(110, 24)
         Me.ComboBox2.TabIndex = 46
         Me.ComboBox2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         '
         'Label27
         '
         Me.Label27.AutoSize = True
-        Me.Label27.Location = New System.Drawing.Point(200, 28)
+        Me.Label27.Location = New System.Drawing.Point(180, 25)
         Me.Label27.Name = "Label27"
         Me.Label27.TabIndex = 47
         Me.Label27.Text = "Moneda de la nota:"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(330, 25)
+        Me.TextBox5.Location = New System.Drawing.Point(300, 22)
         Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(100, 21)
+        Me.TextBox5.Size = New System.Drawing.Size(90, 21)
         Me.TextBox5.TabIndex = 48
         Me.TextBox5.ReadOnly = True
         '
         'Label28
         '
         Me.Label28.AutoSize = True
-        Me.Label28.Location = New System.Drawing.Point(450, 28)
+        Me.Label28.Location = New System.Drawing.Point(410, 25)
         Me.Label28.Name = "Label28"
         Me.Label28.TabIndex = 49
         Me.Label28.Text = "Utilizado:"
@@ -554,7 +554,7 @@ Partial Class pagoprov
         'Label13
         '
         Me.Label13.AutoSize = True
-        Me.Label13.Location = New System.Drawing.Point(530, 28)
+        Me.Label13.Location = New System.Drawing.Point(480, 25)
         Me.Label13.Name = "Label13"
         Me.Label13.TabIndex = 50
         Me.Label13.Text = ""
@@ -562,86 +562,86 @@ Partial Class pagoprov
         'Label29
         '
         Me.Label29.AutoSize = True
-        Me.Label29.Location = New System.Drawing.Point(10, 60)
+        Me.Label29.Location = New System.Drawing.Point(10, 57)
         Me.Label29.Name = "Label29"
         Me.Label29.TabIndex = 51
         Me.Label29.Text = "Disponible en pesos:"
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(150, 57)
+        Me.TextBox4.Location = New System.Drawing.Point(145, 54)
         Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox4.Size = New System.Drawing.Size(110, 21)
         Me.TextBox4.TabIndex = 52
         Me.TextBox4.ReadOnly = True
         '
         'Label31
         '
         Me.Label31.AutoSize = True
-        Me.Label31.Location = New System.Drawing.Point(290, 60)
+        Me.Label31.Location = New System.Drawing.Point(270, 57)
         Me.Label31.Name = "Label31"
         Me.Label31.TabIndex = 53
         Me.Label31.Text = "Disponible en dolares:"
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(440, 57)
+        Me.TextBox9.Location = New System.Drawing.Point(410, 54)
         Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox9.Size = New System.Drawing.Size(110, 21)
         Me.TextBox9.TabIndex = 54
         Me.TextBox9.ReadOnly = True
         '
         'Label32
         '
         Me.Label32.AutoSize = True
-        Me.Label32.Location = New System.Drawing.Point(590, 60)
+        Me.Label32.Location = New System.Drawing.Point(535, 57)
         Me.Label32.Name = "Label32"
         Me.Label32.TabIndex = 55
         Me.Label32.Text = "Tipo de cambio:"
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(700, 57)
+        Me.TextBox6.Location = New System.Drawing.Point(640, 54)
         Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox6.Size = New System.Drawing.Size(110, 21)
         Me.TextBox6.TabIndex = 56
         Me.TextBox6.ReadOnly = True
         '
         'Label34
         '
         Me.Label34.AutoSize = True
-        Me.Label34.Location = New System.Drawing.Point(10, 92)
+        Me.Label34.Location = New System.Drawing.Point(10, 89)
         Me.Label34.Name = "Label34"
         Me.Label34.TabIndex = 57
         Me.Label34.Text = "Orden en pesos:"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(150, 89)
+        Me.TextBox7.Location = New System.Drawing.Point(145, 86)
         Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox7.Size = New System.Drawing.Size(110, 21)
         Me.TextBox7.TabIndex = 58
         Me.TextBox7.ReadOnly = True
         '
         'Label36
         '
         Me.Label36.AutoSize = True
-        Me.Label36.Location = New System.Drawing.Point(290, 92)
+        Me.Label36.Location = New System.Drawing.Point(270, 89)
         Me.Label36.Name = "Label36"
         Me.Label36.TabIndex = 59
         Me.Label36.Text = "Orden en dolares:"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(440, 89)
+        Me.TextBox8.Location = New System.Drawing.Point(410, 86)
         Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox8.Size = New System.Drawing.Size(110, 21)
         Me.TextBox8.TabIndex = 60
         Me.TextBox8.ReadOnly = True
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(700, 95)
+        Me.Button4.Location = New System.Drawing.Point(640, 92)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(160, 40)
         Me.Button4.TabIndex = 61
@@ -652,7 +652,7 @@ Partial Class pagoprov
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(900, 590)
+        Me.ClientSize = New System.Drawing.Size(830, 530)
         Me.ControlBox = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Controls.Add(Me.Label1)

@@ -102,6 +102,7 @@ Partial Class veriinv
         Me.CheckBox1.AutoSize = True
         Me.CheckBox1.Location = New System.Drawing.Point(260, 27)
         Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Size = New System.Drawing.Size(95, 20)
         Me.CheckBox1.TabIndex = 4
         Me.CheckBox1.Text = "Actualizado"
         Me.CheckBox1.AutoCheck = False
