@@ -281,10 +281,6 @@ Module MODusuarios
             MsgBox("Selecciona un Usuario", MsgBoxStyle.Information)
             Exit Sub
         End If
-        If seluser = Usuario Then
-            MsgBox("No se puede eliminar el usuario que tiene la sesion abierta.", MsgBoxStyle.Exclamation)
-            Exit Sub
-        End If
         ' MsgBox returns 1 for OK; Cancel keeps the user.
         If MsgBox("Estas seguro de eliminar el usuario " & seluser & "?", MsgBoxStyle.OkCancel) <> 1 Then Exit Sub
 
