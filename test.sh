@@ -12,6 +12,7 @@ stubs/Excel/Excel.vbproj
 stubs/QRCode/QRCode.csproj
 stubs/ReportViewer/ReportViewer.csproj
 002_DllTimbreCFDI/src/DllTimbreCFDI.csproj
+005_SynoNorCOM/src/SynoNorCOM.csproj
 "
 TESTS="
 001_FentaTec/tests/FentaTec.Tests.vbproj

@@ -274,7 +274,7 @@ namespace SynoNor.COM
         public string Cancelar(string rfc, string PFX, string PasswordPFX)
         {
             string Resultado = string.Empty;
-            SynoNorTimbrado.ComprobanteCancelado[] ArrCancelados = timbre.Cancelar(rfc, PFX, PasswordPFX).ComprobantesCancelado;
+            SynoNorTimbrado.ComprobanteCancelado[] ArrCancelados = timbre.Cancelar(rfc, PFX, PasswordPFX)?.ComprobantesCancelado;
             if (ArrCancelados != null && ArrCancelados.Length > 0)
             {
                 Resultado = string.Format("{0}|{1}", ArrCancelados[0].UUID, ArrCancelados[0].Cancelado);
