@@ -67,7 +67,6 @@ Module MODventasPOS
         If cursorsit < 0 Then cursorsit = 0 : Exit Sub
         showventalista()
         Dim fila As ListViewItem = PuntoVenta.ListView4.Items(cursorsit)
-        fila.Selected = True
         fila.BackColor = Color.DarkOrange
         fila.EnsureVisible()
         PuntoVenta.ListView4.FocusedItem = fila

@@ -8,6 +8,10 @@ Public Class PVPendientes
         IDLOOKPV2 = CInt(CType(sender, Button).Text)
         If MODOTEMP = 1 Then
             fillCargaPanelPV()
+            ' The resumed lines show even when the parked sale had no customer to reload.
+            calcularventa()
+            calcularneto()
+            ventalista()
         Else
             GuardaventaTEMP()
         End If

@@ -162,6 +162,7 @@ Partial Class PagosMIXPV
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(300, 27)
         Me.TextBox1.TabIndex = 0
+        Me.TextBox1.Text = "0"
         '
         'GroupBox2
         '
@@ -185,6 +186,7 @@ Partial Class PagosMIXPV
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(140, 27)
         Me.TextBox5.TabIndex = 0
+        Me.TextBox5.Text = "0"
         '
         'RadioButton1
         '
@@ -254,6 +256,7 @@ Partial Class PagosMIXPV
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(300, 27)
         Me.TextBox2.TabIndex = 0
+        Me.TextBox2.Text = "0"
         '
         'Label23
         '
@@ -314,6 +317,7 @@ Partial Class PagosMIXPV
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(180, 27)
         Me.TextBox8.TabIndex = 0
+        Me.TextBox8.Text = "0"
         '
         'Button4
         '
@@ -377,6 +381,7 @@ Partial Class PagosMIXPV
         Me.TextBox12.Name = "TextBox12"
         Me.TextBox12.Size = New System.Drawing.Size(180, 27)
         Me.TextBox12.TabIndex = 0
+        Me.TextBox12.Text = "0"
         '
         'Button5
         '

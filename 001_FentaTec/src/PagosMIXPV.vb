@@ -6,6 +6,11 @@ Public Class PagosMIXPV
         If comisionactiva = 1 Then FillComboComisionistas(ComboBox1)
     End Sub
 
+    ' An amount box selects its text on entry, so typing replaces the 0.
+    Private Sub Importe_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Enter, TextBox2.Enter, TextBox5.Enter, TextBox8.Enter, TextBox12.Enter
+        CType(sender, TextBox).SelectAll()
+    End Sub
+
     ' Each amount box recalculates the totals through its own check as the cashier types.
     Private Sub TextBox1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyUp
         If TextBox1.Text <> "" Then efectivoDO()

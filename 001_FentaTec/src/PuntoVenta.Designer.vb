@@ -971,7 +971,7 @@ Partial Class PuntoVenta
         '
         'Label1
         '
-        Me.Label1.Font = New System.Drawing.Font("Century Gothic", 27.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.Font = New System.Drawing.Font("Century Gothic", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label1.Location = New System.Drawing.Point(650, 680)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 45)
@@ -980,7 +980,7 @@ Partial Class PuntoVenta
         '
         'Label14
         '
-        Me.Label14.Font = New System.Drawing.Font("Century Gothic", 27.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label14.Font = New System.Drawing.Font("Century Gothic", 20.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label14.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label14.Location = New System.Drawing.Point(775, 680)
         Me.Label14.Name = "Label14"
@@ -1025,7 +1025,7 @@ Partial Class PuntoVenta
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Label14)
         Me.ClientSize = New System.Drawing.Size(1024, 740)
-        Me.KeyPreview = False
+        Me.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Punto de Venta"
         Me.Name = "PuntoVenta"

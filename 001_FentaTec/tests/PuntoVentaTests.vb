@@ -1,0 +1,401 @@
+Imports System.Reflection
+
+''' <summary>
+''' The point of sale as the cashier works it: the shift opened with its cash float (cutx, cortex), the
+''' sale screen PuntoVenta and its keys, and the payment, discount, parking, layaway and wallet forms.
+''' The catalogue rows (articles, a customer, a wallet card) are written straight into SAA.mdb.
+''' </summary>
+Public MustInherit Class PuntoVentaBase
+    Inherits TestBase
+
+    Protected Sub New()
+        ' What a new start of the program holds (the module fields outlive a test).
+        desglob = "0"
+        descli = "0"
+        moneid = ""
+        nomcli = ""
+        cursorsit = 0
+        Query("SAA", "INSERT INTO t_categorias (ID, nombre, TipoCat) VALUES (1, 'BEBIDAS', 2)")
+        Query("SAA", "INSERT INTO t_productos (codigo, Descripcion, Tipo, categoria, pre_venta, impuesto, activo, suc1) VALUES " &
+              "('1001', 'REFRESCO COLA', '2', '1', 15, 16, '1', 100), ('1002', 'AGUA 1L', '2', '1', 10, 16, '1', 50), ('2001', 'QUESO FRESCO', '4', '1', 120, 0, '1', 20)")
+        Query("SAA", "INSERT INTO t_clientes (ID, Nombre, Telefono, NDescuento, Balance, LimiteCredito, activo) VALUES ('1', 'JUAN PEREZ', '5551234', '0', 0, 1000, '1')")
+        Query("SAA", "INSERT INTO t_monedero (Codigo, Nombre, Saldo, SaldoAcu, SaldoAbo, Activa) VALUES ('M001', 'JUAN PEREZ', 50, 50, 0, '1')")
+    End Sub
+
+    ''' <summary>Runs the window messages until cond holds (timers, shown forms).</summary>
+    Protected Shared Sub Espera(cond As Func(Of Boolean))
+        Dim limite As Date = Now.AddSeconds(10)
+        While Not cond() AndAlso Now < limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+        Assert.True(cond())
+    End Sub
+
+    ''' <summary>A key pressed on a control: its KeyDown (or KeyUp) event, as the form handles it.</summary>
+    Protected Shared Sub Tecla(control As Control, key As Keys, Optional evento As String = "OnKeyDown")
+        GetType(Control).GetMethod(evento, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {New KeyEventArgs(key)})
+    End Sub
+
+    ''' <summary>Punto de Venta from the menu: the shift opens with a float of 500, then the sale screen loads.</summary>
+    Protected Sub AbreCaja()
+        cutx()
+        Forms.cortex.TextBox1.Text = "500"
+        Forms.cortex.Button1.PerformClick()
+        Espera(Function() Forms.PuntoVenta.Visible)
+    End Sub
+
+    ''' <summary>A click on a control that need not be shown (a menu item of MainMenu).</summary>
+    Protected Shared Sub Clic(control As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Codes typed in the code box, each followed by Enter.</summary>
+    Protected Sub Vende(ParamArray codigos() As String)
+        For Each codigo In codigos
+            Forms.PuntoVenta.TextBox2.Text = codigo
+            Tecla(Forms.PuntoVenta.TextBox2, Keys.Enter)
+        Next
+    End Sub
+
+    ''' <summary>F11 on the sale screen (the wallet off): the payment form opens with the total.</summary>
+    Protected Function Cobrar() As PagosMIXPV
+        Tecla(Forms.PuntoVenta.TextBox2, Keys.F11)
+        Espera(Function() Forms.PagosMIXPV.Visible)
+        Return Forms.PagosMIXPV
+    End Function
+
+    ''' <summary>An amount typed in a payment box (its KeyUp runs that box's check).</summary>
+    Protected Shared Sub Importe(caja As TextBox, monto As String)
+        caja.Text = monto
+        Tecla(caja, Keys.D0, "OnKeyUp")
+    End Sub
+
+    Protected Shared Function Venta(id As String) As DataRow
+        Return Query("SAA", "SELECT * FROM t_ventasDetalle WHERE Caja = @p0 AND ID = @p1", Terminal, id).Rows(0)
+    End Function
+
+    Protected Shared Function Existencia(codigo As String) As Decimal
+        Return CDec(Query("SAA", "SELECT suc1 FROM t_productos WHERE codigo = @p0", codigo).Rows(0)(0))
+    End Function
+
+    ''' <summary>The data a ticket procedure gave the report (MainMenu.StiReport2) before printing.</summary>
+    Protected Shared Function Ticket() As DataSet
+        Dim datos = CType(GetType(Stimulsoft.Report.StiReport).GetField("_data", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Forms.MainMenu.StiReport2), List(Of DataSet))
+        Return datos.Last()
+    End Function
+
+    Protected Shared Function Renglones(ds As DataSet) As Dictionary(Of String, String)
+        Return ds.Tables("TICKETPOSVENTA").Rows.Cast(Of DataRow).GroupBy(Function(r) r("NombreDATO").ToString).
+            ToDictionary(Function(g) g.Key, Function(g) g.First()("DATOS").ToString)
+    End Function
+
+    Public Overrides Sub Dispose()
+        Forms.PagosMIXPV = Nothing
+        Forms.Pagos = Nothing
+        Forms.PVOpciones = Nothing
+        Forms.PVAdmin = Nothing
+        Forms.PVPendientes = Nothing
+        Forms.PVPendientesmenu = Nothing
+        Forms.monederoleer = Nothing
+        Forms.Granel = Nothing
+        Forms.ApartadosMenu = Nothing
+        Forms.Apartados = Nothing
+        Forms.Apartado_Abonos = Nothing
+        Forms.agregasaldomone = Nothing
+        Forms.cortexfin = Nothing
+        Forms.cortez = Nothing
+        Forms.PuntoVenta = Nothing
+        Forms.PVCargando = Nothing
+        Forms.cortex = Nothing
+        MyBase.Dispose()
+    End Sub
+End Class
+
+Public Class PuntoVentaTests
+    Inherits PuntoVentaBase
+
+    <Fact>
+    Public Sub AbrirCaja_GuardaElFondo_YCargaLaVenta()
+        AbreCaja()
+        Dim corte As DataRow = Query("SAA", "SELECT * FROM t_cortex").Rows.Cast(Of DataRow).Single()
+        Assert.Equal(Terminal, corte("Caja"))
+        Assert.Equal(500D, CDec(corte("Fondo")))
+        Assert.Equal("1", Forms.PuntoVenta.Label11.Text)
+        Assert.Equal("F-4 Touch ON", Forms.PuntoVenta.Label17.Text)
+        Assert.Equal(9, Forms.PuntoVenta.ListView4.Columns.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Registrar_PorCodigoTouchYGranel()
+        AbreCaja()
+        Vende("1001", "1001")
+        ' F4 opens the tiles: the category tile, then its first article (AGUA 1L, by description).
+        Tecla(Forms.PuntoVenta.TextBox2, Keys.F4)
+        Assert.True(Forms.PuntoVenta.Panel2.Visible)
+        Forms.PuntoVenta.T1.PerformClick()
+        Forms.PuntoVenta.T1.PerformClick()
+        ' A bulk article asks its weight.
+        Vende("2001")
+        Assert.True(Forms.Granel.Visible)
+        Forms.Granel.TextBox1.Text = "0.5"
+        Forms.Granel.Button1.PerformClick()
+        Dim lineas = Query("SAA", "SELECT codigoart, cantidad FROM t_ventasTEMP ORDER BY codigoart").Rows
+        Assert.Equal({"1001:2", "1002:1", "2001:0.5"}, lineas.Cast(Of DataRow).Select(Function(r) r(0).ToString & ":" & r(1).ToString))
+        Assert.Equal(3, Forms.PuntoVenta.ListView4.Items.Count)
+        Assert.Equal("106.4", Forms.PuntoVenta.Label14.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Lineas_CambiarCantidadBorrarYCancelar()
+        AbreCaja()
+        Vende("1001", "1002")
+        ' Up from the last line lands on 1001; Ctrl+Z and the keypad set its quantity to 3.
+        cursorsit = 1
+        Tecla(Forms.PuntoVenta.TextBox2, Keys.Up)
+        Assert.Equal("1001", Forms.PuntoVenta.TextBox3.Text)
+        Tecla(Forms.PuntoVenta.TextBox2, Keys.Control Or Keys.Z)
+        Forms.PuntoVenta.b3.PerformClick()
+        Forms.PuntoVenta.Button21.PerformClick()
+        Assert.Equal("3", Query("SAA", "SELECT cantidad FROM t_ventasTEMP WHERE codigoart = '1001'").Rows(0)(0))
+        ' Ctrl+X deletes the highlighted line after the question.
+        Tecla(Forms.PuntoVenta.TextBox2, Keys.Control Or Keys.X)
+        Assert.Equal("1002", Query("SAA", "SELECT codigoart FROM t_ventasTEMP").Rows.Cast(Of DataRow).Single()(0))
+        ' Ctrl+Q cancels the whole sale.
+        Tecla(Forms.PuntoVenta.TextBox2, Keys.Control Or Keys.Q)
+        Assert.Equal(0, Query("SAA", "SELECT * FROM t_ventasTEMP").Rows.Count)
+        Assert.Empty(Forms.PuntoVenta.ListView4.Items)
+    End Sub
+
+    <Fact>
+    Public Sub Cliente_PorTelefono()
+        AbreCaja()
+        Forms.PuntoVenta.TextBox1.Text = "5551234"
+        Forms.PuntoVenta.Button22.PerformClick()
+        Assert.Equal("JUAN PEREZ", Forms.PuntoVenta.Label20.Text)
+        Assert.Equal("1", Forms.PuntoVenta.Label31.Text)
+        Assert.Equal("1000", Forms.PuntoVenta.Label47.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Descuentos_GlobalYDelArticulo()
+        AbreCaja()
+        Vende("1001", "1002")
+        ' F5, global discount 10%.
+        Tecla(Forms.PuntoVenta.TextBox2, Keys.F5)
+        Forms.Pagos.Button4.PerformClick()
+        Forms.PVOpciones.Button67.PerformClick()
+        Assert.Equal("10", Forms.PuntoVenta.Label27.Text)
+        ' F5 again, 10% more on the highlighted line (1002).
+        cursorsit = 0
+        adelantelista()
+        Tecla(Forms.PuntoVenta.TextBox2, Keys.F5)
+        Forms.Pagos.Button3.PerformClick()
+        Assert.Equal("1002", Forms.PVOpciones.TextBox3.Text)
+        Forms.PVOpciones.Button60.PerformClick()
+        Assert.Equal("10", Query("SAA", "SELECT descuento FROM t_ventasTEMP WHERE codigoart = '1002'").Rows(0)(0))
+        ' (15 x 0.9 + 10 x 0.9 x 0.9) x 1.16
+        Assert.Equal(25.06D, Math.Round(CDec(Forms.PuntoVenta.Label14.Text), 2))
+        Assert.True(Forms.PuntoVenta.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub PagoEfectivo_CortoSeRechaza_YConCambioGuardaLaVenta()
+        AbreCaja()
+        Vende("1001", "1001", "1002")
+        Dim pago = Cobrar()
+        Importe(pago.TextBox1, "20")
+        pago.Button1.PerformClick()
+        Assert.StartsWith("El pago no cubre el total de la venta", Dialogs.Texts.Single())
+        Assert.Equal(0, Query("SAA", "SELECT * FROM t_ventasDetalle").Rows.Count)
+
+        Importe(pago.TextBox1, "100")
+        pago.Button1.PerformClick()
+        Dim v As DataRow = Venta("1")
+        Assert.Equal("EFECTIVO", v("FormaPago"))
+        Assert.Equal(46.4D, CDec(v("Neto")))
+        Assert.Equal(100D, CDec(v("Efectivo")))
+        ' Cambio keeps the payment form's text.
+        Assert.Equal(FormatCurrency(53.6), Query("SAA", "SELECT CAST(Cambio AS TEXT) FROM t_ventasDetalle").Rows(0)(0))
+        Assert.Equal(2, Query("SAA", "SELECT * FROM t_ventasREG WHERE ID = '1'").Rows.Count)
+        Assert.Equal(0, Query("SAA", "SELECT * FROM t_ventasTEMP").Rows.Count)
+        Assert.Equal(98D, Existencia("1001"))
+        Assert.Equal(49D, Existencia("1002"))
+        Assert.Equal("2", Forms.PuntoVenta.Label11.Text)
+        Espera(Function() Forms.PuntoVenta.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub PagoTarjeta()
+        AbreCaja()
+        Vende("1001")
+        Dim pago = Cobrar()
+        Importe(pago.TextBox5, "17.40")
+        pago.TextBox7.Text = "4111"
+        pago.Button1.PerformClick()
+        Dim v As DataRow = Venta("1")
+        Assert.Equal("T.CREDITO", v("FormaPago"))
+        Assert.Equal(17.4D, CDec(v("Tcredito")))
+        Assert.Equal(99D, Existencia("1001"))
+    End Sub
+
+    <Fact>
+    Public Sub PagoCreditoDelCliente()
+        AbreCaja()
+        Forms.PuntoVenta.TextBox1.Text = "5551234"
+        Forms.PuntoVenta.Button22.PerformClick()
+        Vende("1001")
+        Dim pago = Cobrar()
+        pago.Button5.PerformClick()
+        Assert.Equal("CREDITO", pago.Label45.Text)
+        pago.Button1.PerformClick()
+        Assert.Equal("CREDITO", Venta("1")("FormaPago"))
+        Assert.Equal(17.4D, CDec(Query("SAA", "SELECT Balance FROM t_clientes WHERE ID = '1'").Rows(0)(0)))
+        Assert.Equal(1, Query("SAA", "SELECT * FROM t_creditoDETALLE WHERE IDcliente = '1'").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub PagoCheque()
+        AbreCaja()
+        Vende("1002")
+        Dim pago = Cobrar()
+        Importe(pago.TextBox2, "11.60")
+        pago.TextBox3.Text = "000123"
+        pago.TextBox4.Text = "BANCO DEL NORTE"
+        Assert.Equal("CHEQUE", pago.Label45.Text)
+        pago.Button1.PerformClick()
+        Dim v As DataRow = Venta("1")
+        Assert.Equal("CHEQUE", v("FormaPago"))
+        Assert.Equal(11.6D, CDec(v("Cheque")))
+        Assert.Equal(49D, Existencia("1002"))
+    End Sub
+
+    <Fact>
+    Public Sub PagoMonedero_DescuentaElSaldo()
+        Query("SAA", "UPDATE t_empresa SET terminal = 1, moneporc = '2'")
+        monestatus()
+        AbreCaja()
+        Vende("1001")
+        Tecla(Forms.PuntoVenta.TextBox2, Keys.F11)
+        Forms.monederoleer.TextBox1.Text = "M001"
+        Forms.monederoleer.Button1.PerformClick()
+        Dim pago = Forms.PagosMIXPV
+        Assert.Equal("50", pago.TextBox10.Text)
+        pago.Button4.PerformClick()
+        Assert.Equal("MONEDERO", pago.Label45.Text)
+        pago.Button1.PerformClick()
+        Assert.Equal("MONEDERO", Venta("1")("FormaPago"))
+        Assert.Equal(32.6D, CDec(Query("SAA", "SELECT Saldo FROM t_monedero WHERE Codigo = 'M001'").Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub PagoMixto_EfectivoYTarjeta()
+        AbreCaja()
+        Vende("1001", "1002")
+        Dim pago = Cobrar()
+        Importe(pago.TextBox1, "10")
+        Importe(pago.TextBox5, "19")
+        Assert.Equal("PAGO MIXTO", pago.Label45.Text)
+        pago.Button1.PerformClick()
+        Dim v As DataRow = Venta("1")
+        Assert.Equal("PAGO MIXTO", v("FormaPago"))
+        Assert.Equal(10D, CDec(v("Efectivo")))
+        Assert.Equal(19D, CDec(v("Tcredito")))
+        Assert.Equal(0, Query("SAA", "SELECT * FROM t_ventasTEMP").Rows.Count)
+    End Sub
+
+    ''' <summary>SETPOS1 is the ticket of the sale just paid: its lines and the payment it was given.</summary>
+    <Fact>
+    Public Sub TicketDeVenta_LineasYPago()
+        AbreCaja()
+        Vende("1001", "1001", "1002")
+        Dim pago = Cobrar()
+        Importe(pago.TextBox1, "100")
+        pago.Button1.PerformClick()
+        Try
+            SETPOS1()
+        Catch ex As NullReferenceException
+            ' No printer on this machine: the data was registered before Print.
+        End Try
+        Dim ds As DataSet = Ticket()
+        Assert.Equal("1", ds.Tables("TICKETPOSEMPRESA").Rows(0)("TicketID"))
+        Assert.Equal({"2", "1"}, ds.Tables("TICKETPOSARTI").Rows.Cast(Of DataRow).Select(Function(r) r("Cantidad").ToString))
+        Dim datos = Renglones(ds)
+        Assert.Equal(FormatCurrency(46.4), datos("Total:"))
+        Assert.Equal("EFECTIVO", datos("Forma de Pago:"))
+        Assert.Equal(FormatCurrency(53.6), datos("Cambio:"))
+    End Sub
+
+    <Fact>
+    Public Sub VentaEnEspera_SeGuardaYSeRecupera()
+        AbreCaja()
+        Vende("1001", "1002")
+        Tecla(Forms.PuntoVenta.TextBox2, Keys.F12)
+        Forms.Pagos.Button1.PerformClick()
+        Forms.PVPendientesmenu.Button1.PerformClick()
+        Forms.PVPendientes.Button1.PerformClick()
+        Assert.Empty(Forms.PuntoVenta.ListView4.Items)
+        Assert.Equal("1", Query("SAA", "SELECT ID FROM t_ventasTEMPSAVE").Rows.Cast(Of DataRow).Single()(0))
+
+        Tecla(Forms.PuntoVenta.TextBox2, Keys.F12)
+        Forms.Pagos.Button1.PerformClick()
+        Forms.PVPendientesmenu.Button2.PerformClick()
+        Assert.True(Forms.PVPendientes.Button1.Enabled)
+        Assert.False(Forms.PVPendientes.Button2.Enabled)
+        Forms.PVPendientes.Button1.PerformClick()
+        Assert.Equal(2, Forms.PuntoVenta.ListView4.Items.Count)
+        Assert.Equal(0, Query("SAA", "SELECT * FROM t_ventasTEMPSAVE").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Apartado_YAbono()
+        AbreCaja()
+        Vende("1001", "1002")
+        Forms.PuntoVenta.Button7.PerformClick()
+        Forms.ApartadosMenu.Button1.PerformClick()
+        Forms.Apartados.TextBox1.Text = "MARIA LOPEZ"
+        Forms.Apartados.TextBox2.Text = "5559999"
+        Forms.Apartados.TextBox3.Text = "10"
+        Forms.Apartados.ComboBox1.Text = "30"
+        Forms.Apartados.Button1.PerformClick()
+        Assert.Equal("Articulos apartados correctamente", Dialogs.Texts.Last())
+        Dim apartado As DataRow = Query("SAA", "SELECT * FROM t_apartadosDetalle").Rows.Cast(Of DataRow).Single()
+        Assert.Equal(29D, CDec(apartado("Total")))
+        Assert.Equal(10D, CDec(apartado("Abonado")))
+        Assert.Equal(0, Query("SAA", "SELECT * FROM t_ventasTEMP").Rows.Count)
+
+        ' In the evaluation the trial notice (DemoPant) holds the sale screen for a moment.
+        Espera(Function() Forms.PuntoVenta.Enabled)
+        Forms.PuntoVenta.Button7.PerformClick()
+        Forms.ApartadosMenu.Button2.PerformClick()
+        Dim abonos = Forms.Apartado_Abonos
+        abonos.ListView1.Items(0).Selected = True
+        Assert.Equal("MARIA LOPEZ", abonos.TextBox3.Text)
+        abonos.TextBox7.Text = "5"
+        abonos.Button1.PerformClick()
+        Assert.Equal("Abonado correctamente", Dialogs.Texts.Last())
+        Assert.Equal(15D, CDec(Query("SAA", "SELECT Abonado FROM t_apartadosDetalle").Rows(0)(0)))
+        Assert.Equal(2, Query("SAA", "SELECT * FROM t_apartadosAbonos").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Monedero_Recarga()
+        Query("SAA", "UPDATE t_empresa SET terminal = 1")
+        monestatus()
+        AbreCaja()
+        Assert.True(Forms.PuntoVenta.Button1.Visible)
+        Forms.PuntoVenta.Button1.PerformClick()
+        Dim recarga = Forms.agregasaldomone
+        recarga.TextBox1.Text = "M001"
+        recarga.Button2.PerformClick()
+        Assert.Equal("JUAN PEREZ", recarga.Label4.Text)
+        recarga.b2.PerformClick()
+        recarga.b5.PerformClick()
+        recarga.Button1.PerformClick()
+        Dim tarjeta As DataRow = Query("SAA", "SELECT * FROM t_monedero WHERE Codigo = 'M001'").Rows(0)
+        Assert.Equal(75D, CDec(tarjeta("Saldo")))
+        Assert.Equal(25D, CDec(tarjeta("SaldoAbo")))
+        Assert.Equal("25", Query("SAA", "SELECT Monto FROM t_monederoFIJO").Rows.Cast(Of DataRow).Single()(0).ToString)
+        Assert.True(Forms.PuntoVenta.Enabled)
+    End Sub
+End Class
