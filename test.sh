@@ -8,6 +8,7 @@ PROJECTS="
 stubs/XPExplorerBar/XPExplorerBar.vbproj
 stubs/Stimulsoft/Stimulsoft.vbproj
 stubs/Excel/Excel.vbproj
+stubs/PAC/PAC.csproj
 003_TimbradoCFDIInvoiceWEB/src/TimbradoCFDIInvoiceWEB.vbproj
 stubs/QRCode/QRCode.csproj
 stubs/ReportViewer/ReportViewer.csproj
@@ -24,6 +25,16 @@ for p in $PROJECTS $TESTS; do
   echo "== build $p"
   dotnet build "$p" -nologo -v q -clp:ErrorsOnly || buildfail=$((buildfail+1))
 done
+# The stamping provider's stand-in (README, stubs/PAC) for the tests that stamp, with a fresh data folder; it is
+# also the proxy through which the programs reach www.sat.gob.mx.
+pacdatos=$(mktemp -d)
+mono stubs/PAC/bin/Debug/net48/PAC.exe 8090 "$pacdatos" usuario contrasena > "$pacdatos/pac.log" 2>&1 &
+pac=$!
+for i in $(seq 100); do
+  grep -q "PAC de pruebas" "$pacdatos/pac.log" && break
+  kill -0 $pac 2>/dev/null || { echo "stubs/PAC did not start:"; cat "$pacdatos/pac.log"; break; }; sleep 0.2
+done
+export http_proxy=http://127.0.0.1:8090
 for t in $TESTS; do
   dll=$(dirname "$t")/bin/Debug/net48/$(basename "${t%.*}").dll
   echo "== test $dll"
@@ -38,6 +49,7 @@ for t in $TESTS; do
   sk=$(echo "$line" | sed -E 's/.*Skipped: ([0-9]+).*/\1/')
   passed=$((passed+tot-err-fl-sk)); failed=$((failed+err+fl))
 done
+kill $pac 2>/dev/null; wait $pac 2>/dev/null; rm -rf "$pacdatos"
 failed=$((failed+buildfail))
 echo "$passed passed, $failed failed"
 [ "$failed" -eq 0 ]
