@@ -242,9 +242,6 @@ Public Class Facturacion_Timbre_CFDI
                 ' bad row stops the whole stamping.
                 _Cantidad = row.Item(3) 'indice 3.> Cantidad
                 _UnitarioDecimal = row.Item(4) 'indice 4.> SubTotal / Cantidad
-                ' The names cross over here. _Unitario carries the quantity (column 3) and
-                ' _ValorUnitario the unit value (column 4), and AplicarConcepto receives the unit
-                ' value before the quantity.
                 _Unitario = _Cantidad
                 _ValorUnitario = _UnitarioDecimal
 
@@ -252,7 +249,7 @@ Public Class Facturacion_Timbre_CFDI
                 ' commas are stripped. Under a comma-grouping culture, 1234.5 becomes
                 ' "1,234.500000" and then "1234.500000". Columns 1 and 2 are trimmed, and column 5
                 ' is passed as stored.
-                Oly_Timbrado.AplicarConcepto(row.Item(5), FormatNumber(_ValorUnitario, 6), FormatNumber(_Unitario, 6), row.Item(2).ToString.Trim, row.Item(1).ToString.Trim, Replace(FormatNumber(row.Item(0).ToString.Trim, 6), ",", ""))
+                Oly_Timbrado.AplicarConcepto(row.Item(5), Replace(FormatNumber(row.Item(0).ToString.Trim, 6), ",", ""), FormatNumber(_ValorUnitario, 6), row.Item(2).ToString.Trim, row.Item(1).ToString.Trim, FormatNumber(_Unitario, 6))
 
             Next
 
@@ -469,17 +466,17 @@ Public Class Facturacion_Timbre_CFDI
                     MensajeCancelacion = "Cancelado Correctamente"
                     CanceladaBien = True
 
-                Case InvoiceWEB.EnumCancelado.CANCELADOANTES
+                Case InvoiceWEB.EnumCancelado.PreviamenteCancelado
                     'Ya estaba cancelado
                     MensajeCancelacion = "UUID ya estaba cancelado"
                     CanceladaBien = False
 
-                Case InvoiceWEB.EnumCancelado.NOCORRESPONDEEMISOR
+                Case InvoiceWEB.EnumCancelado.NoCorrespondeAlEmisor
                     'No corresponde al emistor
                     MensajeCancelacion = "UUID no corresponde al emisor"
                     CanceladaBien = False
 
-                Case InvoiceWEB.EnumCancelado.NOPERMITECANCELAR
+                Case InvoiceWEB.EnumCancelado.NoAplicableParaCancelacion
                     'El UUID no permite Cancelar
                     MensajeCancelacion = "UUID no aplica para cancelacion"
                     CanceladaBien = False
@@ -491,10 +488,7 @@ Public Class Facturacion_Timbre_CFDI
             End Select
 
         Next
-        ' Returns True whenever the service call itself returned, whatever status each UUID got.
-        ' The real outcome is only in MensajeCancelacion and XML_Acuse_Cancelacion, so callers
-        ' must read those rather than the Boolean.
-        Return True
+        Return CanceladaBien
         '>---------------------------------------------------------------------------------------------------------------------
     End Function
 

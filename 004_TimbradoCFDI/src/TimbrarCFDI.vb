@@ -398,7 +398,7 @@ Public Class TimbrarCFDI
                 Return False
             Else
                 ' Only a negative folio is rejected; zero is accepted.
-                FacturasTimbre_clase.Folio = CLASS_DATOS.TraerNuevoFolio().ToString   ' traer nuevo folio
+                FacturasTimbre_clase.Folio = NuevoFolio.ToString   ' traer nuevo folio
             End If
 
             FacturasTimbre_clase.Total = DTBL_Facturas.Rows(0).Item(10).ToString.Trim
