@@ -18,6 +18,7 @@ stubs/ReportViewer/ReportViewer.csproj
 TESTS="
 001_FentaTec/tests/FentaTec.Tests.vbproj
 002_DllTimbreCFDI/tests/DllTimbreCFDI.Tests.csproj
+005_SynoNorCOM/tests/SynoNorCOM.Tests.csproj
 "
 XUNIT=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 passed=0; failed=0; buildfail=0
