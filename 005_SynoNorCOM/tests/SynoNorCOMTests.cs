@@ -11,27 +11,27 @@ using ZXing;
 
 namespace SynoNor.COM.Tests
 {
-    public class SynoNorCOMTests : IClassFixture<PacDePruebas>
+    public class SynoNorCOMTests : IClassFixture<ComprobanteTimbrado>
     {
         static readonly XNamespace Tfd = "http://www.sat.gob.mx/TimbreFiscalDigital";
-        readonly PacDePruebas pac;
+        readonly ComprobanteTimbrado timbrado;
         readonly string xml;
         readonly XElement timbre;
 
-        public SynoNorCOMTests(PacDePruebas pac)
+        public SynoNorCOMTests(ComprobanteTimbrado timbrado)
         {
-            this.pac = pac;
-            Assert.True(pac.Timbrado, string.Join(Environment.NewLine, pac.Bitacora));
-            xml = pac.Comprobante.XMLComprobante;
+            this.timbrado = timbrado;
+            Assert.True(timbrado.Timbrado, string.Join(Environment.NewLine, timbrado.Bitacora));
+            xml = timbrado.Comprobante.XMLComprobante;
             timbre = XDocument.Parse(xml).Descendants(Tfd + "TimbreFiscalDigital").Single();
         }
 
         [Fact]
         public void XmlTfd_lee_sello_certificado_y_timbre_del_comprobante_timbrado()
         {
-            TimbradoCfdi t = pac.Comprobante;
+            TimbradoCfdi t = timbrado.Comprobante;
 
-            string tfd = t.XmlTfd(xml, PacDePruebas.Base + @"sat\archivos\TFD\1.0\cadenaoriginal_TFD_1_0.xslt");
+            string tfd = t.XmlTfd(xml, ComprobanteTimbrado.Base + @"sat\archivos\TFD\1.0\cadenaoriginal_TFD_1_0.xslt");
 
             XElement comprobante = XDocument.Parse(xml).Root;
             Assert.Equal((string)comprobante.Attribute("sello"), t.SelloCFD);
@@ -53,7 +53,7 @@ namespace SynoNor.COM.Tests
             var qr = new QRCode();
 
             object[] imagen = qr.imgQRCode(xml);
-            string jpg = Path.Combine(pac.Csd.Carpeta, "A15.jpg");
+            string jpg = Path.Combine(timbrado.Csd.Carpeta, "A15.jpg");
             qr.GuardarQRCode(imagen[1], jpg);
 
             string texto = "?re=AAA010101AAA&rr=XAXX010101000&tt=0000001234.560000&id=" + ((string)timbre.Attribute("UUID")).ToUpper();
@@ -68,9 +68,9 @@ namespace SynoNor.COM.Tests
         [Fact]
         public void PDF_del_comprobante_timbrado()
         {
-            string destino = Path.Combine(pac.Csd.Carpeta, "pdf");
+            string destino = Path.Combine(timbrado.Csd.Carpeta, "pdf");
 
-            Assert.True(new GeneraPDF().PDF(xml, PacDePruebas.Base + "CFDI", PacDePruebas.Base, destino, "", "A15.pdf"));
+            Assert.True(new GeneraPDF().PDF(xml, ComprobanteTimbrado.Base + "CFDI", ComprobanteTimbrado.Base, destino, "", "A15.pdf"));
 
             Assert.Equal("%PDF", Encoding.ASCII.GetString(File.ReadAllBytes(Path.Combine(destino, "A15.pdf")), 0, 4));
         }
@@ -79,9 +79,9 @@ namespace SynoNor.COM.Tests
         public void Cancelar_con_el_PFX_y_cancelacion_rechazada()
         {
             string uuid = (string)timbre.Attribute("UUID");
-            string pfx = Convert.ToBase64String(MakeCert.generatePFX(File.ReadAllBytes(pac.Csd.Cer), File.ReadAllBytes(pac.Csd.Key),
+            string pfx = Convert.ToBase64String(MakeCert.generatePFX(File.ReadAllBytes(timbrado.Csd.Cer), File.ReadAllBytes(timbrado.Csd.Key),
                                                                      DllTimbreCFDI.Tests.Csd.Contrasena, ""));
-            TimbradoCfdi t = Cancelador(PacDePruebas.Contrasena, uuid);
+            TimbradoCfdi t = Cancelador(ComprobanteTimbrado.Contrasena, uuid);
             TimbradoCfdi rechazado = Cancelador("otra", uuid);
 
             Assert.Equal("", rechazado.Cancelar("AAA010101AAA", pfx, DllTimbreCFDI.Tests.Csd.Contrasena));
@@ -92,7 +92,7 @@ namespace SynoNor.COM.Tests
         {
             var t = new TimbradoCfdi();
             t.Id_Integrador = Guid.NewGuid().ToString();
-            t.WsUsuario = PacDePruebas.Usuario;
+            t.WsUsuario = ComprobanteTimbrado.Usuario;
             t.WsContraseña = contrasena;
             t.UUID_A_Cancelar = uuid;
             return t;

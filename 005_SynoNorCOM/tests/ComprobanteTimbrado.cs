@@ -1,42 +1,24 @@
 using System;
 using System.Collections.Generic;
-using System.Diagnostics;
-using System.IO;
-using System.Net;
-using System.Net.Sockets;
 using DllTimbreCFDI.Tests;
 
 namespace SynoNor.COM.Tests
 {
     /// <summary>
-    /// The provider stand-in (stubs/PAC) on a free local port, with its own data folder, the library's service
-    /// setting pointing at it; and a comprobante built through 005 as 004 builds it, sealed with a throwaway CSD
-    /// and stamped there.
+    /// A comprobante built through 005 as 004 builds it, sealed with a throwaway CSD and stamped (in production mode,
+    /// where it can be cancelled) at the provider stand-in that ./test.sh starts at the service's default address.
     /// </summary>
-    public sealed class PacDePruebas : IDisposable
+    public sealed class ComprobanteTimbrado
     {
         public const string Usuario = "usuario", Contrasena = "contrasena";
         public static readonly string Base = AppDomain.CurrentDomain.BaseDirectory.TrimEnd('/') + "/";
-        readonly Process proceso;
         internal readonly Csd Csd = new Csd();
         public readonly TimbradoCfdi Comprobante;
         public readonly bool Timbrado;
         public readonly List<string> Bitacora = new List<string>();
 
-        public PacDePruebas()
+        public ComprobanteTimbrado()
         {
-            var escucha = new TcpListener(IPAddress.Loopback, 0);
-            escucha.Start();
-            int puerto = ((IPEndPoint)escucha.LocalEndpoint).Port;
-            escucha.Stop();
-            string exe = Path.GetFullPath(Path.Combine(Base, "../../../../../stubs/PAC/bin/Debug/net48/PAC.exe"));
-            string datos = Path.Combine(Path.GetTempPath(), "pac-" + Guid.NewGuid().ToString("N"));
-            proceso = Process.Start(new ProcessStartInfo("mono", string.Format("\"{0}\" {1} \"{2}\" {3} {4}", exe, puerto, datos, Usuario, Contrasena))
-                                    { UseShellExecute = false, RedirectStandardOutput = true });
-            proceso.StandardOutput.ReadLine(); // listening
-            DllTimbreCFDI.Properties.Settings.Default["DllTimbreCFDI_SynoNorTimbrado_ioIntegradorCFDI"] =
-                "http://127.0.0.1:" + puerto + "/ioIntegradorCFDI.asmx";
-
             Comprobante = Construye(Csd);
             Comprobante.timbre.OnLog += (s, estatus, mensaje) => Bitacora.Add(estatus + ": " + mensaje);
             Timbrado = Comprobante.EnviarXML();
@@ -71,12 +53,6 @@ namespace SynoNor.COM.Tests
             t.AplicarImpuestosTrasladados("176.000000", 16, "IVA");
             t.AplicarImpuestosRetenidos("41.440000", "ISR");
             return t;
-        }
-
-        public void Dispose()
-        {
-            proceso.Kill();
-            proceso.Dispose();
         }
     }
 }
