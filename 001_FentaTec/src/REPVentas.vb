@@ -5,6 +5,15 @@
 Public Class REPVentas
 
     ''' <summary>
+    ''' The range opens on the current month, as the other date lists of the menu do.
+    ''' </summary>
+    Private Sub REPVentas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        fechaactual()
+        DateTimePicker1.Value = FechaINImes
+        DateTimePicker2.Text = FechaFINmes
+    End Sub
+
+    ''' <summary>
     ''' The register-based reports read CajaReportesSelected; with no register chosen this one is
     ''' used.
     ''' </summary>
