@@ -14,11 +14,13 @@ stubs/QRCode/QRCode.csproj
 stubs/ReportViewer/ReportViewer.csproj
 002_DllTimbreCFDI/src/DllTimbreCFDI.csproj
 005_SynoNorCOM/src/SynoNorCOM.csproj
+004_TimbradoCFDI/src/TimbradoCFDI.vbproj
 "
 TESTS="
 001_FentaTec/tests/FentaTec.Tests.vbproj
 002_DllTimbreCFDI/tests/DllTimbreCFDI.Tests.csproj
 005_SynoNorCOM/tests/SynoNorCOM.Tests.csproj
+004_TimbradoCFDI/tests/TimbradoCFDI.Tests.vbproj
 "
 XUNIT=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 passed=0; failed=0; buildfail=0
