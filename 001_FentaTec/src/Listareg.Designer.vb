@@ -79,6 +79,8 @@ Partial Class Listareg
         Me.Label80 = New System.Windows.Forms.Label()
         Me.TextBox27 = New System.Windows.Forms.TextBox()
         Me.Label81 = New System.Windows.Forms.Label()
+        Me.Label82 = New System.Windows.Forms.Label()
+        Me.Label83 = New System.Windows.Forms.Label()
         Me.Button5 = New System.Windows.Forms.Button()
         Me.GroupBox3.SuspendLayout()
         Me.SuspendLayout()
@@ -91,7 +93,7 @@ Partial Class Listareg
         Me.ListView1.Location = New System.Drawing.Point(0, 0)
         Me.ListView1.MultiSelect = False
         Me.ListView1.Name = "ListView1"
-        Me.ListView1.Size = New System.Drawing.Size(1150, 440)
+        Me.ListView1.Size = New System.Drawing.Size(1000, 350)
         Me.ListView1.TabIndex = 0
         Me.ListView1.UseCompatibleStateImageBehavior = False
         Me.ListView1.View = System.Windows.Forms.View.Details
@@ -153,11 +155,13 @@ Partial Class Listareg
         Me.GroupBox3.Controls.Add(Me.Label80)
         Me.GroupBox3.Controls.Add(Me.TextBox27)
         Me.GroupBox3.Controls.Add(Me.Label81)
+        Me.GroupBox3.Controls.Add(Me.Label82)
+        Me.GroupBox3.Controls.Add(Me.Label83)
         Me.GroupBox3.Controls.Add(Me.Button5)
         Me.GroupBox3.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.GroupBox3.Location = New System.Drawing.Point(0, 450)
+        Me.GroupBox3.Location = New System.Drawing.Point(0, 370)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(1150, 270)
+        Me.GroupBox3.Size = New System.Drawing.Size(1000, 270)
         Me.GroupBox3.TabIndex = 1
         Me.GroupBox3.TabStop = False
         '
@@ -165,7 +169,7 @@ Partial Class Listareg
         '
         Me.Label60.AutoSize = True
         Me.Label60.BackColor = System.Drawing.Color.Transparent
-        Me.Label60.Location = New System.Drawing.Point(10, 20)
+        Me.Label60.Location = New System.Drawing.Point(8, 20)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(36, 16)
         Me.Label60.TabIndex = 0
@@ -174,24 +178,24 @@ Partial Class Listareg
         'ComboBox1
         '
         Me.ComboBox1.FormattingEnabled = True
-        Me.ComboBox1.Location = New System.Drawing.Point(55, 16)
+        Me.ComboBox1.Location = New System.Drawing.Point(45, 16)
         Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(180, 24)
+        Me.ComboBox1.Size = New System.Drawing.Size(150, 24)
         Me.ComboBox1.TabIndex = 1
         '
         'TextBox1
         '
         Me.TextBox1.ReadOnly = True
-        Me.TextBox1.Location = New System.Drawing.Point(245, 16)
+        Me.TextBox1.Location = New System.Drawing.Point(200, 16)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(130, 21)
+        Me.TextBox1.Size = New System.Drawing.Size(100, 21)
         Me.TextBox1.TabIndex = 2
         '
         'Label61
         '
         Me.Label61.AutoSize = True
         Me.Label61.BackColor = System.Drawing.Color.Transparent
-        Me.Label61.Location = New System.Drawing.Point(390, 20)
+        Me.Label61.Location = New System.Drawing.Point(310, 20)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(62, 16)
         Me.Label61.TabIndex = 3
@@ -200,9 +204,9 @@ Partial Class Listareg
         'TextBox2
         '
         Me.TextBox2.ReadOnly = True
-        Me.TextBox2.Location = New System.Drawing.Point(455, 16)
+        Me.TextBox2.Location = New System.Drawing.Point(370, 16)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(180, 21)
+        Me.TextBox2.Size = New System.Drawing.Size(130, 21)
         Me.TextBox2.TabIndex = 4
         '
         'Label4
@@ -210,7 +214,7 @@ Partial Class Listareg
         Me.Label4.AutoSize = True
         Me.Label4.BackColor = System.Drawing.Color.Transparent
         Me.Label4.Visible = False
-        Me.Label4.Location = New System.Drawing.Point(640, 20)
+        Me.Label4.Location = New System.Drawing.Point(505, 20)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(14, 16)
         Me.Label4.TabIndex = 5
@@ -220,7 +224,7 @@ Partial Class Listareg
         '
         Me.Label62.AutoSize = True
         Me.Label62.BackColor = System.Drawing.Color.Transparent
-        Me.Label62.Location = New System.Drawing.Point(660, 20)
+        Me.Label62.Location = New System.Drawing.Point(525, 20)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(23, 16)
         Me.Label62.TabIndex = 6
@@ -230,16 +234,16 @@ Partial Class Listareg
         '
         Me.DateTimePicker1.CustomFormat = "yyyy/MM/dd"
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.DateTimePicker1.Location = New System.Drawing.Point(690, 16)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(550, 16)
         Me.DateTimePicker1.Name = "DateTimePicker1"
-        Me.DateTimePicker1.Size = New System.Drawing.Size(120, 21)
+        Me.DateTimePicker1.Size = New System.Drawing.Size(105, 21)
         Me.DateTimePicker1.TabIndex = 7
         '
         'Label63
         '
         Me.Label63.AutoSize = True
         Me.Label63.BackColor = System.Drawing.Color.Transparent
-        Me.Label63.Location = New System.Drawing.Point(820, 20)
+        Me.Label63.Location = New System.Drawing.Point(665, 20)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(20, 16)
         Me.Label63.TabIndex = 8
@@ -249,25 +253,25 @@ Partial Class Listareg
         '
         Me.DateTimePicker2.CustomFormat = "yyyy/MM/dd"
         Me.DateTimePicker2.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.DateTimePicker2.Location = New System.Drawing.Point(840, 16)
+        Me.DateTimePicker2.Location = New System.Drawing.Point(685, 16)
         Me.DateTimePicker2.Name = "DateTimePicker2"
-        Me.DateTimePicker2.Size = New System.Drawing.Size(120, 21)
+        Me.DateTimePicker2.Size = New System.Drawing.Size(105, 21)
         Me.DateTimePicker2.TabIndex = 9
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(970, 10)
+        Me.Button1.Location = New System.Drawing.Point(800, 10)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(80, 34)
+        Me.Button1.Size = New System.Drawing.Size(90, 34)
         Me.Button1.TabIndex = 10
         Me.Button1.Text = "Buscar"
         Me.Button1.UseVisualStyleBackColor = True
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(1060, 10)
+        Me.Button2.Location = New System.Drawing.Point(900, 10)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(80, 34)
+        Me.Button2.Size = New System.Drawing.Size(90, 34)
         Me.Button2.TabIndex = 11
         Me.Button2.Text = "Salir"
         Me.Button2.UseVisualStyleBackColor = True
@@ -276,7 +280,7 @@ Partial Class Listareg
         '
         Me.Label64.AutoSize = True
         Me.Label64.BackColor = System.Drawing.Color.Transparent
-        Me.Label64.Location = New System.Drawing.Point(150, 52)
+        Me.Label64.Location = New System.Drawing.Point(130, 52)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(36, 16)
         Me.Label64.TabIndex = 12
@@ -286,7 +290,7 @@ Partial Class Listareg
         '
         Me.Label65.AutoSize = True
         Me.Label65.BackColor = System.Drawing.Color.Transparent
-        Me.Label65.Location = New System.Drawing.Point(265, 52)
+        Me.Label65.Location = New System.Drawing.Point(230, 52)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(49, 16)
         Me.Label65.TabIndex = 13
@@ -296,7 +300,7 @@ Partial Class Listareg
         '
         Me.Label66.AutoSize = True
         Me.Label66.BackColor = System.Drawing.Color.Transparent
-        Me.Label66.Location = New System.Drawing.Point(560, 52)
+        Me.Label66.Location = New System.Drawing.Point(480, 52)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(36, 16)
         Me.Label66.TabIndex = 14
@@ -306,7 +310,7 @@ Partial Class Listareg
         '
         Me.Label67.AutoSize = True
         Me.Label67.BackColor = System.Drawing.Color.Transparent
-        Me.Label67.Location = New System.Drawing.Point(675, 52)
+        Me.Label67.Location = New System.Drawing.Point(580, 52)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(49, 16)
         Me.Label67.TabIndex = 15
@@ -316,7 +320,7 @@ Partial Class Listareg
         '
         Me.Label68.AutoSize = True
         Me.Label68.BackColor = System.Drawing.Color.Transparent
-        Me.Label68.Location = New System.Drawing.Point(10, 74)
+        Me.Label68.Location = New System.Drawing.Point(8, 74)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(62, 16)
         Me.Label68.TabIndex = 16
@@ -326,25 +330,25 @@ Partial Class Listareg
         '
         Me.TextBox3.ReadOnly = True
         Me.TextBox3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox3.Location = New System.Drawing.Point(130, 70)
+        Me.TextBox3.Location = New System.Drawing.Point(113, 70)
         Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox3.Size = New System.Drawing.Size(95, 21)
         Me.TextBox3.TabIndex = 17
         '
         'TextBox14
         '
         Me.TextBox14.ReadOnly = True
         Me.TextBox14.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox14.Location = New System.Drawing.Point(245, 70)
+        Me.TextBox14.Location = New System.Drawing.Point(213, 70)
         Me.TextBox14.Name = "TextBox14"
-        Me.TextBox14.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox14.Size = New System.Drawing.Size(95, 21)
         Me.TextBox14.TabIndex = 18
         '
         'Label69
         '
         Me.Label69.AutoSize = True
         Me.Label69.BackColor = System.Drawing.Color.Transparent
-        Me.Label69.Location = New System.Drawing.Point(10, 101)
+        Me.Label69.Location = New System.Drawing.Point(8, 101)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(69, 16)
         Me.Label69.TabIndex = 19
@@ -354,25 +358,25 @@ Partial Class Listareg
         '
         Me.TextBox4.ReadOnly = True
         Me.TextBox4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox4.Location = New System.Drawing.Point(130, 97)
+        Me.TextBox4.Location = New System.Drawing.Point(113, 97)
         Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox4.Size = New System.Drawing.Size(95, 21)
         Me.TextBox4.TabIndex = 20
         '
         'TextBox15
         '
         Me.TextBox15.ReadOnly = True
         Me.TextBox15.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox15.Location = New System.Drawing.Point(245, 97)
+        Me.TextBox15.Location = New System.Drawing.Point(213, 97)
         Me.TextBox15.Name = "TextBox15"
-        Me.TextBox15.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox15.Size = New System.Drawing.Size(95, 21)
         Me.TextBox15.TabIndex = 21
         '
         'Label70
         '
         Me.Label70.AutoSize = True
         Me.Label70.BackColor = System.Drawing.Color.Transparent
-        Me.Label70.Location = New System.Drawing.Point(10, 128)
+        Me.Label70.Location = New System.Drawing.Point(8, 128)
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(43, 16)
         Me.Label70.TabIndex = 22
@@ -382,25 +386,25 @@ Partial Class Listareg
         '
         Me.TextBox7.ReadOnly = True
         Me.TextBox7.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox7.Location = New System.Drawing.Point(130, 124)
+        Me.TextBox7.Location = New System.Drawing.Point(113, 124)
         Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox7.Size = New System.Drawing.Size(95, 21)
         Me.TextBox7.TabIndex = 23
         '
         'TextBox18
         '
         Me.TextBox18.ReadOnly = True
         Me.TextBox18.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox18.Location = New System.Drawing.Point(245, 124)
+        Me.TextBox18.Location = New System.Drawing.Point(213, 124)
         Me.TextBox18.Name = "TextBox18"
-        Me.TextBox18.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox18.Size = New System.Drawing.Size(95, 21)
         Me.TextBox18.TabIndex = 24
         '
         'Label71
         '
         Me.Label71.AutoSize = True
         Me.Label71.BackColor = System.Drawing.Color.Transparent
-        Me.Label71.Location = New System.Drawing.Point(10, 155)
+        Me.Label71.Location = New System.Drawing.Point(8, 155)
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(56, 16)
         Me.Label71.TabIndex = 25
@@ -410,25 +414,25 @@ Partial Class Listareg
         '
         Me.TextBox5.ReadOnly = True
         Me.TextBox5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox5.Location = New System.Drawing.Point(130, 151)
+        Me.TextBox5.Location = New System.Drawing.Point(113, 151)
         Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox5.Size = New System.Drawing.Size(95, 21)
         Me.TextBox5.TabIndex = 26
         '
         'TextBox16
         '
         Me.TextBox16.ReadOnly = True
         Me.TextBox16.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox16.Location = New System.Drawing.Point(245, 151)
+        Me.TextBox16.Location = New System.Drawing.Point(213, 151)
         Me.TextBox16.Name = "TextBox16"
-        Me.TextBox16.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox16.Size = New System.Drawing.Size(95, 21)
         Me.TextBox16.TabIndex = 27
         '
         'Label72
         '
         Me.Label72.AutoSize = True
         Me.Label72.BackColor = System.Drawing.Color.Transparent
-        Me.Label72.Location = New System.Drawing.Point(10, 182)
+        Me.Label72.Location = New System.Drawing.Point(8, 182)
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(75, 16)
         Me.Label72.TabIndex = 28
@@ -438,25 +442,25 @@ Partial Class Listareg
         '
         Me.TextBox6.ReadOnly = True
         Me.TextBox6.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox6.Location = New System.Drawing.Point(130, 178)
+        Me.TextBox6.Location = New System.Drawing.Point(113, 178)
         Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox6.Size = New System.Drawing.Size(95, 21)
         Me.TextBox6.TabIndex = 29
         '
         'TextBox17
         '
         Me.TextBox17.ReadOnly = True
         Me.TextBox17.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox17.Location = New System.Drawing.Point(245, 178)
+        Me.TextBox17.Location = New System.Drawing.Point(213, 178)
         Me.TextBox17.Name = "TextBox17"
-        Me.TextBox17.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox17.Size = New System.Drawing.Size(95, 21)
         Me.TextBox17.TabIndex = 30
         '
         'Label73
         '
         Me.Label73.AutoSize = True
         Me.Label73.BackColor = System.Drawing.Color.Transparent
-        Me.Label73.Location = New System.Drawing.Point(10, 209)
+        Me.Label73.Location = New System.Drawing.Point(8, 209)
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(75, 16)
         Me.Label73.TabIndex = 31
@@ -466,25 +470,25 @@ Partial Class Listareg
         '
         Me.TextBox8.ReadOnly = True
         Me.TextBox8.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox8.Location = New System.Drawing.Point(130, 205)
+        Me.TextBox8.Location = New System.Drawing.Point(113, 205)
         Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox8.Size = New System.Drawing.Size(95, 21)
         Me.TextBox8.TabIndex = 32
         '
         'TextBox19
         '
         Me.TextBox19.ReadOnly = True
         Me.TextBox19.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox19.Location = New System.Drawing.Point(245, 205)
+        Me.TextBox19.Location = New System.Drawing.Point(213, 205)
         Me.TextBox19.Name = "TextBox19"
-        Me.TextBox19.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox19.Size = New System.Drawing.Size(95, 21)
         Me.TextBox19.TabIndex = 33
         '
         'Label74
         '
         Me.Label74.AutoSize = True
         Me.Label74.BackColor = System.Drawing.Color.Transparent
-        Me.Label74.Location = New System.Drawing.Point(10, 236)
+        Me.Label74.Location = New System.Drawing.Point(8, 236)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(75, 16)
         Me.Label74.TabIndex = 34
@@ -494,25 +498,25 @@ Partial Class Listareg
         '
         Me.TextBox25.ReadOnly = True
         Me.TextBox25.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox25.Location = New System.Drawing.Point(130, 232)
+        Me.TextBox25.Location = New System.Drawing.Point(113, 232)
         Me.TextBox25.Name = "TextBox25"
-        Me.TextBox25.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox25.Size = New System.Drawing.Size(95, 21)
         Me.TextBox25.TabIndex = 35
         '
         'TextBox26
         '
         Me.TextBox26.ReadOnly = True
         Me.TextBox26.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox26.Location = New System.Drawing.Point(245, 232)
+        Me.TextBox26.Location = New System.Drawing.Point(213, 232)
         Me.TextBox26.Name = "TextBox26"
-        Me.TextBox26.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox26.Size = New System.Drawing.Size(95, 21)
         Me.TextBox26.TabIndex = 36
         '
         'Label75
         '
         Me.Label75.AutoSize = True
         Me.Label75.BackColor = System.Drawing.Color.Transparent
-        Me.Label75.Location = New System.Drawing.Point(420, 74)
+        Me.Label75.Location = New System.Drawing.Point(358, 74)
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(62, 16)
         Me.Label75.TabIndex = 37
@@ -522,25 +526,25 @@ Partial Class Listareg
         '
         Me.TextBox9.ReadOnly = True
         Me.TextBox9.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox9.Location = New System.Drawing.Point(540, 70)
+        Me.TextBox9.Location = New System.Drawing.Point(463, 70)
         Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox9.Size = New System.Drawing.Size(95, 21)
         Me.TextBox9.TabIndex = 38
         '
         'TextBox20
         '
         Me.TextBox20.ReadOnly = True
         Me.TextBox20.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox20.Location = New System.Drawing.Point(655, 70)
+        Me.TextBox20.Location = New System.Drawing.Point(563, 70)
         Me.TextBox20.Name = "TextBox20"
-        Me.TextBox20.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox20.Size = New System.Drawing.Size(95, 21)
         Me.TextBox20.TabIndex = 39
         '
         'Label76
         '
         Me.Label76.AutoSize = True
         Me.Label76.BackColor = System.Drawing.Color.Transparent
-        Me.Label76.Location = New System.Drawing.Point(420, 101)
+        Me.Label76.Location = New System.Drawing.Point(358, 101)
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(75, 16)
         Me.Label76.TabIndex = 40
@@ -550,25 +554,25 @@ Partial Class Listareg
         '
         Me.TextBox10.ReadOnly = True
         Me.TextBox10.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox10.Location = New System.Drawing.Point(540, 97)
+        Me.TextBox10.Location = New System.Drawing.Point(463, 97)
         Me.TextBox10.Name = "TextBox10"
-        Me.TextBox10.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox10.Size = New System.Drawing.Size(95, 21)
         Me.TextBox10.TabIndex = 41
         '
         'TextBox21
         '
         Me.TextBox21.ReadOnly = True
         Me.TextBox21.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox21.Location = New System.Drawing.Point(655, 97)
+        Me.TextBox21.Location = New System.Drawing.Point(563, 97)
         Me.TextBox21.Name = "TextBox21"
-        Me.TextBox21.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox21.Size = New System.Drawing.Size(95, 21)
         Me.TextBox21.TabIndex = 42
         '
         'Label77
         '
         Me.Label77.AutoSize = True
         Me.Label77.BackColor = System.Drawing.Color.Transparent
-        Me.Label77.Location = New System.Drawing.Point(420, 128)
+        Me.Label77.Location = New System.Drawing.Point(358, 128)
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(108, 16)
         Me.Label77.TabIndex = 43
@@ -578,25 +582,25 @@ Partial Class Listareg
         '
         Me.TextBox11.ReadOnly = True
         Me.TextBox11.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox11.Location = New System.Drawing.Point(540, 124)
+        Me.TextBox11.Location = New System.Drawing.Point(463, 124)
         Me.TextBox11.Name = "TextBox11"
-        Me.TextBox11.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox11.Size = New System.Drawing.Size(95, 21)
         Me.TextBox11.TabIndex = 44
         '
         'TextBox22
         '
         Me.TextBox22.ReadOnly = True
         Me.TextBox22.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox22.Location = New System.Drawing.Point(655, 124)
+        Me.TextBox22.Location = New System.Drawing.Point(563, 124)
         Me.TextBox22.Name = "TextBox22"
-        Me.TextBox22.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox22.Size = New System.Drawing.Size(95, 21)
         Me.TextBox22.TabIndex = 45
         '
         'Label78
         '
         Me.Label78.AutoSize = True
         Me.Label78.BackColor = System.Drawing.Color.Transparent
-        Me.Label78.Location = New System.Drawing.Point(420, 155)
+        Me.Label78.Location = New System.Drawing.Point(358, 155)
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(49, 16)
         Me.Label78.TabIndex = 46
@@ -606,25 +610,25 @@ Partial Class Listareg
         '
         Me.TextBox12.ReadOnly = True
         Me.TextBox12.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox12.Location = New System.Drawing.Point(540, 151)
+        Me.TextBox12.Location = New System.Drawing.Point(463, 151)
         Me.TextBox12.Name = "TextBox12"
-        Me.TextBox12.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox12.Size = New System.Drawing.Size(95, 21)
         Me.TextBox12.TabIndex = 47
         '
         'TextBox23
         '
         Me.TextBox23.ReadOnly = True
         Me.TextBox23.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox23.Location = New System.Drawing.Point(655, 151)
+        Me.TextBox23.Location = New System.Drawing.Point(563, 151)
         Me.TextBox23.Name = "TextBox23"
-        Me.TextBox23.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox23.Size = New System.Drawing.Size(95, 21)
         Me.TextBox23.TabIndex = 48
         '
         'Label79
         '
         Me.Label79.AutoSize = True
         Me.Label79.BackColor = System.Drawing.Color.Transparent
-        Me.Label79.Location = New System.Drawing.Point(420, 182)
+        Me.Label79.Location = New System.Drawing.Point(358, 182)
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(62, 16)
         Me.Label79.TabIndex = 49
@@ -634,25 +638,25 @@ Partial Class Listareg
         '
         Me.TextBox13.ReadOnly = True
         Me.TextBox13.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox13.Location = New System.Drawing.Point(540, 178)
+        Me.TextBox13.Location = New System.Drawing.Point(463, 178)
         Me.TextBox13.Name = "TextBox13"
-        Me.TextBox13.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox13.Size = New System.Drawing.Size(95, 21)
         Me.TextBox13.TabIndex = 50
         '
         'TextBox24
         '
         Me.TextBox24.ReadOnly = True
         Me.TextBox24.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox24.Location = New System.Drawing.Point(655, 178)
+        Me.TextBox24.Location = New System.Drawing.Point(563, 178)
         Me.TextBox24.Name = "TextBox24"
-        Me.TextBox24.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox24.Size = New System.Drawing.Size(95, 21)
         Me.TextBox24.TabIndex = 51
         '
         'Label80
         '
         Me.Label80.AutoSize = True
         Me.Label80.BackColor = System.Drawing.Color.Transparent
-        Me.Label80.Location = New System.Drawing.Point(420, 209)
+        Me.Label80.Location = New System.Drawing.Point(358, 209)
         Me.Label80.Name = "Label80"
         Me.Label80.Size = New System.Drawing.Size(108, 16)
         Me.Label80.TabIndex = 52
@@ -662,41 +666,58 @@ Partial Class Listareg
         '
         Me.TextBox27.ReadOnly = True
         Me.TextBox27.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox27.Location = New System.Drawing.Point(540, 205)
+        Me.TextBox27.Location = New System.Drawing.Point(463, 205)
         Me.TextBox27.Name = "TextBox27"
-        Me.TextBox27.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox27.Size = New System.Drawing.Size(95, 21)
         Me.TextBox27.TabIndex = 53
         '
         'Label81
         '
         Me.Label81.AutoSize = True
         Me.Label81.BackColor = System.Drawing.Color.Transparent
-        Me.Label81.Location = New System.Drawing.Point(820, 80)
+        Me.Label81.Location = New System.Drawing.Point(720, 74)
         Me.Label81.Name = "Label81"
-        Me.Label81.Size = New System.Drawing.Size(355, 16)
+        Me.Label81.Size = New System.Drawing.Size(134, 16)
         Me.Label81.TabIndex = 54
-        Me.Label81.Text = "Amarillo: por cobrar   Azul: pagada   Coral: cancelada"
+        Me.Label81.Text = "Amarillo: por cobrar"
+        '
+        'Label82
+        '
+        Me.Label82.AutoSize = True
+        Me.Label82.BackColor = System.Drawing.Color.Transparent
+        Me.Label82.Location = New System.Drawing.Point(720, 98)
+        Me.Label82.Name = "Label82"
+        Me.Label82.Size = New System.Drawing.Size(82, 16)
+        Me.Label82.TabIndex = 55
+        Me.Label82.Text = "Azul: pagada"
+        '
+        'Label83
+        '
+        Me.Label83.AutoSize = True
+        Me.Label83.BackColor = System.Drawing.Color.Transparent
+        Me.Label83.Location = New System.Drawing.Point(720, 122)
+        Me.Label83.Name = "Label83"
+        Me.Label83.Size = New System.Drawing.Size(108, 16)
+        Me.Label83.TabIndex = 56
+        Me.Label83.Text = "Coral: cancelada"
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(1030, 210)
+        Me.Button5.Location = New System.Drawing.Point(880, 210)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(110, 50)
-        Me.Button5.TabIndex = 55
+        Me.Button5.TabIndex = 57
         Me.Button5.Text = "Imprimir"
         Me.Button5.UseVisualStyleBackColor = True
         '
         'Listareg
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1150, 720)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.ClientSize = New System.Drawing.Size(1000, 640)
         Me.Controls.Add(Me.ListView1)
         Me.Controls.Add(Me.GroupBox3)
-        Me.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.Name = "Listareg"
         Me.Text = "Lista de Ventas"
         Me.GroupBox3.ResumeLayout(False)
@@ -762,5 +783,7 @@ Partial Class Listareg
     Friend WithEvents Label80 As System.Windows.Forms.Label
     Friend WithEvents TextBox27 As System.Windows.Forms.TextBox
     Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents Label83 As System.Windows.Forms.Label
     Friend WithEvents Button5 As System.Windows.Forms.Button
 End Class

@@ -90,9 +90,9 @@ Partial Class cotizacionesalta
         Me.GroupBox1.Controls.Add(Me.TextBox3)
         Me.GroupBox1.Controls.Add(Me.Label65)
         Me.GroupBox1.Controls.Add(Me.TextBox17)
-        Me.GroupBox1.Location = New System.Drawing.Point(10, 5)
+        Me.GroupBox1.Location = New System.Drawing.Point(5, 2)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(990, 110)
+        Me.GroupBox1.Size = New System.Drawing.Size(820, 96)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Datos del Cliente"
@@ -101,7 +101,7 @@ Partial Class cotizacionesalta
         '
         Me.Label60.AutoSize = True
         Me.Label60.BackColor = System.Drawing.Color.Transparent
-        Me.Label60.Location = New System.Drawing.Point(10, 24)
+        Me.Label60.Location = New System.Drawing.Point(8, 19)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(56, 16)
         Me.Label60.TabIndex = 0
@@ -109,16 +109,16 @@ Partial Class cotizacionesalta
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(90, 20)
+        Me.TextBox1.Location = New System.Drawing.Point(75, 15)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(330, 21)
+        Me.TextBox1.Size = New System.Drawing.Size(260, 21)
         Me.TextBox1.TabIndex = 1
         '
         'Label61
         '
         Me.Label61.AutoSize = True
         Me.Label61.BackColor = System.Drawing.Color.Transparent
-        Me.Label61.Location = New System.Drawing.Point(440, 24)
+        Me.Label61.Location = New System.Drawing.Point(350, 19)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(43, 16)
         Me.Label61.TabIndex = 2
@@ -128,16 +128,16 @@ Partial Class cotizacionesalta
         '
         Me.DateTimePicker1.CustomFormat = "yyyy/MM/dd"
         Me.DateTimePicker1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.DateTimePicker1.Location = New System.Drawing.Point(490, 20)
+        Me.DateTimePicker1.Location = New System.Drawing.Point(395, 15)
         Me.DateTimePicker1.Name = "DateTimePicker1"
-        Me.DateTimePicker1.Size = New System.Drawing.Size(130, 21)
+        Me.DateTimePicker1.Size = New System.Drawing.Size(110, 21)
         Me.DateTimePicker1.TabIndex = 3
         '
         'Label62
         '
         Me.Label62.AutoSize = True
         Me.Label62.BackColor = System.Drawing.Color.Transparent
-        Me.Label62.Location = New System.Drawing.Point(650, 24)
+        Me.Label62.Location = New System.Drawing.Point(525, 19)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(95, 16)
         Me.Label62.TabIndex = 4
@@ -146,16 +146,16 @@ Partial Class cotizacionesalta
         'TextBox19
         '
         Me.TextBox19.ReadOnly = True
-        Me.TextBox19.Location = New System.Drawing.Point(760, 20)
+        Me.TextBox19.Location = New System.Drawing.Point(630, 15)
         Me.TextBox19.Name = "TextBox19"
-        Me.TextBox19.Size = New System.Drawing.Size(100, 21)
+        Me.TextBox19.Size = New System.Drawing.Size(80, 21)
         Me.TextBox19.TabIndex = 5
         '
         'Label63
         '
         Me.Label63.AutoSize = True
         Me.Label63.BackColor = System.Drawing.Color.Transparent
-        Me.Label63.Location = New System.Drawing.Point(10, 54)
+        Me.Label63.Location = New System.Drawing.Point(8, 46)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(62, 16)
         Me.Label63.TabIndex = 6
@@ -163,16 +163,16 @@ Partial Class cotizacionesalta
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(90, 50)
+        Me.TextBox2.Location = New System.Drawing.Point(75, 42)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(200, 21)
+        Me.TextBox2.Size = New System.Drawing.Size(160, 21)
         Me.TextBox2.TabIndex = 7
         '
         'Label64
         '
         Me.Label64.AutoSize = True
         Me.Label64.BackColor = System.Drawing.Color.Transparent
-        Me.Label64.Location = New System.Drawing.Point(310, 54)
+        Me.Label64.Location = New System.Drawing.Point(250, 46)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(49, 16)
         Me.Label64.TabIndex = 8
@@ -180,7 +180,7 @@ Partial Class cotizacionesalta
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(370, 50)
+        Me.TextBox3.Location = New System.Drawing.Point(300, 42)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(250, 21)
         Me.TextBox3.TabIndex = 9
@@ -189,7 +189,7 @@ Partial Class cotizacionesalta
         '
         Me.Label65.AutoSize = True
         Me.Label65.BackColor = System.Drawing.Color.Transparent
-        Me.Label65.Location = New System.Drawing.Point(10, 84)
+        Me.Label65.Location = New System.Drawing.Point(8, 73)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(62, 16)
         Me.Label65.TabIndex = 10
@@ -197,18 +197,18 @@ Partial Class cotizacionesalta
         '
         'TextBox17
         '
-        Me.TextBox17.Location = New System.Drawing.Point(90, 80)
+        Me.TextBox17.Location = New System.Drawing.Point(75, 69)
         Me.TextBox17.Name = "TextBox17"
-        Me.TextBox17.Size = New System.Drawing.Size(530, 21)
+        Me.TextBox17.Size = New System.Drawing.Size(475, 21)
         Me.TextBox17.TabIndex = 11
         '
         'GroupBox2
         '
         Me.GroupBox2.Controls.Add(Me.RadioButton1)
         Me.GroupBox2.Controls.Add(Me.RadioButton2)
-        Me.GroupBox2.Location = New System.Drawing.Point(10, 118)
+        Me.GroupBox2.Location = New System.Drawing.Point(5, 100)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(990, 45)
+        Me.GroupBox2.Size = New System.Drawing.Size(820, 38)
         Me.GroupBox2.TabIndex = 1
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Moneda"
@@ -217,7 +217,7 @@ Partial Class cotizacionesalta
         '
         Me.RadioButton1.AutoSize = True
         Me.RadioButton1.Checked = True
-        Me.RadioButton1.Location = New System.Drawing.Point(15, 18)
+        Me.RadioButton1.Location = New System.Drawing.Point(10, 14)
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(70, 20)
         Me.RadioButton1.TabIndex = 0
@@ -227,7 +227,7 @@ Partial Class cotizacionesalta
         'RadioButton2
         '
         Me.RadioButton2.AutoSize = True
-        Me.RadioButton2.Location = New System.Drawing.Point(110, 18)
+        Me.RadioButton2.Location = New System.Drawing.Point(100, 14)
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.Size = New System.Drawing.Size(70, 20)
         Me.RadioButton2.TabIndex = 1
@@ -252,9 +252,9 @@ Partial Class cotizacionesalta
         Me.GroupBox3.Controls.Add(Me.TextBox18)
         Me.GroupBox3.Controls.Add(Me.Button1)
         Me.GroupBox3.Controls.Add(Me.Button9)
-        Me.GroupBox3.Location = New System.Drawing.Point(10, 166)
+        Me.GroupBox3.Location = New System.Drawing.Point(5, 140)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(990, 75)
+        Me.GroupBox3.Size = New System.Drawing.Size(820, 64)
         Me.GroupBox3.TabIndex = 2
         Me.GroupBox3.TabStop = False
         Me.GroupBox3.Text = "Articulos"
@@ -263,7 +263,7 @@ Partial Class cotizacionesalta
         '
         Me.Label66.AutoSize = True
         Me.Label66.BackColor = System.Drawing.Color.Transparent
-        Me.Label66.Location = New System.Drawing.Point(10, 22)
+        Me.Label66.Location = New System.Drawing.Point(8, 16)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(49, 16)
         Me.Label66.TabIndex = 0
@@ -271,16 +271,16 @@ Partial Class cotizacionesalta
         '
         'TextBox12
         '
-        Me.TextBox12.Location = New System.Drawing.Point(10, 42)
+        Me.TextBox12.Location = New System.Drawing.Point(8, 34)
         Me.TextBox12.Name = "TextBox12"
-        Me.TextBox12.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox12.Size = New System.Drawing.Size(90, 21)
         Me.TextBox12.TabIndex = 1
         '
         'Label67
         '
         Me.Label67.AutoSize = True
         Me.Label67.BackColor = System.Drawing.Color.Transparent
-        Me.Label67.Location = New System.Drawing.Point(125, 22)
+        Me.Label67.Location = New System.Drawing.Point(102, 16)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(43, 16)
         Me.Label67.TabIndex = 2
@@ -289,16 +289,16 @@ Partial Class cotizacionesalta
         'TextBox13
         '
         Me.TextBox13.ReadOnly = True
-        Me.TextBox13.Location = New System.Drawing.Point(125, 42)
+        Me.TextBox13.Location = New System.Drawing.Point(102, 34)
         Me.TextBox13.Name = "TextBox13"
-        Me.TextBox13.Size = New System.Drawing.Size(90, 21)
+        Me.TextBox13.Size = New System.Drawing.Size(70, 21)
         Me.TextBox13.TabIndex = 3
         '
         'Label68
         '
         Me.Label68.AutoSize = True
         Me.Label68.BackColor = System.Drawing.Color.Transparent
-        Me.Label68.Location = New System.Drawing.Point(220, 22)
+        Me.Label68.Location = New System.Drawing.Point(176, 16)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(82, 16)
         Me.Label68.TabIndex = 4
@@ -307,33 +307,33 @@ Partial Class cotizacionesalta
         'TextBox14
         '
         Me.TextBox14.ReadOnly = True
-        Me.TextBox14.Location = New System.Drawing.Point(220, 42)
+        Me.TextBox14.Location = New System.Drawing.Point(176, 34)
         Me.TextBox14.Name = "TextBox14"
-        Me.TextBox14.Size = New System.Drawing.Size(270, 21)
+        Me.TextBox14.Size = New System.Drawing.Size(200, 21)
         Me.TextBox14.TabIndex = 5
         '
         'Label69
         '
         Me.Label69.AutoSize = True
         Me.Label69.BackColor = System.Drawing.Color.Transparent
-        Me.Label69.Location = New System.Drawing.Point(495, 22)
+        Me.Label69.Location = New System.Drawing.Point(380, 16)
         Me.Label69.Name = "Label69"
-        Me.Label69.Size = New System.Drawing.Size(62, 16)
+        Me.Label69.Size = New System.Drawing.Size(43, 16)
         Me.Label69.TabIndex = 6
-        Me.Label69.Text = "Cantidad:"
+        Me.Label69.Text = "Cant.:"
         '
         'TextBox15
         '
-        Me.TextBox15.Location = New System.Drawing.Point(495, 42)
+        Me.TextBox15.Location = New System.Drawing.Point(380, 34)
         Me.TextBox15.Name = "TextBox15"
-        Me.TextBox15.Size = New System.Drawing.Size(65, 21)
+        Me.TextBox15.Size = New System.Drawing.Size(50, 21)
         Me.TextBox15.TabIndex = 7
         '
         'Label70
         '
         Me.Label70.AutoSize = True
         Me.Label70.BackColor = System.Drawing.Color.Transparent
-        Me.Label70.Location = New System.Drawing.Point(565, 22)
+        Me.Label70.Location = New System.Drawing.Point(434, 16)
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(49, 16)
         Me.Label70.TabIndex = 8
@@ -341,16 +341,16 @@ Partial Class cotizacionesalta
         '
         'TextBox16
         '
-        Me.TextBox16.Location = New System.Drawing.Point(565, 42)
+        Me.TextBox16.Location = New System.Drawing.Point(434, 34)
         Me.TextBox16.Name = "TextBox16"
-        Me.TextBox16.Size = New System.Drawing.Size(80, 21)
+        Me.TextBox16.Size = New System.Drawing.Size(65, 21)
         Me.TextBox16.TabIndex = 9
         '
         'Label71
         '
         Me.Label71.AutoSize = True
         Me.Label71.BackColor = System.Drawing.Color.Transparent
-        Me.Label71.Location = New System.Drawing.Point(650, 22)
+        Me.Label71.Location = New System.Drawing.Point(503, 16)
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(56, 16)
         Me.Label71.TabIndex = 10
@@ -360,9 +360,9 @@ Partial Class cotizacionesalta
         '
         Me.ComboBox4.FormattingEnabled = True
         Me.ComboBox4.Items.AddRange(New Object() {"0", "5", "10", "15", "20", "25", "30", "40", "50"})
-        Me.ComboBox4.Location = New System.Drawing.Point(650, 41)
+        Me.ComboBox4.Location = New System.Drawing.Point(503, 33)
         Me.ComboBox4.Name = "ComboBox4"
-        Me.ComboBox4.Size = New System.Drawing.Size(60, 24)
+        Me.ComboBox4.Size = New System.Drawing.Size(50, 24)
         Me.ComboBox4.TabIndex = 11
         Me.ComboBox4.Text = "0"
         '
@@ -370,7 +370,7 @@ Partial Class cotizacionesalta
         '
         Me.Label72.AutoSize = True
         Me.Label72.BackColor = System.Drawing.Color.Transparent
-        Me.Label72.Location = New System.Drawing.Point(715, 22)
+        Me.Label72.Location = New System.Drawing.Point(557, 16)
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(43, 16)
         Me.Label72.TabIndex = 12
@@ -379,25 +379,25 @@ Partial Class cotizacionesalta
         'TextBox18
         '
         Me.TextBox18.ReadOnly = True
-        Me.TextBox18.Location = New System.Drawing.Point(715, 42)
+        Me.TextBox18.Location = New System.Drawing.Point(557, 34)
         Me.TextBox18.Name = "TextBox18"
-        Me.TextBox18.Size = New System.Drawing.Size(50, 21)
+        Me.TextBox18.Size = New System.Drawing.Size(40, 21)
         Me.TextBox18.TabIndex = 13
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(775, 28)
+        Me.Button1.Location = New System.Drawing.Point(605, 20)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(95, 38)
+        Me.Button1.Size = New System.Drawing.Size(100, 36)
         Me.Button1.TabIndex = 14
         Me.Button1.Text = "Agregar"
         Me.Button1.UseVisualStyleBackColor = True
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(880, 28)
+        Me.Button9.Location = New System.Drawing.Point(712, 20)
         Me.Button9.Name = "Button9"
-        Me.Button9.Size = New System.Drawing.Size(95, 38)
+        Me.Button9.Size = New System.Drawing.Size(100, 36)
         Me.Button9.TabIndex = 15
         Me.Button9.Text = "Quitar"
         Me.Button9.UseVisualStyleBackColor = True
@@ -406,10 +406,10 @@ Partial Class cotizacionesalta
         '
         Me.ListView1.FullRowSelect = True
         Me.ListView1.HideSelection = False
-        Me.ListView1.Location = New System.Drawing.Point(10, 246)
+        Me.ListView1.Location = New System.Drawing.Point(5, 208)
         Me.ListView1.MultiSelect = False
         Me.ListView1.Name = "ListView1"
-        Me.ListView1.Size = New System.Drawing.Size(990, 225)
+        Me.ListView1.Size = New System.Drawing.Size(820, 184)
         Me.ListView1.TabIndex = 3
         Me.ListView1.UseCompatibleStateImageBehavior = False
         Me.ListView1.View = System.Windows.Forms.View.Details
@@ -419,7 +419,7 @@ Partial Class cotizacionesalta
         Me.Label34.AutoSize = True
         Me.Label34.BackColor = System.Drawing.Color.Transparent
         Me.Label34.Visible = False
-        Me.Label34.Location = New System.Drawing.Point(20, 476)
+        Me.Label34.Location = New System.Drawing.Point(10, 394)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(14, 16)
         Me.Label34.TabIndex = 4
@@ -429,7 +429,7 @@ Partial Class cotizacionesalta
         '
         Me.Label73.AutoSize = True
         Me.Label73.BackColor = System.Drawing.Color.Transparent
-        Me.Label73.Location = New System.Drawing.Point(780, 485)
+        Me.Label73.Location = New System.Drawing.Point(650, 402)
         Me.Label73.Name = "Label73"
         Me.Label73.Size = New System.Drawing.Size(62, 16)
         Me.Label73.TabIndex = 5
@@ -439,16 +439,16 @@ Partial Class cotizacionesalta
         '
         Me.TextBox21.ReadOnly = True
         Me.TextBox21.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox21.Location = New System.Drawing.Point(870, 481)
+        Me.TextBox21.Location = New System.Drawing.Point(720, 398)
         Me.TextBox21.Name = "TextBox21"
-        Me.TextBox21.Size = New System.Drawing.Size(130, 21)
+        Me.TextBox21.Size = New System.Drawing.Size(105, 21)
         Me.TextBox21.TabIndex = 6
         '
         'Label74
         '
         Me.Label74.AutoSize = True
         Me.Label74.BackColor = System.Drawing.Color.Transparent
-        Me.Label74.Location = New System.Drawing.Point(780, 513)
+        Me.Label74.Location = New System.Drawing.Point(650, 428)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(69, 16)
         Me.Label74.TabIndex = 7
@@ -458,16 +458,16 @@ Partial Class cotizacionesalta
         '
         Me.TextBox22.ReadOnly = True
         Me.TextBox22.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox22.Location = New System.Drawing.Point(870, 509)
+        Me.TextBox22.Location = New System.Drawing.Point(720, 424)
         Me.TextBox22.Name = "TextBox22"
-        Me.TextBox22.Size = New System.Drawing.Size(130, 21)
+        Me.TextBox22.Size = New System.Drawing.Size(105, 21)
         Me.TextBox22.TabIndex = 8
         '
         'Label75
         '
         Me.Label75.AutoSize = True
         Me.Label75.BackColor = System.Drawing.Color.Transparent
-        Me.Label75.Location = New System.Drawing.Point(780, 541)
+        Me.Label75.Location = New System.Drawing.Point(650, 454)
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(43, 16)
         Me.Label75.TabIndex = 9
@@ -475,19 +475,19 @@ Partial Class cotizacionesalta
         '
         'TextBox23
         '
-        Me.TextBox23.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextBox23.Font = New System.Drawing.Font("Century Gothic", 9!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TextBox23.ReadOnly = True
         Me.TextBox23.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox23.Location = New System.Drawing.Point(870, 537)
+        Me.TextBox23.Location = New System.Drawing.Point(720, 450)
         Me.TextBox23.Name = "TextBox23"
-        Me.TextBox23.Size = New System.Drawing.Size(130, 21)
+        Me.TextBox23.Size = New System.Drawing.Size(105, 22)
         Me.TextBox23.TabIndex = 10
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(10, 493)
+        Me.Button3.Location = New System.Drawing.Point(5, 412)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(110, 55)
+        Me.Button3.Size = New System.Drawing.Size(85, 48)
         Me.Button3.TabIndex = 11
         Me.Button3.Text = "Guardar"
         Me.Button3.UseVisualStyleBackColor = True
@@ -495,9 +495,9 @@ Partial Class cotizacionesalta
         'Button5
         '
         Me.Button5.Visible = False
-        Me.Button5.Location = New System.Drawing.Point(130, 493)
+        Me.Button5.Location = New System.Drawing.Point(95, 412)
         Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(110, 55)
+        Me.Button5.Size = New System.Drawing.Size(85, 48)
         Me.Button5.TabIndex = 12
         Me.Button5.Text = "Actualizar"
         Me.Button5.UseVisualStyleBackColor = True
@@ -508,27 +508,27 @@ Partial Class cotizacionesalta
         Me.GroupBox4.Controls.Add(Me.Button7)
         Me.GroupBox4.Controls.Add(Me.Button8)
         Me.GroupBox4.Enabled = False
-        Me.GroupBox4.Location = New System.Drawing.Point(250, 476)
+        Me.GroupBox4.Location = New System.Drawing.Point(185, 394)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(390, 90)
+        Me.GroupBox4.Size = New System.Drawing.Size(300, 80)
         Me.GroupBox4.TabIndex = 13
         Me.GroupBox4.TabStop = False
         Me.GroupBox4.Text = "Cotizacion guardada"
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(15, 22)
+        Me.Button6.Location = New System.Drawing.Point(8, 22)
         Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(110, 55)
+        Me.Button6.Size = New System.Drawing.Size(90, 48)
         Me.Button6.TabIndex = 0
         Me.Button6.Text = "Facturar"
         Me.Button6.UseVisualStyleBackColor = True
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(135, 22)
+        Me.Button7.Location = New System.Drawing.Point(103, 22)
         Me.Button7.Name = "Button7"
-        Me.Button7.Size = New System.Drawing.Size(110, 55)
+        Me.Button7.Size = New System.Drawing.Size(90, 48)
         Me.Button7.TabIndex = 1
         Me.Button7.Text = "Remisionar"
         Me.Button7.UseVisualStyleBackColor = True
@@ -536,27 +536,26 @@ Partial Class cotizacionesalta
         'Button8
         '
         Me.Button8.Visible = False
-        Me.Button8.Location = New System.Drawing.Point(255, 22)
+        Me.Button8.Location = New System.Drawing.Point(198, 22)
         Me.Button8.Name = "Button8"
-        Me.Button8.Size = New System.Drawing.Size(120, 55)
+        Me.Button8.Size = New System.Drawing.Size(95, 48)
         Me.Button8.TabIndex = 2
         Me.Button8.Text = "Enviar por Correo"
         Me.Button8.UseVisualStyleBackColor = True
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(660, 493)
+        Me.Button4.Location = New System.Drawing.Point(495, 412)
         Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(100, 55)
+        Me.Button4.Size = New System.Drawing.Size(80, 48)
         Me.Button4.TabIndex = 14
         Me.Button4.Text = "Salir"
         Me.Button4.UseVisualStyleBackColor = True
         '
         'cotizacionesalta
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1010, 660)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.ClientSize = New System.Drawing.Size(830, 505)
         Me.ControlBox = False
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.GroupBox2)
@@ -573,9 +572,7 @@ Partial Class cotizacionesalta
         Me.Controls.Add(Me.Button5)
         Me.Controls.Add(Me.GroupBox4)
         Me.Controls.Add(Me.Button4)
-        Me.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
-        Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.Name = "cotizacionesalta"
         Me.Text = "Cotizacion"
         Me.GroupBox1.ResumeLayout(False)

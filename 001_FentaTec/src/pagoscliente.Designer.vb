@@ -49,12 +49,12 @@ Partial Class pagoscliente
         Me.Label70 = New System.Windows.Forms.Label()
         Me.TextBox8 = New System.Windows.Forms.TextBox()
         Me.Button1 = New System.Windows.Forms.Button()
-        Me.Label71 = New System.Windows.Forms.Label()
-        Me.ListView2 = New System.Windows.Forms.ListView()
-        Me.Button2 = New System.Windows.Forms.Button()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
         Me.ListView3 = New System.Windows.Forms.ListView()
         Me.Button3 = New System.Windows.Forms.Button()
+        Me.Label71 = New System.Windows.Forms.Label()
+        Me.ListView2 = New System.Windows.Forms.ListView()
+        Me.Button2 = New System.Windows.Forms.Button()
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
         Me.GroupBox3.SuspendLayout()
@@ -70,9 +70,9 @@ Partial Class pagoscliente
         Me.GroupBox1.Controls.Add(Me.Label62)
         Me.GroupBox1.Controls.Add(Me.TextBox2)
         Me.GroupBox1.Controls.Add(Me.Button5)
-        Me.GroupBox1.Location = New System.Drawing.Point(10, 5)
+        Me.GroupBox1.Location = New System.Drawing.Point(5, 2)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(980, 60)
+        Me.GroupBox1.Size = New System.Drawing.Size(820, 50)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Cliente"
@@ -81,7 +81,7 @@ Partial Class pagoscliente
         '
         Me.Label60.AutoSize = True
         Me.Label60.BackColor = System.Drawing.Color.Transparent
-        Me.Label60.Location = New System.Drawing.Point(10, 26)
+        Me.Label60.Location = New System.Drawing.Point(8, 22)
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New System.Drawing.Size(56, 16)
         Me.Label60.TabIndex = 0
@@ -90,9 +90,9 @@ Partial Class pagoscliente
         'ComboBox1
         '
         Me.ComboBox1.FormattingEnabled = True
-        Me.ComboBox1.Location = New System.Drawing.Point(70, 22)
+        Me.ComboBox1.Location = New System.Drawing.Point(60, 18)
         Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(300, 24)
+        Me.ComboBox1.Size = New System.Drawing.Size(230, 24)
         Me.ComboBox1.TabIndex = 1
         '
         'Label4
@@ -100,7 +100,7 @@ Partial Class pagoscliente
         Me.Label4.AutoSize = True
         Me.Label4.BackColor = System.Drawing.Color.Transparent
         Me.Label4.Visible = False
-        Me.Label4.Location = New System.Drawing.Point(380, 26)
+        Me.Label4.Location = New System.Drawing.Point(295, 22)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(20, 16)
         Me.Label4.TabIndex = 2
@@ -110,7 +110,7 @@ Partial Class pagoscliente
         '
         Me.Label61.AutoSize = True
         Me.Label61.BackColor = System.Drawing.Color.Transparent
-        Me.Label61.Location = New System.Drawing.Point(410, 26)
+        Me.Label61.Location = New System.Drawing.Point(320, 22)
         Me.Label61.Name = "Label61"
         Me.Label61.Size = New System.Drawing.Size(121, 16)
         Me.Label61.TabIndex = 3
@@ -120,16 +120,16 @@ Partial Class pagoscliente
         '
         Me.TextBox1.ReadOnly = True
         Me.TextBox1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox1.Location = New System.Drawing.Point(525, 22)
+        Me.TextBox1.Location = New System.Drawing.Point(430, 18)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(100, 21)
+        Me.TextBox1.Size = New System.Drawing.Size(80, 21)
         Me.TextBox1.TabIndex = 4
         '
         'Label62
         '
         Me.Label62.AutoSize = True
         Me.Label62.BackColor = System.Drawing.Color.Transparent
-        Me.Label62.Location = New System.Drawing.Point(640, 26)
+        Me.Label62.Location = New System.Drawing.Point(520, 22)
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New System.Drawing.Size(43, 16)
         Me.Label62.TabIndex = 5
@@ -139,16 +139,16 @@ Partial Class pagoscliente
         '
         Me.TextBox2.ReadOnly = True
         Me.TextBox2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox2.Location = New System.Drawing.Point(685, 22)
+        Me.TextBox2.Location = New System.Drawing.Point(565, 18)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(100, 21)
+        Me.TextBox2.Size = New System.Drawing.Size(80, 21)
         Me.TextBox2.TabIndex = 6
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(800, 14)
+        Me.Button5.Location = New System.Drawing.Point(655, 12)
         Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(170, 38)
+        Me.Button5.Size = New System.Drawing.Size(158, 32)
         Me.Button5.TabIndex = 7
         Me.Button5.Text = "Marcar todos pagados"
         Me.Button5.UseVisualStyleBackColor = True
@@ -157,7 +157,7 @@ Partial Class pagoscliente
         '
         Me.Label63.AutoSize = True
         Me.Label63.BackColor = System.Drawing.Color.Transparent
-        Me.Label63.Location = New System.Drawing.Point(10, 72)
+        Me.Label63.Location = New System.Drawing.Point(5, 56)
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New System.Drawing.Size(134, 16)
         Me.Label63.TabIndex = 1
@@ -167,10 +167,10 @@ Partial Class pagoscliente
         '
         Me.ListView1.FullRowSelect = True
         Me.ListView1.HideSelection = False
-        Me.ListView1.Location = New System.Drawing.Point(10, 90)
+        Me.ListView1.Location = New System.Drawing.Point(5, 72)
         Me.ListView1.MultiSelect = False
         Me.ListView1.Name = "ListView1"
-        Me.ListView1.Size = New System.Drawing.Size(600, 250)
+        Me.ListView1.Size = New System.Drawing.Size(520, 200)
         Me.ListView1.TabIndex = 2
         Me.ListView1.UseCompatibleStateImageBehavior = False
         Me.ListView1.View = System.Windows.Forms.View.Details
@@ -193,9 +193,9 @@ Partial Class pagoscliente
         Me.GroupBox2.Controls.Add(Me.TextBox8)
         Me.GroupBox2.Controls.Add(Me.Button1)
         Me.GroupBox2.Enabled = False
-        Me.GroupBox2.Location = New System.Drawing.Point(620, 72)
+        Me.GroupBox2.Location = New System.Drawing.Point(530, 54)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(370, 268)
+        Me.GroupBox2.Size = New System.Drawing.Size(295, 218)
         Me.GroupBox2.TabIndex = 3
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Abono"
@@ -204,7 +204,7 @@ Partial Class pagoscliente
         '
         Me.Label64.AutoSize = True
         Me.Label64.BackColor = System.Drawing.Color.Transparent
-        Me.Label64.Location = New System.Drawing.Point(15, 28)
+        Me.Label64.Location = New System.Drawing.Point(10, 22)
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New System.Drawing.Size(36, 16)
         Me.Label64.TabIndex = 0
@@ -213,16 +213,16 @@ Partial Class pagoscliente
         'TextBox9
         '
         Me.TextBox9.ReadOnly = True
-        Me.TextBox9.Location = New System.Drawing.Point(130, 24)
+        Me.TextBox9.Location = New System.Drawing.Point(110, 18)
         Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox9.Size = New System.Drawing.Size(100, 21)
         Me.TextBox9.TabIndex = 1
         '
         'Label65
         '
         Me.Label65.AutoSize = True
         Me.Label65.BackColor = System.Drawing.Color.Transparent
-        Me.Label65.Location = New System.Drawing.Point(15, 56)
+        Me.Label65.Location = New System.Drawing.Point(10, 46)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(36, 16)
         Me.Label65.TabIndex = 2
@@ -231,16 +231,16 @@ Partial Class pagoscliente
         'TextBox3
         '
         Me.TextBox3.ReadOnly = True
-        Me.TextBox3.Location = New System.Drawing.Point(130, 52)
+        Me.TextBox3.Location = New System.Drawing.Point(110, 42)
         Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox3.Size = New System.Drawing.Size(100, 21)
         Me.TextBox3.TabIndex = 3
         '
         'Label66
         '
         Me.Label66.AutoSize = True
         Me.Label66.BackColor = System.Drawing.Color.Transparent
-        Me.Label66.Location = New System.Drawing.Point(15, 84)
+        Me.Label66.Location = New System.Drawing.Point(10, 70)
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New System.Drawing.Size(43, 16)
         Me.Label66.TabIndex = 4
@@ -249,16 +249,16 @@ Partial Class pagoscliente
         'TextBox4
         '
         Me.TextBox4.ReadOnly = True
-        Me.TextBox4.Location = New System.Drawing.Point(130, 80)
+        Me.TextBox4.Location = New System.Drawing.Point(110, 66)
         Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox4.Size = New System.Drawing.Size(100, 21)
         Me.TextBox4.TabIndex = 5
         '
         'Label67
         '
         Me.Label67.AutoSize = True
         Me.Label67.BackColor = System.Drawing.Color.Transparent
-        Me.Label67.Location = New System.Drawing.Point(15, 112)
+        Me.Label67.Location = New System.Drawing.Point(10, 94)
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New System.Drawing.Size(43, 16)
         Me.Label67.TabIndex = 6
@@ -268,16 +268,16 @@ Partial Class pagoscliente
         '
         Me.TextBox5.ReadOnly = True
         Me.TextBox5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox5.Location = New System.Drawing.Point(130, 108)
+        Me.TextBox5.Location = New System.Drawing.Point(110, 90)
         Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox5.Size = New System.Drawing.Size(100, 21)
         Me.TextBox5.TabIndex = 7
         '
         'Label68
         '
         Me.Label68.AutoSize = True
         Me.Label68.BackColor = System.Drawing.Color.Transparent
-        Me.Label68.Location = New System.Drawing.Point(15, 140)
+        Me.Label68.Location = New System.Drawing.Point(10, 118)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(56, 16)
         Me.Label68.TabIndex = 8
@@ -287,16 +287,16 @@ Partial Class pagoscliente
         '
         Me.TextBox6.ReadOnly = True
         Me.TextBox6.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox6.Location = New System.Drawing.Point(130, 136)
+        Me.TextBox6.Location = New System.Drawing.Point(110, 114)
         Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox6.Size = New System.Drawing.Size(100, 21)
         Me.TextBox6.TabIndex = 9
         '
         'Label69
         '
         Me.Label69.AutoSize = True
         Me.Label69.BackColor = System.Drawing.Color.Transparent
-        Me.Label69.Location = New System.Drawing.Point(15, 168)
+        Me.Label69.Location = New System.Drawing.Point(10, 142)
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New System.Drawing.Size(43, 16)
         Me.Label69.TabIndex = 10
@@ -306,16 +306,16 @@ Partial Class pagoscliente
         '
         Me.TextBox7.ReadOnly = True
         Me.TextBox7.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox7.Location = New System.Drawing.Point(130, 164)
+        Me.TextBox7.Location = New System.Drawing.Point(110, 138)
         Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox7.Size = New System.Drawing.Size(100, 21)
         Me.TextBox7.TabIndex = 11
         '
         'Label70
         '
         Me.Label70.AutoSize = True
         Me.Label70.BackColor = System.Drawing.Color.Transparent
-        Me.Label70.Location = New System.Drawing.Point(15, 206)
+        Me.Label70.Location = New System.Drawing.Point(10, 176)
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(101, 16)
         Me.Label70.TabIndex = 12
@@ -324,60 +324,29 @@ Partial Class pagoscliente
         'TextBox8
         '
         Me.TextBox8.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.TextBox8.Location = New System.Drawing.Point(130, 202)
+        Me.TextBox8.Location = New System.Drawing.Point(110, 172)
         Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox8.Size = New System.Drawing.Size(100, 21)
         Me.TextBox8.TabIndex = 13
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(260, 192)
+        Me.Button1.Location = New System.Drawing.Point(215, 162)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(95, 42)
+        Me.Button1.Size = New System.Drawing.Size(72, 40)
         Me.Button1.TabIndex = 14
         Me.Button1.Text = "Abonar"
         Me.Button1.UseVisualStyleBackColor = True
-        '
-        'Label71
-        '
-        Me.Label71.AutoSize = True
-        Me.Label71.BackColor = System.Drawing.Color.Transparent
-        Me.Label71.Location = New System.Drawing.Point(10, 350)
-        Me.Label71.Name = "Label71"
-        Me.Label71.Size = New System.Drawing.Size(121, 16)
-        Me.Label71.TabIndex = 4
-        Me.Label71.Text = "Abonos realizados:"
-        '
-        'ListView2
-        '
-        Me.ListView2.FullRowSelect = True
-        Me.ListView2.HideSelection = False
-        Me.ListView2.Location = New System.Drawing.Point(10, 368)
-        Me.ListView2.MultiSelect = False
-        Me.ListView2.Name = "ListView2"
-        Me.ListView2.Size = New System.Drawing.Size(300, 240)
-        Me.ListView2.TabIndex = 5
-        Me.ListView2.UseCompatibleStateImageBehavior = False
-        Me.ListView2.View = System.Windows.Forms.View.Details
-        '
-        'Button2
-        '
-        Me.Button2.Location = New System.Drawing.Point(320, 368)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(150, 40)
-        Me.Button2.TabIndex = 6
-        Me.Button2.Text = "Ver historial"
-        Me.Button2.UseVisualStyleBackColor = True
         '
         'GroupBox3
         '
         Me.GroupBox3.Controls.Add(Me.ListView3)
         Me.GroupBox3.Controls.Add(Me.Button3)
         Me.GroupBox3.Visible = False
-        Me.GroupBox3.Location = New System.Drawing.Point(480, 350)
+        Me.GroupBox3.Location = New System.Drawing.Point(310, 276)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(510, 260)
-        Me.GroupBox3.TabIndex = 7
+        Me.GroupBox3.Size = New System.Drawing.Size(515, 202)
+        Me.GroupBox3.TabIndex = 4
         Me.GroupBox3.TabStop = False
         Me.GroupBox3.Text = "Historial de creditos pagados o cancelados"
         '
@@ -385,40 +354,68 @@ Partial Class pagoscliente
         '
         Me.ListView3.FullRowSelect = True
         Me.ListView3.HideSelection = False
-        Me.ListView3.Location = New System.Drawing.Point(10, 22)
+        Me.ListView3.Location = New System.Drawing.Point(8, 18)
         Me.ListView3.MultiSelect = False
         Me.ListView3.Name = "ListView3"
-        Me.ListView3.Size = New System.Drawing.Size(490, 185)
+        Me.ListView3.Size = New System.Drawing.Size(500, 140)
         Me.ListView3.TabIndex = 0
         Me.ListView3.UseCompatibleStateImageBehavior = False
         Me.ListView3.View = System.Windows.Forms.View.Details
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(400, 212)
+        Me.Button3.Location = New System.Drawing.Point(420, 162)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(100, 40)
+        Me.Button3.Size = New System.Drawing.Size(85, 32)
         Me.Button3.TabIndex = 1
         Me.Button3.Text = "Cerrar"
         Me.Button3.UseVisualStyleBackColor = True
         '
+        'Label71
+        '
+        Me.Label71.AutoSize = True
+        Me.Label71.BackColor = System.Drawing.Color.Transparent
+        Me.Label71.Location = New System.Drawing.Point(5, 278)
+        Me.Label71.Name = "Label71"
+        Me.Label71.Size = New System.Drawing.Size(121, 16)
+        Me.Label71.TabIndex = 5
+        Me.Label71.Text = "Abonos realizados:"
+        '
+        'ListView2
+        '
+        Me.ListView2.FullRowSelect = True
+        Me.ListView2.HideSelection = False
+        Me.ListView2.Location = New System.Drawing.Point(5, 294)
+        Me.ListView2.MultiSelect = False
+        Me.ListView2.Name = "ListView2"
+        Me.ListView2.Size = New System.Drawing.Size(300, 182)
+        Me.ListView2.TabIndex = 6
+        Me.ListView2.UseCompatibleStateImageBehavior = False
+        Me.ListView2.View = System.Windows.Forms.View.Details
+        '
+        'Button2
+        '
+        Me.Button2.Location = New System.Drawing.Point(315, 294)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(120, 35)
+        Me.Button2.TabIndex = 7
+        Me.Button2.Text = "Ver historial"
+        Me.Button2.UseVisualStyleBackColor = True
+        '
         'pagoscliente
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1000, 620)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.ClientSize = New System.Drawing.Size(830, 505)
         Me.ControlBox = False
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.Label63)
         Me.Controls.Add(Me.ListView1)
         Me.Controls.Add(Me.GroupBox2)
+        Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.Label71)
         Me.Controls.Add(Me.ListView2)
         Me.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.GroupBox3)
-        Me.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
-        Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.Name = "pagoscliente"
         Me.Text = "Recibir Pagos de Clientes"
         Me.GroupBox1.ResumeLayout(False)
@@ -458,10 +455,10 @@ Partial Class pagoscliente
     Friend WithEvents Label70 As System.Windows.Forms.Label
     Friend WithEvents TextBox8 As System.Windows.Forms.TextBox
     Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Label71 As System.Windows.Forms.Label
-    Friend WithEvents ListView2 As System.Windows.Forms.ListView
-    Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents ListView3 As System.Windows.Forms.ListView
     Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents ListView2 As System.Windows.Forms.ListView
+    Friend WithEvents Button2 As System.Windows.Forms.Button
 End Class

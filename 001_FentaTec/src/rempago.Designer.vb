@@ -440,8 +440,7 @@ Partial Class rempago
         '
         'rempago
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(640, 520)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label60)
@@ -458,10 +457,8 @@ Partial Class rempago
         Me.Controls.Add(Me.GroupBox4)
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.Button1)
-        Me.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.Name = "rempago"
         Me.Text = "Cobro de Remision"
         Me.GroupBox1.ResumeLayout(False)

@@ -37,6 +37,7 @@ Partial Class ticketfact
         '
         Me.TextBox1.Multiline = True
         Me.TextBox1.ReadOnly = True
+        Me.TextBox1.TabStop = False
         Me.TextBox1.Location = New System.Drawing.Point(20, 15)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(430, 45)
@@ -117,8 +118,7 @@ Partial Class ticketfact
         '
         'ticketfact
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(470, 245)
         Me.ControlBox = False
         Me.Controls.Add(Me.TextBox1)
@@ -130,10 +130,8 @@ Partial Class ticketfact
         Me.Controls.Add(Me.DateTimePicker1)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Button2)
-        Me.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.Name = "ticketfact"
         Me.Text = "Facturacion de Ticket"
         Me.ResumeLayout(False)
