@@ -3,7 +3,9 @@ Imports System.Data.SqlClient
 Partial Module MODRemisiones
 
     Public remid, factid, ncredid As Integer
-    Public TipoCambioDollar As String
+    ' Nothing sets an exchange rate, and the sale inserts pass it as a parameter value, which must
+    ' not be Nothing.
+    Public TipoCambioDollar As String = ""
 
 
     ''' <summary>
