@@ -69,7 +69,7 @@ Partial Class Categoriasalta
         Me.Label6.Location = New System.Drawing.Point(165, 46)
         Me.Label6.Name = "Label6"
         Me.Label6.TabIndex = 2
-        Me.Label6.Text = "(CATEGORIA PRINCIPAL crea una categoria principal)"
+        Me.Label6.Text = "(CATEGORIA PRINCIPAL: nueva principal)"
         '
         'Label10
         '
@@ -144,15 +144,15 @@ Partial Class Categoriasalta
         '
         Me.PictureBox1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.PictureBox1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.PictureBox1.Location = New System.Drawing.Point(415, 20)
+        Me.PictureBox1.Location = New System.Drawing.Point(425, 20)
         Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.Size = New System.Drawing.Size(210, 170)
+        Me.PictureBox1.Size = New System.Drawing.Size(200, 170)
         Me.PictureBox1.TabIndex = 12
         Me.PictureBox1.TabStop = False
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(415, 196)
+        Me.Button4.Location = New System.Drawing.Point(425, 196)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(160, 28)
         Me.Button4.TabIndex = 13

@@ -60,18 +60,6 @@ Partial Class articulosalta
         Me.Label13 = New System.Windows.Forms.Label()
         Me.TextBox7 = New System.Windows.Forms.TextBox()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
-        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
-        Me.Button8 = New System.Windows.Forms.Button()
-        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.Label19 = New System.Windows.Forms.Label()
-        Me.TextBox18 = New System.Windows.Forms.TextBox()
-        Me.Button9 = New System.Windows.Forms.Button()
-        Me.TextBox19 = New System.Windows.Forms.TextBox()
-        Me.TextBox20 = New System.Windows.Forms.TextBox()
-        Me.Label20 = New System.Windows.Forms.Label()
-        Me.TextBox21 = New System.Windows.Forms.TextBox()
-        Me.Button10 = New System.Windows.Forms.Button()
-        Me.ListView1 = New System.Windows.Forms.ListView()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
         Me.CheckBox2 = New System.Windows.Forms.CheckBox()
         Me.CheckBox3 = New System.Windows.Forms.CheckBox()
@@ -93,19 +81,31 @@ Partial Class articulosalta
         Me.TextBox15 = New System.Windows.Forms.TextBox()
         Me.Label30 = New System.Windows.Forms.Label()
         Me.TextBox16 = New System.Windows.Forms.TextBox()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.Button8 = New System.Windows.Forms.Button()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.Label19 = New System.Windows.Forms.Label()
+        Me.TextBox18 = New System.Windows.Forms.TextBox()
+        Me.Button9 = New System.Windows.Forms.Button()
+        Me.TextBox19 = New System.Windows.Forms.TextBox()
+        Me.TextBox20 = New System.Windows.Forms.TextBox()
+        Me.Label20 = New System.Windows.Forms.Label()
+        Me.TextBox21 = New System.Windows.Forms.TextBox()
+        Me.Button10 = New System.Windows.Forms.Button()
+        Me.ListView1 = New System.Windows.Forms.ListView()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button3 = New System.Windows.Forms.Button()
         Me.GroupBox1.SuspendLayout()
+        Me.GroupBox3.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox2.SuspendLayout()
-        Me.GroupBox3.SuspendLayout()
         Me.SuspendLayout()
         '
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(15, 17)
+        Me.Label1.Location = New System.Drawing.Point(12, 13)
         Me.Label1.Name = "Label1"
         Me.Label1.TabIndex = 0
         Me.Label1.Text = "Tipo de articulo:"
@@ -114,16 +114,16 @@ Partial Class articulosalta
         '
         Me.ComboBox1.FormattingEnabled = True
         Me.ComboBox1.Items.AddRange(New Object() {"SERVICIO", "INVENTARIABLE", "NO INVENTARIABLE", "GRANEL", "OTRO"})
-        Me.ComboBox1.Location = New System.Drawing.Point(155, 14)
+        Me.ComboBox1.Location = New System.Drawing.Point(130, 10)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBox1.Size = New System.Drawing.Size(220, 21)
+        Me.ComboBox1.Size = New System.Drawing.Size(180, 21)
         Me.ComboBox1.TabIndex = 1
         '
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(390, 17)
+        Me.Label2.Location = New System.Drawing.Point(330, 13)
         Me.Label2.Name = "Label2"
         Me.Label2.TabIndex = 2
         Me.Label2.Text = "0"
@@ -132,7 +132,7 @@ Partial Class articulosalta
         'Label14
         '
         Me.Label14.AutoSize = True
-        Me.Label14.Location = New System.Drawing.Point(420, 17)
+        Me.Label14.Location = New System.Drawing.Point(360, 13)
         Me.Label14.Name = "Label14"
         Me.Label14.TabIndex = 3
         Me.Label14.Text = "0"
@@ -141,7 +141,7 @@ Partial Class articulosalta
         'Label15
         '
         Me.Label15.AutoSize = True
-        Me.Label15.Location = New System.Drawing.Point(450, 17)
+        Me.Label15.Location = New System.Drawing.Point(390, 13)
         Me.Label15.Name = "Label15"
         Me.Label15.TabIndex = 4
         Me.Label15.Text = "0"
@@ -150,7 +150,7 @@ Partial Class articulosalta
         'Label29
         '
         Me.Label29.AutoSize = True
-        Me.Label29.Location = New System.Drawing.Point(480, 17)
+        Me.Label29.Location = New System.Drawing.Point(420, 13)
         Me.Label29.Name = "Label29"
         Me.Label29.TabIndex = 5
         Me.Label29.Text = "0"
@@ -159,7 +159,7 @@ Partial Class articulosalta
         'Label18
         '
         Me.Label18.AutoSize = True
-        Me.Label18.Location = New System.Drawing.Point(510, 17)
+        Me.Label18.Location = New System.Drawing.Point(450, 13)
         Me.Label18.Name = "Label18"
         Me.Label18.TabIndex = 6
         Me.Label18.Text = "-"
@@ -199,9 +199,9 @@ Partial Class articulosalta
         Me.GroupBox1.Controls.Add(Me.CheckBox1)
         Me.GroupBox1.BackColor = System.Drawing.Color.Transparent
         Me.GroupBox1.Enabled = False
-        Me.GroupBox1.Location = New System.Drawing.Point(12, 45)
+        Me.GroupBox1.Location = New System.Drawing.Point(8, 38)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(560, 418)
+        Me.GroupBox1.Size = New System.Drawing.Size(560, 222)
         Me.GroupBox1.TabIndex = 7
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Datos del articulo"
@@ -209,37 +209,37 @@ Partial Class articulosalta
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(15, 27)
+        Me.Label3.Location = New System.Drawing.Point(10, 25)
         Me.Label3.Name = "Label3"
         Me.Label3.TabIndex = 8
         Me.Label3.Text = "Codigo:"
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(155, 24)
+        Me.TextBox1.Location = New System.Drawing.Point(105, 22)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(220, 21)
+        Me.TextBox1.Size = New System.Drawing.Size(170, 21)
         Me.TextBox1.TabIndex = 9
         '
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(15, 55)
+        Me.Label4.Location = New System.Drawing.Point(10, 52)
         Me.Label4.Name = "Label4"
         Me.Label4.TabIndex = 10
         Me.Label4.Text = "Descripcion:"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(155, 52)
+        Me.TextBox2.Location = New System.Drawing.Point(105, 49)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(390, 21)
+        Me.TextBox2.Size = New System.Drawing.Size(170, 21)
         Me.TextBox2.TabIndex = 11
         '
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(15, 83)
+        Me.Label5.Location = New System.Drawing.Point(10, 79)
         Me.Label5.Name = "Label5"
         Me.Label5.TabIndex = 12
         Me.Label5.Text = "Categoria:"
@@ -247,16 +247,16 @@ Partial Class articulosalta
         'ComboBox6
         '
         Me.ComboBox6.FormattingEnabled = True
-        Me.ComboBox6.Location = New System.Drawing.Point(155, 80)
+        Me.ComboBox6.Location = New System.Drawing.Point(105, 76)
         Me.ComboBox6.Name = "ComboBox6"
         Me.ComboBox6.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBox6.Size = New System.Drawing.Size(220, 21)
+        Me.ComboBox6.Size = New System.Drawing.Size(170, 21)
         Me.ComboBox6.TabIndex = 13
         '
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(15, 111)
+        Me.Label6.Location = New System.Drawing.Point(10, 106)
         Me.Label6.Name = "Label6"
         Me.Label6.TabIndex = 14
         Me.Label6.Text = "Subcategoria:"
@@ -264,16 +264,16 @@ Partial Class articulosalta
         'ComboBox2
         '
         Me.ComboBox2.FormattingEnabled = True
-        Me.ComboBox2.Location = New System.Drawing.Point(155, 108)
+        Me.ComboBox2.Location = New System.Drawing.Point(105, 103)
         Me.ComboBox2.Name = "ComboBox2"
-        Me.ComboBox2.Size = New System.Drawing.Size(220, 21)
+        Me.ComboBox2.Size = New System.Drawing.Size(170, 21)
         Me.ComboBox2.TabIndex = 15
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(385, 106)
+        Me.Button5.Location = New System.Drawing.Point(278, 100)
         Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(30, 25)
+        Me.Button5.Size = New System.Drawing.Size(28, 26)
         Me.Button5.TabIndex = 16
         Me.Button5.Text = "+"
         Me.Button5.UseVisualStyleBackColor = True
@@ -281,7 +281,7 @@ Partial Class articulosalta
         'Label7
         '
         Me.Label7.AutoSize = True
-        Me.Label7.Location = New System.Drawing.Point(15, 139)
+        Me.Label7.Location = New System.Drawing.Point(10, 133)
         Me.Label7.Name = "Label7"
         Me.Label7.TabIndex = 17
         Me.Label7.Text = "Medida:"
@@ -289,16 +289,16 @@ Partial Class articulosalta
         'ComboBox3
         '
         Me.ComboBox3.FormattingEnabled = True
-        Me.ComboBox3.Location = New System.Drawing.Point(155, 136)
+        Me.ComboBox3.Location = New System.Drawing.Point(105, 130)
         Me.ComboBox3.Name = "ComboBox3"
-        Me.ComboBox3.Size = New System.Drawing.Size(220, 21)
+        Me.ComboBox3.Size = New System.Drawing.Size(170, 21)
         Me.ComboBox3.TabIndex = 18
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(385, 134)
+        Me.Button6.Location = New System.Drawing.Point(278, 127)
         Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(30, 25)
+        Me.Button6.Size = New System.Drawing.Size(28, 26)
         Me.Button6.TabIndex = 19
         Me.Button6.Text = "+"
         Me.Button6.UseVisualStyleBackColor = True
@@ -306,7 +306,7 @@ Partial Class articulosalta
         'Label8
         '
         Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(15, 167)
+        Me.Label8.Location = New System.Drawing.Point(10, 160)
         Me.Label8.Name = "Label8"
         Me.Label8.TabIndex = 20
         Me.Label8.Text = "Impuesto %:"
@@ -314,16 +314,16 @@ Partial Class articulosalta
         'ComboBox4
         '
         Me.ComboBox4.FormattingEnabled = True
-        Me.ComboBox4.Location = New System.Drawing.Point(155, 164)
+        Me.ComboBox4.Location = New System.Drawing.Point(105, 157)
         Me.ComboBox4.Name = "ComboBox4"
-        Me.ComboBox4.Size = New System.Drawing.Size(220, 21)
+        Me.ComboBox4.Size = New System.Drawing.Size(170, 21)
         Me.ComboBox4.TabIndex = 21
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(385, 162)
+        Me.Button7.Location = New System.Drawing.Point(278, 154)
         Me.Button7.Name = "Button7"
-        Me.Button7.Size = New System.Drawing.Size(30, 25)
+        Me.Button7.Size = New System.Drawing.Size(28, 26)
         Me.Button7.TabIndex = 22
         Me.Button7.Text = "+"
         Me.Button7.UseVisualStyleBackColor = True
@@ -331,7 +331,7 @@ Partial Class articulosalta
         'Label11
         '
         Me.Label11.AutoSize = True
-        Me.Label11.Location = New System.Drawing.Point(15, 195)
+        Me.Label11.Location = New System.Drawing.Point(10, 187)
         Me.Label11.Name = "Label11"
         Me.Label11.TabIndex = 23
         Me.Label11.Text = "Proveedor:"
@@ -339,226 +339,111 @@ Partial Class articulosalta
         'ComboBox5
         '
         Me.ComboBox5.FormattingEnabled = True
-        Me.ComboBox5.Location = New System.Drawing.Point(155, 192)
+        Me.ComboBox5.Location = New System.Drawing.Point(105, 184)
         Me.ComboBox5.Name = "ComboBox5"
-        Me.ComboBox5.Size = New System.Drawing.Size(220, 21)
+        Me.ComboBox5.Size = New System.Drawing.Size(170, 21)
         Me.ComboBox5.TabIndex = 24
         '
         'Label9
         '
         Me.Label9.AutoSize = True
-        Me.Label9.Location = New System.Drawing.Point(15, 223)
+        Me.Label9.Location = New System.Drawing.Point(318, 25)
         Me.Label9.Name = "Label9"
         Me.Label9.TabIndex = 25
         Me.Label9.Text = "Costo:"
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(155, 220)
+        Me.TextBox3.Location = New System.Drawing.Point(440, 22)
         Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox3.Size = New System.Drawing.Size(110, 21)
         Me.TextBox3.TabIndex = 26
         '
         'Label10
         '
         Me.Label10.AutoSize = True
-        Me.Label10.Location = New System.Drawing.Point(15, 251)
+        Me.Label10.Location = New System.Drawing.Point(318, 52)
         Me.Label10.Name = "Label10"
         Me.Label10.TabIndex = 27
         Me.Label10.Text = "Precio de venta:"
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(155, 248)
+        Me.TextBox4.Location = New System.Drawing.Point(440, 49)
         Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox4.Size = New System.Drawing.Size(110, 21)
         Me.TextBox4.TabIndex = 28
         '
         'Label16
         '
         Me.Label16.AutoSize = True
-        Me.Label16.Location = New System.Drawing.Point(15, 279)
+        Me.Label16.Location = New System.Drawing.Point(318, 79)
         Me.Label16.Name = "Label16"
         Me.Label16.TabIndex = 29
         Me.Label16.Text = "Precio en dolares:"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(155, 276)
+        Me.TextBox5.Location = New System.Drawing.Point(440, 76)
         Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox5.Size = New System.Drawing.Size(110, 21)
         Me.TextBox5.TabIndex = 30
         '
         'Label17
         '
         Me.Label17.AutoSize = True
-        Me.Label17.Location = New System.Drawing.Point(15, 307)
+        Me.Label17.Location = New System.Drawing.Point(318, 106)
         Me.Label17.Name = "Label17"
         Me.Label17.TabIndex = 31
         Me.Label17.Text = "Comision:"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(155, 304)
+        Me.TextBox8.Location = New System.Drawing.Point(440, 103)
         Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox8.Size = New System.Drawing.Size(110, 21)
         Me.TextBox8.TabIndex = 32
         '
         'Label12
         '
         Me.Label12.AutoSize = True
-        Me.Label12.Location = New System.Drawing.Point(15, 335)
+        Me.Label12.Location = New System.Drawing.Point(318, 133)
         Me.Label12.Name = "Label12"
         Me.Label12.TabIndex = 33
         Me.Label12.Text = "Punto de reorden:"
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(155, 332)
+        Me.TextBox6.Location = New System.Drawing.Point(440, 130)
         Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox6.Size = New System.Drawing.Size(110, 21)
         Me.TextBox6.TabIndex = 34
         '
         'Label13
         '
         Me.Label13.AutoSize = True
-        Me.Label13.Location = New System.Drawing.Point(15, 363)
+        Me.Label13.Location = New System.Drawing.Point(318, 160)
         Me.Label13.Name = "Label13"
         Me.Label13.TabIndex = 35
         Me.Label13.Text = "Stock en sucursal:"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(155, 360)
+        Me.TextBox7.Location = New System.Drawing.Point(440, 157)
         Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(120, 21)
+        Me.TextBox7.Size = New System.Drawing.Size(110, 21)
         Me.TextBox7.TabIndex = 36
         '
         'CheckBox1
         '
         Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Location = New System.Drawing.Point(155, 390)
+        Me.CheckBox1.Location = New System.Drawing.Point(440, 186)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Checked = True
         Me.CheckBox1.CheckState = System.Windows.Forms.CheckState.Checked
         Me.CheckBox1.TabIndex = 37
         Me.CheckBox1.Text = "Activo"
         Me.CheckBox1.UseVisualStyleBackColor = True
-        '
-        'PictureBox1
-        '
-        Me.PictureBox1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
-        Me.PictureBox1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.PictureBox1.Location = New System.Drawing.Point(590, 20)
-        Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.Size = New System.Drawing.Size(290, 190)
-        Me.PictureBox1.TabIndex = 38
-        Me.PictureBox1.TabStop = False
-        '
-        'Button8
-        '
-        Me.Button8.Location = New System.Drawing.Point(590, 215)
-        Me.Button8.Name = "Button8"
-        Me.Button8.Size = New System.Drawing.Size(160, 28)
-        Me.Button8.TabIndex = 39
-        Me.Button8.Text = "Seleccionar imagen..."
-        Me.Button8.UseVisualStyleBackColor = True
-        '
-        'GroupBox2
-        '
-        Me.GroupBox2.Controls.Add(Me.Label19)
-        Me.GroupBox2.Controls.Add(Me.TextBox18)
-        Me.GroupBox2.Controls.Add(Me.Button9)
-        Me.GroupBox2.Controls.Add(Me.TextBox19)
-        Me.GroupBox2.Controls.Add(Me.TextBox20)
-        Me.GroupBox2.Controls.Add(Me.Label20)
-        Me.GroupBox2.Controls.Add(Me.TextBox21)
-        Me.GroupBox2.Controls.Add(Me.Button10)
-        Me.GroupBox2.Controls.Add(Me.ListView1)
-        Me.GroupBox2.BackColor = System.Drawing.Color.Transparent
-        Me.GroupBox2.Location = New System.Drawing.Point(590, 250)
-        Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(298, 300)
-        Me.GroupBox2.TabIndex = 40
-        Me.GroupBox2.TabStop = False
-        Me.GroupBox2.Text = "Articulo compuesto (kit)"
-        '
-        'Label19
-        '
-        Me.Label19.AutoSize = True
-        Me.Label19.Location = New System.Drawing.Point(10, 27)
-        Me.Label19.Name = "Label19"
-        Me.Label19.TabIndex = 41
-        Me.Label19.Text = "Codigo:"
-        '
-        'TextBox18
-        '
-        Me.TextBox18.Location = New System.Drawing.Point(80, 24)
-        Me.TextBox18.Name = "TextBox18"
-        Me.TextBox18.Size = New System.Drawing.Size(120, 21)
-        Me.TextBox18.TabIndex = 42
-        '
-        'Button9
-        '
-        Me.Button9.Location = New System.Drawing.Point(206, 21)
-        Me.Button9.Name = "Button9"
-        Me.Button9.Size = New System.Drawing.Size(80, 26)
-        Me.Button9.TabIndex = 43
-        Me.Button9.Text = "Buscar"
-        Me.Button9.UseVisualStyleBackColor = True
-        '
-        'TextBox19
-        '
-        Me.TextBox19.Location = New System.Drawing.Point(10, 54)
-        Me.TextBox19.Name = "TextBox19"
-        Me.TextBox19.ReadOnly = True
-        Me.TextBox19.Size = New System.Drawing.Size(90, 21)
-        Me.TextBox19.TabIndex = 44
-        '
-        'TextBox20
-        '
-        Me.TextBox20.Location = New System.Drawing.Point(106, 54)
-        Me.TextBox20.Name = "TextBox20"
-        Me.TextBox20.ReadOnly = True
-        Me.TextBox20.Size = New System.Drawing.Size(180, 21)
-        Me.TextBox20.TabIndex = 45
-        '
-        'Label20
-        '
-        Me.Label20.AutoSize = True
-        Me.Label20.Location = New System.Drawing.Point(10, 87)
-        Me.Label20.Name = "Label20"
-        Me.Label20.TabIndex = 46
-        Me.Label20.Text = "Cantidad:"
-        '
-        'TextBox21
-        '
-        Me.TextBox21.Location = New System.Drawing.Point(80, 84)
-        Me.TextBox21.Name = "TextBox21"
-        Me.TextBox21.Size = New System.Drawing.Size(120, 21)
-        Me.TextBox21.TabIndex = 47
-        '
-        'Button10
-        '
-        Me.Button10.Location = New System.Drawing.Point(206, 81)
-        Me.Button10.Name = "Button10"
-        Me.Button10.Size = New System.Drawing.Size(80, 26)
-        Me.Button10.TabIndex = 48
-        Me.Button10.Text = "Agregar"
-        Me.Button10.UseVisualStyleBackColor = True
-        '
-        'ListView1
-        '
-        Me.ListView1.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ListView1.FullRowSelect = True
-        Me.ListView1.HideSelection = False
-        Me.ListView1.Location = New System.Drawing.Point(10, 115)
-        Me.ListView1.MultiSelect = False
-        Me.ListView1.Name = "ListView1"
-        Me.ListView1.Size = New System.Drawing.Size(278, 175)
-        Me.ListView1.TabIndex = 49
-        Me.ListView1.UseCompatibleStateImageBehavior = False
-        Me.ListView1.View = System.Windows.Forms.View.Details
         '
         'GroupBox3
         '
@@ -583,171 +468,286 @@ Partial Class articulosalta
         Me.GroupBox3.Controls.Add(Me.Label30)
         Me.GroupBox3.Controls.Add(Me.TextBox16)
         Me.GroupBox3.BackColor = System.Drawing.Color.Transparent
-        Me.GroupBox3.Location = New System.Drawing.Point(12, 468)
+        Me.GroupBox3.Location = New System.Drawing.Point(8, 264)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(560, 170)
-        Me.GroupBox3.TabIndex = 50
+        Me.GroupBox3.Size = New System.Drawing.Size(560, 162)
+        Me.GroupBox3.TabIndex = 38
         Me.GroupBox3.TabStop = False
         Me.GroupBox3.Text = "Tienda web (solo SQL Server)"
         '
         'CheckBox2
         '
         Me.CheckBox2.AutoSize = True
-        Me.CheckBox2.Location = New System.Drawing.Point(15, 22)
+        Me.CheckBox2.Location = New System.Drawing.Point(10, 20)
         Me.CheckBox2.Name = "CheckBox2"
-        Me.CheckBox2.TabIndex = 51
+        Me.CheckBox2.TabIndex = 39
         Me.CheckBox2.Text = "Activo en web"
         Me.CheckBox2.UseVisualStyleBackColor = True
         '
         'CheckBox3
         '
         Me.CheckBox3.AutoSize = True
-        Me.CheckBox3.Location = New System.Drawing.Point(150, 22)
+        Me.CheckBox3.Location = New System.Drawing.Point(150, 20)
         Me.CheckBox3.Name = "CheckBox3"
-        Me.CheckBox3.TabIndex = 52
+        Me.CheckBox3.TabIndex = 40
         Me.CheckBox3.Text = "Oferta web"
         Me.CheckBox3.UseVisualStyleBackColor = True
         '
         'Label21
         '
         Me.Label21.AutoSize = True
-        Me.Label21.Location = New System.Drawing.Point(15, 51)
+        Me.Label21.Location = New System.Drawing.Point(10, 47)
         Me.Label21.Name = "Label21"
-        Me.Label21.TabIndex = 53
+        Me.Label21.TabIndex = 41
         Me.Label21.Text = "Precio mayoreo:"
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(130, 48)
+        Me.TextBox9.Location = New System.Drawing.Point(125, 44)
         Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Size = New System.Drawing.Size(140, 21)
-        Me.TextBox9.TabIndex = 54
+        Me.TextBox9.Size = New System.Drawing.Size(145, 21)
+        Me.TextBox9.TabIndex = 42
         '
         'Label22
         '
         Me.Label22.AutoSize = True
-        Me.Label22.Location = New System.Drawing.Point(285, 51)
+        Me.Label22.Location = New System.Drawing.Point(283, 47)
         Me.Label22.Name = "Label22"
-        Me.Label22.TabIndex = 55
+        Me.Label22.TabIndex = 43
         Me.Label22.Text = "Precio oferta:"
         '
         'TextBox11
         '
-        Me.TextBox11.Location = New System.Drawing.Point(400, 48)
+        Me.TextBox11.Location = New System.Drawing.Point(398, 44)
         Me.TextBox11.Name = "TextBox11"
-        Me.TextBox11.Size = New System.Drawing.Size(140, 21)
-        Me.TextBox11.TabIndex = 56
+        Me.TextBox11.Size = New System.Drawing.Size(145, 21)
+        Me.TextBox11.TabIndex = 44
         '
         'Label23
         '
         Me.Label23.AutoSize = True
-        Me.Label23.Location = New System.Drawing.Point(15, 75)
+        Me.Label23.Location = New System.Drawing.Point(10, 70)
         Me.Label23.Name = "Label23"
-        Me.Label23.TabIndex = 57
+        Me.Label23.TabIndex = 45
         Me.Label23.Text = "Descripcion web:"
         '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(130, 72)
+        Me.TextBox10.Location = New System.Drawing.Point(125, 67)
         Me.TextBox10.Name = "TextBox10"
-        Me.TextBox10.Size = New System.Drawing.Size(140, 21)
-        Me.TextBox10.TabIndex = 58
+        Me.TextBox10.Size = New System.Drawing.Size(145, 21)
+        Me.TextBox10.TabIndex = 46
         '
         'Label24
         '
         Me.Label24.AutoSize = True
-        Me.Label24.Location = New System.Drawing.Point(285, 75)
+        Me.Label24.Location = New System.Drawing.Point(283, 70)
         Me.Label24.Name = "Label24"
-        Me.Label24.TabIndex = 59
+        Me.Label24.TabIndex = 47
         Me.Label24.Text = "Nombre producto:"
         '
         'TextBox17
         '
-        Me.TextBox17.Location = New System.Drawing.Point(400, 72)
+        Me.TextBox17.Location = New System.Drawing.Point(398, 67)
         Me.TextBox17.Name = "TextBox17"
-        Me.TextBox17.Size = New System.Drawing.Size(140, 21)
-        Me.TextBox17.TabIndex = 60
+        Me.TextBox17.Size = New System.Drawing.Size(145, 21)
+        Me.TextBox17.TabIndex = 48
         '
         'Label25
         '
         Me.Label25.AutoSize = True
-        Me.Label25.Location = New System.Drawing.Point(15, 99)
+        Me.Label25.Location = New System.Drawing.Point(10, 93)
         Me.Label25.Name = "Label25"
-        Me.Label25.TabIndex = 61
+        Me.Label25.TabIndex = 49
         Me.Label25.Text = "Imagen chica:"
         '
         'TextBox12
         '
-        Me.TextBox12.Location = New System.Drawing.Point(130, 96)
+        Me.TextBox12.Location = New System.Drawing.Point(125, 90)
         Me.TextBox12.Name = "TextBox12"
-        Me.TextBox12.Size = New System.Drawing.Size(140, 21)
-        Me.TextBox12.TabIndex = 62
+        Me.TextBox12.Size = New System.Drawing.Size(145, 21)
+        Me.TextBox12.TabIndex = 50
         '
         'Label26
         '
         Me.Label26.AutoSize = True
-        Me.Label26.Location = New System.Drawing.Point(285, 99)
+        Me.Label26.Location = New System.Drawing.Point(283, 93)
         Me.Label26.Name = "Label26"
-        Me.Label26.TabIndex = 63
+        Me.Label26.TabIndex = 51
         Me.Label26.Text = "Imagen grande:"
         '
         'TextBox13
         '
-        Me.TextBox13.Location = New System.Drawing.Point(400, 96)
+        Me.TextBox13.Location = New System.Drawing.Point(398, 90)
         Me.TextBox13.Name = "TextBox13"
-        Me.TextBox13.Size = New System.Drawing.Size(140, 21)
-        Me.TextBox13.TabIndex = 64
+        Me.TextBox13.Size = New System.Drawing.Size(145, 21)
+        Me.TextBox13.TabIndex = 52
         '
         'Label27
         '
         Me.Label27.AutoSize = True
-        Me.Label27.Location = New System.Drawing.Point(15, 123)
+        Me.Label27.Location = New System.Drawing.Point(10, 116)
         Me.Label27.Name = "Label27"
-        Me.Label27.TabIndex = 65
+        Me.Label27.TabIndex = 53
         Me.Label27.Text = "Imagen ampliada:"
         '
         'TextBox14
         '
-        Me.TextBox14.Location = New System.Drawing.Point(130, 120)
+        Me.TextBox14.Location = New System.Drawing.Point(125, 113)
         Me.TextBox14.Name = "TextBox14"
-        Me.TextBox14.Size = New System.Drawing.Size(140, 21)
-        Me.TextBox14.TabIndex = 66
+        Me.TextBox14.Size = New System.Drawing.Size(145, 21)
+        Me.TextBox14.TabIndex = 54
         '
         'Label28
         '
         Me.Label28.AutoSize = True
-        Me.Label28.Location = New System.Drawing.Point(285, 123)
+        Me.Label28.Location = New System.Drawing.Point(283, 116)
         Me.Label28.Name = "Label28"
-        Me.Label28.TabIndex = 67
+        Me.Label28.TabIndex = 55
         Me.Label28.Text = "Catalogo web:"
         '
         'TextBox15
         '
-        Me.TextBox15.Location = New System.Drawing.Point(400, 120)
+        Me.TextBox15.Location = New System.Drawing.Point(398, 113)
         Me.TextBox15.Name = "TextBox15"
-        Me.TextBox15.Size = New System.Drawing.Size(140, 21)
-        Me.TextBox15.TabIndex = 68
+        Me.TextBox15.Size = New System.Drawing.Size(145, 21)
+        Me.TextBox15.TabIndex = 56
         '
         'Label30
         '
         Me.Label30.AutoSize = True
-        Me.Label30.Location = New System.Drawing.Point(15, 147)
+        Me.Label30.Location = New System.Drawing.Point(10, 139)
         Me.Label30.Name = "Label30"
-        Me.Label30.TabIndex = 69
+        Me.Label30.TabIndex = 57
         Me.Label30.Text = "Descarga web:"
         '
         'TextBox16
         '
-        Me.TextBox16.Location = New System.Drawing.Point(130, 144)
+        Me.TextBox16.Location = New System.Drawing.Point(125, 136)
         Me.TextBox16.Name = "TextBox16"
-        Me.TextBox16.Size = New System.Drawing.Size(140, 21)
-        Me.TextBox16.TabIndex = 70
+        Me.TextBox16.Size = New System.Drawing.Size(145, 21)
+        Me.TextBox16.TabIndex = 58
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
+        Me.PictureBox1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PictureBox1.Location = New System.Drawing.Point(578, 8)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(228, 128)
+        Me.PictureBox1.TabIndex = 59
+        Me.PictureBox1.TabStop = False
+        '
+        'Button8
+        '
+        Me.Button8.Location = New System.Drawing.Point(578, 140)
+        Me.Button8.Name = "Button8"
+        Me.Button8.Size = New System.Drawing.Size(160, 26)
+        Me.Button8.TabIndex = 60
+        Me.Button8.Text = "Seleccionar imagen..."
+        Me.Button8.UseVisualStyleBackColor = True
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Controls.Add(Me.Label19)
+        Me.GroupBox2.Controls.Add(Me.TextBox18)
+        Me.GroupBox2.Controls.Add(Me.Button9)
+        Me.GroupBox2.Controls.Add(Me.TextBox19)
+        Me.GroupBox2.Controls.Add(Me.TextBox20)
+        Me.GroupBox2.Controls.Add(Me.Label20)
+        Me.GroupBox2.Controls.Add(Me.TextBox21)
+        Me.GroupBox2.Controls.Add(Me.Button10)
+        Me.GroupBox2.Controls.Add(Me.ListView1)
+        Me.GroupBox2.BackColor = System.Drawing.Color.Transparent
+        Me.GroupBox2.Location = New System.Drawing.Point(578, 170)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(230, 244)
+        Me.GroupBox2.TabIndex = 61
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = "Articulo compuesto (kit)"
+        '
+        'Label19
+        '
+        Me.Label19.AutoSize = True
+        Me.Label19.Location = New System.Drawing.Point(8, 24)
+        Me.Label19.Name = "Label19"
+        Me.Label19.TabIndex = 62
+        Me.Label19.Text = "Codigo:"
+        '
+        'TextBox18
+        '
+        Me.TextBox18.Location = New System.Drawing.Point(70, 20)
+        Me.TextBox18.Name = "TextBox18"
+        Me.TextBox18.Size = New System.Drawing.Size(90, 21)
+        Me.TextBox18.TabIndex = 63
+        '
+        'Button9
+        '
+        Me.Button9.Location = New System.Drawing.Point(164, 18)
+        Me.Button9.Name = "Button9"
+        Me.Button9.Size = New System.Drawing.Size(60, 25)
+        Me.Button9.TabIndex = 64
+        Me.Button9.Text = "Buscar"
+        Me.Button9.UseVisualStyleBackColor = True
+        '
+        'TextBox19
+        '
+        Me.TextBox19.Location = New System.Drawing.Point(8, 48)
+        Me.TextBox19.Name = "TextBox19"
+        Me.TextBox19.ReadOnly = True
+        Me.TextBox19.Size = New System.Drawing.Size(70, 21)
+        Me.TextBox19.TabIndex = 65
+        '
+        'TextBox20
+        '
+        Me.TextBox20.Location = New System.Drawing.Point(82, 48)
+        Me.TextBox20.Name = "TextBox20"
+        Me.TextBox20.ReadOnly = True
+        Me.TextBox20.Size = New System.Drawing.Size(142, 21)
+        Me.TextBox20.TabIndex = 66
+        '
+        'Label20
+        '
+        Me.Label20.AutoSize = True
+        Me.Label20.Location = New System.Drawing.Point(8, 78)
+        Me.Label20.Name = "Label20"
+        Me.Label20.TabIndex = 67
+        Me.Label20.Text = "Cantidad:"
+        '
+        'TextBox21
+        '
+        Me.TextBox21.Location = New System.Drawing.Point(70, 74)
+        Me.TextBox21.Name = "TextBox21"
+        Me.TextBox21.Size = New System.Drawing.Size(90, 21)
+        Me.TextBox21.TabIndex = 68
+        '
+        'Button10
+        '
+        Me.Button10.Location = New System.Drawing.Point(164, 72)
+        Me.Button10.Name = "Button10"
+        Me.Button10.Size = New System.Drawing.Size(60, 25)
+        Me.Button10.TabIndex = 69
+        Me.Button10.Text = "Agregar"
+        Me.Button10.UseVisualStyleBackColor = True
+        '
+        'ListView1
+        '
+        Me.ListView1.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ListView1.FullRowSelect = True
+        Me.ListView1.HideSelection = False
+        Me.ListView1.Location = New System.Drawing.Point(8, 102)
+        Me.ListView1.MultiSelect = False
+        Me.ListView1.Name = "ListView1"
+        Me.ListView1.Size = New System.Drawing.Size(216, 134)
+        Me.ListView1.TabIndex = 70
+        Me.ListView1.UseCompatibleStateImageBehavior = False
+        Me.ListView1.View = System.Windows.Forms.View.Details
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(640, 595)
+        Me.Button1.Location = New System.Drawing.Point(578, 420)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(120, 40)
+        Me.Button1.Size = New System.Drawing.Size(112, 38)
         Me.Button1.TabIndex = 71
         Me.Button1.Text = "Guardar cambios"
         Me.Button1.UseVisualStyleBackColor = True
@@ -755,18 +755,18 @@ Partial Class articulosalta
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(640, 595)
+        Me.Button2.Location = New System.Drawing.Point(578, 420)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(120, 40)
+        Me.Button2.Size = New System.Drawing.Size(112, 38)
         Me.Button2.TabIndex = 72
         Me.Button2.Text = "Guardar"
         Me.Button2.UseVisualStyleBackColor = True
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(768, 595)
+        Me.Button3.Location = New System.Drawing.Point(696, 420)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(120, 40)
+        Me.Button3.Size = New System.Drawing.Size(112, 38)
         Me.Button3.TabIndex = 73
         Me.Button3.Text = "Salir"
         Me.Button3.UseVisualStyleBackColor = True
@@ -775,7 +775,7 @@ Partial Class articulosalta
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(900, 680)
+        Me.ClientSize = New System.Drawing.Size(815, 468)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.ComboBox1)
@@ -785,10 +785,10 @@ Partial Class articulosalta
         Me.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.Label18)
         Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.Button8)
         Me.Controls.Add(Me.GroupBox2)
-        Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button3)
@@ -799,11 +799,11 @@ Partial Class articulosalta
         Me.Text = "Alta de Articulos"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
+        Me.GroupBox3.ResumeLayout(False)
+        Me.GroupBox3.PerformLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
-        Me.GroupBox3.ResumeLayout(False)
-        Me.GroupBox3.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -846,18 +846,6 @@ Partial Class articulosalta
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
-    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents Button8 As System.Windows.Forms.Button
-    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents Label19 As System.Windows.Forms.Label
-    Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
-    Friend WithEvents Button9 As System.Windows.Forms.Button
-    Friend WithEvents TextBox19 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox20 As System.Windows.Forms.TextBox
-    Friend WithEvents Label20 As System.Windows.Forms.Label
-    Friend WithEvents TextBox21 As System.Windows.Forms.TextBox
-    Friend WithEvents Button10 As System.Windows.Forms.Button
-    Friend WithEvents ListView1 As System.Windows.Forms.ListView
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
@@ -879,6 +867,18 @@ Partial Class articulosalta
     Friend WithEvents TextBox15 As System.Windows.Forms.TextBox
     Friend WithEvents Label30 As System.Windows.Forms.Label
     Friend WithEvents TextBox16 As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents TextBox19 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox20 As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents TextBox21 As System.Windows.Forms.TextBox
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents ListView1 As System.Windows.Forms.ListView
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Button3 As System.Windows.Forms.Button

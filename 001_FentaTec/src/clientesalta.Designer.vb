@@ -84,67 +84,67 @@ Partial Class clientesalta
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(165, 20)
+        Me.TextBox1.Location = New System.Drawing.Point(140, 20)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(230, 21)
+        Me.TextBox1.Size = New System.Drawing.Size(220, 21)
         Me.TextBox1.TabIndex = 1
         '
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(15, 53)
+        Me.Label2.Location = New System.Drawing.Point(15, 50)
         Me.Label2.Name = "Label2"
         Me.Label2.TabIndex = 2
         Me.Label2.Text = "Nombre comercial:"
         '
         'TextBox11
         '
-        Me.TextBox11.Location = New System.Drawing.Point(165, 50)
+        Me.TextBox11.Location = New System.Drawing.Point(140, 47)
         Me.TextBox11.Name = "TextBox11"
-        Me.TextBox11.Size = New System.Drawing.Size(230, 21)
+        Me.TextBox11.Size = New System.Drawing.Size(220, 21)
         Me.TextBox11.TabIndex = 3
         '
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(15, 83)
+        Me.Label3.Location = New System.Drawing.Point(15, 77)
         Me.Label3.Name = "Label3"
         Me.Label3.TabIndex = 4
         Me.Label3.Text = "RFC:"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(165, 80)
+        Me.TextBox2.Location = New System.Drawing.Point(140, 74)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(230, 21)
+        Me.TextBox2.Size = New System.Drawing.Size(220, 21)
         Me.TextBox2.TabIndex = 5
         '
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(15, 113)
+        Me.Label4.Location = New System.Drawing.Point(15, 104)
         Me.Label4.Name = "Label4"
         Me.Label4.TabIndex = 6
         Me.Label4.Text = "Calle:"
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(165, 110)
+        Me.TextBox3.Location = New System.Drawing.Point(140, 101)
         Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(230, 21)
+        Me.TextBox3.Size = New System.Drawing.Size(220, 21)
         Me.TextBox3.TabIndex = 7
         '
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(15, 143)
+        Me.Label5.Location = New System.Drawing.Point(15, 131)
         Me.Label5.Name = "Label5"
         Me.Label5.TabIndex = 8
         Me.Label5.Text = "No. exterior:"
         '
         'TextBox12
         '
-        Me.TextBox12.Location = New System.Drawing.Point(165, 140)
+        Me.TextBox12.Location = New System.Drawing.Point(140, 128)
         Me.TextBox12.Name = "TextBox12"
         Me.TextBox12.Size = New System.Drawing.Size(100, 21)
         Me.TextBox12.TabIndex = 9
@@ -152,14 +152,14 @@ Partial Class clientesalta
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(15, 173)
+        Me.Label6.Location = New System.Drawing.Point(15, 158)
         Me.Label6.Name = "Label6"
         Me.Label6.TabIndex = 10
         Me.Label6.Text = "No. interior:"
         '
         'TextBox13
         '
-        Me.TextBox13.Location = New System.Drawing.Point(165, 170)
+        Me.TextBox13.Location = New System.Drawing.Point(140, 155)
         Me.TextBox13.Name = "TextBox13"
         Me.TextBox13.Size = New System.Drawing.Size(100, 21)
         Me.TextBox13.TabIndex = 11
@@ -167,29 +167,29 @@ Partial Class clientesalta
         'Label7
         '
         Me.Label7.AutoSize = True
-        Me.Label7.Location = New System.Drawing.Point(15, 203)
+        Me.Label7.Location = New System.Drawing.Point(15, 185)
         Me.Label7.Name = "Label7"
         Me.Label7.TabIndex = 12
         Me.Label7.Text = "Colonia:"
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(165, 200)
+        Me.TextBox4.Location = New System.Drawing.Point(140, 182)
         Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(230, 21)
+        Me.TextBox4.Size = New System.Drawing.Size(220, 21)
         Me.TextBox4.TabIndex = 13
         '
         'Label8
         '
         Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(15, 233)
+        Me.Label8.Location = New System.Drawing.Point(15, 212)
         Me.Label8.Name = "Label8"
         Me.Label8.TabIndex = 14
         Me.Label8.Text = "Codigo postal:"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(165, 230)
+        Me.TextBox5.Location = New System.Drawing.Point(140, 209)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(100, 21)
         Me.TextBox5.TabIndex = 15
@@ -197,7 +197,7 @@ Partial Class clientesalta
         'Label9
         '
         Me.Label9.AutoSize = True
-        Me.Label9.Location = New System.Drawing.Point(15, 263)
+        Me.Label9.Location = New System.Drawing.Point(15, 239)
         Me.Label9.Name = "Label9"
         Me.Label9.TabIndex = 16
         Me.Label9.Text = "Ciudad:"
@@ -205,14 +205,14 @@ Partial Class clientesalta
         'ComboBox1
         '
         Me.ComboBox1.FormattingEnabled = True
-        Me.ComboBox1.Location = New System.Drawing.Point(165, 260)
+        Me.ComboBox1.Location = New System.Drawing.Point(140, 236)
         Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(230, 21)
+        Me.ComboBox1.Size = New System.Drawing.Size(220, 21)
         Me.ComboBox1.TabIndex = 17
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(400, 258)
+        Me.Button4.Location = New System.Drawing.Point(365, 234)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(30, 25)
         Me.Button4.TabIndex = 18
@@ -222,7 +222,7 @@ Partial Class clientesalta
         'Label10
         '
         Me.Label10.AutoSize = True
-        Me.Label10.Location = New System.Drawing.Point(15, 293)
+        Me.Label10.Location = New System.Drawing.Point(15, 266)
         Me.Label10.Name = "Label10"
         Me.Label10.TabIndex = 19
         Me.Label10.Text = "Estado:"
@@ -230,14 +230,14 @@ Partial Class clientesalta
         'ComboBox2
         '
         Me.ComboBox2.FormattingEnabled = True
-        Me.ComboBox2.Location = New System.Drawing.Point(165, 290)
+        Me.ComboBox2.Location = New System.Drawing.Point(140, 263)
         Me.ComboBox2.Name = "ComboBox2"
-        Me.ComboBox2.Size = New System.Drawing.Size(230, 21)
+        Me.ComboBox2.Size = New System.Drawing.Size(220, 21)
         Me.ComboBox2.TabIndex = 20
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(400, 288)
+        Me.Button5.Location = New System.Drawing.Point(365, 261)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(30, 25)
         Me.Button5.TabIndex = 21
@@ -247,7 +247,7 @@ Partial Class clientesalta
         'Label11
         '
         Me.Label11.AutoSize = True
-        Me.Label11.Location = New System.Drawing.Point(15, 323)
+        Me.Label11.Location = New System.Drawing.Point(15, 293)
         Me.Label11.Name = "Label11"
         Me.Label11.TabIndex = 22
         Me.Label11.Text = "Pais:"
@@ -255,14 +255,14 @@ Partial Class clientesalta
         'ComboBox3
         '
         Me.ComboBox3.FormattingEnabled = True
-        Me.ComboBox3.Location = New System.Drawing.Point(165, 320)
+        Me.ComboBox3.Location = New System.Drawing.Point(140, 290)
         Me.ComboBox3.Name = "ComboBox3"
-        Me.ComboBox3.Size = New System.Drawing.Size(230, 21)
+        Me.ComboBox3.Size = New System.Drawing.Size(220, 21)
         Me.ComboBox3.TabIndex = 23
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(400, 318)
+        Me.Button6.Location = New System.Drawing.Point(365, 288)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(30, 25)
         Me.Button6.TabIndex = 24
@@ -272,29 +272,29 @@ Partial Class clientesalta
         'Label12
         '
         Me.Label12.AutoSize = True
-        Me.Label12.Location = New System.Drawing.Point(15, 353)
+        Me.Label12.Location = New System.Drawing.Point(15, 320)
         Me.Label12.Name = "Label12"
         Me.Label12.TabIndex = 25
         Me.Label12.Text = "Referencia:"
         '
         'TextBox14
         '
-        Me.TextBox14.Location = New System.Drawing.Point(165, 350)
+        Me.TextBox14.Location = New System.Drawing.Point(140, 317)
         Me.TextBox14.Name = "TextBox14"
-        Me.TextBox14.Size = New System.Drawing.Size(230, 21)
+        Me.TextBox14.Size = New System.Drawing.Size(220, 21)
         Me.TextBox14.TabIndex = 26
         '
         'Label13
         '
         Me.Label13.AutoSize = True
-        Me.Label13.Location = New System.Drawing.Point(450, 23)
+        Me.Label13.Location = New System.Drawing.Point(410, 23)
         Me.Label13.Name = "Label13"
         Me.Label13.TabIndex = 27
         Me.Label13.Text = "Contacto:"
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(600, 20)
+        Me.TextBox6.Location = New System.Drawing.Point(535, 20)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(220, 21)
         Me.TextBox6.TabIndex = 28
@@ -302,14 +302,14 @@ Partial Class clientesalta
         'Label14
         '
         Me.Label14.AutoSize = True
-        Me.Label14.Location = New System.Drawing.Point(450, 53)
+        Me.Label14.Location = New System.Drawing.Point(410, 50)
         Me.Label14.Name = "Label14"
         Me.Label14.TabIndex = 29
         Me.Label14.Text = "Telefono:"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(600, 50)
+        Me.TextBox7.Location = New System.Drawing.Point(535, 47)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(220, 21)
         Me.TextBox7.TabIndex = 30
@@ -317,14 +317,14 @@ Partial Class clientesalta
         'Label15
         '
         Me.Label15.AutoSize = True
-        Me.Label15.Location = New System.Drawing.Point(450, 83)
+        Me.Label15.Location = New System.Drawing.Point(410, 77)
         Me.Label15.Name = "Label15"
         Me.Label15.TabIndex = 31
         Me.Label15.Text = "E-mail:"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(600, 80)
+        Me.TextBox8.Location = New System.Drawing.Point(535, 74)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(220, 21)
         Me.TextBox8.TabIndex = 32
@@ -332,14 +332,14 @@ Partial Class clientesalta
         'Label16
         '
         Me.Label16.AutoSize = True
-        Me.Label16.Location = New System.Drawing.Point(450, 113)
+        Me.Label16.Location = New System.Drawing.Point(410, 104)
         Me.Label16.Name = "Label16"
         Me.Label16.TabIndex = 33
         Me.Label16.Text = "Fax:"
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(600, 110)
+        Me.TextBox9.Location = New System.Drawing.Point(535, 101)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(220, 21)
         Me.TextBox9.TabIndex = 34
@@ -347,7 +347,7 @@ Partial Class clientesalta
         'Label17
         '
         Me.Label17.AutoSize = True
-        Me.Label17.Location = New System.Drawing.Point(450, 143)
+        Me.Label17.Location = New System.Drawing.Point(410, 131)
         Me.Label17.Name = "Label17"
         Me.Label17.TabIndex = 35
         Me.Label17.Text = "Descuento %:"
@@ -356,7 +356,7 @@ Partial Class clientesalta
         '
         Me.ComboBox4.FormattingEnabled = True
         Me.ComboBox4.Items.AddRange(New Object() {"0", "5", "10", "15", "20"})
-        Me.ComboBox4.Location = New System.Drawing.Point(600, 140)
+        Me.ComboBox4.Location = New System.Drawing.Point(535, 128)
         Me.ComboBox4.Name = "ComboBox4"
         Me.ComboBox4.Size = New System.Drawing.Size(100, 21)
         Me.ComboBox4.TabIndex = 36
@@ -364,14 +364,14 @@ Partial Class clientesalta
         'Label18
         '
         Me.Label18.AutoSize = True
-        Me.Label18.Location = New System.Drawing.Point(450, 173)
+        Me.Label18.Location = New System.Drawing.Point(410, 158)
         Me.Label18.Name = "Label18"
         Me.Label18.TabIndex = 37
         Me.Label18.Text = "Limite de credito:"
         '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(600, 170)
+        Me.TextBox10.Location = New System.Drawing.Point(535, 155)
         Me.TextBox10.Name = "TextBox10"
         Me.TextBox10.Size = New System.Drawing.Size(100, 21)
         Me.TextBox10.TabIndex = 38
@@ -379,7 +379,7 @@ Partial Class clientesalta
         'Label19
         '
         Me.Label19.AutoSize = True
-        Me.Label19.Location = New System.Drawing.Point(450, 203)
+        Me.Label19.Location = New System.Drawing.Point(410, 185)
         Me.Label19.Name = "Label19"
         Me.Label19.TabIndex = 39
         Me.Label19.Text = "Terminos (dias):"
@@ -388,7 +388,7 @@ Partial Class clientesalta
         '
         Me.ComboBox5.FormattingEnabled = True
         Me.ComboBox5.Items.AddRange(New Object() {"0", "15", "30", "45", "60"})
-        Me.ComboBox5.Location = New System.Drawing.Point(600, 200)
+        Me.ComboBox5.Location = New System.Drawing.Point(535, 182)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(100, 21)
         Me.ComboBox5.TabIndex = 40
@@ -396,14 +396,14 @@ Partial Class clientesalta
         'Label20
         '
         Me.Label20.AutoSize = True
-        Me.Label20.Location = New System.Drawing.Point(450, 233)
+        Me.Label20.Location = New System.Drawing.Point(410, 212)
         Me.Label20.Name = "Label20"
         Me.Label20.TabIndex = 41
         Me.Label20.Text = "No. de cuenta:"
         '
         'TextBox15
         '
-        Me.TextBox15.Location = New System.Drawing.Point(600, 230)
+        Me.TextBox15.Location = New System.Drawing.Point(535, 209)
         Me.TextBox15.Name = "TextBox15"
         Me.TextBox15.Size = New System.Drawing.Size(220, 21)
         Me.TextBox15.TabIndex = 42
@@ -411,7 +411,7 @@ Partial Class clientesalta
         'CheckBox1
         '
         Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Location = New System.Drawing.Point(600, 262)
+        Me.CheckBox1.Location = New System.Drawing.Point(535, 238)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Checked = True
         Me.CheckBox1.CheckState = System.Windows.Forms.CheckState.Checked
@@ -421,7 +421,7 @@ Partial Class clientesalta
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(605, 415)
+        Me.Button1.Location = New System.Drawing.Point(545, 350)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(120, 40)
         Me.Button1.TabIndex = 44
@@ -431,7 +431,7 @@ Partial Class clientesalta
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(605, 415)
+        Me.Button2.Location = New System.Drawing.Point(545, 350)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(120, 40)
         Me.Button2.TabIndex = 45
@@ -440,7 +440,7 @@ Partial Class clientesalta
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(730, 415)
+        Me.Button3.Location = New System.Drawing.Point(670, 350)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(120, 40)
         Me.Button3.TabIndex = 46
@@ -450,7 +450,7 @@ Partial Class clientesalta
         'LabelID
         '
         Me.LabelID.AutoSize = True
-        Me.LabelID.Location = New System.Drawing.Point(20, 430)
+        Me.LabelID.Location = New System.Drawing.Point(20, 370)
         Me.LabelID.Name = "LabelID"
         Me.LabelID.TabIndex = 47
         Me.LabelID.Text = ""
@@ -459,7 +459,7 @@ Partial Class clientesalta
         'Label28
         '
         Me.Label28.AutoSize = True
-        Me.Label28.Location = New System.Drawing.Point(60, 430)
+        Me.Label28.Location = New System.Drawing.Point(60, 370)
         Me.Label28.Name = "Label28"
         Me.Label28.TabIndex = 48
         Me.Label28.Text = ""
@@ -468,7 +468,7 @@ Partial Class clientesalta
         'Label29
         '
         Me.Label29.AutoSize = True
-        Me.Label29.Location = New System.Drawing.Point(100, 430)
+        Me.Label29.Location = New System.Drawing.Point(100, 370)
         Me.Label29.Name = "Label29"
         Me.Label29.TabIndex = 49
         Me.Label29.Text = ""
@@ -478,7 +478,7 @@ Partial Class clientesalta
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(860, 500)
+        Me.ClientSize = New System.Drawing.Size(800, 405)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.TextBox1)

@@ -72,67 +72,67 @@ Partial Class proveedoresalta
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(165, 20)
+        Me.TextBox1.Location = New System.Drawing.Point(140, 20)
         Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(230, 21)
+        Me.TextBox1.Size = New System.Drawing.Size(220, 21)
         Me.TextBox1.TabIndex = 1
         '
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(15, 53)
+        Me.Label2.Location = New System.Drawing.Point(15, 50)
         Me.Label2.Name = "Label2"
         Me.Label2.TabIndex = 2
         Me.Label2.Text = "RFC:"
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(165, 50)
+        Me.TextBox2.Location = New System.Drawing.Point(140, 47)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Size = New System.Drawing.Size(230, 21)
+        Me.TextBox2.Size = New System.Drawing.Size(220, 21)
         Me.TextBox2.TabIndex = 3
         '
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(15, 83)
+        Me.Label3.Location = New System.Drawing.Point(15, 77)
         Me.Label3.Name = "Label3"
         Me.Label3.TabIndex = 4
         Me.Label3.Text = "Direccion:"
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(165, 80)
+        Me.TextBox3.Location = New System.Drawing.Point(140, 74)
         Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(230, 21)
+        Me.TextBox3.Size = New System.Drawing.Size(220, 21)
         Me.TextBox3.TabIndex = 5
         '
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(15, 113)
+        Me.Label4.Location = New System.Drawing.Point(15, 104)
         Me.Label4.Name = "Label4"
         Me.Label4.TabIndex = 6
         Me.Label4.Text = "Colonia:"
         '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(165, 110)
+        Me.TextBox10.Location = New System.Drawing.Point(140, 101)
         Me.TextBox10.Name = "TextBox10"
-        Me.TextBox10.Size = New System.Drawing.Size(230, 21)
+        Me.TextBox10.Size = New System.Drawing.Size(220, 21)
         Me.TextBox10.TabIndex = 7
         '
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(15, 143)
+        Me.Label5.Location = New System.Drawing.Point(15, 131)
         Me.Label5.Name = "Label5"
         Me.Label5.TabIndex = 8
         Me.Label5.Text = "Codigo postal:"
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(165, 140)
+        Me.TextBox4.Location = New System.Drawing.Point(140, 128)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(100, 21)
         Me.TextBox4.TabIndex = 9
@@ -140,7 +140,7 @@ Partial Class proveedoresalta
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(15, 173)
+        Me.Label6.Location = New System.Drawing.Point(15, 158)
         Me.Label6.Name = "Label6"
         Me.Label6.TabIndex = 10
         Me.Label6.Text = "Ciudad:"
@@ -148,14 +148,14 @@ Partial Class proveedoresalta
         'ComboBox1
         '
         Me.ComboBox1.FormattingEnabled = True
-        Me.ComboBox1.Location = New System.Drawing.Point(165, 170)
+        Me.ComboBox1.Location = New System.Drawing.Point(140, 155)
         Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(230, 21)
+        Me.ComboBox1.Size = New System.Drawing.Size(220, 21)
         Me.ComboBox1.TabIndex = 11
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(400, 168)
+        Me.Button4.Location = New System.Drawing.Point(365, 153)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(30, 25)
         Me.Button4.TabIndex = 12
@@ -165,7 +165,7 @@ Partial Class proveedoresalta
         'Label7
         '
         Me.Label7.AutoSize = True
-        Me.Label7.Location = New System.Drawing.Point(15, 203)
+        Me.Label7.Location = New System.Drawing.Point(15, 185)
         Me.Label7.Name = "Label7"
         Me.Label7.TabIndex = 13
         Me.Label7.Text = "Estado:"
@@ -173,14 +173,14 @@ Partial Class proveedoresalta
         'ComboBox2
         '
         Me.ComboBox2.FormattingEnabled = True
-        Me.ComboBox2.Location = New System.Drawing.Point(165, 200)
+        Me.ComboBox2.Location = New System.Drawing.Point(140, 182)
         Me.ComboBox2.Name = "ComboBox2"
-        Me.ComboBox2.Size = New System.Drawing.Size(230, 21)
+        Me.ComboBox2.Size = New System.Drawing.Size(220, 21)
         Me.ComboBox2.TabIndex = 14
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(400, 198)
+        Me.Button5.Location = New System.Drawing.Point(365, 180)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(30, 25)
         Me.Button5.TabIndex = 15
@@ -190,7 +190,7 @@ Partial Class proveedoresalta
         'Label8
         '
         Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(15, 233)
+        Me.Label8.Location = New System.Drawing.Point(15, 212)
         Me.Label8.Name = "Label8"
         Me.Label8.TabIndex = 16
         Me.Label8.Text = "Pais:"
@@ -198,14 +198,14 @@ Partial Class proveedoresalta
         'ComboBox3
         '
         Me.ComboBox3.FormattingEnabled = True
-        Me.ComboBox3.Location = New System.Drawing.Point(165, 230)
+        Me.ComboBox3.Location = New System.Drawing.Point(140, 209)
         Me.ComboBox3.Name = "ComboBox3"
-        Me.ComboBox3.Size = New System.Drawing.Size(230, 21)
+        Me.ComboBox3.Size = New System.Drawing.Size(220, 21)
         Me.ComboBox3.TabIndex = 17
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(400, 228)
+        Me.Button6.Location = New System.Drawing.Point(365, 207)
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(30, 25)
         Me.Button6.TabIndex = 18
@@ -215,14 +215,14 @@ Partial Class proveedoresalta
         'Label9
         '
         Me.Label9.AutoSize = True
-        Me.Label9.Location = New System.Drawing.Point(450, 23)
+        Me.Label9.Location = New System.Drawing.Point(410, 23)
         Me.Label9.Name = "Label9"
         Me.Label9.TabIndex = 19
         Me.Label9.Text = "Contacto:"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(600, 20)
+        Me.TextBox5.Location = New System.Drawing.Point(535, 20)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(220, 21)
         Me.TextBox5.TabIndex = 20
@@ -230,14 +230,14 @@ Partial Class proveedoresalta
         'Label10
         '
         Me.Label10.AutoSize = True
-        Me.Label10.Location = New System.Drawing.Point(450, 53)
+        Me.Label10.Location = New System.Drawing.Point(410, 50)
         Me.Label10.Name = "Label10"
         Me.Label10.TabIndex = 21
         Me.Label10.Text = "Telefono:"
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(600, 50)
+        Me.TextBox6.Location = New System.Drawing.Point(535, 47)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(220, 21)
         Me.TextBox6.TabIndex = 22
@@ -245,14 +245,14 @@ Partial Class proveedoresalta
         'Label11
         '
         Me.Label11.AutoSize = True
-        Me.Label11.Location = New System.Drawing.Point(450, 83)
+        Me.Label11.Location = New System.Drawing.Point(410, 77)
         Me.Label11.Name = "Label11"
         Me.Label11.TabIndex = 23
         Me.Label11.Text = "E-mail:"
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(600, 80)
+        Me.TextBox7.Location = New System.Drawing.Point(535, 74)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(220, 21)
         Me.TextBox7.TabIndex = 24
@@ -260,14 +260,14 @@ Partial Class proveedoresalta
         'Label12
         '
         Me.Label12.AutoSize = True
-        Me.Label12.Location = New System.Drawing.Point(450, 113)
+        Me.Label12.Location = New System.Drawing.Point(410, 104)
         Me.Label12.Name = "Label12"
         Me.Label12.TabIndex = 25
         Me.Label12.Text = "Fax:"
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(600, 110)
+        Me.TextBox8.Location = New System.Drawing.Point(535, 101)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(220, 21)
         Me.TextBox8.TabIndex = 26
@@ -275,14 +275,14 @@ Partial Class proveedoresalta
         'Label13
         '
         Me.Label13.AutoSize = True
-        Me.Label13.Location = New System.Drawing.Point(450, 143)
+        Me.Label13.Location = New System.Drawing.Point(410, 131)
         Me.Label13.Name = "Label13"
         Me.Label13.TabIndex = 27
         Me.Label13.Text = "Credito:"
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(600, 140)
+        Me.TextBox9.Location = New System.Drawing.Point(535, 128)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Size = New System.Drawing.Size(100, 21)
         Me.TextBox9.TabIndex = 28
@@ -290,7 +290,7 @@ Partial Class proveedoresalta
         'Label14
         '
         Me.Label14.AutoSize = True
-        Me.Label14.Location = New System.Drawing.Point(450, 173)
+        Me.Label14.Location = New System.Drawing.Point(410, 158)
         Me.Label14.Name = "Label14"
         Me.Label14.TabIndex = 29
         Me.Label14.Text = "Terminos (dias):"
@@ -299,7 +299,7 @@ Partial Class proveedoresalta
         '
         Me.ComboBox5.FormattingEnabled = True
         Me.ComboBox5.Items.AddRange(New Object() {"0", "15", "30", "45", "60"})
-        Me.ComboBox5.Location = New System.Drawing.Point(600, 170)
+        Me.ComboBox5.Location = New System.Drawing.Point(535, 155)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Size = New System.Drawing.Size(100, 21)
         Me.ComboBox5.TabIndex = 30
@@ -307,7 +307,7 @@ Partial Class proveedoresalta
         'CheckBox1
         '
         Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Location = New System.Drawing.Point(600, 202)
+        Me.CheckBox1.Location = New System.Drawing.Point(535, 184)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Checked = True
         Me.CheckBox1.CheckState = System.Windows.Forms.CheckState.Checked
@@ -317,7 +317,7 @@ Partial Class proveedoresalta
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(605, 345)
+        Me.Button1.Location = New System.Drawing.Point(545, 275)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(120, 40)
         Me.Button1.TabIndex = 32
@@ -327,7 +327,7 @@ Partial Class proveedoresalta
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(605, 345)
+        Me.Button2.Location = New System.Drawing.Point(545, 275)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(120, 40)
         Me.Button2.TabIndex = 33
@@ -336,7 +336,7 @@ Partial Class proveedoresalta
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(730, 345)
+        Me.Button3.Location = New System.Drawing.Point(670, 275)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(120, 40)
         Me.Button3.TabIndex = 34
@@ -346,7 +346,7 @@ Partial Class proveedoresalta
         'LabelID
         '
         Me.LabelID.AutoSize = True
-        Me.LabelID.Location = New System.Drawing.Point(20, 360)
+        Me.LabelID.Location = New System.Drawing.Point(20, 300)
         Me.LabelID.Name = "LabelID"
         Me.LabelID.TabIndex = 35
         Me.LabelID.Text = ""
@@ -355,7 +355,7 @@ Partial Class proveedoresalta
         'Label27
         '
         Me.Label27.AutoSize = True
-        Me.Label27.Location = New System.Drawing.Point(60, 360)
+        Me.Label27.Location = New System.Drawing.Point(60, 300)
         Me.Label27.Name = "Label27"
         Me.Label27.TabIndex = 36
         Me.Label27.Text = ""
@@ -364,7 +364,7 @@ Partial Class proveedoresalta
         'label28
         '
         Me.label28.AutoSize = True
-        Me.label28.Location = New System.Drawing.Point(100, 360)
+        Me.label28.Location = New System.Drawing.Point(100, 300)
         Me.label28.Name = "label28"
         Me.label28.TabIndex = 37
         Me.label28.Text = ""
@@ -374,7 +374,7 @@ Partial Class proveedoresalta
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(860, 430)
+        Me.ClientSize = New System.Drawing.Size(800, 330)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.TextBox1)

@@ -124,7 +124,7 @@ Partial Class sucursalesalta
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(225, 195)
+        Me.Button1.Location = New System.Drawing.Point(225, 210)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(120, 40)
         Me.Button1.TabIndex = 11
@@ -134,7 +134,7 @@ Partial Class sucursalesalta
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(350, 195)
+        Me.Button3.Location = New System.Drawing.Point(350, 210)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(120, 40)
         Me.Button3.TabIndex = 12
@@ -145,7 +145,7 @@ Partial Class sucursalesalta
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(480, 280)
+        Me.ClientSize = New System.Drawing.Size(480, 265)
         Me.ControlBox = False
         Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.TextBox1)
