@@ -3,7 +3,7 @@
 # Last line: "N passed, N failed".
 set -u
 cd "$(dirname "$0")"
-export MONO_IOMAP=all LANG=es_MX.UTF-8
+export MONO_IOMAP=all LANG=es_MX.UTF-8 DOTNET_CLI_UI_LANGUAGE=en
 PROJECTS="
 stubs/XPExplorerBar/XPExplorerBar.vbproj
 stubs/Stimulsoft/Stimulsoft.vbproj
