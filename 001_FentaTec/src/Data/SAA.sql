@@ -269,7 +269,9 @@ CREATE VIEW c_apartadosAbonos AS SELECT a.AutoID, a.Caja, a.IDApartado, a.Fecha,
 CREATE VIEW c_productos AS SELECT p.codigo, p.descripcion, p.costo, p.Medida, p.impuesto, p.pre_venta, p.pre_ventaDOLLAR, p.suc1, p.suc2, p.suc3, p.suc4, p.suc5, p.suc6, p.suc7, p.suc8, p.suc9, p.suc10, c.nombre
   FROM t_productos p LEFT JOIN t_categorias c ON c.ID = p.categoria;
 -- ID is the article's category, which the export filters on.
-CREATE VIEW c_exportararti AS SELECT categoria AS ID, codigo, descripcion, Tipo, Medida, costo, pre_venta, pre_ventaDOLLAR, impuesto, comision, punto_reorden FROM t_productos;
+CREATE VIEW c_exportararti AS SELECT p.categoria AS ID, p.codigo, p.descripcion, p.Tipo, c.Nombre AS [t_categorias.Nombre], p.Medida, p.costo, p.pre_venta, p.pre_ventaDOLLAR, p.impuesto, p.comision,
+  v.Nombre AS [t_proveedores.Nombre], p.punto_reorden, p.suc1, p.suc2, p.suc3, p.suc4, p.suc5, p.suc6, p.suc7, p.suc8, p.suc9, p.suc10
+  FROM (t_productos p LEFT JOIN t_categorias c ON c.ID = p.categoria) LEFT JOIN t_proveedores v ON v.ID = p.proveedor;
 CREATE VIEW c_productoLINK AS SELECT l.CodigoMaster, l.CodigoLINK, l.CantidadLINK, p.descripcion FROM t_productosLINK l LEFT JOIN t_productos p ON p.codigo = l.CodigoLINK;
 CREATE VIEW c_toparticulo AS SELECT t.TOPCAJA, t.TOPCODIGO, t.TOPCONTEO, p.descripcion, p.Medida FROM t_toparticulo t LEFT JOIN t_productos p ON p.codigo = t.TOPCODIGO;
 CREATE VIEW c_Rep2_0 AS SELECT r.Codigo, p.descripcion, r.Vendidos, p.suc1, p.suc2, p.suc3, p.suc4, p.suc5, p.suc6, p.suc7, p.suc8, p.suc9, p.suc10 FROM t_Rep2_0 r LEFT JOIN t_productos p ON p.codigo = r.Codigo;
