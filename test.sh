@@ -9,6 +9,7 @@ stubs/XPExplorerBar/XPExplorerBar.vbproj
 stubs/Stimulsoft/Stimulsoft.vbproj
 stubs/Excel/Excel.vbproj
 stubs/PAC/PAC.csproj
+stubs/SqlServer/SqlServer.csproj
 003_TimbradoCFDIInvoiceWEB/src/TimbradoCFDIInvoiceWEB.vbproj
 stubs/QRCode/QRCode.csproj
 stubs/ReportViewer/ReportViewer.csproj
@@ -38,6 +39,14 @@ for i in $(seq 100); do
   kill -0 $pac 2>/dev/null || { echo "stubs/PAC did not start:"; cat "$pacdatos/pac.log"; break; }; sleep 0.2
 done
 export http_proxy=http://127.0.0.1:8090
+# The SQL Server stand-in (README, stubs/SqlServer) for 001's SQL Server mode tests, with a fresh data folder.
+sqldatos=$(mktemp -d)
+mono stubs/SqlServer/bin/Debug/net48/SqlServer.exe 14330 "$sqldatos" sa Secreto1 > "$sqldatos/sqlserver.log" 2>&1 &
+sqlserver=$!
+for i in $(seq 100); do
+  grep -q "SQL Server stand-in" "$sqldatos/sqlserver.log" && break
+  kill -0 $sqlserver 2>/dev/null || { echo "stubs/SqlServer did not start:"; cat "$sqldatos/sqlserver.log"; break; }; sleep 0.2
+done
 for t in $TESTS; do
   dll=$(dirname "$t")/bin/Debug/net48/$(basename "${t%.*}").dll
   echo "== test $dll"
@@ -53,6 +62,7 @@ for t in $TESTS; do
   passed=$((passed+tot-err-fl-sk)); failed=$((failed+err+fl))
 done
 kill $pac 2>/dev/null; wait $pac 2>/dev/null; rm -rf "$pacdatos"
+kill $sqlserver 2>/dev/null; wait $sqlserver 2>/dev/null; rm -rf "$sqldatos"
 failed=$((failed+buildfail))
 echo "$passed passed, $failed failed"
 [ "$failed" -eq 0 ]

@@ -1,0 +1,67 @@
+Imports System.Data.SqlClient
+
+''' <summary>
+''' SQL Server mode: t_path holds conexion '2' and the server fields as RED saves them, and the program's start
+''' (inired) connects through Mono's SqlClient to the SQL Server stand-in that test.sh starts (stubs/SqlServer,
+''' 127.0.0.1 port 14330, user sa). Each test gets a new catalog, which the stand-in makes from the main schema.
+''' </summary>
+Public Class SqlServerTests
+    Inherits PuntoVentaBase
+
+    Private Const Puerto As String = "14330"
+    Private ReadOnly Catalogo As String = "Prueba" & Guid.NewGuid().ToString("N")
+
+    Public Sub New()
+        Query("DB", "UPDATE t_path SET conexion = '2', ip = '127.0.0.1', port = @p0, base = @p1, use1 = 'sa', pass = 'Secreto1' WHERE ID = '1'", Puerto, Catalogo)
+        inired()
+        ' This terminal as maquinas registers it, and an article, in the new catalog.
+        Sql("INSERT INTO t_maquinas (NumMaquina, idticket, idremisiones, idnotacredito, ImpresoraPOS, ImpresoraEtiqueta, ImpresoraLaser, ImpresoraCrede, Nombre, Sucursal, CorteX, IDcamionetasEMB) VALUES (@serie, '0', '0', '0', '', '', '', '', @nombre, '1', '1', '0')",
+            "@serie", TerminalSerial, "@nombre", Terminal)
+        Sql("INSERT INTO t_productos (codigo, Descripcion, Tipo, categoria, pre_venta, impuesto, activo, suc1) VALUES ('1001', 'REFRESCO COLA', '2', '1', 15, 16, '1', 100)")
+    End Sub
+
+    ''' <summary>Runs sql on the test's catalog through SqlClient (name, value pairs as parameters).</summary>
+    Private Function Sql(text As String, ParamArray parameters() As Object) As DataTable
+        Dim table As New DataTable
+        Using cn As New SqlConnection(conectstring), cmd As New SqlCommand(text, cn)
+            For i As Integer = 0 To parameters.Length - 1 Step 2
+                cmd.Parameters.AddWithValue(CStr(parameters(i)), parameters(i + 1))
+            Next
+            cn.Open()
+            Using adapter As New SqlDataAdapter(cmd)
+                adapter.Fill(table)
+            End Using
+        End Using
+        Return table
+    End Function
+
+    <Fact>
+    Public Sub VentaEnEfectivo_SeGuardaEnElServidor()
+        Assert.Equal("2", TIPCON)
+        Assert.Equal(ConnectionState.Open, BDEXP.State)
+        AbreCaja()
+        Vende("1001", "1001")
+        Dim pago = Cobrar()
+        Importe(pago.TextBox1, "50")
+        pago.Button1.PerformClick()
+
+        Assert.Empty(Dialogs.Texts)
+        Dim venta As DataRow = Sql("SELECT * FROM t_ventasDetalle WHERE Caja = @caja AND ID = '1'", "@caja", Terminal).Rows.Cast(Of DataRow).Single()
+        Assert.Equal("EFECTIVO", venta("FormaPago"))
+        Assert.Equal(34.8D, venta("Neto"))
+        Assert.Equal(50D, venta("Efectivo"))
+        Dim linea As DataRow = Sql("SELECT * FROM t_ventasREG WHERE Caja = @caja AND ID = '1'", "@caja", Terminal).Rows.Cast(Of DataRow).Single()
+        Assert.Equal(2D, linea("cantidad"))
+        Assert.Equal(98D, Sql("SELECT suc1 FROM t_productos WHERE codigo = '1001'").Rows(0)(0))
+        Assert.Equal(0, Sql("SELECT * FROM t_ventasTEMP").Rows.Count)
+        ' The ticket number goes on, and nothing went into the Access file.
+        Assert.Equal("2", Forms.PuntoVenta.Label11.Text)
+        Assert.Equal(0, Query("SAA", "SELECT * FROM t_ventasDetalle").Rows.Count)
+        Espera(Function() Forms.PuntoVenta.Enabled)
+    End Sub
+
+    Public Overrides Sub Dispose()
+        BDEXP.Close()
+        MyBase.Dispose()
+    End Sub
+End Class
