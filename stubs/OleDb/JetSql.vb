@@ -2,7 +2,7 @@
 ' write, turned into SQLite's. Placeholders ("?", "(?)", "@name") become @p0, @p1 ... in text order;
 ' in CREATE/ALTER TABLE, COUNTER becomes an autoincrement key, MEMO is TEXT, and text columns compare
 ' without regard to case as Jet's do. Everything else (TEXT (n), CURRENCY, [names], views, SUM over no rows
-' giving Null) SQLite takes as it is.
+' giving Null) SQLite takes as it is; "/" divides as a real number, as in Jet.
 Imports System.Text.RegularExpressions
 
 Namespace Global.System.Data.OleDb
@@ -51,6 +51,8 @@ Namespace Global.System.Data.OleDb
                     placeholders += 1
                     i = j
                 Else
+                    ' Jet's "/" always divides as a real number; SQLite's divides two integers as integers.
+                    If c = "/"c Then sb.Append("* 1.0 ")
                     sb.Append(c)
                     i += 1
                 End If
