@@ -31,7 +31,6 @@ Partial Class articulos
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
         Me.Label12 = New System.Windows.Forms.Label()
         Me.ComboBox2 = New System.Windows.Forms.ComboBox()
-        Me.Button1 = New System.Windows.Forms.Button()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button3 = New System.Windows.Forms.Button()
@@ -39,6 +38,7 @@ Partial Class articulos
         Me.TextBox4 = New System.Windows.Forms.TextBox()
         Me.Label14 = New System.Windows.Forms.Label()
         Me.TextBox5 = New System.Windows.Forms.TextBox()
+        Me.Button1 = New System.Windows.Forms.Button()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.Label3 = New System.Windows.Forms.Label()
@@ -48,7 +48,7 @@ Partial Class articulos
         '
         'ListView1
         '
-        Me.ListView1.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.ListView1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ListView1.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ListView1.FullRowSelect = True
         Me.ListView1.HideSelection = False
@@ -69,7 +69,6 @@ Partial Class articulos
         Me.GroupBox1.Controls.Add(Me.ComboBox1)
         Me.GroupBox1.Controls.Add(Me.Label12)
         Me.GroupBox1.Controls.Add(Me.ComboBox2)
-        Me.GroupBox1.Controls.Add(Me.Button1)
         Me.GroupBox1.Controls.Add(Me.CheckBox1)
         Me.GroupBox1.Controls.Add(Me.Button2)
         Me.GroupBox1.Controls.Add(Me.Button3)
@@ -77,6 +76,7 @@ Partial Class articulos
         Me.GroupBox1.Controls.Add(Me.TextBox4)
         Me.GroupBox1.Controls.Add(Me.Label14)
         Me.GroupBox1.Controls.Add(Me.TextBox5)
+        Me.GroupBox1.Controls.Add(Me.Button1)
         Me.GroupBox1.Controls.Add(Me.TextBox1)
         Me.GroupBox1.Controls.Add(Me.TextBox2)
         Me.GroupBox1.Controls.Add(Me.Label3)
@@ -148,79 +148,79 @@ Partial Class articulos
         Me.ComboBox2.Size = New System.Drawing.Size(200, 21)
         Me.ComboBox2.TabIndex = 8
         '
-        'Button1
-        '
-        Me.Button1.Location = New System.Drawing.Point(840, 36)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(140, 36)
-        Me.Button1.TabIndex = 9
-        Me.Button1.Text = "Exportar a Excel"
-        Me.Button1.UseVisualStyleBackColor = True
-        '
         'CheckBox1
         '
         Me.CheckBox1.AutoSize = True
         Me.CheckBox1.Location = New System.Drawing.Point(12, 84)
         Me.CheckBox1.Name = "CheckBox1"
-        Me.CheckBox1.TabIndex = 10
+        Me.CheckBox1.TabIndex = 9
         Me.CheckBox1.Text = "Mostrar por secciones"
         Me.CheckBox1.UseVisualStyleBackColor = True
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(190, 80)
+        Me.Button2.Location = New System.Drawing.Point(180, 80)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(36, 26)
-        Me.Button2.TabIndex = 11
+        Me.Button2.TabIndex = 10
         Me.Button2.Text = "<"
         Me.Button2.UseVisualStyleBackColor = True
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(230, 80)
+        Me.Button3.Location = New System.Drawing.Point(220, 80)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(36, 26)
-        Me.Button3.TabIndex = 12
+        Me.Button3.TabIndex = 11
         Me.Button3.Text = ">"
         Me.Button3.UseVisualStyleBackColor = True
         '
         'Label13
         '
         Me.Label13.AutoSize = True
-        Me.Label13.Location = New System.Drawing.Point(400, 86)
+        Me.Label13.Location = New System.Drawing.Point(275, 86)
         Me.Label13.Name = "Label13"
-        Me.Label13.TabIndex = 13
+        Me.Label13.TabIndex = 12
         Me.Label13.Text = "Stock total:"
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(490, 82)
+        Me.TextBox4.Location = New System.Drawing.Point(360, 82)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.ReadOnly = True
-        Me.TextBox4.Size = New System.Drawing.Size(80, 21)
-        Me.TextBox4.TabIndex = 14
+        Me.TextBox4.Size = New System.Drawing.Size(70, 21)
+        Me.TextBox4.TabIndex = 13
         Me.TextBox4.Text = "-"
         '
         'Label14
         '
         Me.Label14.AutoSize = True
-        Me.Label14.Location = New System.Drawing.Point(615, 86)
+        Me.Label14.Location = New System.Drawing.Point(445, 86)
         Me.Label14.Name = "Label14"
-        Me.Label14.TabIndex = 15
+        Me.Label14.TabIndex = 14
         Me.Label14.Text = "Stock categoria:"
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(725, 82)
+        Me.TextBox5.Location = New System.Drawing.Point(555, 82)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.ReadOnly = True
-        Me.TextBox5.Size = New System.Drawing.Size(80, 21)
-        Me.TextBox5.TabIndex = 16
+        Me.TextBox5.Size = New System.Drawing.Size(70, 21)
+        Me.TextBox5.TabIndex = 15
         Me.TextBox5.Text = "-"
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(660, 76)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(150, 32)
+        Me.Button1.TabIndex = 16
+        Me.Button1.Text = "Exportar a Excel"
+        Me.Button1.UseVisualStyleBackColor = True
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(840, 84)
+        Me.TextBox1.Location = New System.Drawing.Point(700, 20)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(50, 21)
         Me.TextBox1.TabIndex = 17
@@ -228,7 +228,7 @@ Partial Class articulos
         '
         'TextBox2
         '
-        Me.TextBox2.Location = New System.Drawing.Point(900, 84)
+        Me.TextBox2.Location = New System.Drawing.Point(760, 20)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(50, 21)
         Me.TextBox2.TabIndex = 18
@@ -237,7 +237,7 @@ Partial Class articulos
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(840, 14)
+        Me.Label3.Location = New System.Drawing.Point(640, 14)
         Me.Label3.Name = "Label3"
         Me.Label3.TabIndex = 19
         Me.Label3.Text = ""
@@ -246,7 +246,7 @@ Partial Class articulos
         'Label6
         '
         Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(900, 14)
+        Me.Label6.Location = New System.Drawing.Point(670, 14)
         Me.Label6.Name = "Label6"
         Me.Label6.TabIndex = 20
         Me.Label6.Text = ""
@@ -280,7 +280,6 @@ Partial Class articulos
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Button3 As System.Windows.Forms.Button
@@ -288,6 +287,7 @@ Partial Class articulos
     Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label

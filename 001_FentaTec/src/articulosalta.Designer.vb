@@ -60,6 +60,18 @@ Partial Class articulosalta
         Me.Label13 = New System.Windows.Forms.Label()
         Me.TextBox7 = New System.Windows.Forms.TextBox()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
+        Me.Label19 = New System.Windows.Forms.Label()
+        Me.TextBox18 = New System.Windows.Forms.TextBox()
+        Me.Button9 = New System.Windows.Forms.Button()
+        Me.TextBox19 = New System.Windows.Forms.TextBox()
+        Me.TextBox20 = New System.Windows.Forms.TextBox()
+        Me.Label20 = New System.Windows.Forms.Label()
+        Me.TextBox21 = New System.Windows.Forms.TextBox()
+        Me.Button10 = New System.Windows.Forms.Button()
+        Me.ListView1 = New System.Windows.Forms.ListView()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.Button8 = New System.Windows.Forms.Button()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
         Me.CheckBox2 = New System.Windows.Forms.CheckBox()
         Me.CheckBox3 = New System.Windows.Forms.CheckBox()
@@ -81,25 +93,13 @@ Partial Class articulosalta
         Me.TextBox15 = New System.Windows.Forms.TextBox()
         Me.Label30 = New System.Windows.Forms.Label()
         Me.TextBox16 = New System.Windows.Forms.TextBox()
-        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
-        Me.Button8 = New System.Windows.Forms.Button()
-        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.Label19 = New System.Windows.Forms.Label()
-        Me.TextBox18 = New System.Windows.Forms.TextBox()
-        Me.Button9 = New System.Windows.Forms.Button()
-        Me.TextBox19 = New System.Windows.Forms.TextBox()
-        Me.TextBox20 = New System.Windows.Forms.TextBox()
-        Me.Label20 = New System.Windows.Forms.Label()
-        Me.TextBox21 = New System.Windows.Forms.TextBox()
-        Me.Button10 = New System.Windows.Forms.Button()
-        Me.ListView1 = New System.Windows.Forms.ListView()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button3 = New System.Windows.Forms.Button()
         Me.GroupBox1.SuspendLayout()
-        Me.GroupBox3.SuspendLayout()
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox2.SuspendLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox3.SuspendLayout()
         Me.SuspendLayout()
         '
         'Label1
@@ -445,6 +445,121 @@ Partial Class articulosalta
         Me.CheckBox1.Text = "Activo"
         Me.CheckBox1.UseVisualStyleBackColor = True
         '
+        'GroupBox2
+        '
+        Me.GroupBox2.Controls.Add(Me.Label19)
+        Me.GroupBox2.Controls.Add(Me.TextBox18)
+        Me.GroupBox2.Controls.Add(Me.Button9)
+        Me.GroupBox2.Controls.Add(Me.TextBox19)
+        Me.GroupBox2.Controls.Add(Me.TextBox20)
+        Me.GroupBox2.Controls.Add(Me.Label20)
+        Me.GroupBox2.Controls.Add(Me.TextBox21)
+        Me.GroupBox2.Controls.Add(Me.Button10)
+        Me.GroupBox2.Controls.Add(Me.ListView1)
+        Me.GroupBox2.BackColor = System.Drawing.Color.Transparent
+        Me.GroupBox2.Location = New System.Drawing.Point(8, 264)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(560, 190)
+        Me.GroupBox2.TabIndex = 38
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = "Articulo compuesto (kit)"
+        '
+        'Label19
+        '
+        Me.Label19.AutoSize = True
+        Me.Label19.Location = New System.Drawing.Point(8, 24)
+        Me.Label19.Name = "Label19"
+        Me.Label19.TabIndex = 39
+        Me.Label19.Text = "Codigo:"
+        '
+        'TextBox18
+        '
+        Me.TextBox18.Location = New System.Drawing.Point(70, 20)
+        Me.TextBox18.Name = "TextBox18"
+        Me.TextBox18.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox18.TabIndex = 40
+        '
+        'Button9
+        '
+        Me.Button9.Location = New System.Drawing.Point(184, 18)
+        Me.Button9.Name = "Button9"
+        Me.Button9.Size = New System.Drawing.Size(60, 25)
+        Me.Button9.TabIndex = 41
+        Me.Button9.Text = "Buscar"
+        Me.Button9.UseVisualStyleBackColor = True
+        '
+        'TextBox19
+        '
+        Me.TextBox19.Location = New System.Drawing.Point(250, 20)
+        Me.TextBox19.Name = "TextBox19"
+        Me.TextBox19.ReadOnly = True
+        Me.TextBox19.Size = New System.Drawing.Size(100, 21)
+        Me.TextBox19.TabIndex = 42
+        '
+        'TextBox20
+        '
+        Me.TextBox20.Location = New System.Drawing.Point(354, 20)
+        Me.TextBox20.Name = "TextBox20"
+        Me.TextBox20.ReadOnly = True
+        Me.TextBox20.Size = New System.Drawing.Size(198, 21)
+        Me.TextBox20.TabIndex = 43
+        '
+        'Label20
+        '
+        Me.Label20.AutoSize = True
+        Me.Label20.Location = New System.Drawing.Point(8, 52)
+        Me.Label20.Name = "Label20"
+        Me.Label20.TabIndex = 44
+        Me.Label20.Text = "Cantidad:"
+        '
+        'TextBox21
+        '
+        Me.TextBox21.Location = New System.Drawing.Point(70, 48)
+        Me.TextBox21.Name = "TextBox21"
+        Me.TextBox21.Size = New System.Drawing.Size(110, 21)
+        Me.TextBox21.TabIndex = 45
+        '
+        'Button10
+        '
+        Me.Button10.Location = New System.Drawing.Point(184, 46)
+        Me.Button10.Name = "Button10"
+        Me.Button10.Size = New System.Drawing.Size(60, 25)
+        Me.Button10.TabIndex = 46
+        Me.Button10.Text = "Agregar"
+        Me.Button10.UseVisualStyleBackColor = True
+        '
+        'ListView1
+        '
+        Me.ListView1.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ListView1.FullRowSelect = True
+        Me.ListView1.HideSelection = False
+        Me.ListView1.Location = New System.Drawing.Point(8, 76)
+        Me.ListView1.MultiSelect = False
+        Me.ListView1.Name = "ListView1"
+        Me.ListView1.Size = New System.Drawing.Size(544, 106)
+        Me.ListView1.TabIndex = 47
+        Me.ListView1.UseCompatibleStateImageBehavior = False
+        Me.ListView1.View = System.Windows.Forms.View.Details
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
+        Me.PictureBox1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PictureBox1.Location = New System.Drawing.Point(578, 8)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(228, 110)
+        Me.PictureBox1.TabIndex = 48
+        Me.PictureBox1.TabStop = False
+        '
+        'Button8
+        '
+        Me.Button8.Location = New System.Drawing.Point(578, 122)
+        Me.Button8.Name = "Button8"
+        Me.Button8.Size = New System.Drawing.Size(160, 26)
+        Me.Button8.TabIndex = 49
+        Me.Button8.Text = "Seleccionar imagen..."
+        Me.Button8.UseVisualStyleBackColor = True
+        '
         'GroupBox3
         '
         Me.GroupBox3.Controls.Add(Me.CheckBox2)
@@ -468,280 +583,165 @@ Partial Class articulosalta
         Me.GroupBox3.Controls.Add(Me.Label30)
         Me.GroupBox3.Controls.Add(Me.TextBox16)
         Me.GroupBox3.BackColor = System.Drawing.Color.Transparent
-        Me.GroupBox3.Location = New System.Drawing.Point(8, 264)
+        Me.GroupBox3.Location = New System.Drawing.Point(578, 152)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(560, 162)
-        Me.GroupBox3.TabIndex = 38
+        Me.GroupBox3.Size = New System.Drawing.Size(230, 262)
+        Me.GroupBox3.TabIndex = 50
         Me.GroupBox3.TabStop = False
         Me.GroupBox3.Text = "Tienda web (solo SQL Server)"
         '
         'CheckBox2
         '
         Me.CheckBox2.AutoSize = True
-        Me.CheckBox2.Location = New System.Drawing.Point(10, 20)
+        Me.CheckBox2.Location = New System.Drawing.Point(8, 18)
         Me.CheckBox2.Name = "CheckBox2"
-        Me.CheckBox2.TabIndex = 39
-        Me.CheckBox2.Text = "Activo en web"
+        Me.CheckBox2.TabIndex = 51
+        Me.CheckBox2.Text = "Activo web"
         Me.CheckBox2.UseVisualStyleBackColor = True
         '
         'CheckBox3
         '
         Me.CheckBox3.AutoSize = True
-        Me.CheckBox3.Location = New System.Drawing.Point(150, 20)
+        Me.CheckBox3.Location = New System.Drawing.Point(118, 18)
         Me.CheckBox3.Name = "CheckBox3"
-        Me.CheckBox3.TabIndex = 40
+        Me.CheckBox3.TabIndex = 52
         Me.CheckBox3.Text = "Oferta web"
         Me.CheckBox3.UseVisualStyleBackColor = True
         '
         'Label21
         '
         Me.Label21.AutoSize = True
-        Me.Label21.Location = New System.Drawing.Point(10, 47)
+        Me.Label21.Location = New System.Drawing.Point(8, 43)
         Me.Label21.Name = "Label21"
-        Me.Label21.TabIndex = 41
+        Me.Label21.TabIndex = 53
         Me.Label21.Text = "Precio mayoreo:"
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(125, 44)
+        Me.TextBox9.Location = New System.Drawing.Point(106, 40)
         Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Size = New System.Drawing.Size(145, 21)
-        Me.TextBox9.TabIndex = 42
+        Me.TextBox9.Size = New System.Drawing.Size(118, 21)
+        Me.TextBox9.TabIndex = 54
         '
         'Label22
         '
         Me.Label22.AutoSize = True
-        Me.Label22.Location = New System.Drawing.Point(283, 47)
+        Me.Label22.Location = New System.Drawing.Point(8, 67)
         Me.Label22.Name = "Label22"
-        Me.Label22.TabIndex = 43
+        Me.Label22.TabIndex = 55
         Me.Label22.Text = "Precio oferta:"
         '
         'TextBox11
         '
-        Me.TextBox11.Location = New System.Drawing.Point(398, 44)
+        Me.TextBox11.Location = New System.Drawing.Point(106, 64)
         Me.TextBox11.Name = "TextBox11"
-        Me.TextBox11.Size = New System.Drawing.Size(145, 21)
-        Me.TextBox11.TabIndex = 44
+        Me.TextBox11.Size = New System.Drawing.Size(118, 21)
+        Me.TextBox11.TabIndex = 56
         '
         'Label23
         '
         Me.Label23.AutoSize = True
-        Me.Label23.Location = New System.Drawing.Point(10, 70)
+        Me.Label23.Location = New System.Drawing.Point(8, 91)
         Me.Label23.Name = "Label23"
-        Me.Label23.TabIndex = 45
-        Me.Label23.Text = "Descripcion web:"
+        Me.Label23.TabIndex = 57
+        Me.Label23.Text = "Descripcion:"
         '
         'TextBox10
         '
-        Me.TextBox10.Location = New System.Drawing.Point(125, 67)
+        Me.TextBox10.Location = New System.Drawing.Point(106, 88)
         Me.TextBox10.Name = "TextBox10"
-        Me.TextBox10.Size = New System.Drawing.Size(145, 21)
-        Me.TextBox10.TabIndex = 46
+        Me.TextBox10.Size = New System.Drawing.Size(118, 21)
+        Me.TextBox10.TabIndex = 58
         '
         'Label24
         '
         Me.Label24.AutoSize = True
-        Me.Label24.Location = New System.Drawing.Point(283, 70)
+        Me.Label24.Location = New System.Drawing.Point(8, 115)
         Me.Label24.Name = "Label24"
-        Me.Label24.TabIndex = 47
-        Me.Label24.Text = "Nombre producto:"
+        Me.Label24.TabIndex = 59
+        Me.Label24.Text = "Nombre:"
         '
         'TextBox17
         '
-        Me.TextBox17.Location = New System.Drawing.Point(398, 67)
+        Me.TextBox17.Location = New System.Drawing.Point(106, 112)
         Me.TextBox17.Name = "TextBox17"
-        Me.TextBox17.Size = New System.Drawing.Size(145, 21)
-        Me.TextBox17.TabIndex = 48
+        Me.TextBox17.Size = New System.Drawing.Size(118, 21)
+        Me.TextBox17.TabIndex = 60
         '
         'Label25
         '
         Me.Label25.AutoSize = True
-        Me.Label25.Location = New System.Drawing.Point(10, 93)
+        Me.Label25.Location = New System.Drawing.Point(8, 139)
         Me.Label25.Name = "Label25"
-        Me.Label25.TabIndex = 49
+        Me.Label25.TabIndex = 61
         Me.Label25.Text = "Imagen chica:"
         '
         'TextBox12
         '
-        Me.TextBox12.Location = New System.Drawing.Point(125, 90)
+        Me.TextBox12.Location = New System.Drawing.Point(106, 136)
         Me.TextBox12.Name = "TextBox12"
-        Me.TextBox12.Size = New System.Drawing.Size(145, 21)
-        Me.TextBox12.TabIndex = 50
+        Me.TextBox12.Size = New System.Drawing.Size(118, 21)
+        Me.TextBox12.TabIndex = 62
         '
         'Label26
         '
         Me.Label26.AutoSize = True
-        Me.Label26.Location = New System.Drawing.Point(283, 93)
+        Me.Label26.Location = New System.Drawing.Point(8, 163)
         Me.Label26.Name = "Label26"
-        Me.Label26.TabIndex = 51
+        Me.Label26.TabIndex = 63
         Me.Label26.Text = "Imagen grande:"
         '
         'TextBox13
         '
-        Me.TextBox13.Location = New System.Drawing.Point(398, 90)
+        Me.TextBox13.Location = New System.Drawing.Point(106, 160)
         Me.TextBox13.Name = "TextBox13"
-        Me.TextBox13.Size = New System.Drawing.Size(145, 21)
-        Me.TextBox13.TabIndex = 52
+        Me.TextBox13.Size = New System.Drawing.Size(118, 21)
+        Me.TextBox13.TabIndex = 64
         '
         'Label27
         '
         Me.Label27.AutoSize = True
-        Me.Label27.Location = New System.Drawing.Point(10, 116)
+        Me.Label27.Location = New System.Drawing.Point(8, 187)
         Me.Label27.Name = "Label27"
-        Me.Label27.TabIndex = 53
-        Me.Label27.Text = "Imagen ampliada:"
+        Me.Label27.TabIndex = 65
+        Me.Label27.Text = "Img. ampliada:"
         '
         'TextBox14
         '
-        Me.TextBox14.Location = New System.Drawing.Point(125, 113)
+        Me.TextBox14.Location = New System.Drawing.Point(106, 184)
         Me.TextBox14.Name = "TextBox14"
-        Me.TextBox14.Size = New System.Drawing.Size(145, 21)
-        Me.TextBox14.TabIndex = 54
+        Me.TextBox14.Size = New System.Drawing.Size(118, 21)
+        Me.TextBox14.TabIndex = 66
         '
         'Label28
         '
         Me.Label28.AutoSize = True
-        Me.Label28.Location = New System.Drawing.Point(283, 116)
+        Me.Label28.Location = New System.Drawing.Point(8, 211)
         Me.Label28.Name = "Label28"
-        Me.Label28.TabIndex = 55
-        Me.Label28.Text = "Catalogo web:"
+        Me.Label28.TabIndex = 67
+        Me.Label28.Text = "Catalogo:"
         '
         'TextBox15
         '
-        Me.TextBox15.Location = New System.Drawing.Point(398, 113)
+        Me.TextBox15.Location = New System.Drawing.Point(106, 208)
         Me.TextBox15.Name = "TextBox15"
-        Me.TextBox15.Size = New System.Drawing.Size(145, 21)
-        Me.TextBox15.TabIndex = 56
+        Me.TextBox15.Size = New System.Drawing.Size(118, 21)
+        Me.TextBox15.TabIndex = 68
         '
         'Label30
         '
         Me.Label30.AutoSize = True
-        Me.Label30.Location = New System.Drawing.Point(10, 139)
+        Me.Label30.Location = New System.Drawing.Point(8, 235)
         Me.Label30.Name = "Label30"
-        Me.Label30.TabIndex = 57
-        Me.Label30.Text = "Descarga web:"
+        Me.Label30.TabIndex = 69
+        Me.Label30.Text = "Descarga:"
         '
         'TextBox16
         '
-        Me.TextBox16.Location = New System.Drawing.Point(125, 136)
+        Me.TextBox16.Location = New System.Drawing.Point(106, 232)
         Me.TextBox16.Name = "TextBox16"
-        Me.TextBox16.Size = New System.Drawing.Size(145, 21)
-        Me.TextBox16.TabIndex = 58
-        '
-        'PictureBox1
-        '
-        Me.PictureBox1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
-        Me.PictureBox1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.PictureBox1.Location = New System.Drawing.Point(578, 8)
-        Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.Size = New System.Drawing.Size(228, 128)
-        Me.PictureBox1.TabIndex = 59
-        Me.PictureBox1.TabStop = False
-        '
-        'Button8
-        '
-        Me.Button8.Location = New System.Drawing.Point(578, 140)
-        Me.Button8.Name = "Button8"
-        Me.Button8.Size = New System.Drawing.Size(160, 26)
-        Me.Button8.TabIndex = 60
-        Me.Button8.Text = "Seleccionar imagen..."
-        Me.Button8.UseVisualStyleBackColor = True
-        '
-        'GroupBox2
-        '
-        Me.GroupBox2.Controls.Add(Me.Label19)
-        Me.GroupBox2.Controls.Add(Me.TextBox18)
-        Me.GroupBox2.Controls.Add(Me.Button9)
-        Me.GroupBox2.Controls.Add(Me.TextBox19)
-        Me.GroupBox2.Controls.Add(Me.TextBox20)
-        Me.GroupBox2.Controls.Add(Me.Label20)
-        Me.GroupBox2.Controls.Add(Me.TextBox21)
-        Me.GroupBox2.Controls.Add(Me.Button10)
-        Me.GroupBox2.Controls.Add(Me.ListView1)
-        Me.GroupBox2.BackColor = System.Drawing.Color.Transparent
-        Me.GroupBox2.Location = New System.Drawing.Point(578, 170)
-        Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(230, 244)
-        Me.GroupBox2.TabIndex = 61
-        Me.GroupBox2.TabStop = False
-        Me.GroupBox2.Text = "Articulo compuesto (kit)"
-        '
-        'Label19
-        '
-        Me.Label19.AutoSize = True
-        Me.Label19.Location = New System.Drawing.Point(8, 24)
-        Me.Label19.Name = "Label19"
-        Me.Label19.TabIndex = 62
-        Me.Label19.Text = "Codigo:"
-        '
-        'TextBox18
-        '
-        Me.TextBox18.Location = New System.Drawing.Point(70, 20)
-        Me.TextBox18.Name = "TextBox18"
-        Me.TextBox18.Size = New System.Drawing.Size(90, 21)
-        Me.TextBox18.TabIndex = 63
-        '
-        'Button9
-        '
-        Me.Button9.Location = New System.Drawing.Point(164, 18)
-        Me.Button9.Name = "Button9"
-        Me.Button9.Size = New System.Drawing.Size(60, 25)
-        Me.Button9.TabIndex = 64
-        Me.Button9.Text = "Buscar"
-        Me.Button9.UseVisualStyleBackColor = True
-        '
-        'TextBox19
-        '
-        Me.TextBox19.Location = New System.Drawing.Point(8, 48)
-        Me.TextBox19.Name = "TextBox19"
-        Me.TextBox19.ReadOnly = True
-        Me.TextBox19.Size = New System.Drawing.Size(70, 21)
-        Me.TextBox19.TabIndex = 65
-        '
-        'TextBox20
-        '
-        Me.TextBox20.Location = New System.Drawing.Point(82, 48)
-        Me.TextBox20.Name = "TextBox20"
-        Me.TextBox20.ReadOnly = True
-        Me.TextBox20.Size = New System.Drawing.Size(142, 21)
-        Me.TextBox20.TabIndex = 66
-        '
-        'Label20
-        '
-        Me.Label20.AutoSize = True
-        Me.Label20.Location = New System.Drawing.Point(8, 78)
-        Me.Label20.Name = "Label20"
-        Me.Label20.TabIndex = 67
-        Me.Label20.Text = "Cantidad:"
-        '
-        'TextBox21
-        '
-        Me.TextBox21.Location = New System.Drawing.Point(70, 74)
-        Me.TextBox21.Name = "TextBox21"
-        Me.TextBox21.Size = New System.Drawing.Size(90, 21)
-        Me.TextBox21.TabIndex = 68
-        '
-        'Button10
-        '
-        Me.Button10.Location = New System.Drawing.Point(164, 72)
-        Me.Button10.Name = "Button10"
-        Me.Button10.Size = New System.Drawing.Size(60, 25)
-        Me.Button10.TabIndex = 69
-        Me.Button10.Text = "Agregar"
-        Me.Button10.UseVisualStyleBackColor = True
-        '
-        'ListView1
-        '
-        Me.ListView1.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ListView1.FullRowSelect = True
-        Me.ListView1.HideSelection = False
-        Me.ListView1.Location = New System.Drawing.Point(8, 102)
-        Me.ListView1.MultiSelect = False
-        Me.ListView1.Name = "ListView1"
-        Me.ListView1.Size = New System.Drawing.Size(216, 134)
-        Me.ListView1.TabIndex = 70
-        Me.ListView1.UseCompatibleStateImageBehavior = False
-        Me.ListView1.View = System.Windows.Forms.View.Details
+        Me.TextBox16.Size = New System.Drawing.Size(118, 21)
+        Me.TextBox16.TabIndex = 70
         '
         'Button1
         '
@@ -785,10 +785,10 @@ Partial Class articulosalta
         Me.Controls.Add(Me.Label29)
         Me.Controls.Add(Me.Label18)
         Me.Controls.Add(Me.GroupBox1)
-        Me.Controls.Add(Me.GroupBox3)
+        Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.Button8)
-        Me.Controls.Add(Me.GroupBox2)
+        Me.Controls.Add(Me.GroupBox3)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Button2)
         Me.Controls.Add(Me.Button3)
@@ -799,11 +799,11 @@ Partial Class articulosalta
         Me.Text = "Alta de Articulos"
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
-        Me.GroupBox3.ResumeLayout(False)
-        Me.GroupBox3.PerformLayout()
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox2.PerformLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox3.ResumeLayout(False)
+        Me.GroupBox3.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -846,6 +846,18 @@ Partial Class articulosalta
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents TextBox19 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox20 As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents TextBox21 As System.Windows.Forms.TextBox
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents ListView1 As System.Windows.Forms.ListView
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button8 As System.Windows.Forms.Button
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
@@ -867,18 +879,6 @@ Partial Class articulosalta
     Friend WithEvents TextBox15 As System.Windows.Forms.TextBox
     Friend WithEvents Label30 As System.Windows.Forms.Label
     Friend WithEvents TextBox16 As System.Windows.Forms.TextBox
-    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents Button8 As System.Windows.Forms.Button
-    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents Label19 As System.Windows.Forms.Label
-    Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
-    Friend WithEvents Button9 As System.Windows.Forms.Button
-    Friend WithEvents TextBox19 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox20 As System.Windows.Forms.TextBox
-    Friend WithEvents Label20 As System.Windows.Forms.Label
-    Friend WithEvents TextBox21 As System.Windows.Forms.TextBox
-    Friend WithEvents Button10 As System.Windows.Forms.Button
-    Friend WithEvents ListView1 As System.Windows.Forms.ListView
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Button3 As System.Windows.Forms.Button

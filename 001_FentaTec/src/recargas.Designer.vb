@@ -34,7 +34,7 @@ Partial Class recargas
         '
         'ListView1
         '
-        Me.ListView1.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.ListView1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ListView1.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ListView1.FullRowSelect = True
         Me.ListView1.HideSelection = False
