@@ -8,7 +8,14 @@ Public Class Artilist
         combartlist()
     End Sub
 
+    ''' <summary>
+    ''' The designer checks RadioButton1 while the form is built; the list is read only once the form
+    ''' is shown, so that artlist2 does not reach this form's default instance before it exists.
+    ''' </summary>
     Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox3.TextChanged, RadioButton1.CheckedChanged
+        If Not Me.Visible Then
+            Exit Sub
+        End If
         artlist2()
     End Sub
 
