@@ -1,0 +1,238 @@
+Imports System.Reflection
+
+''' <summary>
+''' Ways of working the screens of these tests as a user does: a control's own event handlers are run
+''' (a click on a menu item that need not be shown, a key, a double click on the focused row).
+''' </summary>
+Friend Module Pantallas
+    Sub Clic(control As Control)
+        Evento(control, "OnClick", EventArgs.Empty)
+    End Sub
+
+    Sub Tecla(control As Control, key As Keys)
+        Evento(control, "OnKeyDown", New KeyEventArgs(key))
+    End Sub
+
+    ''' <summary>A double click on row index of the list, which gets the focus first.</summary>
+    Sub DobleClic(lista As ListView, index As Integer)
+        lista.Items(index).Focused = True
+        lista.Items(index).Selected = True
+        Evento(lista, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+    End Sub
+
+    Sub Selecciona(lista As ListView, index As Integer)
+        lista.Items(index).Focused = True
+        lista.Items(index).Selected = True
+    End Sub
+
+    Private Sub Evento(control As Control, metodo As String, args As EventArgs)
+        GetType(Control).GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {args})
+    End Sub
+
+    ''' <summary>The text of the report window that Show opened last (stubs/Stimulsoft), which is closed.</summary>
+    Function Campos(row As DataRow, ParamArray columnas() As String) As String()
+        Return columnas.Select(Function(c) row(c).ToString).ToArray()
+    End Function
+
+    Function Reporte() As String
+        Dim window As Form = Application.OpenForms("StiReportWindow")
+        Assert.NotNull(window)
+        Dim text As String = window.Text & vbLf & window.Controls(0).Text
+        window.Close()
+        Return text
+    End Function
+End Module
+
+''' <summary>
+''' Purchase orders, expenses, supplier payments and cheques (MainMenu, Proveedores). Two suppliers,
+''' two articles and a bank account are written straight into SAA.mdb.
+''' </summary>
+Public Class ComprasTests
+    Inherits TestBase
+
+    Public Sub New()
+        Query("SAA", "INSERT INTO t_proveedores (ID, Nombre, Rfc, Direccion, Ciudad, Activo) VALUES ('1', 'PAPELERIA DEL CENTRO', 'PCE010101AB1', 'Av. Juarez 10', 'CDMX', '1'), ('2', 'LIMPIEZA TOTAL', 'LTO020202CD2', 'Calle 5', 'CDMX', '1')")
+        Query("SAA", "INSERT INTO t_productos (codigo, Descripcion, Tipo, Medida, pre_venta, impuesto, activo, suc1) VALUES ('750100', 'REFRESCO COLA', '2', 'PZA', 15, 16, '1', 40), ('750200', 'GALLETAS', '2', 'PZA', 18, 0, '1', 30)")
+        Query("SAA", "INSERT INTO t_bancos (ID, Banco, IDCheque, Moneda, Activo) VALUES ('1', 'BANORTE 1234', '1000', '0', '1')")
+        Forms.MainMenu.Show()
+    End Sub
+
+    ''' <summary>An order or expense as saveGAnew stores it (GYO 0) or as an order arrives (GYO 1).</summary>
+    Private Shared Sub NuevaOrden(id As String, gyo As String, fecha As String, neto As Decimal, Optional pagada As String = "0", Optional formapago As String = "", Optional recibida As String = "1")
+        Query("SAA", "INSERT INTO t_OCDetalle (Caja, ID, IDProv, Usuario, IDSucursal, FechaCompra, CantArticulos, Subtotal, Impuesto, Neto, Monedapago, Mercrecibida, Pagada, Cancelada, GYO, FormaPago, Efectivo) VALUES (@p0, @p1, '1', 'Administrador', '1', @p2, 1, @p3, 0, @p3, '0', @p4, @p5, '0', @p6, @p7, @p8)",
+              Terminal, id, fecha, neto, recibida, pagada, gyo, formapago, If(formapago = "EFECTIVO", neto, 0D))
+    End Sub
+
+    <Fact>
+    Public Sub Gasto_DosConceptos_SeGuardaYSeVeEnLaLista()
+        Clic(Forms.MainMenu.m31)
+        Forms.MainMenu.Button1.PerformClick()
+        Assert.True(Forms.ordencompra.GroupBox2.Visible)
+        Forms.ordencompra.Button2.PerformClick()
+        Dim gasto As gastosalta = Forms.gastosalta
+        Assert.Equal("1", gasto.TextBox19.Text)
+        gasto.ComboBox1.SelectedIndex = 0
+        Assert.Equal("PCE010101AB1", gasto.TextBox1.Text)
+        For Each linea In {({"Papel", "500"}), ({"Toner", "1200.50"}), ({"Error", "abc"})}
+            gasto.ComboBox3.Text = linea(0)
+            gasto.TextBox16.Text = linea(1)
+            gasto.Button1.PerformClick()
+        Next
+        Assert.Equal({"Favor de escribir solo valores Numericos en el subtotal y el IVA"}, Dialogs.Texts)
+        Assert.Equal("1972.58", gasto.TextBox23.Text)
+        gasto.Button3.PerformClick()
+
+        Dim cabecera As DataRow = Query("SAA", "SELECT * FROM t_OCDetalle").Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"1", "1", "0", "2"}, Campos(cabecera, "ID", "IDProv", "GYO", "CantArticulos"))
+        Assert.Equal(1972.58D, CDec(cabecera("Neto")))
+        Assert.Equal({"Papel:580", "Toner:1392.58"}, Query("SAA", "SELECT codigoart, neto FROM t_OCREG WHERE ID = '1' ORDER BY codigoart").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString & ":" & r(1).ToString))
+        Assert.Empty(Query("SAA", "SELECT * FROM t_OCREGTemp").Rows)
+        Assert.Equal("1", Query("SAA", "SELECT Num FROM t_ids WHERE ID = '4'").Rows(0)(0).ToString)
+        Dim fila As ListViewItem = Forms.ordencompra.ListView1.Items.Cast(Of ListViewItem).Single()
+        Assert.Equal({"1", "GASTO", "PAPELERIA DEL CENTRO", "N/A"}, {fila.Text, fila.SubItems(1).Text, fila.SubItems(2).Text, fila.SubItems(8).Text})
+        salirclick()
+    End Sub
+
+    <Fact>
+    Public Sub Lista_PorMes_AbreElGastoYLaOrden()
+        NuevaOrden("7", "0", "2024/03/05", 116)
+        NuevaOrden("8", "1", "2024/03/20", 232)
+        NuevaOrden("9", "0", "2024/02/10", 50)
+        Query("SAA", "INSERT INTO t_OCREG (Caja, ID, codigoart, tipo, cantidad, precio, subtotal, iva, neto, cancelada) VALUES (@p0, '8', '750100', '2', 10, 20, 200, '16', 232, '0')", Terminal)
+        Clic(Forms.MainMenu.m31)
+        Dim lista As ordencompra = Forms.ordencompra
+        lista.DateTimePicker1.Value = New Date(2024, 3, 1)
+        lista.DateTimePicker2.Value = New Date(2024, 3, 31)
+        lista.Button1.PerformClick()
+        Assert.Equal({"8", "7"}, lista.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        ' Editing with no row chosen is refused.
+        Forms.MainMenu.Button2.PerformClick()
+        Assert.Equal({"Selecciona una Orden de Compra"}, Dialogs.Texts)
+
+        Selecciona(lista.ListView1, 1)
+        Assert.Equal("N/A", lista.TextBox2.Text)
+        Forms.MainMenu.Button2.PerformClick()
+        Assert.True(Forms.gastosalta.Visible)
+        Assert.Equal("116", Forms.gastosalta.TextBox23.Text)
+        Assert.False(Forms.gastosalta.GroupBox4.Enabled)
+        Forms.gastosalta.Button5.PerformClick()
+
+        Selecciona(Forms.ordencompra.ListView1, 0)
+        Forms.MainMenu.Button2.PerformClick()
+        Dim orden As ordencompraalta = Forms.ordencompraalta
+        Assert.True(orden.Visible)
+        Assert.Equal("PAPELERIA DEL CENTRO", orden.ComboBox1.Text)
+        Dim renglon As ListViewItem = orden.ListView1.Items.Cast(Of ListViewItem).Single()
+        Assert.Equal({"750100", "REFRESCO COLA", "10"}, {renglon.Text, renglon.SubItems(1).Text, renglon.SubItems(2).Text})
+        orden.Button3.PerformClick()
+        salirclick()
+    End Sub
+
+    <Fact>
+    Public Sub CancelarCompra_RegresaElStock_YDaNotaDeCredito()
+        NuevaOrden("8", "1", Date.Today.ToString("yyyy/MM/dd"), 580, "1", "EFECTIVO")
+        Query("SAA", "INSERT INTO t_OCREG (Caja, ID, codigoart, tipo, cantidad, precio, subtotal, iva, neto, cancelada) VALUES (@p0, '8', '750100', '2', 10, 50, 500, '16', 580, '0')", Terminal)
+        Query("SAA", "INSERT INTO t_notacreditoprov (Caja, ID, IDProv, NomProv, CantUtilizada, CantTotal, Estado, MonedaPago) VALUES (@p0, 'NC-1', '1', 'PAPELERIA DEL CENTRO', 0, 100, '0', '0')", Terminal)
+        Clic(Forms.MainMenu.m31)
+        Selecciona(Forms.ordencompra.ListView1, 0)
+        Forms.MainMenu.Button2.PerformClick()
+        Dim orden As ordencompraalta = Forms.ordencompraalta
+        orden.CheckBox3.Checked = True
+        orden.CheckBox2.Checked = True
+        orden.Button1.PerformClick()
+
+        Assert.Equal("1", Query("SAA", "SELECT Cancelada FROM t_OCDetalle WHERE ID = '8'").Rows(0)(0).ToString)
+        Assert.Equal(30D, CDec(Query("SAA", "SELECT suc1 FROM t_productos WHERE codigo = '750100'").Rows(0)(0)))
+        Dim nota As NCProveedor = Forms.NCProveedor
+        Assert.True(nota.Visible)
+        Assert.Equal("8", nota.TextBox4.Text)
+        Assert.Equal(580D, CDec(nota.TextBox3.Text))
+        ' A credit note number that exists already is refused.
+        nota.TextBox1.Text = "NC-1"
+        nota.Button1.PerformClick()
+        Assert.Contains("El Numero de ID que se escribio ya existe en la base de datos, favor de verificarlo", Dialogs.Texts)
+        nota.TextBox1.Text = "NC-2"
+        nota.Button1.PerformClick()
+        Dim nueva As DataRow = Query("SAA", "SELECT * FROM t_notacreditoprov WHERE ID = 'NC-2'").Rows(0)
+        Assert.Equal({"1", "0", "0"}, Campos(nueva, "IDProv", "Estado", "MonedaPago"))
+        ' Read as the text the amount was written as (OleDb hands over FormatCurrency's text).
+        Assert.Equal(580D, CDec(Query("SAA", "SELECT CantTotal || '' FROM t_notacreditoprov WHERE ID = 'NC-2'").Rows(0)(0)))
+        salirclick()
+    End Sub
+
+    <Fact>
+    Public Sub PagoConCheque_PagaLaOrden_YImprimeLaPoliza()
+        NuevaOrden("5", "0", Date.Today.ToString("yyyy/MM/dd"), 1160)
+        Clic(Forms.MainMenu.m32)
+        Dim pago As pagoprov = Forms.pagoprov
+        ' Paying with no order chosen is refused.
+        pago.Button1.PerformClick()
+        Assert.Equal({"Selecciona una orden de la lista"}, Dialogs.Texts)
+        pago.ComboBox1.SelectedIndex = 0
+        Selecciona(pago.ListView1, 0)
+        Assert.Equal("5", pago.Label9.Text)
+        Assert.Equal("GASTO", pago.Label39.Text)
+        pago.ComboBox3.SelectedIndex = 0
+        Assert.Equal("1001", pago.Label35.Text)
+        Assert.Contains("UN MIL CIENTO SESENTA PESOS", pago.Label25.Text)
+        pago.Button3.PerformClick()
+
+        Dim orden As DataRow = Query("SAA", "SELECT * FROM t_OCDetalle WHERE ID = '5'").Rows(0)
+        Assert.Equal({"CHEQUE", "1", "1"}, Campos(orden, "FormaPago", "Pagada", "Poliza"))
+        Dim poliza As DataRow = Query("SAA", "SELECT * FROM t_polizas").Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"1", "5", "1001", "BANORTE 1234", "PAPELERIA DEL CENTRO"}, Campos(poliza, "PolizaNum", "IDOC", "ChequeNum", "Chequebanco", "Afavor"))
+        Assert.Equal("1001", Query("SAA", "SELECT IDCheque FROM t_bancos").Rows(0)(0).ToString)
+        Assert.Equal("1", Query("SAA", "SELECT Num FROM t_ids WHERE ID = '7'").Rows(0)(0).ToString)
+        Assert.Contains("PolizaG.mrt", Reporte())
+        salirclick()
+    End Sub
+
+    <Fact>
+    Public Sub Cheques_Cobrado_Comentario_YExportar()
+        Dim hoy As String = Date.Today.ToString("yyyy/MM/dd")
+        Query("SAA", "INSERT INTO t_polizas (PolizaNum, IDOC, ChequeNum, Chequebanco, Afavor, TipoMoneda, Fechahecho, Fechavence, Monto, Concepto, Observaciones, cancelada, rebotado) VALUES ('1', '5', '1001', 'BANORTE 1234', 'PAPELERIA DEL CENTRO', '0', @p0, @p0, 1160, 'Pago de Orden: 5', '', '0', '0'), ('2', '6', '1002', 'BANORTE 1234', 'LIMPIEZA TOTAL', '0', @p0, @p0, 300, 'Pago de Orden: 6', '', '0', '0')", hoy)
+        Clic(Forms.MainMenu.TaskItem12)
+        Dim cheques As Fcheques = Forms.Fcheques
+        Assert.Equal(2, cheques.ListView1.Items.Count)
+        Assert.Equal(FormatCurrency(1460), cheques.Label9.Text)
+        cheques.ListView1.Items(1).Checked = True
+        cheques.Button2.PerformClick()
+        Assert.Equal("1", Query("SAA", "SELECT cobrado FROM t_polizas WHERE PolizaNum = '1'").Rows(0)(0).ToString)
+        Assert.Equal(FormatCurrency(1160), cheques.Label10.Text)
+
+        Selecciona(cheques.ListView1, 0)
+        cheques.Button4.PerformClick()
+        Forms.PasswordCheques.TextBox2.Text = "entregado"
+        Forms.PasswordCheques.Button1.PerformClick()
+        Assert.EndsWith("ENTREGADO", Query("SAA", "SELECT Observaciones FROM t_polizas WHERE PolizaNum = '2'").Rows(0)(0).ToString)
+        ' Changing a comment that exists asks for the password.
+        cheques.Button4.PerformClick()
+        Forms.PasswordCheques.TextBox2.Text = "otro"
+        Forms.PasswordCheques.TextBox3.Text = "mala"
+        Forms.PasswordCheques.Button1.PerformClick()
+        Assert.Contains("WRONG! Password", Dialogs.Texts)
+        Forms.PasswordCheques.Button2.PerformClick()
+
+        Dim carpeta As String = IO.Path.Combine(Application.StartupPath, "Excel")
+        Dim antes As Integer = If(IO.Directory.Exists(carpeta), IO.Directory.GetFiles(carpeta).Length, 0)
+        cheques.Button5.PerformClick()
+        Assert.Equal(antes + 1, IO.Directory.GetFiles(carpeta).Length)
+        Forms.MainMenu.WindowState = FormWindowState.Normal
+        salirclick()
+    End Sub
+
+    Public Overrides Sub Dispose()
+        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(w) w.Name = "StiReportWindow").ToList()
+            f.Close()
+        Next
+        Forms.gastosalta = Nothing
+        Forms.ordencompraalta = Nothing
+        Forms.NCProveedor = Nothing
+        Forms.ordencompra = Nothing
+        Forms.pagoprov = Nothing
+        Forms.PasswordCheques = Nothing
+        Forms.Fcheques = Nothing
+        Forms.MainMenu.Hide()
+        MyBase.Dispose()
+    End Sub
+End Class
