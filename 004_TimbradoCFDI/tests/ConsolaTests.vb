@@ -30,7 +30,7 @@ Public Class ConsolaTests
         Openssl("pkcs12 -export -inkey k.pem -in c.pem -out csd.pfx -passout pass:12345678a")
         Consulta("SAA", "UPDATE CFIDCONFI SET RFCEmisor = 'AAA010101AAA', CuentaEmisor = 'usuario', PasswordEmisor = 'contrasena', ID_Cliente = @p0, " & _
                  "NombreEMP = 'EMPRESA DE PRUEBA', CalleEMP = 'Calle 1', NoExtEMP = '10', ColoniaEMP = 'Centro', MunicipioEMP = 'Monterrey', " & _
-                 "EstadoEMP = 'Nuevo León', PaisEMP = 'México', CPEMP = '64000', RegimenA = 'Régimen General de Ley Personas Morales', SerieA = 'A', " & _
+                 "EstadoEMP = 'Nuevo León', PaisEMP = 'México', CPEMP = '64000', RegimenA = 'Régimen General de Ley Personas Morales', " & _
                  "PathCertificado = @p1, PathKEY = @p2, PassSAT = '12345678a', PathPFX = @p3, PassPFX = '12345678a', PathGuardarArchivos = @p4",
                  Guid.NewGuid().ToString(), Archivos & "csd.cer", Archivos & "csd.key", Archivos & "csd.pfx", Archivos)
 

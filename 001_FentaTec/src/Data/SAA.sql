@@ -310,7 +310,8 @@ CREATE VIEW c_ventas2 AS SELECT t_ventasDetalle.IDMOV, t_ventasDetalle.Caja, t_v
 
 -- What a new installation holds.
 INSERT INTO ADBDATA (ID, Version) VALUES ('1', '3.1');
-INSERT INTO CFIDCONFI (IDAUTO, SendEmail, ReciveEmail) VALUES ('1', '0', '0');
+-- The e-invoices' series (SerieA, which no screen sets) and its last folio (FolioA, which the stamping console takes).
+INSERT INTO CFIDCONFI (IDAUTO, SendEmail, ReciveEmail, SerieA, FolioA) VALUES ('1', '0', '0', 'A', '0');
 INSERT INTO t_ids (ID, Num) VALUES ('1', 0), ('2', 0), ('3', 0), ('7', 0), ('8', 0), ('9', 0), ('10', 0), ('11', 0);
 INSERT INTO t_graficas (ID) VALUES ('1');
 INSERT INTO t_graficas1 (ID) VALUES (1), (2), (3), (4), (5), (6), (7), (8), (9), (10), (11), (12);
