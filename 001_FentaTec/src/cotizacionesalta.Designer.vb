@@ -53,6 +53,7 @@ Partial Class cotizacionesalta
         Me.ComboBox4 = New System.Windows.Forms.ComboBox()
         Me.Label72 = New System.Windows.Forms.Label()
         Me.TextBox18 = New System.Windows.Forms.TextBox()
+        Me.Button10 = New System.Windows.Forms.Button()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button9 = New System.Windows.Forms.Button()
         Me.ListView1 = New System.Windows.Forms.ListView()
@@ -250,6 +251,7 @@ Partial Class cotizacionesalta
         Me.GroupBox3.Controls.Add(Me.ComboBox4)
         Me.GroupBox3.Controls.Add(Me.Label72)
         Me.GroupBox3.Controls.Add(Me.TextBox18)
+        Me.GroupBox3.Controls.Add(Me.Button10)
         Me.GroupBox3.Controls.Add(Me.Button1)
         Me.GroupBox3.Controls.Add(Me.Button9)
         Me.GroupBox3.Location = New System.Drawing.Point(5, 140)
@@ -384,21 +386,30 @@ Partial Class cotizacionesalta
         Me.TextBox18.Size = New System.Drawing.Size(40, 21)
         Me.TextBox18.TabIndex = 13
         '
+        'Button10
+        '
+        Me.Button10.Location = New System.Drawing.Point(605, 20)
+        Me.Button10.Name = "Button10"
+        Me.Button10.Size = New System.Drawing.Size(66, 36)
+        Me.Button10.TabIndex = 14
+        Me.Button10.Text = "Buscar"
+        Me.Button10.UseVisualStyleBackColor = True
+        '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(605, 20)
+        Me.Button1.Location = New System.Drawing.Point(675, 20)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(100, 36)
-        Me.Button1.TabIndex = 14
+        Me.Button1.Size = New System.Drawing.Size(66, 36)
+        Me.Button1.TabIndex = 15
         Me.Button1.Text = "Agregar"
         Me.Button1.UseVisualStyleBackColor = True
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(712, 20)
+        Me.Button9.Location = New System.Drawing.Point(745, 20)
         Me.Button9.Name = "Button9"
-        Me.Button9.Size = New System.Drawing.Size(100, 36)
-        Me.Button9.TabIndex = 15
+        Me.Button9.Size = New System.Drawing.Size(66, 36)
+        Me.Button9.TabIndex = 16
         Me.Button9.Text = "Quitar"
         Me.Button9.UseVisualStyleBackColor = True
         '
@@ -618,6 +629,7 @@ Partial Class cotizacionesalta
     Friend WithEvents ComboBox4 As System.Windows.Forms.ComboBox
     Friend WithEvents Label72 As System.Windows.Forms.Label
     Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
+    Friend WithEvents Button10 As System.Windows.Forms.Button
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button9 As System.Windows.Forms.Button
     Friend WithEvents ListView1 As System.Windows.Forms.ListView

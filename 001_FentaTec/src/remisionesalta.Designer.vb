@@ -83,6 +83,7 @@ Partial Class remisionesalta
         Me.ComboBox4 = New System.Windows.Forms.ComboBox()
         Me.Label84 = New System.Windows.Forms.Label()
         Me.TextBox18 = New System.Windows.Forms.TextBox()
+        Me.Button7 = New System.Windows.Forms.Button()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button5 = New System.Windows.Forms.Button()
         Me.ListView1 = New System.Windows.Forms.ListView()
@@ -577,6 +578,7 @@ Partial Class remisionesalta
         Me.GroupBox3.Controls.Add(Me.ComboBox4)
         Me.GroupBox3.Controls.Add(Me.Label84)
         Me.GroupBox3.Controls.Add(Me.TextBox18)
+        Me.GroupBox3.Controls.Add(Me.Button7)
         Me.GroupBox3.Controls.Add(Me.Button1)
         Me.GroupBox3.Controls.Add(Me.Button5)
         Me.GroupBox3.Location = New System.Drawing.Point(5, 186)
@@ -711,21 +713,30 @@ Partial Class remisionesalta
         Me.TextBox18.Size = New System.Drawing.Size(40, 21)
         Me.TextBox18.TabIndex = 13
         '
+        'Button7
+        '
+        Me.Button7.Location = New System.Drawing.Point(605, 20)
+        Me.Button7.Name = "Button7"
+        Me.Button7.Size = New System.Drawing.Size(66, 36)
+        Me.Button7.TabIndex = 14
+        Me.Button7.Text = "Buscar"
+        Me.Button7.UseVisualStyleBackColor = True
+        '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(605, 20)
+        Me.Button1.Location = New System.Drawing.Point(675, 20)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(100, 36)
-        Me.Button1.TabIndex = 14
+        Me.Button1.Size = New System.Drawing.Size(66, 36)
+        Me.Button1.TabIndex = 15
         Me.Button1.Text = "Agregar"
         Me.Button1.UseVisualStyleBackColor = True
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(712, 20)
+        Me.Button5.Location = New System.Drawing.Point(745, 20)
         Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(100, 36)
-        Me.Button5.TabIndex = 15
+        Me.Button5.Size = New System.Drawing.Size(66, 36)
+        Me.Button5.TabIndex = 16
         Me.Button5.Text = "Quitar"
         Me.Button5.UseVisualStyleBackColor = True
         '
@@ -968,6 +979,7 @@ Partial Class remisionesalta
     Friend WithEvents ComboBox4 As System.Windows.Forms.ComboBox
     Friend WithEvents Label84 As System.Windows.Forms.Label
     Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
+    Friend WithEvents Button7 As System.Windows.Forms.Button
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button5 As System.Windows.Forms.Button
     Friend WithEvents ListView1 As System.Windows.Forms.ListView

@@ -33,6 +33,14 @@ Public Class remisionesalta
         TextBox12.SelectAll()
     End Sub
 
+    ''' <summary>
+    ''' The article picker hands the chosen code back to this form (by the main menu's screen key).
+    ''' </summary>
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        Artilist.Show()
+        Artilist.BringToFront()
+    End Sub
+
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged, ListView1.MouseClick
         If ListView1.SelectedItems.Count > 0 Then
             Label34.Text = ListView1.SelectedItems(0).SubItems(0).Text
