@@ -3,9 +3,9 @@ Imports System.Data.SqlClient
 Partial Module MODRemisiones
 
     Public remid, factid, ncredid As Integer
-    ' Nothing sets an exchange rate, and the sale inserts pass it as a parameter value, which must
-    ' not be Nothing.
-    Public TipoCambioDollar As String = ""
+    ' Nothing sets an exchange rate: sales are in pesos, so the rate is 1, which the stamping
+    ' console requires on every invoice.
+    Public TipoCambioDollar As String = "1"
 
 
     ''' <summary>
