@@ -2,7 +2,9 @@
 ' Only what MainMenu uses: a group with a title bar (TitleImage and Text) over its items. A left
 ' click on the title bar raises Click and MouseClick first and toggles Collapsed after them, as the
 ' menu's handlers expect; collapsed, only the title bar shows, expanded the group is ExpandedHeight
-' high. Animate, AutoLayout and SpecialGroup are kept; SpecialGroup only colours the title bar.
+' high. ExpandedHeight scales with the form's AutoScale, as the items' places do, so the last item
+' stays inside the group under another font. Animate, AutoLayout and SpecialGroup are kept;
+' SpecialGroup only colours the title bar.
 
 Public Class Expando
     Inherits Control
@@ -75,6 +77,11 @@ Public Class Expando
     Public Sub EndInit() Implements ISupportInitialize.EndInit
         initializing = False
         Height = CurrentHeight
+    End Sub
+
+    Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+        MyBase.ScaleControl(factor, specified)
+        If (specified And BoundsSpecified.Height) <> 0 Then _expandedHeight = CInt(Math.Round(_expandedHeight * factor.Height))
     End Sub
 
     Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
