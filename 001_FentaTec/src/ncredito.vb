@@ -1,7 +1,7 @@
 ''' <summary>
-''' List of this register's customer credit notes between the two dates, opened from the main menu. Filtrar runs ncreditolist
-''' again. The selected row's first column goes to the hidden TextBox1, which the toolbar's Edit
-''' (ncreditofill) reads.
+''' List of this register's customer credit notes between the two dates, opened from the main menu.
+''' Filtrar runs ncreditolist again. The selected row's first column goes to the hidden TextBox1,
+''' which the toolbar's Edit (ncreditofill) reads.
 ''' </summary>
 Public Class ncredito
 

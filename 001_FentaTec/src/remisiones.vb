@@ -1,7 +1,7 @@
 ''' <summary>
-''' List of this register's delivery notes between the two dates, opened from the main menu. Filtrar runs remisionlist
-''' again. The selected row's first column goes to the hidden TextBox1, which the toolbar's Edit
-''' (remfill) reads.
+''' List of this register's delivery notes between the two dates, opened from the main menu. Filtrar
+''' runs remisionlist again. The selected row's first column goes to the hidden TextBox1, which the
+''' toolbar's Edit (remfill) reads.
 ''' </summary>
 Public Class remisiones
 

@@ -1,7 +1,7 @@
 ''' <summary>
-''' List of this register's tickets between the two dates, opened from the main menu. Filtrar runs ticketlist
-''' again. The selected row's first column goes to the hidden TextBox1, which the toolbar's Edit
-''' (ticketfill) reads.
+''' List of this register's tickets between the two dates, opened from the main menu. Filtrar runs
+''' ticketlist again. The selected row's first column goes to the hidden TextBox1, which the
+''' toolbar's Edit (ticketfill) reads.
 ''' </summary>
 Public Class tickets
 
