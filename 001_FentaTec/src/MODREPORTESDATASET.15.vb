@@ -259,8 +259,6 @@ Partial Module MODREPORTESDATASET
 
 
             MainMenu.StiReport2.Render()
-            ' The templates' folder is not shipped, so the PDF's folder is made when it is missing.
-            IO.Directory.CreateDirectory(Application.StartupPath + "\Reportes")
             MainMenu.StiReport2.ExportDocument(Stimulsoft.Report.StiExportFormat.Pdf, Application.StartupPath + "\Reportes\Cotizacion.pdf")
 
         Catch ex As Exception
