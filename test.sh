@@ -47,19 +47,48 @@ for i in $(seq 100); do
   grep -q "SQL Server stand-in" "$sqldatos/sqlserver.log" && break
   kill -0 $sqlserver 2>/dev/null || { echo "stubs/SqlServer did not start:"; cat "$sqldatos/sqlserver.log"; break; }; sleep 0.2
 done
+# Printing goes to CUPS (PLAN.md; README, Start): cupsd is started when it is not running, and each printer
+# that the tests' data names gets a cups-pdf queue that writes PDFs into /tmp/fentatec-pdf (cups-pdf's instance
+# "fentatec"); POS58 is the default, on which a terminal without printers of its own (the tests' CAJA1) prints.
+S=""; [ "$(id -u)" -ne 0 ] && S="sudo -n"
+if command -v cupsd >/dev/null; then
+  if ! LC_ALL=C lpstat -r 2>/dev/null | grep -q "scheduler is running"; then
+    $S cupsd
+    for i in $(seq 50); do LC_ALL=C lpstat -r 2>/dev/null | grep -q "scheduler is running" && break; sleep 0.2; done
+  fi
+  echo "Out /tmp/fentatec-pdf" | $S tee /etc/cups/cups-pdf-fentatec.conf >/dev/null
+  for q in POS58 Laser Etiquetas Credenciales; do
+    msg=$($S lpadmin -p $q -E -v cups-pdf:/fentatec -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd 2>&1) || echo "CUPS queue $q: $msg"
+  done
+  $S lpadmin -d POS58 || echo "CUPS: no default printer"
+else
+  echo "CUPS is not installed: the tests that print will fail"
+fi
 for t in $TESTS; do
   dll=$(dirname "$t")/bin/Debug/net48/$(basename "${t%.*}").dll
   echo "== test $dll"
   # a copy of the runner beside the tests makes Application.StartupPath their folder
   runner=$(dirname "$dll")/xunit.console.exe; [ -f "$runner" ] || runner=$XUNIT
-  out=$(xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" "$dll" -parallel none 2>&1); echo "$out"
-  line=$(echo "$out" | grep -E "Total: [0-9]+" | tail -1)
-  if [ -z "$line" ]; then failed=$((failed+1)); continue; fi
+  start=$SECONDS
+  log=$(mktemp)
+  timeout 900 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" "$dll" -parallel none 2>&1 | tee "$log"
+  rc=${PIPESTATUS[0]}
+  line=$(grep -E "Total: [0-9]+" "$log" | tail -1); rm -f "$log"
+  echo "== $(basename "$dll"): $((SECONDS-start)) s"
+  # A runner that dies, hangs or ends without its summary line counts as one failure.
+  if [ -z "$line" ]; then
+    echo "== $(basename "$dll"): the runner ended without its summary (exit code $rc); counted as 1 failed"
+    failed=$((failed+1)); continue
+  fi
   tot=$(echo "$line" | sed -E 's/.*Total: ([0-9]+).*/\1/')
   err=$(echo "$line" | sed -E 's/.*Errors: ([0-9]+).*/\1/')
   fl=$(echo "$line" | sed -E 's/.*Failed: ([0-9]+).*/\1/')
   sk=$(echo "$line" | sed -E 's/.*Skipped: ([0-9]+).*/\1/')
   passed=$((passed+tot-err-fl-sk)); failed=$((failed+err+fl))
+  if [ "$rc" -ne 0 ] && [ $((err+fl)) -eq 0 ]; then
+    echo "== $(basename "$dll"): the runner failed after its summary (exit code $rc); counted as 1 failed"
+    failed=$((failed+1))
+  fi
 done
 kill $pac 2>/dev/null; wait $pac 2>/dev/null; rm -rf "$pacdatos"
 kill $sqlserver 2>/dev/null; wait $sqlserver 2>/dev/null; rm -rf "$sqldatos"

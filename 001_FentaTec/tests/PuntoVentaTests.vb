@@ -312,11 +312,7 @@ Public Class PuntoVentaTests
         Dim pago = Cobrar()
         Importe(pago.TextBox1, "100")
         pago.Button1.PerformClick()
-        Try
-            SETPOS1()
-        Catch ex As NullReferenceException
-            ' No printer on this machine: the data was registered before Print.
-        End Try
+        SETPOS1()
         Dim ds As DataSet = Ticket()
         Assert.Equal("1", ds.Tables("TICKETPOSEMPRESA").Rows(0)("TicketID"))
         Assert.Equal({"2", "1"}, ds.Tables("TICKETPOSARTI").Rows.Cast(Of DataRow).Select(Function(r) r("Cantidad").ToString))

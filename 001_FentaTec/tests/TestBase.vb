@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports Mono.Data.Sqlite
 
 ''' <summary>
@@ -7,7 +8,7 @@ Imports Mono.Data.Sqlite
 ''' licence check where the program's own start leaves a user without a USB key: KEY's evaluation path
 ''' (trial "0"), then inired, a registered terminal as asignmaquina reads it, and the administrator as
 ''' login sets him, with the procedures login and MainCargando run that need no form. Dialogs answers
-''' the message boxes the test raises.
+''' the message boxes the test raises. No window outlives a test (CloseWindows).
 ''' </summary>
 Public MustInherit Class TestBase
     Implements IDisposable
@@ -19,6 +20,7 @@ Public MustInherit Class TestBase
     Protected ReadOnly Dialogs As MessageBoxes
 
     Protected Sub New()
+        CloseWindows()
         NewInstallation()
         Dialogs = New MessageBoxes()
         StartBehindLicence()
@@ -110,7 +112,40 @@ Public MustInherit Class TestBase
         Return table
     End Function
 
+    ''' <summary>
+    ''' Leaves no window to the next test, as a new start of the program finds none: every default form
+    ''' instance (the next use makes a new one) and every other window still open is disposed. Then the
+    ''' queued messages are handled, among them a quit message that Application.Exit posted, which would
+    ''' end the next test's modal loops at once.
+    ''' </summary>
+    Private Shared Sub CloseWindows()
+        For Each field As FieldInfo In GetType(Global.FentaTec.My.MyProject.MyForms).GetFields(BindingFlags.Instance Or BindingFlags.Public)
+            Dim window As Form = TryCast(field.GetValue(Forms), Form)
+            If window Is Nothing Then Continue For
+            field.SetValue(Forms, Nothing)
+            DisposeWindow(window)
+        Next
+        For Each window As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            DisposeWindow(window)
+        Next
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Disposes the form and its tray icons (MainMenu.trayicon). Mono's NotifyIcon doesn't join the
+    ''' container it is made with, so the form's Dispose leaves a shown icon, whose finalizer then talks
+    ''' to the X display from the finalizer thread (at the end of a run, when the display is gone, that
+    ''' hung the runner).
+    ''' </summary>
+    Private Shared Sub DisposeWindow(window As Form)
+        For Each field As FieldInfo In window.GetType().GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+            If GetType(NotifyIcon).IsAssignableFrom(field.FieldType) Then CType(field.GetValue(window), NotifyIcon)?.Dispose()
+        Next
+        window.Dispose()
+    End Sub
+
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
         Dialogs.Dispose()
+        CloseWindows()
     End Sub
 End Class
