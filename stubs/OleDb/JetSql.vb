@@ -2,8 +2,10 @@
 ' write, turned into SQLite's. Placeholders ("?", "(?)", "@name") become @p0, @p1 ... in text order;
 ' in CREATE/ALTER TABLE, COUNTER becomes an autoincrement key, MEMO is TEXT, and text columns compare
 ' without regard to case as Jet's do. Everything else (TEXT (n), CURRENCY, [names], views, SUM over no rows
-' giving Null) SQLite takes as it is; "/" divides as a real number, as in Jet.
+' giving Null) SQLite takes as it is; "/" divides as a real number, as in Jet. Text written into a number
+' column becomes the number it spells in the regional settings, as Jet converts it (ConvertOnWrite).
 Imports System.Text.RegularExpressions
+Imports Mono.Data.Sqlite
 
 Namespace Global.System.Data.OleDb
 
@@ -75,6 +77,27 @@ Namespace Global.System.Data.OleDb
             Return Char.IsLetterOrDigit(c) OrElse c = "_"c
         End Function
 
+        ''' <summary>Jet turns text written into a number column into that column's number, as the regional
+        ''' settings read it ("$1,160.50" is 1160.5); SQLite keeps any text that isn't a plain number. Temporary
+        ''' triggers of this connection do Jet's part after each INSERT and UPDATE, whatever the statement.</summary>
+        Friend Shared Sub ConvertOnWrite(cn As SqliteConnection)
+            Dim triggers As New Text.StringBuilder
+            Using cmd As New SqliteCommand("SELECT m.name, group_concat('[' || p.name || '] = jetnumber([' || p.name || '])'), group_concat('typeof(NEW.[' || p.name || ']) = ''text''', ' OR ') " &
+                "FROM sqlite_master m, pragma_table_info(m.name) p WHERE m.type = 'table' AND p.pk = 0 AND p.type <> '' " &
+                "AND upper(p.type) NOT GLOB '*CHAR*' AND upper(p.type) NOT GLOB '*CLOB*' AND upper(p.type) NOT GLOB '*TEXT*' AND upper(p.type) NOT GLOB '*BLOB*' GROUP BY m.name", cn),
+                  reader As SqliteDataReader = cmd.ExecuteReader()
+                Do While reader.Read()
+                    For Each action As String In {"INSERT", "UPDATE"}
+                        triggers.AppendFormat("CREATE TEMP TRIGGER [jet {0} {1}] AFTER {0} ON main.[{1}] WHEN {3} BEGIN UPDATE [{1}] SET {2} WHERE rowid = NEW.rowid; END;", action, reader.GetString(0), reader.GetString(1), reader.GetString(2))
+                    Next
+                Loop
+            End Using
+            If triggers.Length = 0 Then Return
+            Using cmd As New SqliteCommand(triggers.ToString(), cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Sub
+
         ''' <summary>A parameter's value as SQLite stores it; Nothing is refused as Jet refuses it.</summary>
         Friend Shared Function ToSqliteValue(p As OleDbParameter, index As Integer) As Object
             Dim v As Object = p.Value
@@ -90,6 +113,20 @@ Namespace Global.System.Data.OleDb
             Return CStr(v)
         End Function
 
+    End Class
+
+    ''' <summary>jetnumber(x): text that the regional settings read as a number, as that number; else x.</summary>
+    <SqliteFunction(Name:="jetnumber", Arguments:=1, FuncType:=FunctionType.Scalar)>
+    Friend Class JetNumber
+        Inherits SqliteFunction
+
+        Public Overrides Function Invoke(args() As Object) As Object
+            Dim number As Decimal
+            If TypeOf args(0) Is String AndAlso Decimal.TryParse(CStr(args(0)), Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, number) Then
+                Return number.ToString(Globalization.CultureInfo.InvariantCulture)
+            End If
+            Return args(0)
+        End Function
     End Class
 
 End Namespace

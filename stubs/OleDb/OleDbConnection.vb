@@ -10,6 +10,10 @@ Namespace Global.System.Data.OleDb
         Private _connectionString As String = ""
         Friend Sqlite As SqliteConnection
 
+        Shared Sub New()
+            SqliteFunction.RegisterFunction(GetType(JetNumber))
+        End Sub
+
         Public Sub New()
         End Sub
 
@@ -53,6 +57,7 @@ Namespace Global.System.Data.OleDb
             Using cmd As New SqliteCommand("PRAGMA busy_timeout = 10000", cn)
                 cmd.ExecuteNonQuery()
             End Using
+            JetSql.ConvertOnWrite(cn)
             Sqlite = cn
         End Sub
 

@@ -2,8 +2,9 @@
 // Mono.Data.Sqlite. A query's columns get the types the Access branch's DataTables have (stubs/OleDb reads
 // the same schema): text as nvarchar, INTEGER as int, DECIMAL and other declared numbers as decimal, REAL as
 // float, DATE/TIME as datetime, BLOB as varbinary; a computed column (no declared type) is text when it holds
-// text and decimal otherwise (a SUM over no rows is NULL). Text written into a number column is read as the
-// number it spells, or NULL. SQLite's errors come back as SQL Server's numbers and messages.
+// text and decimal otherwise (a SUM over no rows is NULL). Text written into a number column is stored as the
+// number it spells, as SQL Server converts it, and such text in an older file is read as that number, or NULL.
+// SQLite's errors come back as SQL Server's numbers and messages.
 using System;
 using System.Collections.Generic;
 using System.Globalization;
@@ -46,6 +47,40 @@ namespace SqlServer
             connection = new SqliteConnection("Data Source=" + file + ";Version=3");
             connection.Open();
             using (var cmd = new SqliteCommand("PRAGMA busy_timeout = 10000", connection)) cmd.ExecuteNonQuery();
+            ConvertOnWrite();
+        }
+
+        static Catalog()
+        {
+            SqliteFunction.RegisterFunction(typeof(TextNumber));
+        }
+
+        /// <summary>SQL Server converts text written into a number column ('$1,160.50' into money); SQLite keeps any
+        /// text that isn't a plain number. Temporary triggers of this connection convert it after each INSERT and UPDATE.</summary>
+        void ConvertOnWrite()
+        {
+            var triggers = new System.Text.StringBuilder();
+            using (var cmd = new SqliteCommand("SELECT m.name, group_concat('[' || p.name || '] = textnumber([' || p.name || '])'), group_concat('typeof(NEW.[' || p.name || ']) = ''text''', ' OR ') " +
+                "FROM sqlite_master m, pragma_table_info(m.name) p WHERE m.type = 'table' AND p.pk = 0 AND p.type <> '' AND upper(p.type) NOT GLOB '*CHAR*' " +
+                "AND upper(p.type) NOT GLOB '*CLOB*' AND upper(p.type) NOT GLOB '*TEXT*' AND upper(p.type) NOT GLOB '*BLOB*' GROUP BY m.name", connection))
+            using (SqliteDataReader reader = cmd.ExecuteReader())
+                while (reader.Read())
+                    foreach (string action in new[] { "INSERT", "UPDATE" })
+                        triggers.AppendFormat("CREATE TEMP TRIGGER [number {0} {1}] AFTER {0} ON main.[{1}] WHEN {3} BEGIN UPDATE [{1}] SET {2} WHERE rowid = NEW.rowid; END;", action, reader.GetString(0), reader.GetString(1), reader.GetString(2));
+            if (triggers.Length == 0) return;
+            using (var cmd = new SqliteCommand(triggers.ToString(), connection)) cmd.ExecuteNonQuery();
+        }
+
+        /// <summary>textnumber(x): text that SQL Server reads as a number (money's '$' and ',' included), as that number; else x.</summary>
+        [SqliteFunction(Name = "textnumber", Arguments = 1, FuncType = FunctionType.Scalar)]
+        sealed class TextNumber : SqliteFunction
+        {
+            public override object Invoke(object[] args)
+            {
+                decimal n;
+                var s = args[0] as string;
+                return s != null && decimal.TryParse(s.Replace("$", ""), NumberStyles.Any, CultureInfo.InvariantCulture, out n) ? n.ToString(CultureInfo.InvariantCulture) : args[0];
+            }
         }
 
         public void Dispose()
