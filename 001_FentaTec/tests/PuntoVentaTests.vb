@@ -215,8 +215,8 @@ Public Class PuntoVentaTests
         Assert.Equal("EFECTIVO", v("FormaPago"))
         Assert.Equal(46.4D, CDec(v("Neto")))
         Assert.Equal(100D, CDec(v("Efectivo")))
-        ' Cambio keeps the payment form's text.
-        Assert.Equal(FormatCurrency(53.6), Query("SAA", "SELECT CAST(Cambio AS TEXT) FROM t_ventasDetalle").Rows(0)(0))
+        ' Cambio, written as the payment form's text ($53.60), is stored as the amount it spells.
+        Assert.Equal(53.6D, CDec(v("Cambio")))
         Assert.Equal(2, Query("SAA", "SELECT * FROM t_ventasREG WHERE ID = '1'").Rows.Count)
         Assert.Equal(0, Query("SAA", "SELECT * FROM t_ventasTEMP").Rows.Count)
         Assert.Equal(98D, Existencia("1001"))
