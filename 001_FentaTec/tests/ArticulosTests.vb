@@ -201,7 +201,7 @@ Public Class ArticulosTests
         Selecciona(lista.ListView1, lista.ListView1.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = "ENLATADOS").Index)
         Clic(Menu.Button3)
         Assert.Contains(Dialogs.Texts, Function(t) t.StartsWith("La Subcategoria actualmente esta siendo utilizada por 1 Articulos"))
-        Assert.Equal(4, Query("SAA", "SELECT * FROM t_categorias WHERE ID <> 15").Rows.Count)
+        Assert.Equal(4, Query("SAA", "SELECT * FROM t_categorias WHERE ID > 2 AND ID <> 15").Rows.Count)
         Selecciona(lista.ListView1, lista.ListView1.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = "DULCES").Index)
         Clic(Menu.Button3)
         Assert.Equal("Categoria Eliminada Correctamente", Dialogs.Texts.Last())

@@ -15,9 +15,9 @@ Public MustInherit Class PuntoVentaBase
         moneid = ""
         nomcli = ""
         cursorsit = 0
-        Query("SAA", "INSERT INTO t_categorias (ID, nombre, TipoCat) VALUES (1, 'BEBIDAS', 2)")
+        Query("SAA", "INSERT INTO t_categorias (ID, nombre, TipoCat) VALUES (3, 'BEBIDAS', 2)")
         Query("SAA", "INSERT INTO t_productos (codigo, Descripcion, Tipo, categoria, pre_venta, impuesto, activo, suc1) VALUES " &
-              "('1001', 'REFRESCO COLA', '2', '1', 15, 16, '1', 100), ('1002', 'AGUA 1L', '2', '1', 10, 16, '1', 50), ('2001', 'QUESO FRESCO', '4', '1', 120, 0, '1', 20)")
+              "('1001', 'REFRESCO COLA', '2', '3', 15, 16, '1', 100), ('1002', 'AGUA 1L', '2', '3', 10, 16, '1', 50), ('2001', 'QUESO FRESCO', '4', '3', 120, 0, '1', 20)")
         Query("SAA", "INSERT INTO t_clientes (ID, Nombre, Telefono, NDescuento, Balance, LimiteCredito, activo) VALUES ('1', 'JUAN PEREZ', '5551234', '0', 0, 1000, '1')")
         Query("SAA", "INSERT INTO t_monedero (Codigo, Nombre, Saldo, SaldoAcu, SaldoAbo, Activa) VALUES ('M001', 'JUAN PEREZ', 50, 50, 0, '1')")
     End Sub

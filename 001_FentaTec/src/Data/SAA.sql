@@ -312,7 +312,9 @@ CREATE VIEW c_ventas2 AS SELECT t_ventasDetalle.IDMOV, t_ventasDetalle.Caja, t_v
 INSERT INTO ADBDATA (ID, Version) VALUES ('1', '3.1');
 -- The e-invoices' series (SerieA, which no screen sets) and its last folio (FolioA, which the stamping console takes).
 INSERT INTO CFIDCONFI (IDAUTO, SendEmail, ReciveEmail, SerieA, FolioA) VALUES ('1', '0', '0', 'A', '0');
-INSERT INTO t_ids (ID, Num) VALUES ('1', 0), ('2', 0), ('3', 0), ('7', 0), ('8', 0), ('9', 0), ('10', 0), ('11', 0);
+INSERT INTO t_ids (ID, Num) VALUES ('1', 0), ('2', 0), ('3', 0), ('7', 0), ('8', 0), ('9', 0), ('10', 2), ('11', 0);
+-- The two system categories that deletecatPRIV keeps; a category made without a parent goes under 2.
+INSERT INTO t_categorias (ID, nombre, IDMaster, TipoCat) VALUES (1, 'GENERAL', 'PRINCIPAL', 1), (2, 'OTROS', 'PRINCIPAL', 1);
 INSERT INTO t_graficas (ID) VALUES ('1');
 INSERT INTO t_graficas1 (ID) VALUES (1), (2), (3), (4), (5), (6), (7), (8), (9), (10), (11), (12);
 INSERT INTO t_empresa (ID, Nombre, RFC, Direccion, Colonia, ciudad, estado, cp, Tel, terminal, moneporc, ComTCredito, ComDebito, comisionistas)
