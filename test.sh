@@ -67,11 +67,12 @@ fi
 for t in $TESTS; do
   dll=$(dirname "$t")/bin/Debug/net48/$(basename "${t%.*}").dll
   echo "== test $dll"
-  # a copy of the runner beside the tests makes Application.StartupPath their folder
+  # a copy of the runner beside the tests makes Application.StartupPath their folder; -noreset: an Xvfb that
+  # resets when its last client leaves refuses a connection made meanwhile ("Could not open display")
   runner=$(dirname "$dll")/xunit.console.exe; [ -f "$runner" ] || runner=$XUNIT
   start=$SECONDS
   log=$(mktemp)
-  timeout 900 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" "$dll" -parallel none 2>&1 | tee "$log"
+  timeout 900 xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" mono "$runner" "$dll" -parallel none 2>&1 | tee "$log"
   rc=${PIPESTATUS[0]}
   line=$(grep -E "Total: [0-9]+" "$log" | tail -1); rm -f "$log"
   echo "== $(basename "$dll"): $((SECONDS-start)) s"
