@@ -29,8 +29,6 @@ Partial Class KEY
         Me.Label1 = New System.Windows.Forms.Label()
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.Label2 = New System.Windows.Forms.Label()
-        Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.Label5 = New System.Windows.Forms.Label()
@@ -64,30 +62,12 @@ Partial Class KEY
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.Label2)
-        Me.GroupBox1.Controls.Add(Me.TextBox1)
         Me.GroupBox1.Controls.Add(Me.Button2)
         Me.GroupBox1.Location = New System.Drawing.Point(12, 80)
         Me.GroupBox1.Size = New System.Drawing.Size(436, 110)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.TabIndex = 2
         Me.GroupBox1.Text = "Registro del sistema"
-        '
-        'Label2
-        '
-        Me.Label2.Location = New System.Drawing.Point(10, 22)
-        Me.Label2.Size = New System.Drawing.Size(416, 18)
-        Me.Label2.Name = "Label2"
-        Me.Label2.TabIndex = 0
-        Me.Label2.Text = "Código del sistema (envíelo a su distribuidor para liberar la licencia):"
-        '
-        'TextBox1
-        '
-        Me.TextBox1.Location = New System.Drawing.Point(10, 44)
-        Me.TextBox1.Size = New System.Drawing.Size(416, 20)
-        Me.TextBox1.ReadOnly = True
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.TabIndex = 1
         '
         'Button2
         '
@@ -183,8 +163,6 @@ Partial Class KEY
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Label5 As System.Windows.Forms.Label

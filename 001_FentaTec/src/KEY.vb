@@ -4,10 +4,6 @@
 ''' last.
 ''' </summary>
 Public Class KEY
-    Private Sub KEY_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        TextBox1.Text = SERIALMACHINE
-    End Sub
-
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If ProgressBar1.Value < ProgressBar1.Maximum Then
             ProgressBar1.Value = Math.Min(ProgressBar1.Maximum, ProgressBar1.Value + 10)
@@ -23,12 +19,6 @@ Public Class KEY
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         Me.Hide()
         asignmaquina()
-    End Sub
-
-    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
-        Timer3.Enabled = False
-        Me.Activate()
-        If Button4.Visible Then Button4.Focus()
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
