@@ -14,14 +14,4 @@ Public Class AltaLicencias
     Private Sub CheckBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.Click
         If CheckBox1.Checked Then checkLICENCIAGARANTIA()
     End Sub
-
-    ''' <summary>
-    ''' Closing the window gives the ledger's toolbar back, as altalicencia does after a save.
-    ''' </summary>
-    Private Sub AltaLicencias_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        MainMenu.Button1.Enabled = True
-        MainMenu.Button2.Enabled = True
-        MainMenu.Button3.Enabled = False
-        MainMenu.Button4.Enabled = True
-    End Sub
 End Class

@@ -42,7 +42,6 @@ Partial Class Categoriasalta
         Me.Label18 = New System.Windows.Forms.Label()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button3 = New System.Windows.Forms.Button()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -215,15 +214,6 @@ Partial Class Categoriasalta
         Me.Button2.UseVisualStyleBackColor = True
         Me.Button2.Visible = False
         '
-        'Button3
-        '
-        Me.Button3.Location = New System.Drawing.Point(505, 325)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(120, 40)
-        Me.Button3.TabIndex = 20
-        Me.Button3.Text = "Salir"
-        Me.Button3.UseVisualStyleBackColor = True
-        '
         'Categoriasalta
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
@@ -250,7 +240,6 @@ Partial Class Categoriasalta
         Me.Controls.Add(Me.Label18)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Button3)
         Me.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
@@ -282,5 +271,4 @@ Partial Class Categoriasalta
     Friend WithEvents Label18 As System.Windows.Forms.Label
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
-    Friend WithEvents Button3 As System.Windows.Forms.Button
 End Class

@@ -55,10 +55,6 @@ Public Class CatyReg
     ''' </summary>
     Private Sub RadioButtons_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged, RadioButton2.CheckedChanged, RadioButton3.CheckedChanged
         ' The designer checks RadioButton1 while the form is being made; the lists load once it is shown.
-        If Me.Visible AndAlso CType(sender, RadioButton).Checked Then
-            TextBox6.Clear()
-            TextBox7.Clear()
-            REGIlist()
-        End If
+        If Me.Visible AndAlso CType(sender, RadioButton).Checked Then REGIlist()
     End Sub
 End Class

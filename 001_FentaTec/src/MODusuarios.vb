@@ -272,8 +272,7 @@ Module MODusuarios
     End Sub
 
     ''' <summary>
-    ''' Deletes the user selected in usuarios.TextBox1 after confirmation. The user in session is
-    ''' refused.
+    ''' Deletes the user selected in usuarios.TextBox1 after confirmation.
     ''' </summary>
     Public Sub deluser()
         Dim seluser As String = usuarios.TextBox1.Text

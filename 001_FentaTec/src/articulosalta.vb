@@ -7,42 +7,11 @@ Public Class articulosalta
 
     ''' <summary>
     ''' The type list is in the order of the type numbers 1 to 5, as the import maps S, I, NI and G
-    ''' to 1 to 4. The fields shown for each type are those artfill shows when it opens an article.
+    ''' to 1 to 4; the fields open once a type is chosen, as artfill opens them.
     ''' </summary>
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
-        If ComboBox1.SelectedIndex < 0 Then
-            Exit Sub
-        End If
-        Dim tipo As String = (ComboBox1.SelectedIndex + 1).ToString
-        Label2.Text = tipo
+        Label2.Text = (ComboBox1.SelectedIndex + 1).ToString
         GroupBox1.Enabled = True
-        TextBox5.Enabled = True
-        If tipo = "1" Or tipo = "5" Then
-            Label15.Text = "0"
-            ComboBox5.Text = ""
-            Label11.Visible = False
-            ComboBox5.Visible = False
-        Else
-            Label11.Visible = True
-            ComboBox5.Visible = True
-        End If
-        If tipo = "2" Or tipo = "4" Then
-            Label12.Visible = True
-            Label13.Visible = True
-            TextBox6.Visible = True
-            TextBox7.Visible = True
-        Else
-            Label12.Visible = False
-            Label13.Visible = False
-            TextBox6.Visible = False
-            TextBox7.Visible = False
-            TextBox6.Text = "0"
-            TextBox7.Text = "0"
-        End If
-        If tipo = "5" Then
-            TextBox5.Text = "0"
-            TextBox5.Enabled = False
-        End If
     End Sub
 
     Private Sub ComboBox6_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox6.SelectedIndexChanged
@@ -76,12 +45,8 @@ Public Class articulosalta
         Dim archivo As New OpenFileDialog
         archivo.Filter = "Imagenes (*.jpg;*.jpeg;*.png;*.bmp;*.gif)|*.jpg;*.jpeg;*.png;*.bmp;*.gif"
         If archivo.ShowDialog() = DialogResult.OK Then
-            Try
-                PictureBox1.BackgroundImage = Image.FromFile(archivo.FileName)
-                Label18.Text = archivo.FileName
-            Catch ex As Exception
-                MsgBox("No se pudo abrir la imagen: " & ex.Message, MsgBoxStyle.Exclamation)
-            End Try
+            PictureBox1.BackgroundImage = Image.FromFile(archivo.FileName)
+            Label18.Text = archivo.FileName
         End If
     End Sub
 
@@ -111,27 +76,5 @@ Public Class articulosalta
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         artupdate()
-    End Sub
-
-    ''' <summary>
-    ''' Leaves without saving and opens the list the way the menu entry does.
-    ''' </summary>
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        LOADARTICULOSID = 0
-        salirclick()
-        MainMenu.TextBox1.Text = "articulos"
-        MainMenu.Button1.Enabled = True
-        MainMenu.Button2.Enabled = True
-        MainMenu.Button3.Enabled = False
-        MainMenu.Button4.Enabled = True
-        articulos.MdiParent = MainMenu
-        articulos.Left = 0
-        articulos.Top = 0
-        articulos.Show()
-        articulos.WindowState = FormWindowState.Maximized
-        combocatmasterLOAD2()
-        LOADARTICULOSID = 1
-        articulos.TextBox3.Focus()
-        Me.Dispose()
     End Sub
 End Class

@@ -22,23 +22,4 @@ Public Class bancosalta
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         bancoedit()
     End Sub
-
-    ''' <summary>
-    ''' Leaves without saving and opens the list the way the menu entry does.
-    ''' </summary>
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        salirclick()
-        MainMenu.TextBox1.Text = "bancos"
-        MainMenu.Button1.Enabled = True
-        MainMenu.Button2.Enabled = True
-        MainMenu.Button3.Enabled = False
-        MainMenu.Button4.Enabled = True
-        bancos.MdiParent = MainMenu
-        bancos.Left = 0
-        bancos.Top = 0
-        bancos.Show()
-        bancos.WindowState = FormWindowState.Maximized
-        bancolist()
-        Me.Dispose()
-    End Sub
 End Class

@@ -56,7 +56,6 @@ Partial Class proveedoresalta
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
-        Me.Button3 = New System.Windows.Forms.Button()
         Me.LabelID = New System.Windows.Forms.Label()
         Me.Label27 = New System.Windows.Forms.Label()
         Me.label28 = New System.Windows.Forms.Label()
@@ -334,15 +333,6 @@ Partial Class proveedoresalta
         Me.Button2.Text = "Guardar"
         Me.Button2.UseVisualStyleBackColor = True
         '
-        'Button3
-        '
-        Me.Button3.Location = New System.Drawing.Point(670, 275)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(120, 40)
-        Me.Button3.TabIndex = 34
-        Me.Button3.Text = "Salir"
-        Me.Button3.UseVisualStyleBackColor = True
-        '
         'LabelID
         '
         Me.LabelID.AutoSize = True
@@ -410,7 +400,6 @@ Partial Class proveedoresalta
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.LabelID)
         Me.Controls.Add(Me.Label27)
         Me.Controls.Add(Me.label28)
@@ -457,7 +446,6 @@ Partial Class proveedoresalta
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
-    Friend WithEvents Button3 As System.Windows.Forms.Button
     Friend WithEvents LabelID As System.Windows.Forms.Label
     Friend WithEvents Label27 As System.Windows.Forms.Label
     Friend WithEvents label28 As System.Windows.Forms.Label

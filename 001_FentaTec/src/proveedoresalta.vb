@@ -24,23 +24,4 @@ Public Class proveedoresalta
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         altareg3()
     End Sub
-
-    ''' <summary>
-    ''' Leaves without saving and opens the list the way the menu entry does.
-    ''' </summary>
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        salirclick()
-        MainMenu.TextBox1.Text = "proveedores"
-        MainMenu.Button1.Enabled = True
-        MainMenu.Button2.Enabled = True
-        MainMenu.Button3.Enabled = False
-        MainMenu.Button4.Enabled = True
-        proveedores.MdiParent = MainMenu
-        proveedores.Left = 0
-        proveedores.Top = 0
-        proveedores.Show()
-        proveedores.WindowState = FormWindowState.Maximized
-        provlist()
-        Me.Dispose()
-    End Sub
 End Class

@@ -53,7 +53,6 @@ Partial Class usuariosalta
         Me.CheckBox13 = New System.Windows.Forms.CheckBox()
         Me.CheckBox14 = New System.Windows.Forms.CheckBox()
         Me.CheckBox15 = New System.Windows.Forms.CheckBox()
-        Me.Button3 = New System.Windows.Forms.Button()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.GroupBox1.SuspendLayout()
@@ -296,15 +295,6 @@ Partial Class usuariosalta
         Me.CheckBox15.TabIndex = 7
         Me.CheckBox15.Text = "Ver lista de ventas"
         '
-        'Button3
-        '
-        Me.Button3.Location = New System.Drawing.Point(20, 400)
-        Me.Button3.Size = New System.Drawing.Size(120, 36)
-        Me.Button3.UseVisualStyleBackColor = True
-        Me.Button3.Name = "Button3"
-        Me.Button3.TabIndex = 13
-        Me.Button3.Text = "Cancelar"
-        '
         'Button1
         '
         Me.Button1.Location = New System.Drawing.Point(500, 400)
@@ -341,7 +331,6 @@ Partial Class usuariosalta
         Me.Controls.Add(Me.TextBox6)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.GroupBox2)
-        Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Button2)
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
@@ -383,7 +372,6 @@ Partial Class usuariosalta
     Friend WithEvents CheckBox13 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox14 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox15 As System.Windows.Forms.CheckBox
-    Friend WithEvents Button3 As System.Windows.Forms.Button
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
 End Class

@@ -186,6 +186,7 @@ Public Class ArticulosTests
         Dim dulces As DataRow = Query("SAA", "SELECT * FROM t_categorias WHERE nombre = 'DULCES'").Rows(0)
         Assert.Equal({"15", "1", "PRINCIPAL"}, Campos(dulces, "ID", "TipoCat", "IDMaster"))
         Assert.Equal(IO.File.ReadAllBytes(foto), CType(dulces("ImagenCat"), Byte()).Take(CInt(New IO.FileInfo(foto).Length)).ToArray())
+        Clic(Menu.menu5.Items("TaskItem29"))
         Dim lista As Categoriaslist = Forms.Categoriaslist
         Assert.Contains("DULCES", lista.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
 
