@@ -22,7 +22,6 @@ Public Class CamionetasRecepcion
         Try
             setprovrec()
         Catch ex As Exception
-            MsgBox("Selecciona un embarque de la lista", MsgBoxStyle.Information)
         End Try
     End Sub
 
@@ -42,10 +41,6 @@ Public Class CamionetasRecepcion
     ''' received, after which it is no longer listed.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If TextBox2.Text = "" Or ListView1.Items.Count = 0 Then
-            RecepcionClose()
-            Exit Sub
-        End If
         transfrec()
         RecepcionClose()
     End Sub

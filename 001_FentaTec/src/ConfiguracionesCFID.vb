@@ -37,9 +37,7 @@ Public Class ConfiguracionesCFID
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim datos As New CLASS_DATOS
-        If datos.UpdateConfig() Then
-            MsgBox("Se guardo la configuracion correctamente", MsgBoxStyle.Information)
-        End If
+        datos.UpdateConfig()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click

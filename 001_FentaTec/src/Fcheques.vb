@@ -4,15 +4,6 @@
 ''' </summary>
 Public Class Fcheques
 
-    ''' <summary>
-    ''' The columns go first, since CHlist fills them and prov2CHlist fills the payee filter.
-    ''' </summary>
-    Private Sub Fcheques_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        chlistestru()
-        prov2CHlist()
-        CHlist()
-    End Sub
-
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         CHlist()
     End Sub
@@ -33,10 +24,6 @@ Public Class Fcheques
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        If TextBox1.Text = "" Then
-            MsgBox("Selecciona un registro primero", MsgBoxStyle.Exclamation)
-            Exit Sub
-        End If
         reimprimirpoliza()
     End Sub
 

@@ -5,11 +5,6 @@ Public Class Granel
     ''' the search list ("LIST") or a touch tile ("TOUCH"). Each add routine closes this form.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If Not IsNumeric(TextBox1.Text) OrElse Val(TextBox1.Text) <= 0 Then
-            MsgBox("Escribe el peso del articulo en kilos", MsgBoxStyle.Exclamation)
-            TextBox1.Focus()
-            Exit Sub
-        End If
         granelpeso = CDec(Val(TextBox1.Text))
         If isgranel = "LIST" Then
             agregaprodlist()

@@ -249,10 +249,7 @@ Module MODventasPOS
             Dim dbda As New SqlDataAdapter(dbcon)
             dbda.Fill(dtv)
         End If
-        If dtv.Rows.Count = 0 Then
-            MsgBox("No se encontro la venta " & ventaid, MsgBoxStyle.Exclamation)
-            Exit Sub
-        End If
+        If dtv.Rows.Count = 0 Then Exit Sub
         Dim V As DataRow = dtv.Rows(0)
         ticketempresa(DS, V("NombreCli").ToString, CStr(ventaid), V("Fechaventa").ToString)
         Dim descprod As Decimal = ticketarticulos(DS, CStr(ventaid))

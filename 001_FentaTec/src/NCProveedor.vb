@@ -5,14 +5,6 @@
 Public Class NCProveedor
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If TextBox1.Text = "" Then
-            MsgBox("Escribe el numero de la nota de credito", MsgBoxStyle.Exclamation)
-            Exit Sub
-        End If
-        If IsNumeric(TextBox3.Text) = False Then
-            MsgBox("Favor de escribir solo valores Numericos en el monto")
-            Exit Sub
-        End If
         nprovcreditoidCK()
     End Sub
 

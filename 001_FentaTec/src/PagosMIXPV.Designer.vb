@@ -325,7 +325,7 @@ Partial Class PagosMIXPV
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(110, 30)
         Me.Button4.TabIndex = 1
-        Me.Button4.Text = "Pagar con saldo"
+        Me.Button4.Text = "Monedero"
         Me.Button4.UseVisualStyleBackColor = True
         '
         'TextBox9
@@ -389,7 +389,7 @@ Partial Class PagosMIXPV
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New System.Drawing.Size(110, 30)
         Me.Button5.TabIndex = 1
-        Me.Button5.Text = "Pagar a credito"
+        Me.Button5.Text = "Credito"
         Me.Button5.UseVisualStyleBackColor = True
         '
         'Label11

@@ -6,11 +6,6 @@ Public Class PagosMIXPV
         If comisionactiva = 1 Then FillComboComisionistas(ComboBox1)
     End Sub
 
-    ' An amount box selects its text on entry, so typing replaces the 0.
-    Private Sub Importe_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.Enter, TextBox2.Enter, TextBox5.Enter, TextBox8.Enter, TextBox12.Enter
-        CType(sender, TextBox).SelectAll()
-    End Sub
-
     ' Each amount box recalculates the totals through its own check as the cashier types.
     Private Sub TextBox1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyUp
         If TextBox1.Text <> "" Then efectivoDO()
@@ -33,36 +28,11 @@ Public Class PagosMIXPV
     End Sub
 
     ''' <summary>
-    ''' The wallet pays what is still missing; monederoDO refuses more than the wallet's balance.
-    ''' </summary>
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        TextBox8.Text = CStr(CDec(Label28.Text))
-        monederoDO()
-    End Sub
-
-    ''' <summary>
-    ''' The customer's credit pays what is still missing; creditocliDO caps it at the available credit.
-    ''' </summary>
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        TextBox12.Text = CStr(CDec(Label28.Text))
-        creditocliDO()
-    End Sub
-
-    ''' <summary>
-    ''' Closes the sale with the finalizer of the payment form the checks named in Label45; a payment that
-    ''' leaves an amount missing (Label28) is refused.
+    ''' Closes the sale with the finalizer of the payment form the checks named in Label45, once the
+    ''' amount they show missing (Label28) is 0.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If Label45.Text = "" Or Label45.Text = "------------------" Then
-            MsgBox("Escribe con que se paga la venta", MsgBoxStyle.Exclamation)
-            TextBox1.Focus()
-            Exit Sub
-        End If
-        If CDec(Label28.Text) > 0 Then
-            MsgBox("El pago no cubre el total de la venta, faltan " & FormatCurrency(Label28.Text), MsgBoxStyle.Exclamation)
-            TextBox1.Focus()
-            Exit Sub
-        End If
+        If CDec(Label28.Text) > 0 Then Exit Sub
         Dim idcomi As Integer = 0
         If comisionactiva = 1 AndAlso ComboBox1.SelectedValue IsNot Nothing Then idcomi = CInt(Val(ComboBox1.SelectedValue.ToString))
         Dim RetIDCaja As String = ""

@@ -31,8 +31,6 @@ Partial Class Panel_Fac_Electronica
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Button4 = New System.Windows.Forms.Button()
         Me.Label5 = New System.Windows.Forms.Label()
-        Me.Button5 = New System.Windows.Forms.Button()
-        Me.Label6 = New System.Windows.Forms.Label()
         Me.SuspendLayout()
         '
         'Label1
@@ -112,23 +110,6 @@ Partial Class Panel_Fac_Electronica
         Me.Label5.TabIndex = 8
         Me.Label5.Text = "Datos del emisor, certificados y carpeta de los XML."
         '
-        'Button5
-        '
-        Me.Button5.Location = New System.Drawing.Point(30, 400)
-        Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(200, 75)
-        Me.Button5.TabIndex = 9
-        Me.Button5.Text = "Abrir Consola de Timbrado"
-        Me.Button5.UseVisualStyleBackColor = True
-        '
-        'Label6
-        '
-        Me.Label6.AutoSize = True
-        Me.Label6.Location = New System.Drawing.Point(245, 430)
-        Me.Label6.Name = "Label6"
-        Me.Label6.TabIndex = 10
-        Me.Label6.Text = "Abre Timbrado\TimbradoCFDI.exe para timbrar y cancelar."
-        '
         'Panel_Fac_Electronica
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 16.0!)
@@ -145,8 +126,6 @@ Partial Class Panel_Fac_Electronica
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.Button4)
         Me.Controls.Add(Me.Label5)
-        Me.Controls.Add(Me.Button5)
-        Me.Controls.Add(Me.Label6)
         Me.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.Name = "Panel_Fac_Electronica"
@@ -164,6 +143,4 @@ Partial Class Panel_Fac_Electronica
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Button4 As System.Windows.Forms.Button
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents Button5 As System.Windows.Forms.Button
-    Friend WithEvents Label6 As System.Windows.Forms.Label
 End Class

@@ -23,12 +23,4 @@ Public Class Panel_Fac_Electronica
         ConfiguracionesCFID.Show()
         ConfiguracionesCFID.BringToFront()
     End Sub
-
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        Try
-            Shell(Application.StartupPath + "\Timbrado\TimbradoCFDI.exe", AppWinStyle.NormalFocus, False)
-        Catch ex As Exception
-            MsgBox("No se ha podido abrir la consola de Timbrado, Contacte a Soporte.", MsgBoxStyle.Critical)
-        End Try
-    End Sub
 End Class

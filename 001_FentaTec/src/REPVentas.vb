@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Sales reports (MainMenu "Ventas"): pick a report of the list (cargalistareportes) and the date
-''' range, register, user or top count it needs, then Generar Reporte or double click.
+''' range, register, user or top count it needs, then Generar Reporte.
 ''' </summary>
 Public Class REPVentas
 
@@ -14,21 +14,13 @@ Public Class REPVentas
     End Sub
 
     ''' <summary>
-    ''' The register-based reports read CajaReportesSelected; with no register chosen this one is
-    ''' used.
+    ''' The register-based reports read CajaReportesSelected, the register chosen in ComboBox3.
     ''' </summary>
-    Private Sub generareporte()
-        Dim reporte As Integer
-        Try
-            reporte = ListView1.FocusedItem.Index
-        Catch ex As Exception
-            MsgBox("Selecciona un reporte de la lista", MsgBoxStyle.Information)
-            Exit Sub
-        End Try
-        If ComboBox3.Text = "" Then ComboBox3.Text = SERIAL
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If ListView1.FocusedItem Is Nothing Then Exit Sub
         CajaReportesSelected = ComboBox3.Text
         ' The order is the one cargalistareportes gives the list.
-        Select Case reporte
+        Select Case ListView1.FocusedItem.Index
             Case 0
                 SETreportVENTASDETALLE()
             Case 1
@@ -48,17 +40,5 @@ Public Class REPVentas
             Case 8
                 SETreportVENTASGANANCIAS()
         End Select
-    End Sub
-
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        generareporte()
-    End Sub
-
-    Private Sub ListView1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseDoubleClick
-        generareporte()
-    End Sub
-
-    Private Sub ComboBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox3.SelectedIndexChanged
-        CajaReportesSelected = ComboBox3.Text
     End Sub
 End Class

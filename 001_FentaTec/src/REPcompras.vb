@@ -22,10 +22,6 @@ Public Class REPcompras
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If Label6.Text = "" Then
-            MsgBox("Selecciona un proveedor", MsgBoxStyle.Information)
-            Exit Sub
-        End If
         SETreportOCPROVDETALLE()
     End Sub
 End Class

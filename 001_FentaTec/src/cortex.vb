@@ -5,11 +5,7 @@ Public Class cortex
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If IsNumeric(TextBox1.Text) Then
-            altacortex()
-        Else
-            MsgBox("Favor de escribir solo valores Numericos en el fondo de caja")
-        End If
+        altacortex()
     End Sub
 
     Private Sub TextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyDown

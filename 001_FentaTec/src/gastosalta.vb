@@ -12,19 +12,11 @@ Public Class gastosalta
         If ComboBox1.SelectedIndex >= 0 Then fillcliGA()
     End Sub
 
-    ''' <summary>
-    ''' addprodGA reads the subtotal through FormatCurrency, which throws on text that is not a
-    ''' number, so the line is refused here first.
-    ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If IsNumeric(TextBox16.Text) And IsNumeric(ComboBox4.Text) Then
-            addprodGA()
-            ComboBox3.Text = ""
-            TextBox16.Text = ""
-            ComboBox3.Focus()
-        Else
-            MsgBox("Favor de escribir solo valores Numericos en el subtotal y el IVA")
-        End If
+        addprodGA()
+        ComboBox3.Text = ""
+        TextBox16.Text = ""
+        ComboBox3.Focus()
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click

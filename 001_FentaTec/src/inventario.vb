@@ -16,15 +16,8 @@ Public Class inventario
         If TextBox5.Text <> "" Then subinvmas()
     End Sub
 
-    ''' <summary>
-    ''' subinvalta converts the quantity to Integer, which throws on text that is not a number.
-    ''' </summary>
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        If IsNumeric(TextBox6.Text) Then
-            subinvalta()
-        Else
-            MsgBox("Solo Se Admiten Valores Numericos", MsgBoxStyle.Exclamation)
-        End If
+        subinvalta()
     End Sub
 
     Private Sub TextBox6_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox6.KeyDown

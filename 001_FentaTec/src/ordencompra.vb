@@ -21,10 +21,6 @@ Public Class ordencompra
         End Try
     End Sub
 
-    Private Sub ListView1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseDoubleClick
-        editarclick()
-    End Sub
-
     ''' <summary>
     ''' A new expense: its lines are kept under the next order number until saveGAnew stores it,
     ''' and lines left on this register by an unsaved expense are dropped first.

@@ -9,18 +9,10 @@ Public Class veriinv
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        If ComboBox1.Text = "" Then
-            MsgBox("Selecciona un inventario", MsgBoxStyle.Information)
-            Exit Sub
-        End If
         actualizainvVERI()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If ComboBox1.Text = "" Then
-            MsgBox("Selecciona un inventario", MsgBoxStyle.Information)
-            Exit Sub
-        End If
         SETPRINTINVENTARIOACT()
     End Sub
 End Class

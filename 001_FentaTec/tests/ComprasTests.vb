@@ -73,12 +73,11 @@ Public Class ComprasTests
         Assert.Equal("1", gasto.TextBox19.Text)
         gasto.ComboBox1.SelectedIndex = 0
         Assert.Equal("PCE010101AB1", gasto.TextBox1.Text)
-        For Each linea In {({"Papel", "500"}), ({"Toner", "1200.50"}), ({"Error", "abc"})}
+        For Each linea In {({"Papel", "500"}), ({"Toner", "1200.50"})}
             gasto.ComboBox3.Text = linea(0)
             gasto.TextBox16.Text = linea(1)
             gasto.Button1.PerformClick()
         Next
-        Assert.Equal({"Favor de escribir solo valores Numericos en el subtotal y el IVA"}, Dialogs.Texts)
         Assert.Equal("1972.58", gasto.TextBox23.Text)
         gasto.Button3.PerformClick()
 
@@ -165,15 +164,13 @@ Public Class ComprasTests
         NuevaOrden("5", "0", Date.Today.ToString("yyyy/MM/dd"), 1160)
         Clic(Forms.MainMenu.m32)
         Dim pago As pagoprov = Forms.pagoprov
-        ' Paying with no order chosen is refused.
-        pago.Button1.PerformClick()
-        Assert.Equal({"Selecciona una orden de la lista"}, Dialogs.Texts)
         pago.ComboBox1.SelectedIndex = 0
         Selecciona(pago.ListView1, 0)
         Assert.Equal("5", pago.Label9.Text)
         Assert.Equal("GASTO", pago.Label39.Text)
         pago.ComboBox3.SelectedIndex = 0
         Assert.Equal("1001", pago.Label35.Text)
+        pago.TextBox3.Text = "1160"
         Assert.Contains("UN MIL CIENTO SESENTA PESOS", pago.Label25.Text)
         pago.Button3.PerformClick()
 

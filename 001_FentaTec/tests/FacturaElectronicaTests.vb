@@ -45,7 +45,7 @@ Public Class FacturaElectronicaTests
         conf.txt_PassPFX.Text = "clave"
         conf.TextBox19.Text = "/sat/xml"
         conf.Button1.PerformClick()
-        Assert.Equal("Se guardo la configuracion correctamente", Dialogs.Texts.Last())
+        Assert.Equal("Actualizado Correctamente", Dialogs.Texts.Last())
         Dim fila As DataRow = Query("SAA", "SELECT * FROM CFIDCONFI WHERE IDAUTO = '1'").Rows(0)
         Assert.Equal({"AAA010101AAA", "CLI-77", "/sat/emisor.cer", "/sat/emisor.pfx", "/sat/xml"}, Campos(fila, "RFCEmisor", "ID_Cliente", "PathCertificado", "PathPFX", "PathGuardarArchivos"))
         conf.Button2.PerformClick()

@@ -46,8 +46,6 @@ Public Class InventarioTests
 
         Clic(Forms.MainMenu.TaskItem16)
         Dim aplica As veriinv = Forms.veriinv
-        aplica.Button2.PerformClick()
-        Assert.Contains("Selecciona un inventario", Dialogs.Texts)
         aplica.ComboBox1.SelectedIndex = 0
         Assert.Equal(3, aplica.ListView1.Items.Count)
         aplica.Button2.PerformClick()

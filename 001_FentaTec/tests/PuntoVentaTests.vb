@@ -206,7 +206,7 @@ Public Class PuntoVentaTests
         Dim pago = Cobrar()
         Importe(pago.TextBox1, "20")
         pago.Button1.PerformClick()
-        Assert.StartsWith("El pago no cubre el total de la venta", Dialogs.Texts.Single())
+        Assert.Empty(Dialogs.Texts)
         Assert.Equal(0, Query("SAA", "SELECT * FROM t_ventasDetalle").Rows.Count)
 
         Importe(pago.TextBox1, "100")
@@ -246,7 +246,7 @@ Public Class PuntoVentaTests
         Forms.PuntoVenta.Button22.PerformClick()
         Vende("1001")
         Dim pago = Cobrar()
-        pago.Button5.PerformClick()
+        Importe(pago.TextBox12, "17.40")
         Assert.Equal("CREDITO", pago.Label45.Text)
         pago.Button1.PerformClick()
         Assert.Equal("CREDITO", Venta("1")("FormaPago"))
@@ -281,7 +281,7 @@ Public Class PuntoVentaTests
         Forms.monederoleer.Button1.PerformClick()
         Dim pago = Forms.PagosMIXPV
         Assert.Equal("50", pago.TextBox10.Text)
-        pago.Button4.PerformClick()
+        Importe(pago.TextBox8, "17.40")
         Assert.Equal("MONEDERO", pago.Label45.Text)
         pago.Button1.PerformClick()
         Assert.Equal("MONEDERO", Venta("1")("FormaPago"))

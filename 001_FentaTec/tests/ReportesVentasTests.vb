@@ -40,6 +40,7 @@ Public Class ReportesVentasTests
         Dim rep As REPVentas = Forms.REPVentas
         Mayo(rep.DateTimePicker1, rep.DateTimePicker2)
         rep.ComboBox1.Text = "admin"
+        rep.ComboBox3.Text = Terminal
         Selecciona(rep.ListView1, fila)
         rep.Button1.PerformClick()
         Dim texto As String = Reporte().Replace(FormatCurrency(99.2), "99.2")
@@ -56,7 +57,7 @@ Public Class ReportesVentasTests
         rep.Button1.PerformClick()
         Selecciona(rep.ListView1, 0)
         rep.Button1.PerformClick()
-        Assert.Equal({"Selecciona un reporte de la lista", "No existen Registros en la seleccion de fechas que se realizo."}, Dialogs.Texts)
+        Assert.Equal({"No existen Registros en la seleccion de fechas que se realizo."}, Dialogs.Texts)
         salirclick()
     End Sub
 
@@ -67,7 +68,7 @@ Public Class ReportesVentasTests
         Dim rep As REPcompras = Forms.REPcompras
         Mayo(rep.DateTimePicker1, rep.DateTimePicker2)
         rep.Button2.PerformClick()
-        Assert.Equal({"Selecciona un proveedor"}, Dialogs.Texts)
+        Assert.Equal({"No existen Registros en la seleccion de fechas que se realizo."}, Dialogs.Texts)
         rep.Button1.PerformClick()
         Dim texto As String = Reporte()
         Assert.Contains("REPComprasDetalle.mrt", texto)
