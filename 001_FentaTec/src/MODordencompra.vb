@@ -187,26 +187,6 @@ Module MODordencompra
     End Sub
 
     ''' <summary>
-    ''' Closes an order or expense screen (the caller disposes it) and goes back to the list with
-    ''' the toolbar as m31_Click leaves it.
-    ''' </summary>
-    Public Sub regresaOClist()
-        OCdid = 0
-        MainMenu.TextBox1.Text = "ordencompra"
-        MainMenu.Button1.Enabled = True
-        MainMenu.Button2.Enabled = True
-        MainMenu.Button3.Enabled = False
-        MainMenu.Button4.Enabled = True
-        ordencompra.MdiParent = MainMenu
-        ordencompra.StartPosition = "0,0"
-        ordencompra.Left = 0
-        ordencompra.Top = 0
-        ordencompra.Show()
-        ordencompra.WindowState = FormWindowState.Maximized
-        OClist()
-    End Sub
-
-    ''' <summary>
     ''' Sets OCdid to the next order number: Num of t_ids row '4' plus 1, or 1 when the row is not
     ''' there yet. Nothing is written; actualizaOCid stores the number once the order is saved.
     ''' </summary>

@@ -7,9 +7,4 @@ Public Class NCProveedor
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         nprovcreditoidCK()
     End Sub
-
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Me.Dispose()
-        regresaOClist()
-    End Sub
 End Class

@@ -30,9 +30,4 @@ Public Class gastosalta
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         cancelaGVprov()
     End Sub
-
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        Me.Dispose()
-        regresaOClist()
-    End Sub
 End Class

@@ -38,7 +38,6 @@ Partial Class ncreditoalta
         Me.Button5 = New System.Windows.Forms.Button()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.Button1 = New System.Windows.Forms.Button()
-        Me.Button2 = New System.Windows.Forms.Button()
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -199,15 +198,6 @@ Partial Class ncreditoalta
         Me.Button1.Text = "Actualizar Estado"
         Me.Button1.UseVisualStyleBackColor = True
         '
-        'Button2
-        '
-        Me.Button2.Location = New System.Drawing.Point(475, 330)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(115, 45)
-        Me.Button2.TabIndex = 3
-        Me.Button2.Text = "Salir"
-        Me.Button2.UseVisualStyleBackColor = True
-        '
         'ncreditoalta
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
@@ -216,7 +206,6 @@ Partial Class ncreditoalta
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.Button2)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Name = "ncreditoalta"
         Me.Text = "Nota de Credito"
@@ -242,5 +231,4 @@ Partial Class ncreditoalta
     Friend WithEvents Button5 As System.Windows.Forms.Button
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Button2 As System.Windows.Forms.Button
 End Class

@@ -20,9 +20,4 @@ Public Class ordencompraalta
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         SETPRINTOC()
     End Sub
-
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Me.Dispose()
-        regresaOClist()
-    End Sub
 End Class

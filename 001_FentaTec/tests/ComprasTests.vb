@@ -114,16 +114,19 @@ Public Class ComprasTests
         Assert.True(Forms.gastosalta.Visible)
         Assert.Equal("116", Forms.gastosalta.TextBox23.Text)
         Assert.False(Forms.gastosalta.GroupBox4.Enabled)
-        Forms.gastosalta.Button5.PerformClick()
-
-        Selecciona(Forms.ordencompra.ListView1, 0)
+        ' The menu entry leaves the expense for the list, which is asked for March again.
+        Clic(Forms.MainMenu.m31)
+        lista = Forms.ordencompra
+        lista.DateTimePicker1.Value = New Date(2024, 3, 1)
+        lista.DateTimePicker2.Value = New Date(2024, 3, 31)
+        lista.Button1.PerformClick()
+        Selecciona(lista.ListView1, 0)
         Forms.MainMenu.Button2.PerformClick()
         Dim orden As ordencompraalta = Forms.ordencompraalta
         Assert.True(orden.Visible)
         Assert.Equal("PAPELERIA DEL CENTRO", orden.ComboBox1.Text)
         Dim renglon As ListViewItem = orden.ListView1.Items.Cast(Of ListViewItem).Single()
         Assert.Equal({"750100", "REFRESCO COLA", "10"}, {renglon.Text, renglon.SubItems(1).Text, renglon.SubItems(2).Text})
-        orden.Button3.PerformClick()
         salirclick()
     End Sub
 
