@@ -3,10 +3,6 @@
 ''' hidden, so it keeps that text.
 ''' </summary>
 Public Class about
-    Private Sub about_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Label1.Text = "FentaTec V." & VERSIONSYS
-    End Sub
-
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Me.Hide()
     End Sub
