@@ -21,6 +21,7 @@ Public Class DataReportsTests
         Dim rep As REPVentas = Forms.REPVentas
         rep.DateTimePicker1.Value = Date.Today.AddDays(-1)
         rep.DateTimePicker2.Value = Date.Today
+        rep.ComboBox3.Text = Terminal
         rep.ListView1.Items(1).Focused = True
         rep.Button1.PerformClick()
 
