@@ -41,6 +41,18 @@ Friend Module Pantallas
         window.Close()
         Return text
     End Function
+
+    ''' <summary>The data a ticket procedure gave the report (MainMenu.StiReport2) before printing.</summary>
+    Function Ticket() As DataSet
+        Dim datos = CType(GetType(Stimulsoft.Report.StiReport).GetField("_data", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(TestBase.Forms.MainMenu.StiReport2), List(Of DataSet))
+        Return datos.Last()
+    End Function
+
+    ''' <summary>The ticket's lines (TICKETPOSVENTA) by name.</summary>
+    Function Renglones(ds As DataSet) As Dictionary(Of String, String)
+        Return ds.Tables("TICKETPOSVENTA").Rows.Cast(Of DataRow).GroupBy(Function(r) r("NombreDATO").ToString).
+            ToDictionary(Function(g) g.Key, Function(g) g.First()("DATOS").ToString)
+    End Function
 End Module
 
 ''' <summary>
@@ -184,6 +196,52 @@ Public Class ComprasTests
         Assert.Equal("1001", Query("SAA", "SELECT IDCheque FROM t_bancos").Rows(0)(0).ToString)
         Assert.Equal("1", Query("SAA", "SELECT Num FROM t_ids WHERE ID = '7'").Rows(0)(0).ToString)
         Assert.Contains("PolizaG.mrt", Reporte())
+        salirclick()
+    End Sub
+
+    <Fact>
+    Public Sub PagoEnEfectivoYConTarjeta_SinConfirmarNoSePaga()
+        NuevaOrden("5", "0", Date.Today.ToString("yyyy/MM/dd"), 1160)
+        NuevaOrden("6", "0", Date.Today.ToString("yyyy/MM/dd"), 300)
+        Clic(Forms.MainMenu.m32)
+        Dim pago As pagoprov = Forms.pagoprov
+        pago.ComboBox1.SelectedIndex = 0
+        Selecciona(pago.ListView1, pago.ListView1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "5").Index)
+        pago.TextBox1.Text = "1160"
+        Dialogs.Answers.Enqueue(DialogResult.Cancel)
+        pago.Button1.PerformClick()
+        Assert.Equal({"Estas seguro de realizar el pago en Efectivo?"}, Dialogs.Texts)
+        Assert.Equal("0", Query("SAA", "SELECT Pagada FROM t_OCDetalle WHERE ID = '5'").Rows(0)(0))
+        pago.Button1.PerformClick()
+        Assert.Equal({"EFECTIVO", "1160", "1"}, Campos(Query("SAA", "SELECT * FROM t_OCDetalle WHERE ID = '5'").Rows(0), "FormaPago", "Efectivo", "Pagada"))
+
+        ' The payment screen opens again with the orders still unpaid.
+        pago = Forms.pagoprov
+        pago.ComboBox1.SelectedIndex = 0
+        Selecciona(pago.ListView1, 0)
+        Assert.Equal("6", pago.Label9.Text)
+        pago.TextBox2.Text = "300"
+        pago.TextBox10.Text = "4111"
+        pago.TextBox11.Text = "A77"
+        pago.Button2.PerformClick()
+        Assert.Equal({"T.CREDITO", "300", "4111", "A77", "1"}, Campos(Query("SAA", "SELECT * FROM t_OCDetalle WHERE ID = '6'").Rows(0), "FormaPago", "Tcredito", "NumTarjCredito", "NumAutoriza", "Pagada"))
+        salirclick()
+    End Sub
+
+    ''' <summary>A credit note smaller than the order pays part of it: the note is used up and the order stays unpaid.</summary>
+    <Fact>
+    Public Sub PagoConNotaDeCredito_AbonaLaNotaALaOrden()
+        NuevaOrden("5", "0", Date.Today.ToString("yyyy/MM/dd"), 1160)
+        Query("SAA", "INSERT INTO t_notacreditoprov (Caja, ID, IDProv, NomProv, CantUtilizada, CantTotal, Estado, MonedaPago) VALUES (@p0, 'NC-1', '1', 'PAPELERIA DEL CENTRO', 0, 100, '0', '0')", Terminal)
+        Clic(Forms.MainMenu.m32)
+        Dim pago As pagoprov = Forms.pagoprov
+        pago.ComboBox1.SelectedIndex = 0
+        Selecciona(pago.ListView1, 0)
+        pago.ComboBox2.SelectedItem = "NC-1"
+        pago.Button4.PerformClick()
+        Assert.Equal({"2", "NC-1", "0"}, Campos(Query("SAA", "SELECT * FROM t_OCDetalle WHERE ID = '5'").Rows(0), "UsoNcredito", "NotaCredito", "Pagada"))
+        Assert.Equal({"100", "1"}, Campos(Query("SAA", "SELECT * FROM t_notacreditoprov WHERE ID = 'NC-1'").Rows(0), "CantUtilizada", "Estado"))
+        Assert.Equal({"NC-1", "5", "100"}, Campos(Query("SAA", "SELECT * FROM t_notacreditoprovDETALLE").Rows.Cast(Of DataRow).Single(), "ID", "IDOrdenCompra", "Monto"))
         salirclick()
     End Sub
 

@@ -1,6 +1,7 @@
 ''' <summary>
-''' The data layer under the jobs: the start reads DB.mdb and opens SAA.mdb, and a catalogue job writes
-''' and reads its rows through its own Jet SQL (stubs/OleDb over SQLite, schema in src\Data).
+''' The data layer under the jobs: the start reads DB.mdb and opens SAA.mdb, and a catalogue job's own
+''' Jet SQL compares text as Jet does (stubs/OleDb over SQLite, schema in src\Data). A client written
+''' and read back through clientealta and clientefill: CatalogosTests.
 ''' </summary>
 Public Class DatosTests
     Inherits TestBase
@@ -30,22 +31,6 @@ Public Class DatosTests
         Assert.Equal("1", loginfail)
         Assert.True(Forms.RED.Visible)
         Forms.RED.Hide()
-    End Sub
-
-    <Fact>
-    Public Sub Clientealta_WritesTheClient_AndClientefillReadsItBack()
-        FillNewClient("Abarrotes La Paz", "5551234567")
-        clientealta()
-        Assert.Empty(Dialogs.Texts)
-        ' The ID comes from the counter t_ids '1', which clientealta advanced.
-        Assert.Equal("1", Query("SAA", "SELECT Num FROM t_ids WHERE ID = '1'").Rows(0)("Num").ToString)
-
-        Forms.clientes.TextBox1.Text = "1"
-        clientefill()
-        Assert.Equal("Abarrotes La Paz", Forms.clientesalta.TextBox1.Text)
-        Assert.Equal("5551234567", Forms.clientesalta.TextBox7.Text)
-        Assert.Equal("Tienda La Paz", Forms.clientesalta.TextBox11.Text)
-        Forms.clientesalta.Dispose()
     End Sub
 
     ''' <summary>Jet compares text without regard to case, so the same name in capitals is a repeat.</summary>

@@ -24,11 +24,6 @@ Public Class DocumentosTests
         Forms.MainMenu.Show()
     End Sub
 
-    ''' <summary>A click on a control, as its form handles it.</summary>
-    Private Shared Sub Clic(control As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>An article code typed and Enter, then the quantity and Agregar.</summary>
     Private Shared Sub Articulo(codigo As TextBox, cantidad As TextBox, agregar As Button, clave As String, cuantos As String)
         codigo.Text = clave
@@ -70,6 +65,18 @@ Public Class DocumentosTests
         Forms.rempago.TextBox1.Text = "400"
         Clic(Forms.rempago.Button2)
         Return f
+    End Function
+
+    ''' <summary>A new invoice for the customer with 1 MARTILLO and 2 DESARMADOR, VAT charged (208.80), at its payment.</summary>
+    Private Shared Function FacturaAPagar() As factpago
+        Nuevo(Forms.MainMenu.d337)
+        Dim f As facturasalta = Forms.facturasalta
+        f.ComboBox1.SelectedIndex = 0
+        Articulo(f.TextBox12, f.TextBox15, f.Button1, "1001", "1")
+        Articulo(f.TextBox12, f.TextBox15, f.Button1, "1002", "2")
+        Assert.Equal("208.8", f.TextBox23.Text)
+        Clic(f.Button3)
+        Return Forms.factpago
     End Function
 
     Private Shared Function Existencia(codigo As String) As Decimal
@@ -115,6 +122,23 @@ Public Class DocumentosTests
     End Sub
 
     <Fact>
+    Public Sub Remision_PagadaConCheque_SinNumeroSeRechaza_YPorTransferencia()
+        Clic(NuevaRemision().Button3)
+        Clic(Forms.rempago.Button10)
+        Assert.Equal("Favor de Escribir el numero de cheque", Dialogs.Texts.Single())
+        Forms.rempago.TextBox8.Text = "000123"
+        Forms.rempago.TextBox9.Text = "BANORTE"
+        Clic(Forms.rempago.Button10)
+        Dim remi As DataRow = Venta("IDRem = '1'")
+        Assert.Equal({"CHEQUE", "000123", "BANORTE", "371.2"}, Campos(remi, "FormaPago", "NumCheque", "BancoCheque", "Cheque"))
+
+        Clic(NuevaRemision(False).Button3)
+        Clic(Forms.rempago.Button12)
+        Assert.Equal({"TRANSFERENCIA", "371.2"}, Campos(Venta("IDRem = '2'"), "FormaPago", "Transferencia"))
+        Assert.Equal({16D, 24D}, {Existencia("1001"), Existencia("1002")})
+    End Sub
+
+    <Fact>
     Public Sub Remision_PagadaSeFactura_ConElSiguienteFolio()
         RemisionEnEfectivo()
         Abre(Forms.remisiones.ListView1)
@@ -146,14 +170,7 @@ Public Class DocumentosTests
 
     <Fact>
     Public Sub Factura_PagadaPorTransferencia_YCancelada()
-        Nuevo(Forms.MainMenu.d337)
-        Dim f As facturasalta = Forms.facturasalta
-        f.ComboBox1.SelectedIndex = 0
-        Articulo(f.TextBox12, f.TextBox15, f.Button1, "1001", "1")
-        Articulo(f.TextBox12, f.TextBox15, f.Button1, "1002", "2")
-        Assert.Equal("208.8", f.TextBox23.Text)
-        Clic(f.Button3)
-        Clic(Forms.factpago.Button12)
+        Clic(FacturaAPagar().Button12)
         Assert.Equal("Favor de escribir el numero de cuenta", Dialogs.Texts.Single())
         Forms.factpago.TextBox12.Text = "0123456789"
         Clic(Forms.factpago.Button12)
@@ -170,6 +187,31 @@ Public Class DocumentosTests
         Assert.Equal(20D, Existencia("1001"))
         Assert.Equal(30D, Existencia("1002"))
         Assert.Equal("208.8", Forms.ncreditoalta.TextBox3.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Factura_PagadaEnEfectivoACreditoYConCheque()
+        Dim pago As factpago = FacturaAPagar()
+        pago.TextBox1.Text = "300"
+        Clic(pago.Button2)
+        Assert.Equal({"EFECTIVO", "300", "91.2"}, Campos(Venta("IDFact = '1'"), "FormaPago", "Efectivo", "Cambio"))
+        ' The paid invoice is printed with its lines (SETPRINTFACT).
+        Dim impresa As String = Reporte()
+        Assert.Contains("Factura.mrt", impresa)
+        Assert.Contains("Tabla REPVentasREM (2 filas)", impresa)
+
+        Clic(FacturaAPagar().Button8)
+        Assert.Equal("CREDITO", Venta("IDFact = '2'")("FormaPago"))
+        Assert.Equal(208.8D, CDec(Query("SAA", "SELECT Balance FROM t_clientes").Rows(0)(0)))
+
+        pago = FacturaAPagar()
+        Clic(pago.Button10)
+        Assert.Equal("Favor de Escribir el numero de cheque", Dialogs.Texts.Single())
+        pago.TextBox8.Text = "000456"
+        pago.TextBox9.Text = "BANAMEX"
+        Clic(pago.Button10)
+        Assert.Equal({"CHEQUE", "000456", "208.8"}, Campos(Venta("IDFact = '3'"), "FormaPago", "NumCheque", "Cheque"))
+        Assert.Equal({17D, 24D}, {Existencia("1001"), Existencia("1002")})
     End Sub
 
     ''' <summary>The new quotation's form, with 4 MARTILLO and 5 DESARMADOR: 696.</summary>
@@ -199,6 +241,10 @@ Public Class DocumentosTests
         f.TextBox1.Text = "CONSTRUCTORA LOPEZ"
         Clic(f.Button3)
         Assert.Equal(696D, CDec(Query("SAA", "SELECT Neto FROM t_ventasCOTDetalle WHERE ID = '1'").Rows(0)(0)))
+        ' The saved quotation is printed with its lines (SETPRINTCOT).
+        Dim impresa As String = Reporte()
+        Assert.Contains("Cotizacion.mrt", impresa)
+        Assert.Contains("Tabla REPCOTREG (2 filas)", impresa)
         Assert.Equal("1", Query("SAA", "SELECT Num FROM t_ids WHERE ID = '9'").Rows(0)(0).ToString)
 
         Abre(Forms.cotizaciones.ListView1)
@@ -348,6 +394,18 @@ Public Class DocumentosTests
         Assert.Equal("FERRETERIA EL CLAVO", tic("NombreCli"))
         Assert.Equal("[ CIENTO SESENTA Y DOS PESOS 40/100 M.N. ]", tic("ventaletra"))
         Assert.True(Forms.MainMenu.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub Ticket_Reimpreso_EnLaImpresoraDeTicketsDeLaCaja()
+        TicketVendido()
+        Clic(Forms.ticketalta.Button3)
+        Assert.Equal("No existe impresora de tickets, favor de seleccionarla en configuracion", Dialogs.Texts.Single())
+        Query("SAA", "UPDATE t_maquinas SET ImpresoraPOS = 'POS58'")
+        cargimpresoraeti()
+        Clic(Forms.ticketalta.Button3)
+        Dim datos = Renglones(Ticket())
+        Assert.Equal({FormatCurrency(162.4), FormatCurrency(200), FormatCurrency(37.6)}, {datos("Total:"), datos("Efectivo:"), datos("Cambio:")})
     End Sub
 
     <Fact>

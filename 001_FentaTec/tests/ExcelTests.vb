@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports NPOI.HSSF.UserModel
 
 ''' <summary>
@@ -35,9 +34,9 @@ Public Class ExcelTests
         Dim importar As ImportarArt = Forms.ImportarArt
         importar.Show()
         importar.TextBox2.Text = "Articulos"
-        Dim answer As Timer = ChooseFile(file)
-        importar.Button1.PerformClick()
-        answer.Dispose()
+        Using ArchivoElegido(file)
+            importar.Button1.PerformClick()
+        End Using
 
         Assert.Equal(New String() {"A100", "A101", "S200"}, importar.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
         Assert.Equal("3", importar.TextBox3.Text)
@@ -57,24 +56,6 @@ Public Class ExcelTests
         Forms.IMPORTARERR.Dispose()
         importar.Dispose()
     End Sub
-
-    ''' <summary>Answers the next file dialog with path, as a user typing it and pressing Open.</summary>
-    Private Shared Function ChooseFile(path As String) As Timer
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick,
-            Sub()
-                For Each f As Form In Application.OpenForms
-                    If f.GetType().FullName <> "System.Windows.Forms.CommonDialog+DialogForm" Then Continue For
-                    Dim dialog As Object = f.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)
-                    t.Stop()
-                    CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog), ComboBox).Text = path
-                    CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog), Button).PerformClick()
-                    Exit For
-                Next
-            End Sub
-        t.Start()
-        Return t
-    End Function
 
     Public Overrides Sub Dispose()
         MyBase.Dispose()

@@ -102,6 +102,49 @@ Public Class FacturaElectronicaTests
         lista.btn_Salir.PerformClick()
     End Sub
 
+    ''' <summary>A stamped invoice's PDF shows its stamp, and its XML is saved as series and folio in the folder the user chooses.</summary>
+    <Fact>
+    Public Sub Timbrada_SuPdfLlevaElTimbre_YSuXmlSeGuardaEnLaCarpetaElegida()
+        Const Uuid As String = "0F5B8E2A-1D3C-4A6B-9E7F-2C4D6E8FA0B1"
+        Factura("40", "2")
+        Query("SAA", "INSERT INTO CFIDFACTURAS (IDFacturaCE, SerieCFID, FolioCFID, UUID, XMLCFID) VALUES ('40', 'A', '9', @p0, @p1)", Uuid,
+              "<cfdi:Comprobante xmlns:cfdi=""http://www.sat.gob.mx/cfd/3"" serie=""A"" folio=""9"" total=""116""><cfdi:Complemento><tfd:TimbreFiscalDigital xmlns:tfd=""http://www.sat.gob.mx/TimbreFiscalDigital"" UUID=""" & Uuid & """/></cfdi:Complemento></cfdi:Comprobante>")
+        Forms.Panel_Fac_Electronica.Button3.PerformClick()
+        Dim lista As FACT_TIMB_Y_CAN = Forms.FACT_TIMB_Y_CAN
+        lista.rb_Timbradas.Checked = True
+        lista.btn_filtrar.PerformClick()
+        lista.dgv_facturas.CurrentCell = lista.dgv_facturas.Rows(0).Cells(0)
+        lista.btn_PDF.PerformClick()
+        Dim pdf As String = Reporte()
+        Assert.Contains("FacturaElectronica_XML.mrt", pdf)
+        Assert.Contains(Uuid, pdf)
+
+        Dim carpeta As String = IO.Path.Combine(IO.Path.GetTempPath(), "fentatec-xml-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(carpeta)
+        Using CarpetaElegida(carpeta)
+            lista.btn_XML.PerformClick()
+        End Using
+        Assert.Contains("UUID=""" & Uuid & """", IO.File.ReadAllText(IO.Path.Combine(carpeta, "A9.xml")))
+        IO.Directory.Delete(carpeta, True)
+        lista.btn_Salir.PerformClick()
+    End Sub
+
+    ''' <summary>Answers the folder dialog shown while it lives with path, as a user choosing it and pressing OK.</summary>
+    Private Shared Function CarpetaElegida(path As String) As Timer
+        Dim espera As New Timer With {.Interval = 50}
+        AddHandler espera.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                    Dim dialogo As FolderBrowserDialog = TryCast(f.GetType().GetField("owner", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)?.GetValue(f), FolderBrowserDialog)
+                    If dialogo Is Nothing OrElse Not f.Visible Then Continue For
+                    dialogo.SelectedPath = path
+                    f.DialogResult = DialogResult.OK
+                Next
+            End Sub
+        espera.Start()
+        Return espera
+    End Function
+
     Public Overrides Sub Dispose()
         Forms.ConfiguracionesCFID = Nothing
         Forms.Facturacion_CFID = Nothing

@@ -72,11 +72,33 @@ Public Class InicioTests
         ' The evaluation terminal is known by its network serial.
         Assert.StartsWith("CE135780M", SERIAL)
 
+        ' Acerca de (MainMenu) tells the evaluation too.
+        Forms.MainMenu.AboutToolStripMenuItem.PerformClick()
+        Assert.Equal("LICENCIA DE PRUEBA", Forms.about.Label2.Text)
+
         Registry.LocalMachine.OpenSubKey("Software\RALNONO", True).SetValue("FACB", CStr(Today.AddDays(-15)))
         leerdat()
         Assert.Equal("Evaluacion de Sistema Finalizado", Forms.KEY.Label5.Text)
         Assert.False(Forms.KEY.Button4.Visible)
         Forms.KEY = Nothing
+    End Sub
+
+    ''' <summary>Salir (MainMenu) asks first; going on closes the data files and ends the program.</summary>
+    <Fact>
+    Public Sub Salir_PideConfirmacion_YCierraLosDatos()
+        Forms.MainMenu.ExitToolStripMenuItem.PerformClick()
+        Assert.False(Forms.MainMenu.Enabled)
+        Forms.ClosingSYS.Button2.PerformClick()
+        Assert.True(Forms.MainMenu.Enabled)
+        Assert.Equal(ConnectionState.Open, DBACC.State)
+
+        Forms.MainMenu.ExitToolStripMenuItem.PerformClick()
+        Forms.ClosingSYS.Button1.PerformClick()
+        ' Application.Exit's quit message is taken here, so that the next tests' windows still run.
+        Application.DoEvents()
+        Assert.Equal("1", salir)
+        Assert.Equal(ConnectionState.Closed, DBACC.State)
+        salir = "0"
     End Sub
 
     <Fact>

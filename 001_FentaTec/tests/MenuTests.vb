@@ -3,7 +3,8 @@ Imports System.Reflection
 ''' <summary>
 ''' MainMenu's left menu (XPExplorerBar's task pane): an item opens its screen, and a click on a
 ''' group's title bar runs the group's handler before the group expands, so the handler opens the
-''' group's ready screen and collapses the others.
+''' group's ready screen and collapses the others. Under this machine's font every item of an
+''' expanded group stays within it, where it can be clicked.
 ''' </summary>
 Public Class MenuTests
     Inherits TestBase
@@ -25,6 +26,26 @@ Public Class MenuTests
         Assert.False(menu.menu1.Collapsed)
         Assert.True(menu.menu2.Collapsed)
 
+        salirclick()
+        menu.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' The form's AutoScale moves each group's items down, and the group, expanded, still holds every
+    ''' one of them within its height; with all groups expanded the pane scrolls, and no group lies under
+    ''' its scroll bar.
+    ''' </summary>
+    <Fact>
+    Public Sub EveryGroupExpanded_HoldsAllItsItems()
+        Dim menu As MainMenu = Forms.MainMenu
+        menu.Show()
+        For Each group As XPExplorerBar.Expando In menu.systemTaskPane.Expandos
+            group.Collapsed = False
+            Assert.True(group.Right <= menu.systemTaskPane.DisplayRectangle.Width, group.Text & " under the scroll bar")
+            For Each item As Control In group.Items
+                Assert.True(item.Bottom <= group.Height, group.Text & ": " & item.Text & " ends at " & item.Bottom & " of " & group.Height)
+            Next
+        Next
         salirclick()
         menu.Hide()
     End Sub

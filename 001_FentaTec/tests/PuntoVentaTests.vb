@@ -79,17 +79,6 @@ Public MustInherit Class PuntoVentaBase
         Return CDec(Query("SAA", "SELECT suc1 FROM t_productos WHERE codigo = @p0", codigo).Rows(0)(0))
     End Function
 
-    ''' <summary>The data a ticket procedure gave the report (MainMenu.StiReport2) before printing.</summary>
-    Protected Shared Function Ticket() As DataSet
-        Dim datos = CType(GetType(Stimulsoft.Report.StiReport).GetField("_data", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Forms.MainMenu.StiReport2), List(Of DataSet))
-        Return datos.Last()
-    End Function
-
-    Protected Shared Function Renglones(ds As DataSet) As Dictionary(Of String, String)
-        Return ds.Tables("TICKETPOSVENTA").Rows.Cast(Of DataRow).GroupBy(Function(r) r("NombreDATO").ToString).
-            ToDictionary(Function(g) g.Key, Function(g) g.First()("DATOS").ToString)
-    End Function
-
     Public Overrides Sub Dispose()
         Forms.PagosMIXPV = Nothing
         Forms.Pagos = Nothing
@@ -127,9 +116,16 @@ Public Class PuntoVentaTests
     End Sub
 
     <Fact>
-    Public Sub Registrar_PorCodigoTouchYGranel()
+    Public Sub Registrar_PorCodigoBusquedaTouchYGranel()
         AbreCaja()
         Vende("1001", "1001")
+        ' F3 lists a category's articles; Enter on one adds it, Escape goes back to the sale.
+        Tecla(Forms.PuntoVenta.TextBox2, Keys.F3)
+        Dim busqueda As PVAdmin = Forms.PVAdmin
+        busqueda.ComboBox1.SelectedItem = "BEBIDAS"
+        busqueda.ListView1.FocusedItem = busqueda.ListView1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "1001")
+        Tecla(busqueda.ListView1, Keys.Enter)
+        Tecla(busqueda.ListView1, Keys.Escape)
         ' F4 opens the tiles: the category tile, then its first article (AGUA 1L, by description).
         Tecla(Forms.PuntoVenta.TextBox2, Keys.F4)
         Assert.True(Forms.PuntoVenta.Panel2.Visible)
@@ -141,9 +137,9 @@ Public Class PuntoVentaTests
         Forms.Granel.TextBox1.Text = "0.5"
         Forms.Granel.Button1.PerformClick()
         Dim lineas = Query("SAA", "SELECT codigoart, cantidad FROM t_ventasTEMP ORDER BY codigoart").Rows
-        Assert.Equal({"1001:2", "1002:1", "2001:0.5"}, lineas.Cast(Of DataRow).Select(Function(r) r(0).ToString & ":" & r(1).ToString))
+        Assert.Equal({"1001:3", "1002:1", "2001:0.5"}, lineas.Cast(Of DataRow).Select(Function(r) r(0).ToString & ":" & r(1).ToString))
         Assert.Equal(3, Forms.PuntoVenta.ListView4.Items.Count)
-        Assert.Equal("106.4", Forms.PuntoVenta.Label14.Text)
+        Assert.Equal("123.8", Forms.PuntoVenta.Label14.Text)
     End Sub
 
     <Fact>
@@ -200,7 +196,10 @@ Public Class PuntoVentaTests
     End Sub
 
     <Fact>
-    Public Sub PagoEfectivo_CortoSeRechaza_YConCambioGuardaLaVenta()
+    Public Sub PagoEfectivo_CortoSeRechaza_YConCambioGuardaLaVenta_EImprimeSuTicket()
+        ' This terminal's ticket printer, as impresorasalta saves it: the payment prints the ticket (SETPOS1).
+        Query("SAA", "UPDATE t_maquinas SET ImpresoraPOS = 'POS58'")
+        cargimpresoraeti()
         AbreCaja()
         Vende("1001", "1001", "1002")
         Dim pago = Cobrar()
@@ -223,6 +222,14 @@ Public Class PuntoVentaTests
         Assert.Equal(49D, Existencia("1002"))
         Assert.Equal("2", Forms.PuntoVenta.Label11.Text)
         Espera(Function() Forms.PuntoVenta.Enabled)
+        ' The ticket holds the sale's lines and the payment it was given.
+        Dim ds As DataSet = Ticket()
+        Assert.Equal("1", ds.Tables("TICKETPOSEMPRESA").Rows(0)("TicketID"))
+        Assert.Equal({"2", "1"}, ds.Tables("TICKETPOSARTI").Rows.Cast(Of DataRow).Select(Function(r) r("Cantidad").ToString))
+        Dim datos = Renglones(ds)
+        Assert.Equal(FormatCurrency(46.4), datos("Total:"))
+        Assert.Equal("EFECTIVO", datos("Forma de Pago:"))
+        Assert.Equal(FormatCurrency(53.6), datos("Cambio:"))
     End Sub
 
     <Fact>
@@ -302,24 +309,6 @@ Public Class PuntoVentaTests
         Assert.Equal(10D, CDec(v("Efectivo")))
         Assert.Equal(19D, CDec(v("Tcredito")))
         Assert.Equal(0, Query("SAA", "SELECT * FROM t_ventasTEMP").Rows.Count)
-    End Sub
-
-    ''' <summary>SETPOS1 is the ticket of the sale just paid: its lines and the payment it was given.</summary>
-    <Fact>
-    Public Sub TicketDeVenta_LineasYPago()
-        AbreCaja()
-        Vende("1001", "1001", "1002")
-        Dim pago = Cobrar()
-        Importe(pago.TextBox1, "100")
-        pago.Button1.PerformClick()
-        SETPOS1()
-        Dim ds As DataSet = Ticket()
-        Assert.Equal("1", ds.Tables("TICKETPOSEMPRESA").Rows(0)("TicketID"))
-        Assert.Equal({"2", "1"}, ds.Tables("TICKETPOSARTI").Rows.Cast(Of DataRow).Select(Function(r) r("Cantidad").ToString))
-        Dim datos = Renglones(ds)
-        Assert.Equal(FormatCurrency(46.4), datos("Total:"))
-        Assert.Equal("EFECTIVO", datos("Forma de Pago:"))
-        Assert.Equal(FormatCurrency(53.6), datos("Cambio:"))
     End Sub
 
     <Fact>

@@ -25,9 +25,8 @@ Public Class ReportesVentasTests
         hasta.Value = New Date(2024, 5, 31)
     End Sub
 
-    ''' <summary>A report of REPVentas's list (the first one has its own test in ReportesTests).</summary>
+    ''' <summary>A report of REPVentas's list (the first two have their own tests in ReportesTests and DataReportsTests).</summary>
     <Theory>
-    <InlineData(1, "REPVentasxDia.mrt", "Totales = 99.2")>
     <InlineData(2, "REPVentasDetalleFACT.mrt", "Tabla REPVentasDetalle (1 filas)")>
     <InlineData(3, "REPVentasDetalle.mrt", "Tabla REPVentasDetalle (3 filas)")>
     <InlineData(4, "REPTOPproductos.mrt", "Tabla TOParticulo (3 filas)")>
@@ -43,7 +42,7 @@ Public Class ReportesVentasTests
         rep.ComboBox3.Text = Terminal
         Selecciona(rep.ListView1, fila)
         rep.Button1.PerformClick()
-        Dim texto As String = Reporte().Replace(FormatCurrency(99.2), "99.2")
+        Dim texto As String = Reporte()
         Assert.Contains(plantilla, texto)
         Assert.Contains(contiene, texto)
         Assert.Equal(Terminal, CajaReportesSelected)
@@ -108,6 +107,23 @@ Public Class ReportesVentasTests
         rep.Button4.PerformClick()
     End Sub
 
+    ''' <summary>The article reports of REPArticulos (the one of articles sold with their cost is in DatosJetTests).</summary>
+    <Fact>
+    Public Sub Articulos_CatalogoYStockConLasSucursales()
+        Clic(Forms.MainMenu.TaskItem23)
+        Dim rep As REPArticulos = Forms.REPArticulos
+        rep.Button1.PerformClick()
+        Dim texto As String = Reporte()
+        Assert.Contains("REParticulos.mrt", texto)
+        Assert.Contains("Tabla REPArticulos (3 filas)", texto)
+        rep.Button2.PerformClick()
+        texto = Reporte()
+        Assert.Contains("REParticulosSTOCK.mrt", texto)
+        Assert.Contains("Tabla REPArticulos (3 filas)", texto)
+        Assert.Contains("suc1 = MATRIZ", texto)
+        salirclick()
+    End Sub
+
     <Fact>
     Public Sub Grafica_VentasYComprasPorMes()
         Query("SAA", "INSERT INTO t_OCDetalle (Caja, ID, IDProv, FechaCompra, Neto, Monedapago, Pagada, Cancelada, GYO) VALUES (@p0, '1', '1', '2024/05/03', 580, '0', '0', '0', '0')", Terminal)
@@ -135,6 +151,7 @@ Public Class ReportesVentasTests
         Forms.ComiREP = Nothing
         Forms.graficayear = Nothing
         Forms.LoadGanancias = Nothing
+        Forms.REPArticulos = Nothing
         Forms.MainMenu.Hide()
         MyBase.Dispose()
     End Sub

@@ -60,6 +60,35 @@ Public Class SqlServerTests
         Espera(Function() Forms.PuntoVenta.Enabled)
     End Sub
 
+    ''' <summary>Terminales Portatiles, which the menu opens in SQL Server mode only (ConfiguracionTests): a terminal added, a client given to it and taken off.</summary>
+    <Fact>
+    Public Sub Terminales_UnaAgregada_RecibeYPierdeSusClientes()
+        Sql("INSERT INTO t_clientes (ID, Nombre, Contacto, IDTERMINAL) VALUES ('7', 'Abarrotes La Paz', 'Juan', '')")
+        Forms.MainMenu.TerminalesPortatilesToolStripMenuItem.PerformClick()
+        Dim terminales As TerminalCONFI = Forms.TerminalCONFI
+        terminales.ComboBox2.SelectedItem = "MATRIZ"
+        terminales.TextBox4.Text = "Ruta Norte"
+        terminales.Button2.PerformClick()
+        Assert.Equal("Registro Guardado Correctamente, puede pasar a configurarla en Terminales", Dialogs.Texts.Last())
+
+        ' The screen opens anew with the terminal in its list.
+        terminales = Forms.TerminalCONFI
+        terminales.ComboBox1.SelectedItem = "Ruta Norte"
+        Assert.Equal({"Portatil1", "MATRIZ"}, {terminales.TextBox1.Text, terminales.TextBox2.Text})
+        terminales.Button3.PerformClick()
+        Forms.TERCLIENTES.ListView3.Items(0).Checked = True
+        Forms.TERCLIENTES.Button1.PerformClick()
+        Assert.Equal("Abarrotes La Paz", terminales.ListView1.Items(0).SubItems(1).Text)
+        Assert.Equal("Portatil1", Sql("SELECT IDTERMINAL FROM t_clientes WHERE ID = '7'").Rows(0)(0))
+
+        terminales.TextBox3.Text = "7"
+        terminales.Button4.PerformClick()
+        Assert.Empty(terminales.ListView1.Items)
+        Assert.Equal("", Sql("SELECT IDTERMINAL FROM t_clientes WHERE ID = '7'").Rows(0)(0))
+        Forms.TERCLIENTES = Nothing
+        Forms.TerminalCONFI = Nothing
+    End Sub
+
     Public Overrides Sub Dispose()
         BDEXP.Close()
         MyBase.Dispose()

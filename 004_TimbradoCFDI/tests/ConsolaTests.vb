@@ -14,6 +14,8 @@ Public Class ConsolaTests
 
     ReadOnly Archivos As String = Path.Combine(Path.GetTempPath(), "cfdi-" & Guid.NewGuid().ToString("N")) & "/"
     ReadOnly Abiertas As New List(Of TimbrarCFDI)
+    ''' <summary>In SQL Server mode, the catalog of the SQL Server stand-in (127.0.0.1 port 14330, user sa, as test.sh starts it) that holds the data.</summary>
+    Dim Catalogo As String
 
     Public Sub New()
         For Each nombre In {"DB", "SAA"}
@@ -28,6 +30,11 @@ Public Class ConsolaTests
         Openssl("x509 -in c.pem -outform DER -out csd.cer")
         Openssl("pkcs8 -topk8 -v2 des3 -in k.pem -outform DER -out csd.key -passout pass:12345678a")
         Openssl("pkcs12 -export -inkey k.pem -in c.pem -out csd.pfx -passout pass:12345678a")
+        Prepara()
+    End Sub
+
+    ''' <summary>The configuration and invoice 7, in the data the console opens.</summary>
+    Private Sub Prepara()
         Consulta("SAA", "UPDATE CFIDCONFI SET RFCEmisor = 'AAA010101AAA', CuentaEmisor = 'usuario', PasswordEmisor = 'contrasena', ID_Cliente = @p0, " & _
                  "NombreEMP = 'EMPRESA DE PRUEBA', CalleEMP = 'Calle 1', NoExtEMP = '10', ColoniaEMP = 'Centro', MunicipioEMP = 'Monterrey', " & _
                  "EstadoEMP = 'Nuevo León', PaisEMP = 'México', CPEMP = '64000', RegimenA = 'Régimen General de Ley Personas Morales', " & _
@@ -53,6 +60,11 @@ Public Class ConsolaTests
         Assert.Equal(1, Grid.Rows.Count)
         Assert.Equal("1", Grid.Rows(0).Cells(10).Value.ToString)
 
+        ' Pressed twice it selects none, and nothing is stamped.
+        Control(Of Button)(Consola, "btn_Sel_Todas").PerformClick()
+        Control(Of Button)(Consola, "btn_Sel_Todas").PerformClick()
+        Control(Of Button)(Consola, "btn_timbrar").PerformClick()
+        Assert.Equal("1", Estatus())
         Control(Of Button)(Consola, "btn_Sel_Todas").PerformClick()
         Control(Of Button)(Consola, "btn_timbrar").PerformClick()
 
@@ -86,6 +98,21 @@ Public Class ConsolaTests
         Assert.Equal(0, Consulta("SAA", "SELECT * FROM CFIDFACTURAS").Rows.Count)
         Dim Log As String = File.ReadAllText(Directory.GetFiles(Path.Combine(Application.StartupPath, "CFDI", "Logs"), "7_*.txt").Single())
         Assert.Contains("El usuario o la contraseña no son válidos.", Log)
+    End Sub
+
+    ''' <summary>In SQL Server mode (t_path conexion '2', as FentaTec's RED saves it) the queue is read from the catalog and the stamp saved there.</summary>
+    <Fact>
+    Public Sub Timbrar_EnModoSQLServer()
+        Catalogo = "Consola" & Guid.NewGuid().ToString("N")
+        Consulta("DB", "UPDATE t_path SET conexion = '2', ip = '127.0.0.1', port = '14330', base = @p0, use1 = 'sa', pass = 'Secreto1'", Catalogo)
+        Prepara()
+        Dim Consola As TimbrarCFDI = Abrir()
+        Assert.Equal(1, Control(Of DataGridView)(Consola, "dgv_facturas").Rows.Count)
+        Control(Of Button)(Consola, "btn_Sel_Todas").PerformClick()
+        Control(Of Button)(Consola, "btn_timbrar").PerformClick()
+
+        Assert.Equal("2", Estatus())
+        Assert.Equal(1, Consulta("SAA", "SELECT * FROM CFIDFACTURAS WHERE IDFacturaCE = '7' AND UUID <> ''").Rows.Count)
     End Sub
 
     ''' <summary>Stamped, then sent to cancel as FentaTec's Cancelacion_CFID does (4): cancelled once, refused the second time.</summary>
@@ -129,9 +156,19 @@ Public Class ConsolaTests
         Return Path.Combine(Application.StartupPath, Nombre & ".mdb")
     End Function
 
-    ''' <summary>Runs sql on DB.mdb or SAA.mdb straight through SQLite (values bound as @p0, @p1 ...).</summary>
-    Private Shared Function Consulta(Base As String, Sql As String, ParamArray Valores() As Object) As DataTable
+    ''' <summary>Runs sql on DB.mdb or SAA.mdb straight through SQLite, or on the catalog (values bound as @p0, @p1 ...).</summary>
+    Private Function Consulta(Base As String, Sql As String, ParamArray Valores() As Object) As DataTable
         Dim Tabla As New DataTable
+        If Base = "SAA" AndAlso Catalogo IsNot Nothing Then
+            Using cn As New SqlClient.SqlConnection("Data Source=127.0.0.1,14330;Initial Catalog=" & Catalogo & ";User ID=sa;Password=Secreto1"), cmd As New SqlClient.SqlCommand(Sql, cn)
+                For i As Integer = 0 To Valores.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, Valores(i))
+                Next
+                Dim Adaptador As New SqlClient.SqlDataAdapter(cmd)
+                Adaptador.Fill(Tabla)
+            End Using
+            Return Tabla
+        End If
         Using cn As New SqliteConnection("Data Source=" & BaseDatos(Base) & ";Version=3"), cmd As SqliteCommand = cn.CreateCommand()
             cn.Open()
             cmd.CommandText = Sql
