@@ -22,6 +22,13 @@ namespace DllTimbreCFDI.Tests
             Properties.Settings.Default["DllTimbreCFDI_SynoNorTimbrado_ioIntegradorCFDI"] = "http://localhost:" + puerto + "/ioIntegradorCFDI.asmx";
         }
 
+        /// <summary>Points the stamping service back at its default address, the provider stand-in that ./test.sh starts.</summary>
+        public static void ServicioDelPAC()
+        {
+            const string nombre = "DllTimbreCFDI_SynoNorTimbrado_ioIntegradorCFDI";
+            Properties.Settings.Default[nombre] = Properties.Settings.Default.Properties[nombre].DefaultValue;
+        }
+
         public static IOTimbre Timbrador(Csd csd, List<string> bitacora, string rfcEmisor = "AAA010101AAA")
         {
             var t = new IOTimbre();

@@ -11,14 +11,16 @@ namespace DllTimbreCFDI.Tests
     public class SelladoTests
     {
         [Fact]
-        public void EnviarXML_sella_y_valida_el_comprobante_con_el_CSD()
+        public void EnviarXML_sella_valida_y_timbra_el_comprobante_y_lo_escribe_en_RutasDestino()
         {
             var csd = new Csd();
             var bitacora = new List<string>();
-            Comun.ServicioSinRespuesta();
+            Comun.ServicioDelPAC();
             IOTimbre t = Comun.Timbrador(csd, bitacora);
+            t.RutasDestino.Add(csd.Carpeta);
+            t.NomenclaturaArchivoXMLGenerado = "A15.xml";
 
-            t.EnviarXML();
+            Assert.True(t.EnviarXML(), string.Join(Environment.NewLine, bitacora));
 
             Assert.Equal("||3.2|2014-05-10T10:20:30|ingreso|Pago en una sola exhibición|1100.00|MXN|1234.56|Efectivo|Monterrey, Nuevo León" +
                          "|AAA010101AAA|Empresa de Prueba SA de CV|Av. Juárez|100|Centro|Monterrey|Nuevo León|México|64000" +
@@ -31,6 +33,10 @@ namespace DllTimbreCFDI.Tests
             Assert.Equal(Convert.ToBase64String(certificado.RawData), t.Comprobante.certificado);
             Assert.Contains(bitacora, l => l.StartsWith("MetodoCompletado: Validacion de XML completado con exito"));
             Assert.Contains(bitacora, l => l.StartsWith("Mensaje: Enviando el CFDI"));
+            // The stamp is in the XML written to the destination, and the provider gives it back for the same comprobante.
+            string uuid = t.TfdObjeto.UUID;
+            Assert.Contains("UUID=\"" + uuid + "\"", File.ReadAllText(Path.Combine(csd.Carpeta, "A15.xml")));
+            Assert.Contains("UUID=\"" + uuid + "\"", t.RecuperaComprobanteXML(t.XMLComprobante, null, null).Xml);
         }
 
         [Fact]
