@@ -96,11 +96,9 @@ namespace PAC
             {
                 case "ObtenerTFD":
                 case "ObtenerTFDPrueba":
-                case "ObtenerCFDI":
-                case "ObtenerCFDIPrueba":
                     {
                         Timbre timbre = timbrador.Timbrar(Valor(p, "xmlComprobante"), quien, operacion.EndsWith("Prueba"), null, folios);
-                        return Acuse(operacion.StartsWith("ObtenerTFD") ? timbre.Tfd : timbre.Cfdi, timbre.Acuse);
+                        return Acuse(timbre.Tfd, timbre.Acuse);
                     }
                 case "obtenerCFDIconReferencia":
                     {

@@ -31,13 +31,10 @@ namespace Microsoft.Reporting.WebForms
         public event SubreportProcessingEventHandler SubreportProcessing;
 #pragma warning restore 67
 
-        /// <summary>Nothing is run in a sandbox here; the permissions are only kept.</summary>
+        /// <summary>Nothing is run in a sandbox here, so the permissions are not used.</summary>
         public void SetBasePermissionsForSandboxAppDomain(PermissionSet permissions)
         {
-            BasePermissions = permissions;
         }
-
-        internal PermissionSet BasePermissions { get; private set; }
 
         /// <summary>Renders the report as PDF (the only format), page size and margins from deviceInfo.</summary>
         public byte[] Render(string format, string deviceInfo, out string mimeType, out string encoding,
