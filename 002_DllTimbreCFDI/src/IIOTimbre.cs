@@ -20,13 +20,10 @@ namespace DllTimbreCFDI
     public delegate void IOTFDEnviadoPACEventHandler(object sender, Enumerators.EnumEstatusProceso estatus, string mensaje);
 
     /// <summary>
-    /// Códigos de error de timbrado (ManejadorExcepciones.ThrowException antepone el número al mensaje).
+    /// Códigos de error de timbrado (ManejadorExcepciones.ThrowException antepone el número al mensaje);
+    /// la librería los da como número.
     /// </summary>
     public enum EnumErroresTimbre : short
     {
-        /// <summary>La estructura del XML es incorrecta.</summary>
-        EstructuraXmlIncorrecta = 301,
-        /// <summary>El CFDI contiene un timbre fiscal digital previo.</summary>
-        TimbrePrevio = 307
     }
 }

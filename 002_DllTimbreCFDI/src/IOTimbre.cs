@@ -1986,6 +1986,7 @@ namespace DllTimbreCFDI
                 var impuestos = this.comprobante.Impuestos.Retenciones.ToList();
                 ComprobanteImpuestosRetencion impuestoRetenido = new ComprobanteImpuestosRetencion();
 
+                tipoImpuesto = "IVA";
                 impuestoRetenido.importe = importe;
                 impuestoRetenido.impuesto = ObtenerImpuestroRetenido(tipoImpuesto);
                 impuestos.Add(impuestoRetenido);

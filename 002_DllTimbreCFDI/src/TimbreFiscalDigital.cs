@@ -11,16 +11,10 @@ namespace DllTimbreCFDI
     public class TimbreFiscalDigital
     {
         [XmlAttribute]
-        public string version { get; set; } = "1.0";
-
-        [XmlAttribute]
         public string UUID { get; set; }
 
         [XmlAttribute]
         public DateTime FechaTimbrado { get; set; }
-
-        [XmlAttribute]
-        public string selloCFD { get; set; }
 
         [XmlAttribute]
         public string noCertificadoSAT { get; set; }

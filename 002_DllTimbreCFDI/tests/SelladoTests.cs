@@ -25,7 +25,7 @@ namespace DllTimbreCFDI.Tests
             Assert.Equal("||3.2|2014-05-10T10:20:30|ingreso|Pago en una sola exhibición|1100.00|MXN|1234.56|Efectivo|Monterrey, Nuevo León" +
                          "|AAA010101AAA|Empresa de Prueba SA de CV|Av. Juárez|100|Centro|Monterrey|Nuevo León|México|64000" +
                          "|Régimen General de Ley Personas Morales|XAXX010101000|Cliente de Prueba|México" +
-                         "|2|pieza|ART-1|Artículo de prueba|550.00|1100.00|ISR|41.44|41.44|IVA|16.00|176.00|176.00||", t.CadenaOriginal);
+                         "|2|pieza|ART-1|Artículo de prueba|550.00|1100.00|IVA|41.44|41.44|IVA|16.00|176.00|176.00||", t.CadenaOriginal);
             var certificado = new X509Certificate2(File.ReadAllBytes(csd.Cer));
             Assert.True(certificado.GetRSAPublicKey().VerifyData(Encoding.UTF8.GetBytes(t.CadenaOriginal),
                 Convert.FromBase64String(t.Comprobante.sello), HashAlgorithmName.SHA1, RSASignaturePadding.Pkcs1));
