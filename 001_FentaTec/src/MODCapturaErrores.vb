@@ -49,9 +49,9 @@ Module MODCapturaErrores
             Dim password As String = "SMTP_PASSWORD"
             ' FentaTec.exe.config (appSettings) can name another server and account; the values above
             ' stay the defaults.
-            smtp = If(System.Configuration.ConfigurationSettings.AppSettings("ErroresSMTP"), smtp)
-            usuario_gmail = If(System.Configuration.ConfigurationSettings.AppSettings("ErroresUsuario"), usuario_gmail)
-            password = If(System.Configuration.ConfigurationSettings.AppSettings("ErroresPassword"), password)
+            smtp = If(System.Configuration.ConfigurationManager.AppSettings("ErroresSMTP"), smtp)
+            usuario_gmail = If(System.Configuration.ConfigurationManager.AppSettings("ErroresUsuario"), usuario_gmail)
+            password = If(System.Configuration.ConfigurationManager.AppSettings("ErroresPassword"), password)
 
             Dim tomailfrom As String = "info@soporte.example"
             Dim tomailcopy As String = "copia@soporte.example"
@@ -62,7 +62,7 @@ Module MODCapturaErrores
             Dim strerr As String
             Dim puerto As Integer
             puerto = Integer.Parse(587)
-            puerto = CInt(If(System.Configuration.ConfigurationSettings.AppSettings("ErroresPuerto"), puerto))
+            puerto = CInt(If(System.Configuration.ConfigurationManager.AppSettings("ErroresPuerto"), puerto))
             strerr = ""
             strerr = strerr & vbNewLine & "Cajero: " & UsuarioName
             strerr = strerr & vbNewLine & "Empresa: " & tnombre
@@ -83,7 +83,7 @@ Module MODCapturaErrores
             smtpGm.Port = puerto
             ' Port 587 with EnableSsl upgrades the connection through STARTTLS.
             smtpGm.EnableSsl = True
-            smtpGm.EnableSsl = (If(System.Configuration.ConfigurationSettings.AppSettings("ErroresSSL"), "1") = "1")
+            smtpGm.EnableSsl = (If(System.Configuration.ConfigurationManager.AppSettings("ErroresSSL"), "1") = "1")
             smtpGm.Credentials = New System.Net.NetworkCredential(usuario_gmail, password)
             Try
                 ' This attaches the screenshot saved by capturapantalla; if it cannot be read,
