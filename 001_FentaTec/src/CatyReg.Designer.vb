@@ -287,6 +287,7 @@ Partial Class CatyReg
         Me.RadioButton1.AutoSize = True
         Me.RadioButton1.Location = New System.Drawing.Point(5, 88)
         Me.RadioButton1.Checked = True
+        Me.RadioButton1.Size = New System.Drawing.Size(85, 17)
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.TabIndex = 6
         Me.RadioButton1.Text = "Ciudades"
@@ -295,6 +296,7 @@ Partial Class CatyReg
         '
         Me.RadioButton2.AutoSize = True
         Me.RadioButton2.Location = New System.Drawing.Point(95, 88)
+        Me.RadioButton2.Size = New System.Drawing.Size(75, 17)
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.TabIndex = 7
         Me.RadioButton2.Text = "Estados"
@@ -303,6 +305,7 @@ Partial Class CatyReg
         '
         Me.RadioButton3.AutoSize = True
         Me.RadioButton3.Location = New System.Drawing.Point(175, 88)
+        Me.RadioButton3.Size = New System.Drawing.Size(70, 17)
         Me.RadioButton3.Name = "RadioButton3"
         Me.RadioButton3.TabIndex = 8
         Me.RadioButton3.Text = "Países"

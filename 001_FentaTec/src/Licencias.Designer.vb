@@ -61,6 +61,7 @@ Partial Class Licencias
         Me.RadioButton1.AutoSize = True
         Me.RadioButton1.Location = New System.Drawing.Point(245, 25)
         Me.RadioButton1.Checked = True
+        Me.RadioButton1.Size = New System.Drawing.Size(95, 17)
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.TabIndex = 1
         Me.RadioButton1.Text = "Referencia"
@@ -69,6 +70,7 @@ Partial Class Licencias
         '
         Me.RadioButton2.AutoSize = True
         Me.RadioButton2.Location = New System.Drawing.Point(345, 25)
+        Me.RadioButton2.Size = New System.Drawing.Size(130, 17)
         Me.RadioButton2.Name = "RadioButton2"
         Me.RadioButton2.TabIndex = 2
         Me.RadioButton2.Text = "Código de sistema"
