@@ -50,7 +50,7 @@ Public Class CatalogosTests
         alta.ComboBox4.Text = "5"
         Clic(alta.Button2)
         Assert.Equal({"Favor de escribir la Razon Social"}, Dialogs.Texts)
-        Assert.Empty(Tabla("SELECT * FROM t_clientes"))
+        Assert.Empty(Tabla("SELECT * FROM t_clientes WHERE ID <> '0'"))
 
         alta.TextBox1.Text = "ABARROTES LA PAZ SA"
         Clic(alta.Button2)
@@ -62,7 +62,7 @@ Public Class CatalogosTests
         Assert.Equal({"SALTILLO", "5", "8441234567"}, {alta.ComboBox1.Text, alta.ComboBox4.Text, alta.TextBox7.Text})
         alta.TextBox7.Text = "8447654321"
         Clic(alta.Button1)
-        Assert.Equal({"1", "ABARROTES LA PAZ SA", "8447654321", "SALTILLO", "5"}, Tabla("SELECT ID, Nombre, Telefono, Ciudad, NDescuento FROM t_clientes").Single())
+        Assert.Equal({"1", "ABARROTES LA PAZ SA", "8447654321", "SALTILLO", "5"}, Tabla("SELECT ID, Nombre, Telefono, Ciudad, NDescuento FROM t_clientes WHERE ID <> '0'").Single())
         Assert.Equal("8447654321", Forms.clientes.ListView1.Items(0).SubItems(2).Text)
     End Sub
 

@@ -41,7 +41,7 @@ Public Class DatosTests
         FillNewClient("ABARROTES LA PAZ", "5559876543")
         clientealta()
         Assert.Equal("La Razon Social del cliente que se esta registrando ya existe, no se puede repetir.", Dialogs.Texts.Single())
-        Assert.Equal(1, Query("SAA", "SELECT * FROM t_clientes").Rows.Count)
+        Assert.Equal(1, Query("SAA", "SELECT * FROM t_clientes WHERE ID <> '0'").Rows.Count)
         Forms.clientesalta.Dispose()
     End Sub
 

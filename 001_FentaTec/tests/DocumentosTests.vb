@@ -202,7 +202,7 @@ Public Class DocumentosTests
 
         Clic(FacturaAPagar().Button8)
         Assert.Equal("CREDITO", Venta("IDFact = '2'")("FormaPago"))
-        Assert.Equal(208.8D, CDec(Query("SAA", "SELECT Balance FROM t_clientes").Rows(0)(0)))
+        Assert.Equal(208.8D, CDec(Query("SAA", "SELECT Balance FROM t_clientes WHERE ID <> '0'").Rows(0)(0)))
 
         pago = FacturaAPagar()
         Clic(pago.Button10)
@@ -323,7 +323,7 @@ Public Class DocumentosTests
         Dim f As remisionesalta = NuevaRemision()
         Clic(f.Button3)
         Clic(Forms.rempago.Button8)
-        Assert.Equal(371.2D, CDec(Query("SAA", "SELECT Balance FROM t_clientes").Rows(0)(0)))
+        Assert.Equal(371.2D, CDec(Query("SAA", "SELECT Balance FROM t_clientes WHERE ID <> '0'").Rows(0)(0)))
 
         Clic(Forms.MainMenu.d331)
         Dim p As pagoscliente = Forms.pagoscliente
@@ -344,7 +344,7 @@ Public Class DocumentosTests
         Assert.Equal("Se Actualizaron 1 Registros.", Dialogs.Texts.Last())
         Assert.Equal("1", Query("SAA", "SELECT estado FROM t_creditoDetalle").Rows(0)(0))
         Assert.Equal("1", Venta("IDRem = '1'")("Pagada"))
-        Assert.Equal(0D, CDec(Query("SAA", "SELECT Balance FROM t_clientes").Rows(0)(0)))
+        Assert.Equal(0D, CDec(Query("SAA", "SELECT Balance FROM t_clientes WHERE ID <> '0'").Rows(0)(0)))
     End Sub
 
     <Fact>

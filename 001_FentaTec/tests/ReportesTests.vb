@@ -9,11 +9,11 @@ Public Class ReportesTests
     <Fact>
     Public Sub VentasSinFacturar_ListsTheDaysTwoSales_WithTheDates()
         Dim today As String = Date.Today.ToString("yyyy/MM/dd")
-        Query("SAA", "INSERT INTO t_clientes (ID, Nombre) VALUES ('1', 'Publico en General')")
-        Query("SAA", "INSERT INTO t_ventasDetalle (Caja, ID, IDCliente, Fechaventa, Neto, Efectivo, Cambio, Cancelada, Ticket, Remision, Facturada) VALUES (@p0, '1', '1', @p1, 116, 116, 0, '0', '1', '0', '0')", Terminal, today)
-        Query("SAA", "INSERT INTO t_ventasDetalle (Caja, ID, IDCliente, Fechaventa, Neto, Efectivo, Cambio, Cancelada, Ticket, Remision, Facturada) VALUES (@p0, '2', '1', @p1, 58, 100, 42, '0', '1', '0', '0')", Terminal, today)
+        ' Sales without a customer, as the point of sale writes them (IDCliente '0').
+        Query("SAA", "INSERT INTO t_ventasDetalle (Caja, ID, IDCliente, Fechaventa, Neto, Efectivo, Cambio, Cancelada, Ticket, Remision, Facturada) VALUES (@p0, '1', '0', @p1, 116, 116, 0, '0', '1', '0', '0')", Terminal, today)
+        Query("SAA", "INSERT INTO t_ventasDetalle (Caja, ID, IDCliente, Fechaventa, Neto, Efectivo, Cambio, Cancelada, Ticket, Remision, Facturada) VALUES (@p0, '2', '0', @p1, 58, 100, 42, '0', '1', '0', '0')", Terminal, today)
         ' Yesterday's sale is outside the chosen day.
-        Query("SAA", "INSERT INTO t_ventasDetalle (Caja, ID, IDCliente, Fechaventa, Neto, Efectivo, Cambio, Cancelada, Ticket, Remision, Facturada) VALUES (@p0, '3', '1', @p1, 999, 999, 0, '0', '1', '0', '0')", Terminal, Date.Today.AddDays(-1).ToString("yyyy/MM/dd"))
+        Query("SAA", "INSERT INTO t_ventasDetalle (Caja, ID, IDCliente, Fechaventa, Neto, Efectivo, Cambio, Cancelada, Ticket, Remision, Facturada) VALUES (@p0, '3', '0', @p1, 999, 999, 0, '0', '1', '0', '0')", Terminal, Date.Today.AddDays(-1).ToString("yyyy/MM/dd"))
 
         Dim menu As MainMenu = Forms.MainMenu
         menu.Show()

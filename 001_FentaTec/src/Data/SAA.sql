@@ -320,6 +320,9 @@ INSERT INTO t_graficas1 (ID) VALUES (1), (2), (3), (4), (5), (6), (7), (8), (9),
 INSERT INTO t_empresa (ID, Nombre, RFC, Direccion, Colonia, ciudad, estado, cp, Tel, terminal, moneporc, ComTCredito, ComDebito, comisionistas)
   VALUES ('1', '', '', '', '', '', '', '', '', 0, '0', '0', '0', '0');
 INSERT INTO t_sucursales (ID, Nombre, Encargado, Telefono, email, activo, Idinventario) VALUES ('1', 'MATRIZ', '', '', '', '1', 0);
+-- The customer of a sale made without one (the point of sale writes IDCliente '0'), which the sales views join and the
+-- customer list leaves out.
+INSERT INTO t_clientes (ID, Nombre, NDescuento, LimiteCredito, Balance) VALUES ('0', 'PUBLICO EN GENERAL', '0', 0, 0);
 -- The administrator (password admin) with every permission.
 INSERT INTO t_user (Usuario, Contra, Nombre, Email, c1, c2, c3, c4, c5, c6, c7, c8, c9, c10, c11, c12, c13, c14, c15)
   VALUES ('admin', 'admin', 'Administrador', '', '1', '1', '1', '1', '1', '1', '1', '1', '1', '1', '1', '1', '1', '1', '1');
