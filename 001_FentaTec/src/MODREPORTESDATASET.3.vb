@@ -36,7 +36,7 @@ Partial Module MODREPORTESDATASET
         Dim TOTALTRASNFERENCIA As Decimal
 
         fechainicial1 = REPVentas.DateTimePicker1.Value
-        sum = fechainicial1.ToString("yyyy/MM/dd")
+        sum = fechainicial1.AddDays(-1).ToString("yyyy/MM/dd")
         Dim ds As New DataSet("DataSource1")
         Try
             'DATAREPORTS.xsd
@@ -45,9 +45,9 @@ Partial Module MODREPORTESDATASET
             MsgBox(ex.Message)
             Exit Sub
         End Try
-        ' sum holds the day last written as yyyy/MM/dd text, and the loop goes on while the end
-        ' picker's text compares greater than it, so this is a string comparison, not a date
-        ' comparison.
+        ' sum holds the day last written as yyyy/MM/dd text (at first the day before the first), and
+        ' the loop goes on while the end picker's text compares greater than it, so this is a string
+        ' comparison, not a date comparison.
         Do While fechafinal > sum
             tcambio = fechainicial1.ToString("yyyy/MM/dd")
             sum = fechainicial1.ToString("yyyy/MM/dd")

@@ -272,9 +272,14 @@ Public Class ComprasTests
         Forms.PasswordCheques.Button2.PerformClick()
 
         Dim carpeta As String = IO.Path.Combine(Application.StartupPath, "Excel")
-        Dim antes As Integer = If(IO.Directory.Exists(carpeta), IO.Directory.GetFiles(carpeta).Length, 0)
+        Dim antes As String() = If(IO.Directory.Exists(carpeta), IO.Directory.GetFiles(carpeta), {})
         cheques.Button5.PerformClick()
-        Assert.Equal(antes + 1, IO.Directory.GetFiles(carpeta).Length)
+        Using libro As IO.Stream = IO.File.OpenRead(IO.Directory.GetFiles(carpeta).Except(antes).Single())
+            Dim hoja = New NPOI.HSSF.UserModel.HSSFWorkbook(libro).GetSheetAt(0)
+            ' The list as shown: the cheque marked as cashed is no longer listed.
+            Assert.Equal({"1002", "LIMPIEZA TOTAL", FormatCurrency(300)}, {1, 3, 5}.Select(Function(c) hoja.GetRow(1).GetCell(c).ToString).ToArray())
+            Assert.Null(hoja.GetRow(2))
+        End Using
         Forms.MainMenu.WindowState = FormWindowState.Normal
         salirclick()
     End Sub

@@ -38,6 +38,15 @@ Public Class DataReportsTests
         Assert.Equal({today, FormatCurrency(58), FormatCurrency(58)}, days(1).Take(3))
         Assert.Contains("Totales = " & FormatCurrency(174), text)
 
+        ' One day alone is that day's row.
+        rep.DateTimePicker1.Value = Date.Today
+        rep.Button1.PerformClick()
+        window = Application.OpenForms("StiReportWindow")
+        text = window.Controls(0).Text
+        window.Close()
+        Assert.Contains("Tabla REP_VentasxDia (1 filas)", text)
+        Assert.Contains("Totales = " & FormatCurrency(58), text)
+
         salirclick()
         menu.Hide()
     End Sub
