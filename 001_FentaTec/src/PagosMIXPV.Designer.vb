@@ -215,10 +215,10 @@ Partial Class PagosMIXPV
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(125, 55)
+        Me.TextBox7.Location = New System.Drawing.Point(125, 87)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(185, 21)
-        Me.TextBox7.TabIndex = 4
+        Me.TextBox7.TabIndex = 6
         '
         'Label7
         '
@@ -230,10 +230,10 @@ Partial Class PagosMIXPV
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(125, 87)
+        Me.TextBox6.Location = New System.Drawing.Point(125, 55)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(185, 21)
-        Me.TextBox6.TabIndex = 6
+        Me.TextBox6.TabIndex = 4
         '
         'GroupBox3
         '

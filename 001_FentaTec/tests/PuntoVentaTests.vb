@@ -238,11 +238,13 @@ Public Class PuntoVentaTests
         Vende("1001")
         Dim pago = Cobrar()
         Importe(pago.TextBox5, "17.40")
-        pago.TextBox7.Text = "4111"
+        pago.TextBox6.Text = "4111"
+        pago.TextBox7.Text = "998877"
         pago.Button1.PerformClick()
         Dim v As DataRow = Venta("1")
         Assert.Equal("T.CREDITO", v("FormaPago"))
         Assert.Equal(17.4D, CDec(v("Tcredito")))
+        Assert.Equal("4111", v("NumtarjCredito"))
         Assert.Equal(99D, Existencia("1001"))
     End Sub
 
