@@ -363,6 +363,11 @@ Public Class DocumentosTests
         Assert.Equal(FormatCurrency(400), l.TextBox9.Text)
         Clic(l.Button5)
         Assert.NotNull(Application.OpenForms("StiReportWindow"))
+        ' Buscar with dates after today's sales.
+        l.DateTimePicker1.Value = Today.AddDays(1)
+        Clic(l.Button1)
+        Assert.Equal(0, l.ListView1.Items.Count)
+        Assert.Equal(FormatCurrency(0), l.TextBox7.Text)
         Clic(l.Button2)
         Assert.True(Forms.MainMenu.Visible)
     End Sub
@@ -420,15 +425,18 @@ Public Class DocumentosTests
         Assert.Equal("Por cancelacion de ticket N°: 1", Forms.ncreditoalta.TextBox5.Text)
     End Sub
 
-    ''' <summary>The evaluation's limit of 50 sales lines stops a new document before its form opens.</summary>
+    ''' <summary>The evaluation's limit of 50 sales lines stops a new remission, invoice or quotation before its form opens.</summary>
     <Fact>
-    Public Sub Evaluacion_ConCincuentaVentas_NoAbreUnaRemisionNueva()
+    Public Sub Evaluacion_ConCincuentaVentas_NoAbreDocumentosNuevos()
         For i As Integer = 1 To 50
             Query("SAA", "INSERT INTO t_ventasDetalle (Caja, ID) VALUES (@p0, @p1)", Terminal, CStr(i))
         Next
-        Nuevo(Forms.MainMenu.d336)
-        Assert.True(Forms.INFOCompra.Visible)
-        Assert.False(Forms.remisionesalta.Visible)
+        For Each menu As Control In {Forms.MainMenu.d336, Forms.MainMenu.d337, Forms.MainMenu.TaskItem18}
+            Nuevo(menu)
+            Assert.True(Forms.INFOCompra.Visible)
+            Clic(Forms.INFOCompra.Button1)
+        Next
+        Assert.False(Forms.remisionesalta.Visible Or Forms.facturasalta.Visible Or Forms.cotizacionesalta.Visible)
     End Sub
 
     Public Overrides Sub Dispose()
