@@ -375,7 +375,7 @@ Partial Module MODREPORTESDATASET
     ''' Entry point: rebuilds both report tables for the chosen date range, then shows the report.
     ''' </summary>
     Sub SETreportCONIVA2()
-        sumatotalessiniva = 0
+        sumatotalesconiva = 0
         sumaimpuestosesconiva = 0
         sumasubtotalesconiva = 0
         Dim TABLAVENTAS As New DataTable

@@ -60,6 +60,20 @@ Public Class ReportesVentasTests
         salirclick()
     End Sub
 
+    ''' <summary>The report of sales with VAT totals the month anew each time it is generated.</summary>
+    <Fact>
+    Public Sub VentasConIVA_DosVeces_ElTotalNoSeAcumula()
+        Clic(Forms.MainMenu.TaskItem26)
+        Dim rep As REPVentas = Forms.REPVentas
+        Mayo(rep.DateTimePicker1, rep.DateTimePicker2)
+        Selecciona(rep.ListView1, 6)
+        For vez As Integer = 1 To 2
+            rep.Button1.PerformClick()
+            Assert.Contains(FormatCurrency(81.2D), Reporte())
+        Next
+        salirclick()
+    End Sub
+
     <Fact>
     Public Sub ReporteDeCompras_DelMes_YPorProveedor()
         Query("SAA", "INSERT INTO t_OCDetalle (Caja, ID, IDProv, FechaCompra, Neto, Monedapago, Pagada, Cancelada, GYO) VALUES (@p0, '1', '1', '2024/05/03', 580, '0', '0', '0', '0'), (@p0, '2', '1', '2024/05/04', 232, '0', '0', '0', '1')", Terminal)
