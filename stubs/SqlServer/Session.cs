@@ -226,29 +226,25 @@ namespace SqlServer
             }
         }
 
-        /// <summary>Runs each statement of the text and sends its results; an error ends the batch.</summary>
-        void Execute(string sql, Dictionary<string, object> parameters, bool rpc)
+        /// <summary>Runs the statement and sends its result.</summary>
+        void Execute(string statement, Dictionary<string, object> parameters, bool rpc)
         {
             var w = new TdsWriter();
             byte doneToken = rpc ? TdsWriter.TokenDoneInProc : TdsWriter.TokenDone;
             SqlError error = null;
             try
             {
-                foreach (string statement in TSql.Statements(sql))
+                Result result = catalog.Execute(statement, parameters);
+                if (result.Columns != null)
                 {
-                    Result result = catalog.Execute(statement, parameters);
-                    if (result.Columns != null)
-                    {
-                        WriteColumns(w, result);
-                        foreach (object[] row in result.Rows) WriteRow(w, result, row);
-                        w.Done(doneToken, (ushort)(TdsWriter.DoneCount | TdsWriter.DoneMore), CmdSelect, result.Rows.Count);
-                    }
-                    else
-                    {
-                        byte cmd = Command(statement);
-                        w.Done(doneToken, (ushort)((cmd != 0 ? TdsWriter.DoneCount : 0) | TdsWriter.DoneMore), cmd, result.RowsAffected);
-                    }
-                    if (w.Length > 1 << 20) { channel.Send(w.ToArray()); w = new TdsWriter(); }
+                    WriteColumns(w, result);
+                    foreach (object[] row in result.Rows) WriteRow(w, result, row);
+                    w.Done(doneToken, (ushort)(TdsWriter.DoneCount | TdsWriter.DoneMore), CmdSelect, result.Rows.Count);
+                }
+                else
+                {
+                    byte cmd = Command(statement);
+                    w.Done(doneToken, (ushort)((cmd != 0 ? TdsWriter.DoneCount : 0) | TdsWriter.DoneMore), cmd, result.RowsAffected);
                 }
             }
             catch (SqlError e)

@@ -4,7 +4,7 @@
 // ignore case, each becomes @p0, @p1 ... bound to the RPC's value, and one that no parameter declares is
 // refused as SQL Server refuses it. Division: the code divides decimal columns (004's unit value), which
 // SQL Server divides exactly, while SQLite divides two whole numbers as integers; "a / b" becomes
-// "a * 1.0 / b". A batch may hold several statements separated by ';'.
+// "a * 1.0 / b".
 using System;
 using System.Collections.Generic;
 using System.Text;
@@ -13,43 +13,7 @@ namespace SqlServer
 {
     static class TSql
     {
-        /// <summary>The statements of a batch, split at ';' outside literals, [names] and comments.</summary>
-        public static List<string> Statements(string sql)
-        {
-            var list = new List<string>();
-            var current = new StringBuilder();
-            int i = 0;
-            while (i < sql.Length)
-            {
-                int end = SkipQuoted(sql, i);
-                if (end > i)
-                {
-                    current.Append(sql, i, end - i);
-                    i = end;
-                }
-                else if (sql[i] == ';')
-                {
-                    Add(list, current);
-                    i++;
-                }
-                else
-                {
-                    current.Append(sql[i]);
-                    i++;
-                }
-            }
-            Add(list, current);
-            return list;
-        }
-
-        static void Add(List<string> list, StringBuilder current)
-        {
-            string s = current.ToString();
-            if (s.Trim().Length > 0) list.Add(s);
-            current.Clear();
-        }
-
-        /// <summary>The end of a 'literal', [name], "name" or comment that starts at i; i when none starts there.</summary>
+        /// <summary>The end of a 'literal', [name] or "name" that starts at i; i when none starts there.</summary>
         static int SkipQuoted(string sql, int i)
         {
             char c = sql[i];
@@ -67,16 +31,6 @@ namespace SqlServer
                     j++;
                 }
                 return sql.Length;
-            }
-            if (c == '-' && i + 1 < sql.Length && sql[i + 1] == '-')
-            {
-                int j = sql.IndexOf('\n', i);
-                return j < 0 ? sql.Length : j;
-            }
-            if (c == '/' && i + 1 < sql.Length && sql[i + 1] == '*')
-            {
-                int j = sql.IndexOf("*/", i + 2, StringComparison.Ordinal);
-                return j < 0 ? sql.Length : j + 2;
             }
             return i;
         }
