@@ -10,7 +10,6 @@ Public Class Range
 
     Private ReadOnly sheet As ISheet
     Private ReadOnly row1, col1, row2, col2 As Integer
-    Private _verticalAlignment As Object
 
     Friend Sub New(ByVal sheet As ISheet, ByVal row1 As Integer, ByVal col1 As Integer, ByVal row2 As Integer, ByVal col2 As Integer)
         Me.sheet = sheet
@@ -105,12 +104,9 @@ Public Class Range
         End Get
     End Property
 
-    Public Property VerticalAlignment As Object
-        Get
-            Return _verticalAlignment
-        End Get
+    ''' <summary>Centres the cells vertically (xlVAlignCenter, the one value the code sets).</summary>
+    Public WriteOnly Property VerticalAlignment As Object
         Set(ByVal value As Object)
-            _verticalAlignment = value
             Restyle(Sub(s) s.VerticalAlignment = NPOI.SS.UserModel.VerticalAlignment.Center)
         End Set
     End Property
@@ -135,18 +131,13 @@ End Class
 Public Class Font
 
     Private ReadOnly range As Range
-    Private _bold As Boolean
 
     Friend Sub New(ByVal range As Range)
         Me.range = range
     End Sub
 
-    Public Property Bold As Object
-        Get
-            Return _bold
-        End Get
+    Public WriteOnly Property Bold As Object
         Set(ByVal value As Object)
-            _bold = CBool(value)
             range.Restyle(
                 Sub(s)
                     Dim wb As IWorkbook = range.Workbook
@@ -154,7 +145,7 @@ Public Class Font
                     Dim f As IFont = wb.CreateFont()
                     f.FontName = old.FontName
                     f.FontHeight = old.FontHeight
-                    f.IsBold = _bold
+                    f.IsBold = CBool(value)
                     s.SetFont(f)
                 End Sub)
         End Set

@@ -130,13 +130,11 @@ Namespace Global.System.Data.OleDb
 
         Public Sub New(name As String, dataType As OleDbType, size As Integer)
             ParameterName = name
-            OleDbType = dataType
             Me.Size = size
         End Sub
 
         Public Property ParameterName As String Implements IDataParameter.ParameterName
         Public Property Value As Object Implements IDataParameter.Value
-        Public Property OleDbType As OleDbType
         Public Property Size As Integer Implements IDbDataParameter.Size
 
 #Region "IDbDataParameter members the code does not call"
