@@ -152,15 +152,14 @@ namespace SqlServer
             Execute(sql, new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase), false);
         }
 
-        /// <summary>An RPC: only sp_executesql (by id 10 or by name), with the statement, the declarations and the values.</summary>
+        /// <summary>An RPC, which SqlClient sends for sp_executesql alone: the statement, the declarations and the values.</summary>
         void Rpc(byte[] m)
         {
             var r = new TdsReader(m, AfterHeaders(m));
             ushort nameLength = r.UShort();
-            string proc = nameLength == 0xFFFF ? (r.UShort() == 10 ? "sp_executesql" : "?") : r.Unicode(nameLength);
+            if (nameLength == 0xFFFF) r.UShort(); else r.Unicode(nameLength);
             r.UShort();
             var values = new List<KeyValuePair<string, object>>();
-            var missing = new List<string>();
             try
             {
                 while (!r.AtEnd)
@@ -168,8 +167,8 @@ namespace SqlServer
                     string name = r.BVarChar();
                     byte status = r.Byte();
                     object value = Values.Read(r);
-                    if ((status & 0x02) != 0) missing.Add(name);
-                    else values.Add(new KeyValuePair<string, object>(name, value));
+                    // a parameter sent as its default (a value of Nothing) is one not supplied
+                    if ((status & 0x02) == 0) values.Add(new KeyValuePair<string, object>(name, value));
                 }
             }
             catch (SqlError e)
@@ -177,20 +176,10 @@ namespace SqlServer
                 Fail(e, true);
                 return;
             }
-            if (!proc.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase) && !proc.Equals("dbo.sp_executesql", StringComparison.OrdinalIgnoreCase))
-            {
-                Fail(new SqlError(2812, "Could not find stored procedure '" + proc + "'."), true);
-                return;
-            }
-            string stmt = values.Count > 0 ? values[0].Value as string : null;
-            string declarations = values.Count > 1 ? values[1].Value as string ?? "" : "";
+            string stmt = (string)values[0].Value;
+            string declarations = (string)values[1].Value;
             var parameters = new Dictionary<string, object>(StringComparer.OrdinalIgnoreCase);
             for (int i = 2; i < values.Count; i++) parameters[values[i].Key] = values[i].Value;
-            if (stmt == null)
-            {
-                Fail(new SqlError(201, "Procedure or function 'sp_executesql' expects parameter '@statement', which was not supplied."), true);
-                return;
-            }
             foreach (Match d in Regex.Matches(declarations, @"(@\w+)\s"))
             {
                 if (!parameters.ContainsKey(d.Groups[1].Value))
