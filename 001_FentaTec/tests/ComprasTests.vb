@@ -9,8 +9,9 @@ Friend Module Pantallas
         Evento(control, "OnClick", EventArgs.Empty)
     End Sub
 
-    Sub Tecla(control As Control, key As Keys)
-        Evento(control, "OnKeyDown", New KeyEventArgs(key))
+    ''' <summary>A key pressed on a control: its KeyDown (or KeyUp) event, as the form handles it.</summary>
+    Sub Tecla(control As Control, key As Keys, Optional metodo As String = "OnKeyDown")
+        Evento(control, metodo, New KeyEventArgs(key))
     End Sub
 
     ''' <summary>A double click on row index of the list, which gets the focus first.</summary>
@@ -29,11 +30,21 @@ Friend Module Pantallas
         GetType(Control).GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {args})
     End Sub
 
-    ''' <summary>The text of the report window that Show opened last (stubs/Stimulsoft), which is closed.</summary>
+    ''' <summary>Runs the window messages until cond holds (timers, shown forms).</summary>
+    Sub Espera(cond As Func(Of Boolean))
+        Dim limite As Date = Now.AddSeconds(10)
+        While Not cond() AndAlso Now < limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+        Assert.True(cond())
+    End Sub
+
     Function Campos(row As DataRow, ParamArray columnas() As String) As String()
         Return columnas.Select(Function(c) row(c).ToString).ToArray()
     End Function
 
+    ''' <summary>The text of the report window that Show opened last (stubs/Stimulsoft), which is closed.</summary>
     Function Reporte() As String
         Dim window As Form = Application.OpenForms("StiReportWindow")
         Assert.NotNull(window)
@@ -70,9 +81,9 @@ Public Class ComprasTests
     End Sub
 
     ''' <summary>An order or expense as saveGAnew stores it (GYO 0) or as an order arrives (GYO 1).</summary>
-    Private Shared Sub NuevaOrden(id As String, gyo As String, fecha As String, neto As Decimal, Optional pagada As String = "0", Optional formapago As String = "", Optional recibida As String = "1")
-        Query("SAA", "INSERT INTO t_OCDetalle (Caja, ID, IDProv, Usuario, IDSucursal, FechaCompra, CantArticulos, Subtotal, Impuesto, Neto, Monedapago, Mercrecibida, Pagada, Cancelada, GYO, FormaPago, Efectivo) VALUES (@p0, @p1, '1', 'Administrador', '1', @p2, 1, @p3, 0, @p3, '0', @p4, @p5, '0', @p6, @p7, @p8)",
-              Terminal, id, fecha, neto, recibida, pagada, gyo, formapago, If(formapago = "EFECTIVO", neto, 0D))
+    Private Shared Sub NuevaOrden(id As String, gyo As String, fecha As String, neto As Decimal, Optional pagada As String = "0", Optional formapago As String = "")
+        Query("SAA", "INSERT INTO t_OCDetalle (Caja, ID, IDProv, Usuario, IDSucursal, FechaCompra, CantArticulos, Subtotal, Impuesto, Neto, Monedapago, Mercrecibida, Pagada, Cancelada, GYO, FormaPago, Efectivo) VALUES (@p0, @p1, '1', 'Administrador', '1', @p2, 1, @p3, 0, @p3, '0', '1', @p4, '0', @p5, @p6, @p7)",
+              Terminal, id, fecha, neto, pagada, gyo, formapago, If(formapago = "EFECTIVO", neto, 0D))
     End Sub
 
     <Fact>

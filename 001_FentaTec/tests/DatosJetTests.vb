@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Amounts the program sends as text into number columns, which Jet converts by the regional settings
 ''' (stubs/OleDb does it as Jet): the article form saves its fields as typed once they pass IsNumeric,
@@ -37,8 +35,7 @@ Public Class DatosJetTests
         rep.dt_inicio.Value = New Date(2024, 5, 1)
         rep.dt_final.Value = New Date(2024, 5, 31)
         rep.Button3.PerformClick()
-        Dim datos = CType(GetType(Stimulsoft.Report.StiReport).GetField("_data", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Forms.MainMenu.StiReport2), List(Of DataSet))
-        Dim fila As DataRow = datos.Last().Tables("c_Articulos_Ventas").Rows.Cast(Of DataRow).Single()
+        Dim fila As DataRow = Ticket().Tables("c_Articulos_Ventas").Rows.Cast(Of DataRow).Single()
         Assert.Equal({1160.5D, 2D, 2321D, 3000D, 679D}, {"CostoProveedor", "CantidadVendida", "CostoDeCompra", "TotaldeVenta", "Ganancia"}.Select(Function(c) CDec(fila(c))))
         Assert.Contains("REPVentasArticulos.mrt", Reporte())
     End Sub

@@ -79,10 +79,6 @@ Public Class DocumentosTests
         Return Forms.factpago
     End Function
 
-    Private Shared Function Existencia(codigo As String) As Decimal
-        Return CDec(Query("SAA", "SELECT suc1 FROM t_productos WHERE codigo = @p0", codigo).Rows(0)(0))
-    End Function
-
     Private Shared Function Venta(where As String) As DataRow
         Return Query("SAA", "SELECT * FROM t_ventasDetalle WHERE " & where).Rows(0)
     End Function

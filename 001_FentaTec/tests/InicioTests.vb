@@ -7,15 +7,6 @@ Imports Microsoft.Win32
 Public Class InicioTests
     Inherits TestBase
 
-    ''' <summary>Runs the program's timers (MainCargando.Timer1 ...) until the condition holds.</summary>
-    Friend Shared Sub Pump(condition As Func(Of Boolean))
-        Dim limit As Date = Now.AddSeconds(10)
-        Do Until condition() OrElse Now > limit
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-    End Sub
-
     <Fact>
     Public Sub Start_NewTerminal_IsRegistered_AndTheAdministratorReachesTheMainWindow()
         SERIAL = "CE135780M0A1B2C3"
@@ -30,9 +21,8 @@ Public Class InicioTests
         Forms.inicio.ComboBox1.Text = "admin"
         Forms.inicio.TextBox1.Text = "admin"
         Forms.inicio.Button1.PerformClick()
-        Pump(Function() Forms.MainMenu.Visible)
-
-        Assert.True(Forms.MainMenu.Visible)
+        ' MainCargando's timer brings up the main window.
+        Espera(Function() Forms.MainMenu.Visible)
         Assert.Equal("Administrador", Forms.MainMenu.ToolStripStatusLabel1.Text)
         Assert.Equal("CAJA2 - MATRIZ", Forms.MainMenu.ToolStripStatusLabel7.Text)
         Assert.True(Forms.MainMenu.menu1.Visible AndAlso Forms.MainMenu.menu7.Visible)

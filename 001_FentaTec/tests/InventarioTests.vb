@@ -14,10 +14,6 @@ Public Class InventarioTests
         Forms.MainMenu.Show()
     End Sub
 
-    Private Shared Function Stock(codigo As String) As Decimal
-        Return CDec(Query("SAA", "SELECT suc1 FROM t_productos WHERE codigo = @p0", codigo).Rows(0)(0))
-    End Function
-
     Private Shared Sub Escanea(caja As TextBox, ParamArray codigos() As String)
         For Each codigo In codigos
             caja.Text = codigo
@@ -49,7 +45,7 @@ Public Class InventarioTests
         aplica.ComboBox1.SelectedIndex = 0
         Assert.Equal(3, aplica.ListView1.Items.Count)
         aplica.Button2.PerformClick()
-        Assert.Equal({2D, 1D, 5D}, {Stock("750100"), Stock("750200"), Stock("750300")})
+        Assert.Equal({2D, 1D, 5D}, {Existencia("750100"), Existencia("750200"), Existencia("750300")})
         Assert.True(aplica.CheckBox1.Checked)
         aplica.Button1.PerformClick()
         Dim texto As String = Reporte()
@@ -93,7 +89,7 @@ Public Class InventarioTests
         Assert.Equal("RUTA SUR", embarque.TextBox7.Text)
         Escanea(embarque.TextBox1, "750100", "750100", "750100", "750200")
         embarque.Button7.PerformClick()
-        Assert.Equal({47D, 29D}, {Stock("750100"), Stock("750200")})
+        Assert.Equal({47D, 29D}, {Existencia("750100"), Existencia("750200")})
         Dim salida As DataRow = Query("SAA", "SELECT * FROM t_embarquesCamioneta_detalle").Rows.Cast(Of DataRow).Single()
         Assert.Equal({"1", "2", "0"}, Campos(salida, "ID", "IDCamionetaE", "Verificado"))
         Assert.Equal({"750100:3", "750200:1"}, Query("SAA", "SELECT Codigo, Cantidad_Embarcada FROM t_embarquesCamioneta ORDER BY Codigo").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString & ":" & r(1).ToString))
@@ -121,7 +117,7 @@ Public Class InventarioTests
         Escanea(recepcion.TextBox3, "750100", "750100", "750200", "999")
         Assert.Equal({"El Producto no Existe no Existe dentro del Inventario"}, Dialogs.Texts)
         recepcion.Button2.PerformClick()
-        Assert.Equal({49D, 30D}, {Stock("750100"), Stock("750200")})
+        Assert.Equal({49D, 30D}, {Existencia("750100"), Existencia("750200")})
         Dim llegada As DataRow = Query("SAA", "SELECT * FROM t_embarquesCamioneta_detalle").Rows(0)
         Assert.Equal({"1", "admin"}, Campos(llegada, "Verificado", "Recibio"))
         Assert.Contains("RecepcionCamioneta.mrt", Reporte())

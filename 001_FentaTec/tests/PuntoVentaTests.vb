@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The point of sale as the cashier works it: the shift opened with its cash float (cutx, cortex), the
 ''' sale screen PuntoVenta and its keys, and the payment, discount, parking, layaway and wallet forms.
@@ -22,32 +20,12 @@ Public MustInherit Class PuntoVentaBase
         Query("SAA", "INSERT INTO t_monedero (Codigo, Nombre, Saldo, SaldoAcu, SaldoAbo, Activa) VALUES ('M001', 'JUAN PEREZ', 50, 50, 0, '1')")
     End Sub
 
-    ''' <summary>Runs the window messages until cond holds (timers, shown forms).</summary>
-    Protected Shared Sub Espera(cond As Func(Of Boolean))
-        Dim limite As Date = Now.AddSeconds(10)
-        While Not cond() AndAlso Now < limite
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        End While
-        Assert.True(cond())
-    End Sub
-
-    ''' <summary>A key pressed on a control: its KeyDown (or KeyUp) event, as the form handles it.</summary>
-    Protected Shared Sub Tecla(control As Control, key As Keys, Optional evento As String = "OnKeyDown")
-        GetType(Control).GetMethod(evento, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {New KeyEventArgs(key)})
-    End Sub
-
     ''' <summary>Punto de Venta from the menu: the shift opens with a float of 500, then the sale screen loads.</summary>
     Protected Sub AbreCaja()
-        cutx()
+        Clic(Forms.MainMenu.menu2.Items("d3"))
         Forms.cortex.TextBox1.Text = "500"
         Forms.cortex.Button1.PerformClick()
         Espera(Function() Forms.PuntoVenta.Visible)
-    End Sub
-
-    ''' <summary>A click on a control that need not be shown (a menu item of MainMenu).</summary>
-    Protected Shared Sub Clic(control As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
     End Sub
 
     ''' <summary>Codes typed in the code box, each followed by Enter.</summary>
@@ -73,10 +51,6 @@ Public MustInherit Class PuntoVentaBase
 
     Protected Shared Function Venta(id As String) As DataRow
         Return Query("SAA", "SELECT * FROM t_ventasDetalle WHERE Caja = @p0 AND ID = @p1", Terminal, id).Rows(0)
-    End Function
-
-    Protected Shared Function Existencia(codigo As String) As Decimal
-        Return CDec(Query("SAA", "SELECT suc1 FROM t_productos WHERE codigo = @p0", codigo).Rows(0)(0))
     End Function
 
     Public Overrides Sub Dispose()

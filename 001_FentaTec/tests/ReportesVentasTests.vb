@@ -25,13 +25,12 @@ Public Class ReportesVentasTests
         hasta.Value = New Date(2024, 5, 31)
     End Sub
 
-    ''' <summary>A report of REPVentas's list (the first two have their own tests in ReportesTests and DataReportsTests).</summary>
+    ''' <summary>A report of REPVentas's list (the first two have their own tests in ReportesTests and DataReportsTests, the one with VAT below).</summary>
     <Theory>
     <InlineData(2, "REPVentasDetalleFACT.mrt", "Tabla REPVentasDetalle (1 filas)")>
     <InlineData(3, "REPVentasDetalle.mrt", "Tabla REPVentasDetalle (3 filas)")>
     <InlineData(4, "REPTOPproductos.mrt", "Tabla TOParticulo (3 filas)")>
     <InlineData(5, "REP3.mrt", "Tabla t_Rep2_0 (3 filas)")>
-    <InlineData(6, "REP1.mrt", "Tabla t_Rep1_0 (2 filas)")>
     <InlineData(7, "REP2.mrt", "Tabla t_Rep1_0 (1 filas)")>
     <InlineData(8, "REP4.mrt", "Tabla t_GANANCIAS (3 filas)")>
     Public Sub ReporteDeVentas_DelMes(fila As Integer, plantilla As String, contiene As String)
@@ -69,7 +68,10 @@ Public Class ReportesVentasTests
         Selecciona(rep.ListView1, 6)
         For vez As Integer = 1 To 2
             rep.Button1.PerformClick()
-            Assert.Contains(FormatCurrency(81.2D), Reporte())
+            Dim texto As String = Reporte()
+            Assert.Contains("REP1.mrt", texto)
+            Assert.Contains("Tabla t_Rep1_0 (2 filas)", texto)
+            Assert.Contains(FormatCurrency(81.2D), texto)
         Next
         salirclick()
     End Sub
@@ -147,10 +149,7 @@ Public Class ReportesVentasTests
         grafica.Button1.PerformClick()
         Dim mayo As DataRow = Query("SAA", "SELECT * FROM t_graficas1 WHERE ID = 5").Rows(0)
         Assert.Equal({99.2D, 580D}, {CDec(mayo("VENTAS")), CDec(mayo("COMPRAS"))})
-        Dim limite As Date = Now.AddSeconds(10)
-        While Application.OpenForms("StiReportWindow") Is Nothing AndAlso Now < limite
-            Application.DoEvents()
-        End While
+        Espera(Function() Application.OpenForms("StiReportWindow") IsNot Nothing)
         Assert.Contains("GRAFICA.mrt", Reporte())
         grafica.Button2.PerformClick()
     End Sub

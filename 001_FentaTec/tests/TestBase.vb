@@ -112,6 +112,11 @@ Public MustInherit Class TestBase
         Return table
     End Function
 
+    ''' <summary>The stock of an article in branch 1 (t_productos.suc1).</summary>
+    Protected Shared Function Existencia(codigo As String) As Decimal
+        Return CDec(Query("SAA", "SELECT suc1 FROM t_productos WHERE codigo = @p0", codigo).Rows(0)(0))
+    End Function
+
     ''' <summary>
     ''' Leaves no window to the next test, as a new start of the program finds none: every default form
     ''' instance (the next use makes a new one) and every other window still open is disposed. Then the
