@@ -8,7 +8,6 @@
 // for www.sat.gob.mx ("Invalid host"), and bound to every host name it listens on every interface.
 using System;
 using System.Collections.Generic;
-using System.Globalization;
 using System.IO;
 using System.Net;
 using System.Net.Sockets;
@@ -107,20 +106,12 @@ namespace PAC
             return Encoding.UTF8.GetString(bytes.ToArray());
         }
 
+        /// <summary>The body, of Content-Length bytes (as every client here sends it).</summary>
         static byte[] Cuerpo(Stream red, Dictionary<string, string> encabezados)
         {
             var cuerpo = new MemoryStream();
             string valor;
-            if (encabezados.TryGetValue("Transfer-Encoding", out valor) && valor.IndexOf("chunked", StringComparison.OrdinalIgnoreCase) >= 0)
-            {
-                for (int trozo = int.Parse(Linea(red).Split(';')[0], NumberStyles.HexNumber); trozo > 0; trozo = int.Parse(Linea(red).Split(';')[0], NumberStyles.HexNumber))
-                {
-                    Leer(red, cuerpo, trozo);
-                    Linea(red);
-                }
-                while (Linea(red).Length > 0) { }
-            }
-            else if (encabezados.TryGetValue("Content-Length", out valor))
+            if (encabezados.TryGetValue("Content-Length", out valor))
                 Leer(red, cuerpo, int.Parse(valor));
             return cuerpo.ToArray();
         }
