@@ -351,7 +351,6 @@ Partial Class agregasaldomone
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ControlBox = False
-        Me.KeyPreview = True
         Me.Text = "Recarga de monedero"
         Me.Name = "agregasaldomone"
         Me.Panel9.ResumeLayout(False)
