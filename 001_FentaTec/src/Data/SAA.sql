@@ -239,7 +239,7 @@ CREATE VIEW c_ventasrem AS SELECT r.Caja, r.ID, r.IDRem, r.IDFact, r.CorteX, r.c
   FROM t_ventasREG r LEFT JOIN t_productos p ON p.codigo = r.codigoart;
 CREATE VIEW c_ventasREGREPORTE AS SELECT r.Caja, r.ID, r.IDRem, r.IDFact, r.CorteX, r.codigoart, p.descripcion, r.Tipo, r.cantidad, r.precio, r.subtotal, r.descuento, r.subdescuento, r.iva, r.neto, r.descliente, r.desglobal, r.Cancelada
   FROM t_ventasREG r LEFT JOIN t_productos p ON p.codigo = r.codigoart;
-CREATE VIEW c_ventasREG AS SELECT r.Caja, r.ID, r.IDRem, r.IDFact, r.codigoart, r.Tipo, r.cantidad, r.neto, d.Cancelada, d.Fechaventa
+CREATE VIEW c_ventasREG AS SELECT r.Caja, r.codigoart, r.Tipo, r.cantidad, r.neto, d.Cancelada, d.Fechaventa
   FROM t_ventasREG r INNER JOIN t_ventasDetalle d ON d.Caja = r.Caja
     AND ((r.ID <> '' AND d.ID = r.ID) OR (r.IDRem <> '' AND d.IDRem = r.IDRem) OR (r.IDFact <> '' AND d.IDFact = r.IDFact));
 CREATE VIEW c_Articulos_Ventas AS SELECT d.IDMOV, r.codigoart AS codigo, p.descripcion, d.Fechaventa, d.Cancelada, p.costo AS CostoProveedor, r.precio AS PrecioVenta,
@@ -253,11 +253,11 @@ CREATE VIEW c_ventaCOTTEMP AS SELECT t.caja, t.ID, t.IDRem, t.IDFact, t.codigoar
   FROM t_ventasCOTTEMP t LEFT JOIN t_productos p ON p.codigo = t.codigoart;
 CREATE VIEW c_ventasremCOT AS SELECT r.Caja, r.ID, r.IDRem, r.IDFact, r.codigoart AS codigo, p.descripcion, p.Medida, r.Tipo, r.cantidad, r.precio, r.subtotal, r.descuento, r.subdescuento, r.desglobal, r.descliente, r.iva, r.neto
   FROM t_ventasCOTREG r LEFT JOIN t_productos p ON p.codigo = r.codigoart;
-CREATE VIEW c_ventas AS SELECT Caja, ID, IDRem, IDFact, Fechaventa, IDComi, Neto, Cancelada FROM t_ventasDetalle;
+CREATE VIEW c_ventas AS SELECT Caja, ID, Fechaventa, IDComi FROM t_ventasDetalle;
 -- Commission per sale or layaway payment: the agent's Comision is a fraction (at most 1) of Neto.
-CREATE VIEW c_ComisionesN AS SELECT c.IDCOM, d.Caja, d.ID, d.CorteX, d.Fechaventa, d.Neto, d.Neto * c.Comision AS ComiPagar
+CREATE VIEW c_ComisionesN AS SELECT c.IDCOM, d.CorteX, d.Fechaventa, d.Neto, d.Neto * c.Comision AS ComiPagar
   FROM t_ventasDetalle d INNER JOIN t_comisionistas c ON c.IDCOM = d.IDComi WHERE d.Cancelada = '0';
-CREATE VIEW c_ComisionesNApartados AS SELECT c.IDCOM, a.Caja, a.IDApartado, a.CorteX, a.Fecha AS Fechaventa, a.Abono AS Neto, a.Abono * c.Comision AS ComiPagar
+CREATE VIEW c_ComisionesNApartados AS SELECT c.IDCOM, a.CorteX, a.Fecha AS Fechaventa, a.Abono AS Neto, a.Abono * c.Comision AS ComiPagar
   FROM t_apartadosAbonos a INNER JOIN t_comisionistas c ON c.IDCOM = a.IDComi WHERE a.Cancelada = '0';
 CREATE VIEW c_cortedetalle AS SELECT x.ID, x.Maquina, x.Codigo, p.descripcion, p.Medida, x.Cantidad FROM t_corteXDetalle x LEFT JOIN t_productos p ON p.codigo = x.Codigo;
 CREATE VIEW c_corteZdetalle AS SELECT z.ID, z.Maquina, z.Codigo, p.descripcion, p.Medida, z.Cantidad FROM t_corteZDetalle z LEFT JOIN t_productos p ON p.codigo = z.Codigo;
