@@ -247,9 +247,9 @@ CREATE VIEW c_Articulos_Ventas AS SELECT d.IDMOV, r.codigoart AS codigo, p.descr
   FROM t_ventasREG r INNER JOIN t_ventasDetalle d ON d.Caja = r.Caja
     AND ((r.ID <> '' AND d.ID = r.ID) OR (r.IDRem <> '' AND d.IDRem = r.IDRem) OR (r.IDFact <> '' AND d.IDFact = r.IDFact))
   LEFT JOIN t_productos p ON p.codigo = r.codigoart;
-CREATE VIEW c_ventaTEMP AS SELECT t.caja, t.id, t.IDRem, t.IDFact, t.CorteX, t.codigoart, p.descripcion, p.Medida, t.Tipo, t.cantidad, t.precio, t.subtotal, t.descuento, t.subdescuento, t.desglobal, t.descliente, t.iva, t.neto, t.TEMPVent
+CREATE VIEW c_ventaTEMP AS SELECT t.caja, t.id, t.IDRem, t.IDFact, t.codigoart, p.descripcion, t.cantidad, t.precio, t.subtotal, t.descuento, t.desglobal, t.descliente, t.iva, t.neto
   FROM t_ventasTEMP t LEFT JOIN t_productos p ON p.codigo = t.codigoart;
-CREATE VIEW c_ventaCOTTEMP AS SELECT t.caja, t.ID, t.IDRem, t.IDFact, t.codigoart, p.descripcion, p.Medida, t.Tipo, t.cantidad, t.precio, t.subtotal, t.descuento, t.subdescuento, t.desglobal, t.descliente, t.iva, t.neto
+CREATE VIEW c_ventaCOTTEMP AS SELECT t.ID, t.codigoart, p.descripcion, t.cantidad, t.precio, t.subtotal, t.descuento, t.descliente, t.iva, t.neto
   FROM t_ventasCOTTEMP t LEFT JOIN t_productos p ON p.codigo = t.codigoart;
 CREATE VIEW c_ventasremCOT AS SELECT r.Caja, r.ID, r.IDRem, r.IDFact, r.codigoart AS codigo, p.descripcion, p.Medida, r.Tipo, r.cantidad, r.precio, r.subtotal, r.descuento, r.subdescuento, r.desglobal, r.descliente, r.iva, r.neto
   FROM t_ventasCOTREG r LEFT JOIN t_productos p ON p.codigo = r.codigoart;
