@@ -25,7 +25,7 @@ namespace DllTimbreCFDI.Clases
         /// </summary>
         public bool SellaComprobante(X509Certificate2 certificado, Comprobante32 comprobante)
         {
-            string version = comprobante.version ?? "3.2";
+            string version = comprobante.version;
             string hoja = comprobante.BitXsltLocal
                 ? string.Format(@"{0}sat\archivos\cfdi\{1}\cadenaoriginal_{2}.xslt", comprobante.RutaArchivosXsdXslt, version, version.Replace('.', '_'))
                 : string.Format("http://www.sat.gob.mx/sitio_internet/cfd/3/cadenaoriginal_{0}/cadenaoriginal_{0}.xslt", version.Replace('.', '_'));
