@@ -1,7 +1,5 @@
 using System;
 using System.Collections.Generic;
-using System.Net;
-using System.Net.Sockets;
 
 namespace DllTimbreCFDI.Tests
 {
@@ -11,23 +9,6 @@ namespace DllTimbreCFDI.Tests
     static class Comun
     {
         public static readonly string Base = AppDomain.CurrentDomain.BaseDirectory;
-
-        /// <summary>Points the stamping service at a local port where nothing listens.</summary>
-        public static void ServicioSinRespuesta()
-        {
-            var escucha = new TcpListener(IPAddress.Loopback, 0);
-            escucha.Start();
-            int puerto = ((IPEndPoint)escucha.LocalEndpoint).Port;
-            escucha.Stop();
-            Properties.Settings.Default["DllTimbreCFDI_SynoNorTimbrado_ioIntegradorCFDI"] = "http://localhost:" + puerto + "/ioIntegradorCFDI.asmx";
-        }
-
-        /// <summary>Points the stamping service back at its default address, the provider stand-in that ./test.sh starts.</summary>
-        public static void ServicioDelPAC()
-        {
-            const string nombre = "DllTimbreCFDI_SynoNorTimbrado_ioIntegradorCFDI";
-            Properties.Settings.Default[nombre] = Properties.Settings.Default.Properties[nombre].DefaultValue;
-        }
 
         public static IOTimbre Timbrador(Csd csd, List<string> bitacora, string rfcEmisor = "AAA010101AAA")
         {

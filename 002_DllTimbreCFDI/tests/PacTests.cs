@@ -9,7 +9,6 @@ namespace DllTimbreCFDI.Tests
         [Fact]
         public void El_PAC_da_su_fecha_su_numero_de_certificado_y_los_folios_del_usuario()
         {
-            Comun.ServicioDelPAC();
             var t = new IOTimbre { WsUsuario = "usuario", WsContraseña = "contrasena" };
 
             Assert.InRange(t.ObtieneFechaServidorTimbrado().Value, DateTime.Now.AddMinutes(-1), DateTime.Now.AddMinutes(1));

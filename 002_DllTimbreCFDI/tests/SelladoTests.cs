@@ -15,7 +15,6 @@ namespace DllTimbreCFDI.Tests
         {
             var csd = new Csd();
             var bitacora = new List<string>();
-            Comun.ServicioDelPAC();
             IOTimbre t = Comun.Timbrador(csd, bitacora);
             t.RutasDestino.Add(csd.Carpeta);
             t.NomenclaturaArchivoXMLGenerado = "A15.xml";
@@ -43,7 +42,6 @@ namespace DllTimbreCFDI.Tests
         public void EnviarXML_no_envia_un_comprobante_fuera_del_esquema()
         {
             var bitacora = new List<string>();
-            Comun.ServicioSinRespuesta();
             IOTimbre t = Comun.Timbrador(new Csd(), bitacora, "AAA-010101");
 
             Assert.False(t.EnviarXML());
