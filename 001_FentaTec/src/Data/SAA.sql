@@ -259,11 +259,11 @@ CREATE VIEW c_ComisionesN AS SELECT c.IDCOM, d.CorteX, d.Fechaventa, d.Neto, d.N
   FROM t_ventasDetalle d INNER JOIN t_comisionistas c ON c.IDCOM = d.IDComi WHERE d.Cancelada = '0';
 CREATE VIEW c_ComisionesNApartados AS SELECT c.IDCOM, a.CorteX, a.Fecha AS Fechaventa, a.Abono AS Neto, a.Abono * c.Comision AS ComiPagar
   FROM t_apartadosAbonos a INNER JOIN t_comisionistas c ON c.IDCOM = a.IDComi WHERE a.Cancelada = '0';
-CREATE VIEW c_cortedetalle AS SELECT x.ID, x.Maquina, x.Codigo, p.descripcion, p.Medida, x.Cantidad FROM t_corteXDetalle x LEFT JOIN t_productos p ON p.codigo = x.Codigo;
-CREATE VIEW c_corteZdetalle AS SELECT z.ID, z.Maquina, z.Codigo, p.descripcion, p.Medida, z.Cantidad FROM t_corteZDetalle z LEFT JOIN t_productos p ON p.codigo = z.Codigo;
-CREATE VIEW c_apartadosreg AS SELECT r.Caja, r.ID, r.IDVenta, r.CorteX, r.codigoart AS Codigo, p.descripcion, p.Medida, r.tipo, r.cantidad, r.precio, r.subtotal, r.descuento, r.subdescuento, r.desglobal, r.descliente, r.iva, r.neto, r.Cancelada, r.Saldada
+CREATE VIEW c_cortedetalle AS SELECT x.ID, x.Maquina, x.Codigo, p.descripcion, x.Cantidad FROM t_corteXDetalle x LEFT JOIN t_productos p ON p.codigo = x.Codigo;
+CREATE VIEW c_corteZdetalle AS SELECT z.Maquina, z.Codigo, p.descripcion, z.Cantidad FROM t_corteZDetalle z LEFT JOIN t_productos p ON p.codigo = z.Codigo;
+CREATE VIEW c_apartadosreg AS SELECT r.Caja, r.ID, r.codigoart AS Codigo, p.descripcion, r.tipo, r.cantidad, r.precio, r.subtotal, r.descuento, r.subdescuento, r.iva, r.neto
   FROM t_apartadosREG r LEFT JOIN t_productos p ON p.codigo = r.codigoart;
-CREATE VIEW c_apartadosAbonos AS SELECT a.AutoID, a.Caja, a.IDApartado, a.Fecha, a.Abono, a.Cajero, a.CorteX, a.Cancelada, a.IDComi, c.Nombre
+CREATE VIEW c_apartadosAbonos AS SELECT a.AutoID, a.Caja, a.IDApartado, a.Fecha, a.Abono, c.Nombre
   FROM t_apartadosAbonos a LEFT JOIN t_comisionistas c ON c.IDCOM = a.IDComi;
 CREATE VIEW c_productos AS SELECT p.codigo, p.descripcion, p.costo, p.Medida, p.impuesto, p.pre_venta, p.pre_ventaDOLLAR, p.suc1, p.suc2, p.suc3, p.suc4, p.suc5, p.suc6, p.suc7, p.suc8, p.suc9, p.suc10, c.nombre
   FROM t_productos p LEFT JOIN t_categorias c ON c.ID = p.categoria;
@@ -282,7 +282,7 @@ CREATE VIEW c_OCREGREPORTE AS SELECT r.Caja, r.ID, r.codigoart, p.descripcion, p
   FROM t_OCREG r LEFT JOIN t_productos p ON p.codigo = r.codigoart;
 CREATE VIEW q_inv AS SELECT i.ID, i.IDSucursal, i.Codigo, p.descripcion, p.Medida, i.Cantidad, i.StockActual, p.suc1, p.suc2, p.suc3, p.suc4, p.suc5, p.suc6, p.suc7, p.suc8, p.suc9, p.suc10
   FROM t_invFisicoREGTEMP i LEFT JOIN t_productos p ON p.codigo = i.Codigo;
-CREATE VIEW q_invREG AS SELECT i.ID, i.IDsucursal, i.Codigo, p.descripcion, p.Medida, i.Cantidad, i.StockActual FROM t_invFisicoREG i LEFT JOIN t_productos p ON p.codigo = i.Codigo;
+CREATE VIEW q_invREG AS SELECT i.ID, i.IDsucursal, i.Codigo, p.descripcion, i.Cantidad, i.StockActual FROM t_invFisicoREG i LEFT JOIN t_productos p ON p.codigo = i.Codigo;
 -- E-invoices (t_ventasDetalle rows with Facturada '1'). FacturadaCFID: 0 not sent, 1 to stamp, 2 stamped,
 -- 3 stamping error, 4 to cancel, 5 cancelled, 6 cancelling error (EstatusCFID).
 CREATE VIEW c_CFID_A_Timbrar AS SELECT d.IDFact, d.Caja, d.Cajero, d.FechaFact, d.Neto, d.FormaPago, d.Monedapago, c.Nombre, c.Contacto, c.Telefono, d.FacturadaCFID
