@@ -50,4 +50,42 @@ Module MODempresa
             End Try
         Next
     End Sub
+
+    ''' <summary>
+    ''' Writes the empresa form back to the company row, the logo as PictureBox1 shows it (none: no logo),
+    ''' then monestatus reads the row again for the running program.
+    ''' </summary>
+    Public Sub empsave()
+        Dim imagen As Object = DBNull.Value
+        If empresa.PictureBox1.BackgroundImage IsNot Nothing Then
+            Dim ms As New MemoryStream
+            empresa.PictureBox1.BackgroundImage.Save(ms, empresa.PictureBox1.BackgroundImage.RawFormat)
+            imagen = ms.ToArray
+        End If
+        ' In the order of the SET lists below; both flags are written as monestatus reads them.
+        Dim valores() As Object = {empresa.TextBox1.Text, empresa.TextBox2.Text, empresa.TextBox3.Text, empresa.TextBox4.Text, empresa.TextBox5.Text, empresa.TextBox6.Text, empresa.TextBox7.Text, empresa.TextBox8.Text, empresa.TextBox9.Text, empresa.TextBox10.Text, empresa.TextBox11.Text, If(empresa.CheckBox1.Checked, "1", "0"), If(empresa.CheckBox2.Checked, 1, 0)}
+
+        If TIPCON = 1 Then
+            Dim cm As New OleDb.OleDbCommand
+            cm.Connection = DBACC
+            cm.CommandText = "UPDATE t_empresa SET Nombre = ?, RFC = ?, Direccion = ?, Colonia = ?, ciudad = ?, estado = ?, cp = ?, Tel = ?, moneporc = ?, ComTCredito = ?, ComDebito = ?, comisionistas = ?, terminal = ?, IMAGEN = ? where ID = '1'"
+            For i As Integer = 0 To valores.Length - 1
+                cm.Parameters.AddWithValue("@p" & i, valores(i))
+            Next
+            cm.Parameters.Add(New OleDb.OleDbParameter("@imagen", OleDb.OleDbType.VarBinary, 0)).Value = imagen
+            cm.ExecuteNonQuery()
+        Else
+            Dim cm As New SqlClient.SqlCommand
+            cm.Connection = BDEXP
+            cm.CommandText = "UPDATE t_empresa SET Nombre = @p0, RFC = @p1, Direccion = @p2, Colonia = @p3, ciudad = @p4, estado = @p5, cp = @p6, Tel = @p7, moneporc = @p8, ComTCredito = @p9, ComDebito = @p10, comisionistas = @p11, terminal = @p12, IMAGEN = @imagen where ID = '1'"
+            For i As Integer = 0 To valores.Length - 1
+                cm.Parameters.AddWithValue("@p" & i, valores(i))
+            Next
+            cm.Parameters.Add("@imagen", SqlDbType.Image).Value = imagen
+            cm.ExecuteNonQuery()
+        End If
+
+        monestatus()
+        MsgBox("Registro Guardado Correctamente", MsgBoxStyle.Information)
+    End Sub
 End Module

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Company data (t_empresa), filled by empload.
+''' Company data (t_empresa), filled by empload and saved by empsave (Button1).
 ''' </summary>
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class empresa
@@ -50,6 +50,7 @@ Partial Class empresa
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.CheckBox2 = New System.Windows.Forms.CheckBox()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.Button1 = New System.Windows.Forms.Button()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -65,7 +66,6 @@ Partial Class empresa
         '
         Me.TextBox1.Location = New System.Drawing.Point(160, 20)
         Me.TextBox1.Size = New System.Drawing.Size(300, 20)
-        Me.TextBox1.ReadOnly = True
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.TabIndex = 1
         '
@@ -81,7 +81,6 @@ Partial Class empresa
         '
         Me.TextBox2.Location = New System.Drawing.Point(160, 50)
         Me.TextBox2.Size = New System.Drawing.Size(300, 20)
-        Me.TextBox2.ReadOnly = True
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.TabIndex = 3
         '
@@ -97,7 +96,6 @@ Partial Class empresa
         '
         Me.TextBox3.Location = New System.Drawing.Point(160, 80)
         Me.TextBox3.Size = New System.Drawing.Size(300, 20)
-        Me.TextBox3.ReadOnly = True
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.TabIndex = 5
         '
@@ -113,7 +111,6 @@ Partial Class empresa
         '
         Me.TextBox4.Location = New System.Drawing.Point(160, 110)
         Me.TextBox4.Size = New System.Drawing.Size(300, 20)
-        Me.TextBox4.ReadOnly = True
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.TabIndex = 7
         '
@@ -129,7 +126,6 @@ Partial Class empresa
         '
         Me.TextBox5.Location = New System.Drawing.Point(160, 140)
         Me.TextBox5.Size = New System.Drawing.Size(300, 20)
-        Me.TextBox5.ReadOnly = True
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.TabIndex = 9
         '
@@ -145,7 +141,6 @@ Partial Class empresa
         '
         Me.TextBox6.Location = New System.Drawing.Point(160, 170)
         Me.TextBox6.Size = New System.Drawing.Size(300, 20)
-        Me.TextBox6.ReadOnly = True
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.TabIndex = 11
         '
@@ -161,7 +156,6 @@ Partial Class empresa
         '
         Me.TextBox7.Location = New System.Drawing.Point(160, 200)
         Me.TextBox7.Size = New System.Drawing.Size(300, 20)
-        Me.TextBox7.ReadOnly = True
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.TabIndex = 13
         '
@@ -177,7 +171,6 @@ Partial Class empresa
         '
         Me.TextBox8.Location = New System.Drawing.Point(160, 230)
         Me.TextBox8.Size = New System.Drawing.Size(300, 20)
-        Me.TextBox8.ReadOnly = True
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.TabIndex = 15
         '
@@ -193,7 +186,6 @@ Partial Class empresa
         '
         Me.TextBox9.Location = New System.Drawing.Point(160, 260)
         Me.TextBox9.Size = New System.Drawing.Size(300, 20)
-        Me.TextBox9.ReadOnly = True
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.TabIndex = 17
         '
@@ -209,7 +201,6 @@ Partial Class empresa
         '
         Me.TextBox10.Location = New System.Drawing.Point(160, 290)
         Me.TextBox10.Size = New System.Drawing.Size(300, 20)
-        Me.TextBox10.ReadOnly = True
         Me.TextBox10.Name = "TextBox10"
         Me.TextBox10.TabIndex = 19
         '
@@ -225,14 +216,12 @@ Partial Class empresa
         '
         Me.TextBox11.Location = New System.Drawing.Point(160, 320)
         Me.TextBox11.Size = New System.Drawing.Size(300, 20)
-        Me.TextBox11.ReadOnly = True
         Me.TextBox11.Name = "TextBox11"
         Me.TextBox11.TabIndex = 21
         '
         'CheckBox1
         '
         Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Enabled = False
         Me.CheckBox1.Location = New System.Drawing.Point(160, 355)
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.TabIndex = 22
@@ -241,7 +230,6 @@ Partial Class empresa
         'CheckBox2
         '
         Me.CheckBox2.AutoSize = True
-        Me.CheckBox2.Enabled = False
         Me.CheckBox2.Location = New System.Drawing.Point(330, 355)
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.TabIndex = 23
@@ -256,6 +244,15 @@ Partial Class empresa
         Me.PictureBox1.TabStop = False
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.TabIndex = 24
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(510, 345)
+        Me.Button1.Size = New System.Drawing.Size(120, 30)
+        Me.Button1.UseVisualStyleBackColor = True
+        Me.Button1.Name = "Button1"
+        Me.Button1.TabIndex = 25
+        Me.Button1.Text = "Guardar"
         '
         'empresa
         '
@@ -287,6 +284,7 @@ Partial Class empresa
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.CheckBox2)
         Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.Button1)
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Name = "empresa"
         Me.Text = "Empresa"
@@ -320,4 +318,5 @@ Partial Class empresa
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
 End Class
