@@ -1326,11 +1326,11 @@ Module MODrecibepago
     End Sub
 
     ''' <summary>
-    ''' Takes the received quantities of order OCdid (t_OCREG rows with tipo 2) back out of stock.
-    ''' It uses the branch column named "suc" plus ordencompraalta.Label33. Example: stock 40 and
-    ''' received 12 leave 28.
+    ''' Takes the received quantities of order OCdid (t_OCREG rows with tipo 2) back out of stock,
+    ''' or with signo 1 puts them in as the goods arrive (recibeOC). It uses the branch column named
+    ''' "suc" plus ordencompraalta.Label33. Example: stock 40 and received 12 leave 28, or 52.
     ''' </summary>
-    Public Sub reginvOC()
+    Public Sub reginvOC(Optional signo As Integer = -1)
         Dim dt, dt2 As New DataTable
         If TIPCON = 1 Then
             Dim oleComando As New OleDb.OleDbCommand
@@ -1375,7 +1375,7 @@ Module MODrecibepago
             ' Rows(0) requires the product code to exist in t_productos, and the branch column
             ' must be in the result.
             cantterm = Val(dt2.Rows(0)("suc" & ordencompraalta.Label33.Text & "").ToString)
-            cantdev = cantterm - cantidadant
+            cantdev = cantterm + signo * cantidadant
             ' The column name comes from the table schema with any ] doubled, so it can sit inside
             ' brackets in the SQL text.
             Dim columnasuc As String = "[" & dt2.Columns("suc" & ordencompraalta.Label33.Text & "").ColumnName.Replace("]", "]]") & "]"

@@ -26,6 +26,7 @@ Partial Class ordencompra
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button3 = New System.Windows.Forms.Button()
+        Me.Button4 = New System.Windows.Forms.Button()
         Me.ListView1 = New System.Windows.Forms.ListView()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -44,9 +45,10 @@ Partial Class ordencompra
         Me.GroupBox2.Controls.Add(Me.Label3)
         Me.GroupBox2.Controls.Add(Me.Button2)
         Me.GroupBox2.Controls.Add(Me.Button3)
-        Me.GroupBox2.Location = New System.Drawing.Point(270, 200)
+        Me.GroupBox2.Controls.Add(Me.Button4)
+        Me.GroupBox2.Location = New System.Drawing.Point(190, 200)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(360, 130)
+        Me.GroupBox2.Size = New System.Drawing.Size(520, 130)
         Me.GroupBox2.TabIndex = 0
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Nuevo registro"
@@ -71,12 +73,21 @@ Partial Class ordencompra
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(190, 65)
+        Me.Button3.Location = New System.Drawing.Point(350, 65)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(140, 45)
         Me.Button3.TabIndex = 3
         Me.Button3.Text = "Cancelar"
         Me.Button3.UseVisualStyleBackColor = True
+        '
+        'Button4
+        '
+        Me.Button4.Location = New System.Drawing.Point(190, 65)
+        Me.Button4.Name = "Button4"
+        Me.Button4.Size = New System.Drawing.Size(140, 45)
+        Me.Button4.TabIndex = 4
+        Me.Button4.Text = "Orden de Compra"
+        Me.Button4.UseVisualStyleBackColor = True
         '
         'ListView1
         '
@@ -192,6 +203,7 @@ Partial Class ordencompra
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
     Friend WithEvents ListView1 As System.Windows.Forms.ListView
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Label1 As System.Windows.Forms.Label

@@ -22,10 +22,11 @@ Public Class ordencompra
     End Sub
 
     ''' <summary>
-    ''' A new expense: its lines are kept under the next order number until saveGAnew stores it,
-    ''' and lines left on this register by an unsaved expense are dropped first.
+    ''' A new expense (Button2) or purchase order (Button4): its lines are kept under the next order
+    ''' number until saveGAnew or saveOCnew stores it, and lines left on this register by an unsaved
+    ''' one are dropped first.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click, Button4.Click
         deleteidsreg()
         newOCload()
         MainMenu.Button1.Enabled = False
@@ -36,6 +37,10 @@ Public Class ordencompra
         GroupBox1.Enabled = True
         ListView1.Enabled = True
         Me.Hide()
+        If sender Is Button4 Then
+            newOCalta()
+            Exit Sub
+        End If
         combocliGA()
         GAestruclista()
         gastosalta.TextBox19.Text = OCdid

@@ -1,6 +1,7 @@
 ''' <summary>
-''' A saved purchase order, opened by OCfill: print it, or cancel it through cancelacompraprov
-''' with the two options below the lines.
+''' A new purchase order (newOCalta): supplier, lines by article code and its save (saveOCnew). Or
+''' a saved one, opened by OCfill: print it, receive its goods (recibeOC), or cancel it through
+''' cancelacompraprov with the two options below the lines.
 ''' </summary>
 Public Class ordencompraalta
 
@@ -19,5 +20,24 @@ Public Class ordencompraalta
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         SETPRINTOC()
+    End Sub
+
+    ''' <summary>
+    ''' Only a supplier picked from the list is loaded, as in gastosalta.
+    ''' </summary>
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+        If ComboBox1.SelectedIndex >= 0 Then fillprovOC()
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        addprodOC()
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        saveOCnew()
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        recibeOC()
     End Sub
 End Class
