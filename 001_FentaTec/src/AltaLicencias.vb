@@ -8,6 +8,10 @@ Public Class AltaLicencias
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        MainMenu.Button1.Enabled = True
+        MainMenu.Button2.Enabled = True
+        MainMenu.Button3.Enabled = False
+        MainMenu.Button4.Enabled = True
         Me.Close()
     End Sub
 

@@ -346,7 +346,7 @@ Partial Module MODREPORTESDATASET
             DRA("codigo") = rowversin("codigo").ToString
             DRA("descripcion") = rowversin("descripcion").ToString
             DRA("pre_venta") = FormatCurrency(Val(rowversin("pre_venta").ToString))
-            DRA("pre_ventaDOLLAR") = FormatCurrency(Val("pre_ventaDOLLAR".ToString))
+            DRA("pre_ventaDOLLAR") = FormatCurrency(Val(rowversin("pre_ventaDOLLAR").ToString))
             DRA("suc1") = rowversin("suc1").ToString
             DRA("suc2") = rowversin("suc2").ToString
             DRA("suc3") = rowversin("suc3").ToString

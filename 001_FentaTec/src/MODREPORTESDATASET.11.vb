@@ -54,7 +54,7 @@ Partial Module MODREPORTESDATASET
             ' Val("") = 0. FormatCurrency then formats the result with the current culture's
             ' currency settings.
             NRO("pre_venta") = FormatCurrency(Val(row("pre_venta").ToString))
-            NRO("pre_ventaDOLLAR") = FormatCurrency(Val("pre_ventaDOLLAR".ToString))
+            NRO("pre_ventaDOLLAR") = FormatCurrency(Val(row("pre_ventaDOLLAR").ToString))
             NRO("suc1") = row("suc1").ToString()
             NRO("suc2") = row("suc2").ToString()
             NRO("suc3") = row("suc3").ToString()

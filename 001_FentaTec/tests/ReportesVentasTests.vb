@@ -125,18 +125,21 @@ Public Class ReportesVentasTests
 
     ''' <summary>The article reports of REPArticulos (the one of articles sold with their cost is in DatosJetTests).</summary>
     <Fact>
-    Public Sub Articulos_CatalogoYStockConLasSucursales()
+    Public Sub Articulos_CatalogoYStockConLasSucursales_YElPrecioEnDolares()
+        Query("SAA", "UPDATE t_productos SET pre_ventaDOLLAR = 1.25 WHERE codigo = '750300'")
         Clic(Forms.MainMenu.TaskItem23)
         Dim rep As REPArticulos = Forms.REPArticulos
         rep.Button1.PerformClick()
         Dim texto As String = Reporte()
         Assert.Contains("REParticulos.mrt", texto)
         Assert.Contains("Tabla REPArticulos (3 filas)", texto)
+        Assert.Contains(FormatCurrency(1.25), texto)
         rep.Button2.PerformClick()
         texto = Reporte()
         Assert.Contains("REParticulosSTOCK.mrt", texto)
         Assert.Contains("Tabla REPArticulos (3 filas)", texto)
         Assert.Contains("suc1 = MATRIZ", texto)
+        Assert.Contains(FormatCurrency(1.25), texto)
         salirclick()
     End Sub
 
