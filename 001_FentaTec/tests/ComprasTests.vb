@@ -59,6 +59,40 @@ Friend Module Pantallas
         Return datos.Last()
     End Function
 
+    ''' <summary>
+    ''' A purchase order of the first supplier on fecha, made as a user does (MainMenu "OC. &amp; Gastos", New, "Orden de
+    ''' Compra"), with lines of article code, quantity and cost; the list is shown again.
+    ''' </summary>
+    Sub NuevaOrden(fecha As Date, ParamArray lineas As String()())
+        Clic(TestBase.Forms.MainMenu.m31)
+        TestBase.Forms.MainMenu.Button1.PerformClick()
+        TestBase.Forms.ordencompra.Button4.PerformClick()
+        Dim orden As ordencompraalta = TestBase.Forms.ordencompraalta
+        orden.ComboBox1.SelectedIndex = 0
+        orden.DateTimePicker1.Value = fecha
+        For Each linea In lineas
+            orden.TextBox7.Text = linea(0)
+            orden.TextBox8.Text = linea(1)
+            orden.TextBox9.Text = linea(2)
+            orden.Button3.PerformClick()
+        Next
+        orden.Button4.PerformClick()
+    End Sub
+
+    ''' <summary>An expense of the first supplier on fecha with one concept of importe before VAT, made the same way ("Gasto").</summary>
+    Sub NuevoGasto(fecha As Date, importe As String)
+        Clic(TestBase.Forms.MainMenu.m31)
+        TestBase.Forms.MainMenu.Button1.PerformClick()
+        TestBase.Forms.ordencompra.Button2.PerformClick()
+        Dim gasto As gastosalta = TestBase.Forms.gastosalta
+        gasto.ComboBox1.SelectedIndex = 0
+        gasto.DateTimePicker1.Value = fecha
+        gasto.ComboBox3.Text = "Papel"
+        gasto.TextBox16.Text = importe
+        gasto.Button1.PerformClick()
+        gasto.Button3.PerformClick()
+    End Sub
+
     ''' <summary>The ticket's lines (TICKETPOSVENTA) by name.</summary>
     Function Renglones(ds As DataSet) As Dictionary(Of String, String)
         Return ds.Tables("TICKETPOSVENTA").Rows.Cast(Of DataRow).GroupBy(Function(r) r("NombreDATO").ToString).
@@ -68,22 +102,16 @@ End Module
 
 ''' <summary>
 ''' Purchase orders, expenses, supplier payments and cheques (MainMenu, Proveedores). Two suppliers,
-''' two articles and a bank account are written straight into SAA.mdb.
+''' three articles (one without stock, Tipo 3) and a bank account are written straight into SAA.mdb.
 ''' </summary>
 Public Class ComprasTests
     Inherits TestBase
 
     Public Sub New()
         Query("SAA", "INSERT INTO t_proveedores (ID, Nombre, Rfc, Direccion, Ciudad, Activo) VALUES ('1', 'PAPELERIA DEL CENTRO', 'PCE010101AB1', 'Av. Juarez 10', 'CDMX', '1'), ('2', 'LIMPIEZA TOTAL', 'LTO020202CD2', 'Calle 5', 'CDMX', '1')")
-        Query("SAA", "INSERT INTO t_productos (codigo, Descripcion, Tipo, Medida, pre_venta, impuesto, activo, suc1) VALUES ('750100', 'REFRESCO COLA', '2', 'PZA', 15, 16, '1', 40), ('750200', 'GALLETAS', '2', 'PZA', 18, 0, '1', 30)")
+        Query("SAA", "INSERT INTO t_productos (codigo, Descripcion, Tipo, Medida, pre_venta, impuesto, activo, suc1) VALUES ('750100', 'REFRESCO COLA', '2', 'PZA', 15, 16, '1', 40), ('750200', 'GALLETAS', '2', 'PZA', 18, 0, '1', 30), ('750300', 'FLETE', '3', 'SERV', 100, 16, '1', 0)")
         Query("SAA", "INSERT INTO t_bancos (ID, Banco, IDCheque, Moneda, Activo) VALUES ('1', 'BANORTE 1234', '1000', '0', '1')")
         Forms.MainMenu.Show()
-    End Sub
-
-    ''' <summary>An order or expense as saveGAnew stores it (GYO 0) or as an order arrives (GYO 1).</summary>
-    Private Shared Sub NuevaOrden(id As String, gyo As String, fecha As String, neto As Decimal, Optional pagada As String = "0", Optional formapago As String = "")
-        Query("SAA", "INSERT INTO t_OCDetalle (Caja, ID, IDProv, Usuario, IDSucursal, FechaCompra, CantArticulos, Subtotal, Impuesto, Neto, Monedapago, Mercrecibida, Pagada, Cancelada, GYO, FormaPago, Efectivo) VALUES (@p0, @p1, '1', 'Administrador', '1', @p2, 1, @p3, 0, @p3, '0', '1', @p4, '0', @p5, @p6, @p7)",
-              Terminal, id, fecha, neto, pagada, gyo, formapago, If(formapago = "EFECTIVO", neto, 0D))
     End Sub
 
     <Fact>
@@ -117,16 +145,14 @@ Public Class ComprasTests
 
     <Fact>
     Public Sub Lista_PorMes_AbreElGastoYLaOrden()
-        NuevaOrden("7", "0", "2024/03/05", 116)
-        NuevaOrden("8", "1", "2024/03/20", 232)
-        NuevaOrden("9", "0", "2024/02/10", 50)
-        Query("SAA", "INSERT INTO t_OCREG (Caja, ID, codigoart, tipo, cantidad, precio, subtotal, iva, neto, cancelada) VALUES (@p0, '8', '750100', '2', 10, 20, 200, '16', 232, '0')", Terminal)
-        Clic(Forms.MainMenu.m31)
+        NuevaOrden(New Date(2024, 2, 10), {"750200", "5", "10"})
+        NuevoGasto(New Date(2024, 3, 5), "100")
+        NuevaOrden(New Date(2024, 3, 20), {"750100", "10", "20"})
         Dim lista As ordencompra = Forms.ordencompra
         lista.DateTimePicker1.Value = New Date(2024, 3, 1)
         lista.DateTimePicker2.Value = New Date(2024, 3, 31)
         lista.Button1.PerformClick()
-        Assert.Equal({"8", "7"}, lista.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        Assert.Equal({"3", "2"}, lista.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
         ' Editing with no row chosen is refused.
         Forms.MainMenu.Button2.PerformClick()
         Assert.Equal({"Selecciona una Orden de Compra"}, Dialogs.Texts)
@@ -153,10 +179,48 @@ Public Class ComprasTests
         salirclick()
     End Sub
 
+    ''' <summary>
+    ''' A new order of a stocked article and one without stock (Tipo 3) is saved as not received; received, only the
+    ''' stocked line goes into the branch's column (suc1), once: the receipt is not offered again.
+    ''' </summary>
+    <Fact>
+    Public Sub OrdenNueva_SeRecibeUnaVezEnElStockDeLaSucursal()
+        NuevaOrden(Date.Today, {"750100", "12", "20"}, {"750300", "1", "100"})
+        Dim cabecera As DataRow = Query("SAA", "SELECT * FROM t_OCDetalle").Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"1", "1", "1", "0", "2"}, Campos(cabecera, "ID", "IDProv", "GYO", "Mercrecibida", "CantArticulos"))
+        Assert.Equal(394.4D, CDec(cabecera("Neto")))
+        Assert.Equal({"750100:2", "750300:3"}, Query("SAA", "SELECT codigoart || ':' || Tipo FROM t_OCREG WHERE ID = '1' ORDER BY codigoart").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString))
+
+        Selecciona(Forms.ordencompra.ListView1, 0)
+        Forms.MainMenu.Button2.PerformClick()
+        Dim orden As ordencompraalta = Forms.ordencompraalta
+        orden.Button5.PerformClick()
+        Assert.Equal({52D, 0D}, {Existencia("750100"), Existencia("750300")})
+        Assert.Equal("1", Query("SAA", "SELECT Mercrecibida FROM t_OCDetalle").Rows(0)(0).ToString)
+        Assert.False(orden.Button5.Visible)
+        salirclick()
+    End Sub
+
+    <Fact>
+    Public Sub OrdenNueva_CodigoDesconocidoOSinCantidad_NoSeAgrega()
+        NuevaOrden(Date.Today, {"999", "1", "5"}, {"750100", "", "5"})
+        Assert.Equal({"No existe articulo.", "Escribe la cantidad"}, Dialogs.Texts)
+        Assert.Empty(Query("SAA", "SELECT * FROM t_OCREG").Rows)
+        salirclick()
+    End Sub
+
+    ''' <summary>A received order paid in cash, cancelled: its goods leave the stock again and a credit note is offered for the payment.</summary>
     <Fact>
     Public Sub CancelarCompra_RegresaElStock_YDaNotaDeCredito()
-        NuevaOrden("8", "1", Date.Today.ToString("yyyy/MM/dd"), 580, "1", "EFECTIVO")
-        Query("SAA", "INSERT INTO t_OCREG (Caja, ID, codigoart, tipo, cantidad, precio, subtotal, iva, neto, cancelada) VALUES (@p0, '8', '750100', '2', 10, 50, 500, '16', 580, '0')", Terminal)
+        NuevaOrden(Date.Today, {"750100", "10", "50"})
+        Selecciona(Forms.ordencompra.ListView1, 0)
+        Forms.MainMenu.Button2.PerformClick()
+        Forms.ordencompraalta.Button5.PerformClick()
+        Clic(Forms.MainMenu.m32)
+        Forms.pagoprov.ComboBox1.SelectedIndex = 0
+        Selecciona(Forms.pagoprov.ListView1, 0)
+        Forms.pagoprov.TextBox1.Text = "580"
+        Forms.pagoprov.Button1.PerformClick()
         Query("SAA", "INSERT INTO t_notacreditoprov (Caja, ID, IDProv, NomProv, CantUtilizada, CantTotal, Estado, MonedaPago) VALUES (@p0, 'NC-1', '1', 'PAPELERIA DEL CENTRO', 0, 100, '0', '0')", Terminal)
         Clic(Forms.MainMenu.m31)
         Selecciona(Forms.ordencompra.ListView1, 0)
@@ -166,11 +230,11 @@ Public Class ComprasTests
         orden.CheckBox2.Checked = True
         orden.Button1.PerformClick()
 
-        Assert.Equal("1", Query("SAA", "SELECT Cancelada FROM t_OCDetalle WHERE ID = '8'").Rows(0)(0).ToString)
-        Assert.Equal(30D, CDec(Query("SAA", "SELECT suc1 FROM t_productos WHERE codigo = '750100'").Rows(0)(0)))
+        Assert.Equal("1", Query("SAA", "SELECT Cancelada FROM t_OCDetalle WHERE ID = '1'").Rows(0)(0).ToString)
+        Assert.Equal(40D, Existencia("750100"))
         Dim nota As NCProveedor = Forms.NCProveedor
         Assert.True(nota.Visible)
-        Assert.Equal("8", nota.TextBox4.Text)
+        Assert.Equal("1", nota.TextBox4.Text)
         Assert.Equal(580D, CDec(nota.TextBox3.Text))
         ' A credit note number that exists already is refused.
         nota.TextBox1.Text = "NC-1"
@@ -187,62 +251,62 @@ Public Class ComprasTests
 
     <Fact>
     Public Sub PagoConCheque_PagaLaOrden_YImprimeLaPoliza()
-        NuevaOrden("5", "0", Date.Today.ToString("yyyy/MM/dd"), 1160)
+        NuevaOrden(Date.Today, {"750100", "10", "100"})
         Clic(Forms.MainMenu.m32)
         Dim pago As pagoprov = Forms.pagoprov
         pago.ComboBox1.SelectedIndex = 0
         Selecciona(pago.ListView1, 0)
-        Assert.Equal("5", pago.Label9.Text)
-        Assert.Equal("GASTO", pago.Label39.Text)
+        Assert.Equal("1", pago.Label9.Text)
+        Assert.Equal("ORDEN", pago.Label39.Text)
         pago.ComboBox3.SelectedIndex = 0
         Assert.Equal("1001", pago.Label35.Text)
         pago.TextBox3.Text = "1160"
         Assert.Contains("UN MIL CIENTO SESENTA PESOS", pago.Label25.Text)
         pago.Button3.PerformClick()
 
-        Dim orden As DataRow = Query("SAA", "SELECT * FROM t_OCDetalle WHERE ID = '5'").Rows(0)
+        Dim orden As DataRow = Query("SAA", "SELECT * FROM t_OCDetalle WHERE ID = '1'").Rows(0)
         Assert.Equal({"CHEQUE", "1", "1"}, Campos(orden, "FormaPago", "Pagada", "Poliza"))
         Dim poliza As DataRow = Query("SAA", "SELECT * FROM t_polizas").Rows.Cast(Of DataRow).Single()
-        Assert.Equal({"1", "5", "1001", "BANORTE 1234", "PAPELERIA DEL CENTRO"}, Campos(poliza, "PolizaNum", "IDOC", "ChequeNum", "Chequebanco", "Afavor"))
+        Assert.Equal({"1", "1", "1001", "BANORTE 1234", "PAPELERIA DEL CENTRO"}, Campos(poliza, "PolizaNum", "IDOC", "ChequeNum", "Chequebanco", "Afavor"))
         Assert.Equal("1001", Query("SAA", "SELECT IDCheque FROM t_bancos").Rows(0)(0).ToString)
         Assert.Equal("1", Query("SAA", "SELECT Num FROM t_ids WHERE ID = '7'").Rows(0)(0).ToString)
-        Assert.Contains("PolizaG.mrt", Reporte())
+        Assert.Contains("Poliza.mrt", Reporte())
         salirclick()
     End Sub
 
     <Fact>
     Public Sub PagoEnEfectivoYConTarjeta_SinConfirmarNoSePaga()
-        NuevaOrden("5", "0", Date.Today.ToString("yyyy/MM/dd"), 1160)
-        NuevaOrden("6", "0", Date.Today.ToString("yyyy/MM/dd"), 300)
+        NuevaOrden(Date.Today, {"750100", "10", "100"})
+        NuevaOrden(Date.Today, {"750200", "10", "30"})
         Clic(Forms.MainMenu.m32)
         Dim pago As pagoprov = Forms.pagoprov
         pago.ComboBox1.SelectedIndex = 0
-        Selecciona(pago.ListView1, pago.ListView1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "5").Index)
+        Selecciona(pago.ListView1, pago.ListView1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "1").Index)
         pago.TextBox1.Text = "1160"
         Dialogs.Answers.Enqueue(DialogResult.Cancel)
         pago.Button1.PerformClick()
         Assert.Equal({"Estas seguro de realizar el pago en Efectivo?"}, Dialogs.Texts)
-        Assert.Equal("0", Query("SAA", "SELECT Pagada FROM t_OCDetalle WHERE ID = '5'").Rows(0)(0))
+        Assert.Equal("0", Query("SAA", "SELECT Pagada FROM t_OCDetalle WHERE ID = '1'").Rows(0)(0))
         pago.Button1.PerformClick()
-        Assert.Equal({"EFECTIVO", "1160", "1"}, Campos(Query("SAA", "SELECT * FROM t_OCDetalle WHERE ID = '5'").Rows(0), "FormaPago", "Efectivo", "Pagada"))
+        Assert.Equal({"EFECTIVO", "1160", "1"}, Campos(Query("SAA", "SELECT * FROM t_OCDetalle WHERE ID = '1'").Rows(0), "FormaPago", "Efectivo", "Pagada"))
 
         ' The payment screen opens again with the orders still unpaid.
         pago = Forms.pagoprov
         pago.ComboBox1.SelectedIndex = 0
         Selecciona(pago.ListView1, 0)
-        Assert.Equal("6", pago.Label9.Text)
+        Assert.Equal("2", pago.Label9.Text)
         pago.TextBox2.Text = "300"
         pago.TextBox10.Text = "4111"
         pago.TextBox11.Text = "A77"
         pago.Button2.PerformClick()
-        Assert.Equal({"T.CREDITO", "300", "4111", "A77", "1"}, Campos(Query("SAA", "SELECT * FROM t_OCDetalle WHERE ID = '6'").Rows(0), "FormaPago", "Tcredito", "NumTarjCredito", "NumAutoriza", "Pagada"))
+        Assert.Equal({"T.CREDITO", "300", "4111", "A77", "1"}, Campos(Query("SAA", "SELECT * FROM t_OCDetalle WHERE ID = '2'").Rows(0), "FormaPago", "Tcredito", "NumTarjCredito", "NumAutoriza", "Pagada"))
         salirclick()
     End Sub
 
     ''' <summary>A credit note smaller than the order pays part of it: the note is used up and the order stays unpaid.</summary>
     <Fact>
     Public Sub PagoConNotaDeCredito_AbonaLaNotaALaOrden()
-        NuevaOrden("5", "0", Date.Today.ToString("yyyy/MM/dd"), 1160)
+        NuevaOrden(Date.Today, {"750100", "10", "100"})
         Query("SAA", "INSERT INTO t_notacreditoprov (Caja, ID, IDProv, NomProv, CantUtilizada, CantTotal, Estado, MonedaPago) VALUES (@p0, 'NC-1', '1', 'PAPELERIA DEL CENTRO', 0, 100, '0', '0')", Terminal)
         Clic(Forms.MainMenu.m32)
         Dim pago As pagoprov = Forms.pagoprov
@@ -250,9 +314,9 @@ Public Class ComprasTests
         Selecciona(pago.ListView1, 0)
         pago.ComboBox2.SelectedItem = "NC-1"
         pago.Button4.PerformClick()
-        Assert.Equal({"2", "NC-1", "0"}, Campos(Query("SAA", "SELECT * FROM t_OCDetalle WHERE ID = '5'").Rows(0), "UsoNcredito", "NotaCredito", "Pagada"))
+        Assert.Equal({"2", "NC-1", "0"}, Campos(Query("SAA", "SELECT * FROM t_OCDetalle WHERE ID = '1'").Rows(0), "UsoNcredito", "NotaCredito", "Pagada"))
         Assert.Equal({"100", "1"}, Campos(Query("SAA", "SELECT * FROM t_notacreditoprov WHERE ID = 'NC-1'").Rows(0), "CantUtilizada", "Estado"))
-        Assert.Equal({"NC-1", "5", "100"}, Campos(Query("SAA", "SELECT * FROM t_notacreditoprovDETALLE").Rows.Cast(Of DataRow).Single(), "ID", "IDOrdenCompra", "Monto"))
+        Assert.Equal({"NC-1", "1", "100"}, Campos(Query("SAA", "SELECT * FROM t_notacreditoprovDETALLE").Rows.Cast(Of DataRow).Single(), "ID", "IDOrdenCompra", "Monto"))
         salirclick()
     End Sub
 

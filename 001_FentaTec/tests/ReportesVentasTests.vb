@@ -78,7 +78,8 @@ Public Class ReportesVentasTests
 
     <Fact>
     Public Sub ReporteDeCompras_DelMes_YPorProveedor()
-        Query("SAA", "INSERT INTO t_OCDetalle (Caja, ID, IDProv, FechaCompra, Neto, Monedapago, Pagada, Cancelada, GYO) VALUES (@p0, '1', '1', '2024/05/03', 580, '0', '0', '0', '0'), (@p0, '2', '1', '2024/05/04', 232, '0', '0', '0', '1')", Terminal)
+        NuevoGasto(New Date(2024, 5, 3), "500")
+        NuevaOrden(New Date(2024, 5, 4), {"750100", "10", "20"})
         Clic(Forms.MainMenu.TaskItem27)
         Dim rep As REPcompras = Forms.REPcompras
         Mayo(rep.DateTimePicker1, rep.DateTimePicker2)
@@ -145,7 +146,7 @@ Public Class ReportesVentasTests
 
     <Fact>
     Public Sub Grafica_VentasYComprasPorMes()
-        Query("SAA", "INSERT INTO t_OCDetalle (Caja, ID, IDProv, FechaCompra, Neto, Monedapago, Pagada, Cancelada, GYO) VALUES (@p0, '1', '1', '2024/05/03', 580, '0', '0', '0', '0')", Terminal)
+        NuevaOrden(New Date(2024, 5, 3), {"750100", "10", "50"})
         Clic(Forms.MainMenu.TaskItem21)
         Dim grafica As graficayear = Forms.graficayear
         grafica.DateTimePicker1.Value = New Date(2024, 1, 1)
