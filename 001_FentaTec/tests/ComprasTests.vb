@@ -251,13 +251,13 @@ Public Class ComprasTests
 
     <Fact>
     Public Sub PagoConCheque_PagaLaOrden_YImprimeLaPoliza()
-        NuevaOrden(Date.Today, {"750100", "10", "100"})
+        NuevoGasto(Date.Today, "1000")
         Clic(Forms.MainMenu.m32)
         Dim pago As pagoprov = Forms.pagoprov
         pago.ComboBox1.SelectedIndex = 0
         Selecciona(pago.ListView1, 0)
         Assert.Equal("1", pago.Label9.Text)
-        Assert.Equal("ORDEN", pago.Label39.Text)
+        Assert.Equal("GASTO", pago.Label39.Text)
         pago.ComboBox3.SelectedIndex = 0
         Assert.Equal("1001", pago.Label35.Text)
         pago.TextBox3.Text = "1160"
@@ -270,7 +270,7 @@ Public Class ComprasTests
         Assert.Equal({"1", "1", "1001", "BANORTE 1234", "PAPELERIA DEL CENTRO"}, Campos(poliza, "PolizaNum", "IDOC", "ChequeNum", "Chequebanco", "Afavor"))
         Assert.Equal("1001", Query("SAA", "SELECT IDCheque FROM t_bancos").Rows(0)(0).ToString)
         Assert.Equal("1", Query("SAA", "SELECT Num FROM t_ids WHERE ID = '7'").Rows(0)(0).ToString)
-        Assert.Contains("Poliza.mrt", Reporte())
+        Assert.Contains("PolizaG.mrt", Reporte())
         salirclick()
     End Sub
 
