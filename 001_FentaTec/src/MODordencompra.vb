@@ -283,8 +283,8 @@ Module MODordencompra
     End Sub
 
     ''' <summary>
-    ''' Removes this register's temporary order lines: after a save, and before a new expense
-    ''' starts so that saveGAnew's totals cover only its own lines.
+    ''' Removes this register's temporary order lines: after a save, and before a new expense or
+    ''' order starts so that saveGAnew's or saveOCnew's totals cover only its own lines.
     ''' </summary>
     Public Sub deleteidsreg()
         If TIPCON = 1 Then
