@@ -61,9 +61,9 @@ Friend Module Pantallas
 
     ''' <summary>
     ''' A purchase order of the first supplier on fecha, made as a user does (MainMenu "OC. &amp; Gastos", New, "Orden de
-    ''' Compra"), with lines of article code, quantity and cost; the list is shown again.
+    ''' Compra"), with lines of article code, quantity and cost; the list is shown again. Returns the total the screen showed.
     ''' </summary>
-    Sub NuevaOrden(fecha As Date, ParamArray lineas As String()())
+    Function NuevaOrden(fecha As Date, ParamArray lineas As String()()) As String
         Clic(TestBase.Forms.MainMenu.m31)
         TestBase.Forms.MainMenu.Button1.PerformClick()
         TestBase.Forms.ordencompra.Button4.PerformClick()
@@ -76,8 +76,9 @@ Friend Module Pantallas
             orden.TextBox9.Text = linea(2)
             orden.Button3.PerformClick()
         Next
+        NuevaOrden = orden.TextBox4.Text
         orden.Button4.PerformClick()
-    End Sub
+    End Function
 
     ''' <summary>An expense of the first supplier on fecha with one concept of importe before VAT, made the same way ("Gasto").</summary>
     Sub NuevoGasto(fecha As Date, importe As String)
@@ -185,7 +186,7 @@ Public Class ComprasTests
     ''' </summary>
     <Fact>
     Public Sub OrdenNueva_SeRecibeUnaVezEnElStockDeLaSucursal()
-        NuevaOrden(Date.Today, {"750100", "12", "20"}, {"750300", "1", "100"})
+        Assert.Equal(FormatCurrency(394.4), NuevaOrden(Date.Today, {"750100", "12", "20"}, {"750300", "1", "100"}))
         Dim cabecera As DataRow = Query("SAA", "SELECT * FROM t_OCDetalle").Rows.Cast(Of DataRow).Single()
         Assert.Equal({"1", "1", "1", "0", "2"}, Campos(cabecera, "ID", "IDProv", "GYO", "Mercrecibida", "CantArticulos"))
         Assert.Equal(394.4D, CDec(cabecera("Neto")))
