@@ -30,6 +30,14 @@ Friend Module Pantallas
         GetType(Control).GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {args})
     End Sub
 
+    ''' <summary>Punto de Venta from the menu: the shift opens with a float of 500, then the sale screen loads.</summary>
+    Sub AbreCaja()
+        Clic(TestBase.Forms.MainMenu.menu2.Items("d3"))
+        TestBase.Forms.cortex.TextBox1.Text = "500"
+        TestBase.Forms.cortex.Button1.PerformClick()
+        Espera(Function() TestBase.Forms.PuntoVenta.Visible)
+    End Sub
+
     ''' <summary>Runs the window messages until cond holds (timers, shown forms).</summary>
     Sub Espera(cond As Func(Of Boolean))
         Dim limite As Date = Now.AddSeconds(10)

@@ -20,14 +20,6 @@ Public MustInherit Class PuntoVentaBase
         Query("SAA", "INSERT INTO t_monedero (Codigo, Nombre, Saldo, SaldoAcu, SaldoAbo, Activa) VALUES ('M001', 'JUAN PEREZ', 50, 50, 0, '1')")
     End Sub
 
-    ''' <summary>Punto de Venta from the menu: the shift opens with a float of 500, then the sale screen loads.</summary>
-    Protected Sub AbreCaja()
-        Clic(Forms.MainMenu.menu2.Items("d3"))
-        Forms.cortex.TextBox1.Text = "500"
-        Forms.cortex.Button1.PerformClick()
-        Espera(Function() Forms.PuntoVenta.Visible)
-    End Sub
-
     ''' <summary>Codes typed in the code box, each followed by Enter.</summary>
     Protected Sub Vende(ParamArray codigos() As String)
         For Each codigo In codigos
