@@ -89,6 +89,21 @@ Public Class SqlServerTests
         Forms.TerminalCONFI = Nothing
     End Sub
 
+    ''' <summary>A purchase order made and received as in ComprasTests, through the server branch of its save and receipt.</summary>
+    <Fact>
+    Public Sub OrdenDeCompra_SeGuardaYSeRecibeEnElServidor()
+        Sql("INSERT INTO t_proveedores (ID, Nombre, Activo) VALUES ('1', 'PAPELERIA DEL CENTRO', '1')")
+        Forms.MainMenu.Show()
+        NuevaOrden(Date.Today, {"1001", "5", "10"})
+        Selecciona(Forms.ordencompra.ListView1, 0)
+        Forms.MainMenu.Button2.PerformClick()
+        Forms.ordencompraalta.Button5.PerformClick()
+        Assert.Equal({"1", "1", "1", "58"}, Campos(Sql("SELECT * FROM t_OCDetalle").Rows.Cast(Of DataRow).Single(), "ID", "GYO", "Mercrecibida", "Neto"))
+        Assert.Equal(105D, Sql("SELECT suc1 FROM t_productos WHERE codigo = '1001'").Rows(0)(0))
+        Assert.Empty(Sql("SELECT * FROM t_OCREGTemp").Rows)
+        salirclick()
+    End Sub
+
     Public Overrides Sub Dispose()
         BDEXP.Close()
         MyBase.Dispose()
