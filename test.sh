@@ -70,12 +70,20 @@ for t in $TESTS; do
   # a copy of the runner beside the tests makes Application.StartupPath their folder; -noreset: an Xvfb that
   # resets when its last client leaves refuses a connection made meanwhile ("Could not open display")
   runner=$(dirname "$dll")/xunit.console.exe; [ -f "$runner" ] || runner=$XUNIT
-  start=$SECONDS
-  log=$(mktemp)
-  timeout 900 xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" mono "$runner" "$dll" -parallel none 2>&1 | tee "$log"
-  rc=${PIPESTATUS[0]}
-  line=$(grep -E "Total: [0-9]+" "$log" | tail -1); rm -f "$log"
-  echo "== $(basename "$dll"): $((SECONDS-start)) s"
+  # Now and then Mono dies in native code ("Native Crash Reporting": a double free in libgdiplus' fonts on the
+  # finalizer thread, or the heap that it left corrupt, seen in fontconfig and SQLite), and its crash report may
+  # then hang until the timeout kills it: such a run is made once more, and only the second one counts.
+  for attempt in 1 2; do
+    start=$SECONDS
+    log=$(mktemp)
+    timeout -k 30 900 xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" mono "$runner" "$dll" -parallel none 2>&1 | tee "$log"
+    rc=${PIPESTATUS[0]}
+    line=$(grep -E "Total: [0-9]+" "$log" | tail -1)
+    crashed=$(grep -c "Native Crash Reporting" "$log"); rm -f "$log"
+    echo "== $(basename "$dll"): $((SECONDS-start)) s"
+    [ "$attempt" -eq 1 ] && [ "$crashed" -gt 0 ] || break
+    echo "== $(basename "$dll"): Mono died in native code (exit code $rc); run again"
+  done
   # A runner that dies, hangs or ends without its summary line counts as one failure.
   if [ -z "$line" ]; then
     echo "== $(basename "$dll"): the runner ended without its summary (exit code $rc); counted as 1 failed"
