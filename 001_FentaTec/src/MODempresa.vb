@@ -62,8 +62,8 @@ Module MODempresa
             empresa.PictureBox1.BackgroundImage.Save(ms, empresa.PictureBox1.BackgroundImage.RawFormat)
             imagen = ms.ToArray
         End If
-        ' In the order of the SET lists below; both flags are written as monestatus reads them.
-        Dim valores() As Object = {empresa.TextBox1.Text, empresa.TextBox2.Text, empresa.TextBox3.Text, empresa.TextBox4.Text, empresa.TextBox5.Text, empresa.TextBox6.Text, empresa.TextBox7.Text, empresa.TextBox8.Text, empresa.TextBox9.Text, empresa.TextBox10.Text, empresa.TextBox11.Text, If(empresa.CheckBox1.Checked, "1", "0"), If(empresa.CheckBox2.Checked, 1, 0)}
+        ' In the order of the SET lists below; the three numbers and both flags are written as monestatus reads them.
+        Dim valores() As Object = {empresa.TextBox1.Text, empresa.TextBox2.Text, empresa.TextBox3.Text, empresa.TextBox4.Text, empresa.TextBox5.Text, empresa.TextBox6.Text, empresa.TextBox7.Text, empresa.TextBox8.Text, CStr(Val(empresa.TextBox9.Text)), CStr(Val(empresa.TextBox10.Text)), CStr(Val(empresa.TextBox11.Text)), If(empresa.CheckBox1.Checked, "1", "0"), If(empresa.CheckBox2.Checked, 1, 0)}
 
         If TIPCON = 1 Then
             Dim cm As New OleDb.OleDbCommand
