@@ -235,6 +235,8 @@ namespace DllTimbreCFDI
             }
 
             this.comprobante.version = version;
+
+            this.RutaArchivosRDLC = string.Concat(AppDomain.CurrentDomain.BaseDirectory) + "CFDI";
         }
 
         #endregion
@@ -1986,7 +1988,6 @@ namespace DllTimbreCFDI
                 var impuestos = this.comprobante.Impuestos.Retenciones.ToList();
                 ComprobanteImpuestosRetencion impuestoRetenido = new ComprobanteImpuestosRetencion();
 
-                tipoImpuesto = "IVA";
                 impuestoRetenido.importe = importe;
                 impuestoRetenido.impuesto = ObtenerImpuestroRetenido(tipoImpuesto);
                 impuestos.Add(impuestoRetenido);
@@ -2280,7 +2281,8 @@ namespace DllTimbreCFDI
                                     }
                                 }
                                 ///Eliminabamos el archivo fuente si el timbre fue correcto.
-                                if (this.BitEliminarFuenteProcesoCorrecto && File.Exists(NombreArchivoXML))
+                                if (this.BitEliminarFuenteProcesoCorrecto && File.Exists(NombreArchivoXML)
+                                    && !this.RutasDestino.Any(r => string.Equals(Path.GetFullPath(Path.Combine(Path.GetFullPath(r), Path.GetFileName(NombreArchivoXML))), Path.GetFullPath(NombreArchivoXML), StringComparison.OrdinalIgnoreCase)))
                                 {
                                     try
                                     {
@@ -2620,7 +2622,8 @@ namespace DllTimbreCFDI
                                     }
                                 }
                                 ///Eliminabamos el archivo fuente si el timbre fue correcto.
-                                if (this.BitEliminarFuenteProcesoCorrecto && File.Exists(NombreArchivoXML))
+                                if (this.BitEliminarFuenteProcesoCorrecto && File.Exists(NombreArchivoXML)
+                                    && !this.RutasDestino.Any(r => string.Equals(Path.GetFullPath(Path.Combine(Path.GetFullPath(r), Path.GetFileName(NombreArchivoXML))), Path.GetFullPath(NombreArchivoXML), StringComparison.OrdinalIgnoreCase)))
                                 {
                                     try
                                     {
@@ -3179,7 +3182,7 @@ namespace DllTimbreCFDI
                 //RFC receptor (12)
                 //Total (17)
                 //UUID (36)
-                string urlQr = string.Format("?re={0}&rr={1}&tt={2}&id={3}", this.comprobante.Emisor.rfc.ToUpper(), this.comprobante.Receptor.rfc.ToUpper(), this.comprobante.total.ToString("0000000000.000000"), timbre.UUID.ToUpper());
+                string urlQr = string.Format("?re={0}&rr={1}&tt={2}&id={3}", this.comprobante.Emisor.rfc.ToUpper(), this.comprobante.Receptor.rfc.ToUpper(), this.comprobante.total.ToString("0000000000.000000"), timbre != null ? timbre.UUID.ToUpper() : string.Empty);
 
                 Image ImagenQr = qrnew.Encode(urlQr);
 
