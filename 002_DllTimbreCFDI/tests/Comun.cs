@@ -33,7 +33,7 @@ namespace DllTimbreCFDI.Tests
             t.AplicarReceptorDomicilio(null, "México", null, null, null, null, null, null, null, null);
             t.AplicarConcepto("ART-1", 1100.00m, 550.00m, "Artículo de prueba", "pieza", 2m);
             t.AplicarImpuestosTrasladados(176.00m, 16.00m, "IVA");
-            t.AplicarImpuestosRetenidos(41.44m, "IVA");
+            t.AplicarImpuestosRetenidos(41.44m, "ISR");
             return t;
         }
     }

@@ -24,7 +24,7 @@ namespace DllTimbreCFDI.Tests
             Assert.Equal("||3.2|2014-05-10T10:20:30|ingreso|Pago en una sola exhibición|1100.00|MXN|1234.56|Efectivo|Monterrey, Nuevo León" +
                          "|AAA010101AAA|Empresa de Prueba SA de CV|Av. Juárez|100|Centro|Monterrey|Nuevo León|México|64000" +
                          "|Régimen General de Ley Personas Morales|XAXX010101000|Cliente de Prueba|México" +
-                         "|2|pieza|ART-1|Artículo de prueba|550.00|1100.00|IVA|41.44|41.44|IVA|16.00|176.00|176.00||", t.CadenaOriginal);
+                         "|2|pieza|ART-1|Artículo de prueba|550.00|1100.00|ISR|41.44|41.44|IVA|16.00|176.00|176.00||", t.CadenaOriginal);
             var certificado = new X509Certificate2(File.ReadAllBytes(csd.Cer));
             Assert.True(certificado.GetRSAPublicKey().VerifyData(Encoding.UTF8.GetBytes(t.CadenaOriginal),
                 Convert.FromBase64String(t.Comprobante.sello), HashAlgorithmName.SHA1, RSASignaturePadding.Pkcs1));
@@ -36,6 +36,25 @@ namespace DllTimbreCFDI.Tests
             string uuid = t.TfdObjeto.UUID;
             Assert.Contains("UUID=\"" + uuid + "\"", File.ReadAllText(Path.Combine(csd.Carpeta, "A15.xml")));
             Assert.Contains("UUID=\"" + uuid + "\"", t.RecuperaComprobanteXML(t.XMLComprobante, null, null).Xml);
+        }
+
+        [Fact]
+        public void EnviarXML_de_un_archivo_cargado_deja_el_timbrado_en_su_lugar_si_el_destino_es_la_carpeta_de_origen()
+        {
+            var csd = new Csd();
+            var bitacora = new List<string>();
+            IOTimbre t = Comun.Timbrador(csd, bitacora);
+            string archivo = Path.Combine(csd.Carpeta, "F1.xml");
+            File.WriteAllText(archivo, t.Comprobante_A_Xml());
+            Assert.True(t.CargarDesdeArchivoXML(archivo));
+            t.RutaArchivoXslt = Comun.Base;
+            t.RutasDestino.Add(csd.Carpeta);
+            t.BitEliminarFuenteProcesoCorrecto = true;
+
+            Assert.True(t.EnviarXML(), string.Join(Environment.NewLine, bitacora));
+
+            Assert.True(File.Exists(archivo), string.Join(Environment.NewLine, bitacora));
+            Assert.Contains("UUID=\"" + t.TfdObjeto.UUID + "\"", File.ReadAllText(archivo));
         }
 
         [Fact]
