@@ -2282,7 +2282,7 @@ namespace DllTimbreCFDI
                                 }
                                 ///Eliminabamos el archivo fuente si el timbre fue correcto.
                                 if (this.BitEliminarFuenteProcesoCorrecto && File.Exists(NombreArchivoXML)
-                                    && !this.RutasDestino.Any(r => string.Equals(Path.GetFullPath(Path.Combine(Path.GetFullPath(r), Path.GetFileName(NombreArchivoXML))), Path.GetFullPath(NombreArchivoXML), StringComparison.OrdinalIgnoreCase)))
+                                    && !this.RutasDestino.Any(r => string.Equals(Path.Combine(Path.GetFullPath(r), Path.GetFileName(NombreArchivoXML)), Path.GetFullPath(NombreArchivoXML), StringComparison.OrdinalIgnoreCase)))
                                 {
                                     try
                                     {
@@ -2623,7 +2623,7 @@ namespace DllTimbreCFDI
                                 }
                                 ///Eliminabamos el archivo fuente si el timbre fue correcto.
                                 if (this.BitEliminarFuenteProcesoCorrecto && File.Exists(NombreArchivoXML)
-                                    && !this.RutasDestino.Any(r => string.Equals(Path.GetFullPath(Path.Combine(Path.GetFullPath(r), Path.GetFileName(NombreArchivoXML))), Path.GetFullPath(NombreArchivoXML), StringComparison.OrdinalIgnoreCase)))
+                                    && !this.RutasDestino.Any(r => string.Equals(Path.Combine(Path.GetFullPath(r), Path.GetFileName(NombreArchivoXML)), Path.GetFullPath(NombreArchivoXML), StringComparison.OrdinalIgnoreCase)))
                                 {
                                     try
                                     {
