@@ -208,10 +208,10 @@ namespace DllTimbreCFDI
             // The parameterless constructor does not create the comprobante. It is created lazily
             // by the VerificaInstancia* helpers on the first Aplicar* call or on the first
             // property access that needs it.
-            this.RutaArchivoLogFisico = string.Concat(AppDomain.CurrentDomain.BaseDirectory);
+            this.RutaArchivoLogFisico = AppDomain.CurrentDomain.BaseDirectory;
             // Report templates are looked up under "<base directory>CFDI". GeneraStreamPDF adds
             // the trailing backslash before it appends "CFDI.rdlc".
-            this.RutaArchivosRDLC = string.Concat(AppDomain.CurrentDomain.BaseDirectory) + "CFDI";
+            this.RutaArchivosRDLC = AppDomain.CurrentDomain.BaseDirectory + "CFDI";
         }
         /// <summary>
         /// Contructor sobrecargado de la clase IOTimbre.
@@ -236,7 +236,7 @@ namespace DllTimbreCFDI
 
             this.comprobante.version = version;
 
-            this.RutaArchivosRDLC = string.Concat(AppDomain.CurrentDomain.BaseDirectory) + "CFDI";
+            this.RutaArchivosRDLC = AppDomain.CurrentDomain.BaseDirectory + "CFDI";
         }
 
         #endregion
