@@ -76,11 +76,11 @@ Namespace Global.System.Data.OleDb
         Private Shared Function RawValue(reader As SqliteDataReader, i As Integer) As Object
             If reader.IsDBNull(i) Then Return DBNull.Value
             Select Case CInt(AffinityOf.GetValue(StorageOf.Invoke(reader, New Object() {i})))
-                Case 1
+                Case TypeAffinity.Int64
                     Return reader.GetInt64(i)
-                Case 2
+                Case TypeAffinity.Double
                     Return reader.GetDouble(i)
-                Case 3
+                Case TypeAffinity.Text
                     Return reader.GetString(i)
                 Case Else
                     Dim bytes(CInt(reader.GetBytes(i, 0, Nothing, 0, 0)) - 1) As Byte
