@@ -136,11 +136,11 @@ namespace SqlServer
         static object Raw(SqliteDataReader reader, int i)
         {
             if (reader.IsDBNull(i)) return DBNull.Value;
-            switch ((int)AffinityOf.GetValue(StorageOf.Invoke(reader, new object[] { i })))
+            switch ((TypeAffinity)AffinityOf.GetValue(StorageOf.Invoke(reader, new object[] { i })))
             {
-                case 1: return reader.GetInt64(i);
-                case 2: return reader.GetDouble(i);
-                case 3: return reader.GetString(i);
+                case TypeAffinity.Int64: return reader.GetInt64(i);
+                case TypeAffinity.Double: return reader.GetDouble(i);
+                case TypeAffinity.Text: return reader.GetString(i);
                 default:
                     var bytes = new byte[reader.GetBytes(i, 0, null, 0, 0)];
                     reader.GetBytes(i, 0, bytes, 0, bytes.Length);
