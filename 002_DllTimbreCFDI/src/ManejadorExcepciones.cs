@@ -43,7 +43,7 @@ namespace DllTimbreCFDI
             xmlDoc.AppendChild(detailNode);
             // The detail element must be the document element, because the properties below read
             // Error/MensajeError relative to it.
-            excepcionSoap = new SoapException("", ClientFaultCode, "", (XmlNode) xmlDoc.DocumentElement);
+            excepcionSoap = new SoapException("", ClientFaultCode, "", xmlDoc.DocumentElement);
         }
 
         /// <summary>
