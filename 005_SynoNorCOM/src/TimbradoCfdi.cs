@@ -178,7 +178,7 @@ namespace SynoNor.COM
         /// COM callers pass the array as a variant, so it arrives as object and must be a string
         /// array or the cast throws.
         /// </summary>
-        public void RutasDestino(object directorios) { timbre.RutasDestino = ((string[])directorios).Cast<String>().ToList(); }
+        public void RutasDestino(object directorios) { timbre.RutasDestino = ((string[])directorios).ToList(); }
         public bool BitGenerarLogEnArchivo { get { return timbre.BitGenerarLogEnArchivo; } set { timbre.BitGenerarLogEnArchivo = value; } }
         public string RutaArchivoLogFisico { get { return timbre.RutaArchivoLogFisico; } set { timbre.RutaArchivoLogFisico = value; } }
         public string RutaArchivosRDLC { get { return timbre.RutaArchivosRDLC; } set { timbre.RutaArchivosRDLC = value; } }
