@@ -232,8 +232,6 @@ Public Class Facturacion_Timbre_CFDI
 
             Dim _Cantidad As Decimal
             Dim _UnitarioDecimal As Decimal
-            Dim _Unitario As Decimal
-            Dim _ValorUnitario As Decimal
 
             For Each row As DataRow In TBL_Conceptos.Rows
 
@@ -242,14 +240,12 @@ Public Class Facturacion_Timbre_CFDI
                 ' bad row stops the whole stamping.
                 _Cantidad = row.Item(3) 'indice 3.> Cantidad
                 _UnitarioDecimal = row.Item(4) 'indice 4.> SubTotal / Cantidad
-                _Unitario = _Cantidad
-                _ValorUnitario = _UnitarioDecimal
 
                 ' Column 0 goes through FormatNumber, which adds group separators, and then the
                 ' commas are stripped. Under a comma-grouping culture, 1234.5 becomes
                 ' "1,234.500000" and then "1234.500000". Columns 1 and 2 are trimmed, and column 5
                 ' is passed as stored.
-                Oly_Timbrado.AplicarConcepto(row.Item(5), Replace(FormatNumber(row.Item(0).ToString.Trim, 6), ",", ""), FormatNumber(_ValorUnitario, 6), row.Item(2).ToString.Trim, row.Item(1).ToString.Trim, FormatNumber(_Unitario, 6))
+                Oly_Timbrado.AplicarConcepto(row.Item(5), Replace(FormatNumber(row.Item(0).ToString.Trim, 6), ",", ""), FormatNumber(_UnitarioDecimal, 6), row.Item(2).ToString.Trim, row.Item(1).ToString.Trim, FormatNumber(_Cantidad, 6))
 
             Next
 
