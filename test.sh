@@ -47,7 +47,7 @@ for i in $(seq 100); do
   grep -q "SQL Server stand-in" "$sqldatos/sqlserver.log" && break
   kill -0 $sqlserver 2>/dev/null || { echo "stubs/SqlServer did not start:"; cat "$sqldatos/sqlserver.log"; break; }; sleep 0.2
 done
-# Printing goes to CUPS (PLAN.md; README, Start): cupsd is started when it is not running, and each printer
+# Printing goes to CUPS, a queue per printer (README, Start): cupsd is started when it is not running, and each printer
 # that the tests' data names gets a cups-pdf queue that writes PDFs into /tmp/fentatec-pdf (cups-pdf's instance
 # "fentatec"); POS58 is the default, on which a terminal without printers of its own (the tests' CAJA1) prints.
 S=""; [ "$(id -u)" -ne 0 ] && S="sudo -n"

@@ -1,7 +1,7 @@
 Imports Microsoft.Win32
 
 ''' <summary>
-''' The start of the program (issue 9): the evaluation without a USB key, registering this terminal,
+''' The start of the program: the evaluation without a USB key, registering this terminal,
 ''' the login into the main window, a wrong password, and the data connection (RED).
 ''' </summary>
 Public Class InicioTests
