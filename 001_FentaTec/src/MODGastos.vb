@@ -634,17 +634,17 @@ Module MODGastos
         End If
 
         Dim status As String = ""
-        Dim stand As String = ""
+        Dim cancelada As String = ""
         Dim Pago As String = ""
-        Dim stream As String = ""
+        Dim moneda As String = ""
 
 
         ' With several rows, the values from the last one win. With no rows, the form keeps
         ' whatever it showed before.
         For Each renglon As DataRow In dt3.Rows
             status = renglon.Item("Pagada").ToString
-            stand = renglon.Item("Cancelada").ToString
-            stream = renglon.Item("Monedapago").ToString
+            cancelada = renglon.Item("Cancelada").ToString
+            moneda = renglon.Item("Monedapago").ToString
             gastosalta.ComboBox1.Text = renglon.Item("Nombre").ToString
             gastosalta.DateTimePicker1.Text = renglon.Item("FechaCompra").ToString
             gastosalta.Label30.Text = renglon.Item("IDProv").ToString
@@ -668,7 +668,7 @@ Module MODGastos
         Next
 
         ' Monedapago "1" selects RadioButton2, matching the value that saveGAnew stores.
-        If stream = "1" Then
+        If moneda = "1" Then
             gastosalta.RadioButton1.Checked = False
             gastosalta.RadioButton2.Checked = True
         Else
@@ -687,7 +687,7 @@ Module MODGastos
         gastosalta.Button6.Visible = True
 
         ' Button6 is shown only when the expense is not already cancelled.
-        If stand = "1" Then
+        If cancelada = "1" Then
             gastosalta.Button6.Visible = False
         End If
 

@@ -119,12 +119,12 @@ Module MODordencompra
             sqladap.Fill(dt3)
         End If
 
-        Dim stand As String = ""
-        Dim stream As String = ""
+        Dim cancelada As String = ""
+        Dim moneda As String = ""
         Dim recibida As String = ""
         For Each renglon As DataRow In dt3.Rows
-            stand = renglon.Item("Cancelada").ToString
-            stream = renglon.Item("Monedapago").ToString
+            cancelada = renglon.Item("Cancelada").ToString
+            moneda = renglon.Item("Monedapago").ToString
             recibida = renglon.Item("Mercrecibida").ToString
             ordencompraalta.TextBox6.Text = renglon.Item("ID").ToString
             ordencompraalta.ComboBox1.Text = renglon.Item("Nombre").ToString
@@ -140,7 +140,7 @@ Module MODordencompra
 
         ' Monedapago "0" is pesos; cancelacompraprov gives a credit note in pesos when
         ' RadioButton1 is checked.
-        If stream = "0" Then
+        If moneda = "0" Then
             ordencompraalta.RadioButton1.Checked = True
         Else
             ordencompraalta.RadioButton2.Checked = True
@@ -149,9 +149,9 @@ Module MODordencompra
         ordencompraalta.CheckBox3.Enabled = (recibida = "1")
         ordencompraalta.CheckBox3.Checked = False
         ordencompraalta.CheckBox2.Checked = False
-        ordencompraalta.Button1.Visible = (stand <> "1")
+        ordencompraalta.Button1.Visible = (cancelada <> "1")
         ' The goods are received once, and not for a cancelled order (recibeOC).
-        ordencompraalta.Button5.Visible = (recibida <> "1" And stand <> "1")
+        ordencompraalta.Button5.Visible = (recibida <> "1" And cancelada <> "1")
 
         dt3 = New DataTable
         If TIPCON = 1 Then
