@@ -45,15 +45,15 @@ Module MODCapturaErrores
         EnvioError.Refresh()
         Try
             Dim smtp As String = "mail.errores.example"
-            Dim usuario_gmail As String = "sender@errores.example"
+            Dim usuario_smtp As String = "sender@errores.example"
             Dim password As String = "SMTP_PASSWORD"
             ' FentaTec.exe.config (appSettings) can name another server and account; the values above
             ' stay the defaults.
             smtp = If(System.Configuration.ConfigurationManager.AppSettings("ErroresSMTP"), smtp)
-            usuario_gmail = If(System.Configuration.ConfigurationManager.AppSettings("ErroresUsuario"), usuario_gmail)
+            usuario_smtp = If(System.Configuration.ConfigurationManager.AppSettings("ErroresUsuario"), usuario_smtp)
             password = If(System.Configuration.ConfigurationManager.AppSettings("ErroresPassword"), password)
 
-            Dim tomailfrom As String = "info@soporte.example"
+            Dim tomail As String = "info@soporte.example"
             Dim tomailcopy As String = "copia@soporte.example"
             Dim asunto As String
             Dim msg As String = EnvioError.TextBox1.Text
@@ -73,18 +73,18 @@ Module MODCapturaErrores
             strerr = strerr & vbNewLine & "Telefono: " & ttelefono
             msg = msg & vbNewLine & strerr
             Dim email As MailMessage = New MailMessage
-            email.From = New MailAddress(usuario_gmail)
+            email.From = New MailAddress(usuario_smtp)
             email.Subject = asunto
-            email.To.Add(tomailfrom)
+            email.To.Add(tomail)
             email.To.Add(tomailcopy)
             email.Body = msg
-            Dim smtpGm As New SmtpClient
-            smtpGm.Host = smtp
-            smtpGm.Port = puerto
+            Dim clientesmtp As New SmtpClient
+            clientesmtp.Host = smtp
+            clientesmtp.Port = puerto
             ' Port 587 with EnableSsl upgrades the connection through STARTTLS.
-            smtpGm.EnableSsl = True
-            smtpGm.EnableSsl = (If(System.Configuration.ConfigurationManager.AppSettings("ErroresSSL"), "1") = "1")
-            smtpGm.Credentials = New System.Net.NetworkCredential(usuario_gmail, password)
+            clientesmtp.EnableSsl = True
+            clientesmtp.EnableSsl = (If(System.Configuration.ConfigurationManager.AppSettings("ErroresSSL"), "1") = "1")
+            clientesmtp.Credentials = New System.Net.NetworkCredential(usuario_smtp, password)
             Try
                 ' This attaches the screenshot saved by capturapantalla; if it cannot be read,
                 ' nothing is sent.
@@ -95,7 +95,7 @@ Module MODCapturaErrores
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation)
                 Exit Sub
             End Try
-            smtpGm.Send(email)
+            clientesmtp.Send(email)
         Catch ex As Exception
             EnvioError.Panel1.Visible = False
             MsgBox(ex.Message)

@@ -57,7 +57,7 @@ Module MODEmails
     ''' </summary>
     Public Sub SendCorreoPRUEBA()
         Try
-            Dim mailSender As String = UserAltaCorreo.TextBox1.Text
+            Dim mailHost As String = UserAltaCorreo.TextBox1.Text
             Dim Remitente As String = UserAltaCorreo.TextBox3.Text
             Dim Password As String = UserAltaCorreo.TextBox4.Text
             Dim mailReceiver As String = UserAltaCorreo.TextBox3.Text
@@ -71,7 +71,7 @@ Module MODEmails
             mailMessage.To.Add(mailReceiver)
             mailMessage.Body = mailBody
             Dim smtp As New SmtpClient
-            smtp.Host = mailSender
+            smtp.Host = mailHost
             smtp.Port = aMailPort
             smtp.DeliveryMethod = SmtpDeliveryMethod.Network
             If UserAltaCorreo.CheckBox2.Checked = True Then
@@ -92,17 +92,17 @@ Module MODEmails
     ''' Authenticates with the Windows credentials of the running process, not the stored password.
     ''' </summary>
     Public Sub correoprueba2()
-        Dim myB1 As String = UserAltaCorreo.TextBox1.Text
-        Dim myB2 As Integer = Integer.Parse(UserAltaCorreo.TextBox2.Text)
+        Dim mailHost As String = UserAltaCorreo.TextBox1.Text
+        Dim mailPort As Integer = Integer.Parse(UserAltaCorreo.TextBox2.Text)
         Dim myEmailAddress As String = "test@hotmail.com"
         Dim from As String = "test@hotmail.com"
         Dim subject As String = "Using the new SMTP client."
         Dim body As String = "Using this new feature, you can send an e-mail message from an application very easily."
         Dim myMessage As New MailMessage(from, myEmailAddress, subject, body)
-        Dim smMtp As New SmtpClient(myB1, myB2)
-        smMtp.Credentials = Net.CredentialCache.DefaultNetworkCredentials
+        Dim smtp As New SmtpClient(mailHost, mailPort)
+        smtp.Credentials = Net.CredentialCache.DefaultNetworkCredentials
         Try
-            smMtp.Send(myMessage)
+            smtp.Send(myMessage)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -155,8 +155,8 @@ Module MODEmails
     ''' sends need no reload.
     ''' </summary>
     Public Sub UpdateAltacorreo()
-        Dim nombre As String = UserAltaCorreo.TextBox3.Text
-        Dim mailSender As String = UserAltaCorreo.TextBox1.Text
+        Dim email As String = UserAltaCorreo.TextBox3.Text
+        Dim mailHost As String = UserAltaCorreo.TextBox1.Text
         Dim aMailPort As String = UserAltaCorreo.TextBox2.Text
         Dim Password As String = UserAltaCorreo.TextBox4.Text
         ' The initial "1" values are always replaced by the checkbox branches below.
@@ -180,8 +180,8 @@ Module MODEmails
                 ' Add calls below must stay in this order: ConexionSSL first, Usuario last.
                 aoleDbCommand.CommandText = "UPDATE t_user SET ConexionSSL = ?, Email = ?,ServSMTP = ?,PuertoSMTP = ?,PassSMTP = ?,EnvioSMTP = ? where Usuario = ?"
                 aoleDbCommand.Parameters.AddWithValue("@ConexionSSL", VALSSL)
-                aoleDbCommand.Parameters.AddWithValue("@Email", nombre)
-                aoleDbCommand.Parameters.AddWithValue("@ServSMTP", mailSender)
+                aoleDbCommand.Parameters.AddWithValue("@Email", email)
+                aoleDbCommand.Parameters.AddWithValue("@ServSMTP", mailHost)
                 ' The port is stored as text and is only parsed when a message is sent.
                 aoleDbCommand.Parameters.AddWithValue("@PuertoSMTP", aMailPort)
                 aoleDbCommand.Parameters.AddWithValue("@PassSMTP", Password)
@@ -195,8 +195,8 @@ Module MODEmails
                 asqlDbCommand.Connection = BDEXP
                 asqlDbCommand.CommandText = "UPDATE t_user SET ConexionSSL = @ConexionSSL, Email = @Email,ServSMTP = @ServSMTP,PuertoSMTP = @PuertoSMTP,PassSMTP = @PassSMTP,EnvioSMTP = @EnvioSMTP where Usuario = @Usuario"
                 asqlDbCommand.Parameters.AddWithValue("@ConexionSSL", VALSSL)
-                asqlDbCommand.Parameters.AddWithValue("@Email", nombre)
-                asqlDbCommand.Parameters.AddWithValue("@ServSMTP", mailSender)
+                asqlDbCommand.Parameters.AddWithValue("@Email", email)
+                asqlDbCommand.Parameters.AddWithValue("@ServSMTP", mailHost)
                 asqlDbCommand.Parameters.AddWithValue("@PuertoSMTP", aMailPort)
                 asqlDbCommand.Parameters.AddWithValue("@PassSMTP", Password)
                 asqlDbCommand.Parameters.AddWithValue("@EnvioSMTP", VALENVIO)
@@ -229,7 +229,7 @@ Module MODEmails
         COTEnvia.Panel1.Visible = True
         ' Refresh paints the panel now, because Send blocks the UI thread until it finishes.
         COTEnvia.Refresh()
-        Dim mailSender As String = SNDServSMTP
+        Dim mailHost As String = SNDServSMTP
         Dim Remitente As String = SNDemail
         Dim Password As String = SNDPassSMTP
         Dim mailReceiver As String = COTEnvia.TextBox1.Text
@@ -244,7 +244,7 @@ Module MODEmails
         mailMessage.To.Add(mailReceiver)
         mailMessage.Body = mailBody
         Dim smtp As New SmtpClient
-        smtp.Host = mailSender
+        smtp.Host = mailHost
         smtp.Port = aMailPort
         If SNDSSL = "1" Then
             smtp.EnableSsl = True
