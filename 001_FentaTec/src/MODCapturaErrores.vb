@@ -61,7 +61,7 @@ Module MODCapturaErrores
             '/////////////// CUERPO INFO DE ERROR
             Dim strerr As String
             Dim puerto As Integer
-            puerto = Integer.Parse(587)
+            puerto = 587
             puerto = CInt(If(System.Configuration.ConfigurationManager.AppSettings("ErroresPuerto"), puerto))
             strerr = ""
             strerr = strerr & vbNewLine & "Cajero: " & UsuarioName

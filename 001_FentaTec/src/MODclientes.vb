@@ -913,7 +913,7 @@ Module MODclientes
         ' Items are cleared first so repeated calls do not duplicate the list.
         clientesalta.ComboBox1.Items.Clear()
         For Each RowOm As DataRow In dta.Rows
-            clientesalta.ComboBox1.Items.Add("" & RowOm("Region").ToString() & "")
+            clientesalta.ComboBox1.Items.Add(RowOm("Region").ToString())
         Next
     End Sub
     Sub cliregion2()
@@ -939,7 +939,7 @@ Module MODclientes
 
         clientesalta.ComboBox2.Items.Clear()
         For Each RowOm As DataRow In dta.Rows
-            clientesalta.ComboBox2.Items.Add("" & RowOm("Region").ToString() & "")
+            clientesalta.ComboBox2.Items.Add(RowOm("Region").ToString())
         Next
     End Sub
     Sub cliregion3()
@@ -965,7 +965,7 @@ Module MODclientes
 
         clientesalta.ComboBox3.Items.Clear()
         For Each RowOm As DataRow In dta.Rows
-            clientesalta.ComboBox3.Items.Add("" & RowOm("Region").ToString() & "")
+            clientesalta.ComboBox3.Items.Add(RowOm("Region").ToString())
         Next
     End Sub
     ''' <summary>

@@ -103,7 +103,7 @@ Module MODetiquetas
 
             ' Values follow the column order set up in vlistaestrucetiqu, each starting at one
             ' copy, with the price in the current culture's currency format.
-            Etiquetas.ListView1.Items.Add(New ListViewItem(New String() {CStr(1), row("codigo").ToString, row("Descripcion").ToString, FormatCurrency(row("pre_venta").ToString)}))
+            Etiquetas.ListView1.Items.Add(New ListViewItem(New String() {"1", row("codigo").ToString, row("Descripcion").ToString, FormatCurrency(row("pre_venta").ToString)}))
 
         Next
         showetiquetas()

@@ -778,7 +778,7 @@ Module MODproveedores
         ' Clearing first stops repeated calls from duplicating entries.
         proveedoresalta.ComboBox1.Items.Clear()
         For Each dr In dt.Rows
-            proveedoresalta.ComboBox1.Items.Add("" & dr("Region").ToString() & "")
+            proveedoresalta.ComboBox1.Items.Add(dr("Region").ToString())
         Next
 
     End Sub
@@ -811,7 +811,7 @@ Module MODproveedores
         End If
         proveedoresalta.ComboBox2.Items.Clear()
         For Each dr In dt.Rows
-            proveedoresalta.ComboBox2.Items.Add("" & dr("Region").ToString() & "")
+            proveedoresalta.ComboBox2.Items.Add(dr("Region").ToString())
         Next
 
     End Sub
@@ -844,7 +844,7 @@ Module MODproveedores
         End If
         proveedoresalta.ComboBox3.Items.Clear()
         For Each dr In dt.Rows
-            proveedoresalta.ComboBox3.Items.Add("" & dr("Region").ToString() & "")
+            proveedoresalta.ComboBox3.Items.Add(dr("Region").ToString())
         Next
 
     End Sub

@@ -353,7 +353,7 @@ Partial Module MODventas
         PVAdmin.ComboBox1.Items.Add("Mostrar Todos")
 
         For Each row As DataRow In tabla.Rows
-            PVAdmin.ComboBox1.Items.Add("" & row("nombre").ToString() & "")
+            PVAdmin.ComboBox1.Items.Add(row("nombre").ToString())
 
         Next
 
