@@ -44,9 +44,8 @@ Module ActualizaSAALoop
             maquinas.Dispose()
         End If
         respcerrar = MsgBox("Se debe actualizar la base de datos a la version " & VERSIONSYS & " para poder continuar, desea realizar esta accion?", MsgBoxStyle.OkCancel)
-        ' MsgBox returns MsgBoxResult.Ok, whose value is 1. Cancel or closing the box goes to the
-        ' Else branch and ends there.
-        If respcerrar = 1 Then
+        ' Cancel or closing the box goes to the Else branch and ends there.
+        If respcerrar = MsgBoxResult.Ok Then
         Else
             sistemaoff()
             Return

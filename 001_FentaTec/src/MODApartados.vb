@@ -577,7 +577,7 @@ Module MODApartados
         Apartado_Abonos.TopMost = False
         Dim cuestion As Integer = MsgBox("Estas seguro de realizar el abono por $" & Abono_actual, vbOKCancel)
         Apartado_Abonos.TopMost = True
-        If Not cuestion = 1 Then
+        If Not cuestion = MsgBoxResult.Ok Then
             Exit Sub
         End If
 
@@ -973,7 +973,7 @@ Module MODApartados
         End If
 
         Dim mensaje As Integer = MsgBox("Estas seguro de cancelar el registro de Apartado con ID N°: " & ID, vbOKCancel)
-        If Not mensaje = 1 Then
+        If Not mensaje = MsgBoxResult.Ok Then
             Exit Sub
         End If
 

@@ -798,9 +798,8 @@ Module MODCategorias
             Exit Sub
         End If
         Dim confirm As Integer = MsgBox("Estas seguro de eliminar: " & namee & "?", MsgBoxStyle.OkCancel)
-        ' MsgBox returns 1 (vbOK) when OK is pressed, so Cancel or closing the box deletes
-        ' nothing.
-        If confirm = 1 Then
+        ' Cancel or closing the box deletes nothing.
+        If confirm = MsgBoxResult.Ok Then
             Dim GETCATINFO As New DataTable
             ' TextBox3 holds the type text from the list. Only "PRINCIPAL" and "SECUNDARIA" lead
             ' to a deletion, and any other value does nothing after the confirmation.

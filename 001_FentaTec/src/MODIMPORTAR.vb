@@ -352,8 +352,8 @@ Module MODIMPORTAR
                 Catch ex As Exception
                     ' Exit Sub ends the whole import here. Products from earlier rows stay saved,
                     ' later rows are not processed, and the closing messages and form changes at
-                    ' the end do not run. 16 shows the critical icon.
-                    MsgBox("Ocurrio un problema con el id de categorias", 16 + 0)
+                    ' the end do not run.
+                    MsgBox("Ocurrio un problema con el id de categorias", MsgBoxStyle.Critical)
                     Exit Sub
                 End Try
                 If TIPCON = 1 Then
@@ -578,9 +578,9 @@ Module MODIMPORTAR
         Next
         ' contador2 counts only rows whose insert or update failed.
         If contador2 >= 1 Then
-            MsgBox("Se finalizo la importacion de los articulos, de los cuales se omitieron " & contador2.ToString & " Registros porque podrian aver provocado algun error.", 0 + 0)
+            MsgBox("Se finalizo la importacion de los articulos, de los cuales se omitieron " & contador2.ToString & " Registros porque podrian aver provocado algun error.", MsgBoxStyle.OkOnly)
         Else
-            MsgBox("Se actualizo todo correctamente.", 0 + 64)
+            MsgBox("Se actualizo todo correctamente.", MsgBoxStyle.Information)
         End If
 
         ' Both import forms close and control goes back to MainMenu.
@@ -745,13 +745,12 @@ Module MODIMPORTAR
             Dim TIPO As String
             tablaresultado.Rows.Clear()
             Dim Res As Integer
-            ' Style 1 is OK/Cancel. OK returns 1 and exports the current selection, while Cancel
-            ' exports all products.
-            Res = MsgBox("Se exportara la seleccion actual de articulos, da clic en cancelar para exportarlos todos.", 1)
+            ' OK exports the current selection, while Cancel exports all products.
+            Res = MsgBox("Se exportara la seleccion actual de articulos, da clic en cancelar para exportarlos todos.", MsgBoxStyle.OkCancel)
             If TIPCON = 1 Then
                 Dim adaptador As New OleDb.OleDbCommand
                 Dim dr As New OleDb.OleDbDataAdapter
-                If Res = 1 Then
+                If Res = MsgBoxResult.Ok Then
                     ' Even after OK, all products are exported when TextBox3 has text or ComboBox1
                     ' is empty. Only a choice in ComboBox1 filters by the ID held in Label3.
                     If articulos.TextBox3.Text = "" Then
@@ -773,7 +772,7 @@ Module MODIMPORTAR
             Else
                 Dim adaptador As New SqlClient.SqlCommand
                 Dim dr As New SqlClient.SqlDataAdapter
-                If Res = 1 Then
+                If Res = MsgBoxResult.Ok Then
                     If articulos.TextBox3.Text = "" Then
                         If articulos.ComboBox1.Text = "" Then
                             adaptador.CommandText = "SELECT * from c_exportararti ORDER BY ID ASC"

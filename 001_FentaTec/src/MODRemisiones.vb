@@ -22,8 +22,8 @@ Partial Module MODRemisiones
         Dim retval As Integer
         retval = MsgBox("Estas seguro de eliminar el registro seleccionado?", MsgBoxStyle.OkCancel)
 
-        ' MsgBox returns 1 only for OK. Cancel leaves the lines and totals untouched.
-        If retval = 1 Then
+        ' Cancel leaves the lines and totals untouched.
+        If retval = MsgBoxResult.Ok Then
             If TIPCON = 1 Then
                 query = New OleDbCommand
                 query.Connection = DBACC

@@ -261,9 +261,8 @@ Module MODTERMINAL
         End If
 
         respuesta = CInt(MsgBox("Estas seguro de desligar el cliente de la terminal?", MsgBoxStyle.OkCancel, Nothing))
-        ' MsgBox returns MsgBoxResult, where OK is 1. Cancel or closing the box leaves the client
-        ' linked.
-        If respuesta = 1 Then
+        ' Cancel or closing the box leaves the client linked.
+        If respuesta = MsgBoxResult.Ok Then
 
             If TIPCON = 1 Then
 

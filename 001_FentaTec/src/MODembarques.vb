@@ -174,10 +174,9 @@ Module MODembarques
                 ' before embarquelast clears it.
                 transfemb()
 
-                ' MsgBox returns 1 for OK. Cancel only skips printing, because the load is already
-                ' saved by this point.
+                ' Cancel only skips printing, because the load is already saved by this point.
                 bdabono = MsgBox("Deseas que se muestre el formato para impresion del embarque?", MsgBoxStyle.OkCancel)
-                If bdabono = 1 Then
+                If bdabono = MsgBoxResult.Ok Then
                     IDREpPrint = CamionetasEmbarques.TextBox4.Text
                     CajaRepPrint = SERIAL
                     SETreportEMBARQUECAMIONETAS()
@@ -448,7 +447,7 @@ Module MODembarques
             Exit Sub
         End Try
         Dim bdeli As Integer = MsgBox("Estas Seguro de Eliminar este Articulo del Embarque?", MsgBoxStyle.OkCancel)
-        If bdeli = 1 Then
+        If bdeli = MsgBoxResult.Ok Then
             Dim ID As String = CamionetasEmbarques.TextBox4.Text
             If TIPCON = 1 Then
                 Dim comando4 As New OleDb.OleDbCommand
@@ -532,7 +531,7 @@ Module MODembarques
         Dim ID As String = CamionetasEmbarques.TextBox4.Text
         Dim bdelimovs As Integer
         bdelimovs = MsgBox("Estas Seguro de Cancelar este Embarque?", MsgBoxStyle.OkCancel)
-        If bdelimovs = 1 Then
+        If bdelimovs = MsgBoxResult.Ok Then
             If TIPCON = 1 Then
                 Dim comando12 As New OleDb.OleDbCommand
                 comando12.Connection = DBACC

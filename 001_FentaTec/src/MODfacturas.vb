@@ -9,9 +9,8 @@ Partial Module MODfacturas
             Exit Sub
         Else
             Dim msgresult As Integer = MsgBox("Estas seguro de eliminar el registro seleccionado?", vbOKCancel)
-            ' MsgBox returns 1 (vbOK) only when OK is pressed, so Cancel or closing the box
-            ' deletes nothing.
-            If (msgresult = 1) Then
+            ' Cancel or closing the box deletes nothing.
+            If (msgresult = MsgBoxResult.Ok) Then
                 If (TIPCON = 1) Then
                     Dim cmd As New OleDb.OleDbCommand
                     cmd.Connection = DBACC

@@ -269,7 +269,7 @@ Module MODinventario
 
         Else
             x = (MsgBox("Estas seguro de cancelar este inventario?", vbOKCancel))
-            If x = 1 Then
+            If x = MsgBoxResult.Ok Then
 
             Else
                 Exit Sub
@@ -733,7 +733,7 @@ Module MODinventario
 
 
         x = (MsgBox("Estas Seguro de Eliminar este Articulo del Inventario?", vbOKCancel))
-        If x = 1 Then
+        If x = MsgBoxResult.Ok Then
 
             If TIPCON = 1 Then
                 Dim cmd As New OleDbCommand
@@ -803,7 +803,7 @@ Module MODinventario
     Public Sub endid()
         Dim x As Integer
         x = MsgBox("Estas Seguro De Cerrar este Inventario?", vbOKCancel)
-        If x = 1 Then
+        If x = MsgBoxResult.Ok Then
 
         Else
             Exit Sub

@@ -308,9 +308,9 @@ Module MODmonedero
             cmd2.Parameters.AddWithValue("@fecha", Date.Now.ToString("yyyy/MM/dd"))
             cmd2.ExecuteNonQuery()
         End If
-        ' MsgBox returns 1 for OK, so Cancel skips the print format.
+        ' Cancel skips the print format.
         de2 = MsgBox("Deseas que se muestre el formato de impresion para esta credencial?", MsgBoxStyle.OkCancel)
-        If de2 = 1 Then
+        If de2 = MsgBoxResult.Ok Then
             SETPRINTMONE()
         End If
         monederoalta.Dispose()

@@ -30,7 +30,7 @@ Module MODreppagos
         ' A non-numeric entry clears the box and stops before any database work.
         If IsNumeric(pagoscliente.TextBox8.Text) Then
         Else
-            MsgBox("Favor de solo escribir valores numericos", 48)
+            MsgBox("Favor de solo escribir valores numericos", MsgBoxStyle.Exclamation)
             pagoscliente.TextBox8.Focus()
             pagoscliente.TextBox8.Clear()
             Exit Sub
@@ -54,7 +54,7 @@ Module MODreppagos
         mnuevoabon = mabon + mape
         ' Zero and negative amounts are refused before any row is written.
         If mabon <= 0 Then
-            MsgBox("No se puede abonar valores en cero o negativos.", 48)
+            MsgBox("No se puede abonar valores en cero o negativos.", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         ' Only one write path runs. The "greater" case exits, the "less" case writes a partial
@@ -604,7 +604,7 @@ Module MODreppagos
         ' Button5 stay disabled until the IDTERMINAL field is empty.
         Dim idt As String = dataprod.Rows(0).Item("IDTERMINAL").ToString
         If Not idt = "" Then
-            MsgBox("Este cliente esta ligado a una terminal portatil, se requiere que sea desligado de ella para poder hacer cambios al credito", 64)
+            MsgBox("Este cliente esta ligado a una terminal portatil, se requiere que sea desligado de ella para poder hacer cambios al credito", MsgBoxStyle.Information)
             pagoscliente.Button1.Enabled = 0
             pagoscliente.Button5.Enabled = 0
         Else
@@ -880,9 +880,9 @@ Module MODreppagos
             contar = contar + 1
         Next
         If noactualizados = 0 Then
-            MsgBox("Se Actualizaron " & contar & " Registros.", 64)
+            MsgBox("Se Actualizaron " & contar & " Registros.", MsgBoxStyle.Information)
         Else
-            MsgBox("Se omitieron la actualizacion de " & noactualizados & " Registros. Favor de Verificar...", 48)
+            MsgBox("Se omitieron la actualizacion de " & noactualizados & " Registros. Favor de Verificar...", MsgBoxStyle.Exclamation)
         End If
     End Sub
     ''' <summary>

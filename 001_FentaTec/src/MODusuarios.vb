@@ -280,8 +280,8 @@ Module MODusuarios
             MsgBox("Selecciona un Usuario", MsgBoxStyle.Information)
             Exit Sub
         End If
-        ' MsgBox returns 1 for OK; Cancel keeps the user.
-        If MsgBox("Estas seguro de eliminar el usuario " & seluser & "?", MsgBoxStyle.OkCancel) <> 1 Then Exit Sub
+        ' Cancel keeps the user.
+        If MsgBox("Estas seguro de eliminar el usuario " & seluser & "?", MsgBoxStyle.OkCancel) <> MsgBoxResult.Ok Then Exit Sub
 
         If TIPCON = 1 Then
             Dim cm As New OleDb.OleDbCommand
