@@ -97,9 +97,7 @@ Module MODembarques
         CamionetasEmbarques.TextBox1.Enabled = True
         CamionetasEmbarques.TextBox1.Text = ""
         CamionetasEmbarques.TextBox2.Text = Usuario
-        Dim fecha As DateTime = DateTime.Now
-        Dim fechas As String = fecha.ToString("dd/MM/yyyy")
-        CamionetasEmbarques.TextBox3.Text = fechas
+        CamionetasEmbarques.TextBox3.Text = DateTime.Now.ToString("dd/MM/yyyy")
         makeidembarque()
     End Sub
     ''' <summary>

@@ -504,9 +504,7 @@ Module MODinventario
                 cmd2.Connection = DBACC
                 dta2 = New OleDbDataAdapter(cmd2)
                 dta2.Fill(siz)
-                Dim descrip = siz.Rows(0)("Descripcion").ToString
-
-                inventario.TextBox9.Text = descrip
+                inventario.TextBox9.Text = siz.Rows(0)("Descripcion").ToString
                 codigos = siz.Rows(0)("Cantidad").ToString
                 inventario.TextBox7.Text = codigos
                 inventario.TextBox5.Text = ""
@@ -534,9 +532,7 @@ Module MODinventario
                 cmd2.Connection = BDEXP
                 dta2 = New SqlDataAdapter(cmd2)
                 dta2.Fill(siz)
-                Dim descrip = siz.Rows(0)("Descripcion").ToString
-
-                inventario.TextBox9.Text = descrip
+                inventario.TextBox9.Text = siz.Rows(0)("Descripcion").ToString
                 codigos = siz.Rows(0)("Cantidad").ToString
                 inventario.TextBox7.Text = codigos
                 inventario.TextBox5.Text = ""

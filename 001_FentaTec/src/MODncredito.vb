@@ -226,8 +226,7 @@ Module MODncredito
         ncredito.Show()
         Dim FechaFinI As String = ""
         Dim FechaFinF As String = ""
-        Dim FechaFinIA As Date = Date.Today
-        FechaFinF = FechaFinIA.ToString("yyyy/MM/dd")
+        FechaFinF = Date.Today.ToString("yyyy/MM/dd")
         ' Today's date is turned into text and parsed back. AddMonths then keeps the day number
         ' where it can and clamps it otherwise. For example, day 31 becomes day 30 when the
         ' previous month has 30 days.
@@ -360,8 +359,7 @@ Module MODncredito
         ncredito.Show()
 
         Dim FeachFinIb As Date
-        Dim FechaFinIA As Date = Date.Today
-        FechaFinF = FechaFinIA.ToString("yyyy/MM/dd")
+        FechaFinF = Date.Today.ToString("yyyy/MM/dd")
         FeachFinIb = FechaFinF
         FeachFinIb = FeachFinIb.AddMonths(-1)
         FechaFinI = FeachFinIb.ToString("yyyy/MM/dd")

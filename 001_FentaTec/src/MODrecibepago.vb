@@ -738,8 +738,7 @@ Module MODrecibepago
         selectpolizacheque()
         selectCHEQUEOC()
         Dim tempfech, aFavor As String
-        Dim mdatatoday As DateTime = DateTime.Today
-        tempfech = mdatatoday.ToString("yyyy/MM/dd")
+        tempfech = DateTime.Today.ToString("yyyy/MM/dd")
 
         If pagoprov.Label26.Text = "PESOS" Then
             aFavor = "0"
@@ -1223,8 +1222,7 @@ Module MODrecibepago
             Dim fechatoday, fecha3 As String
             fechatoday = ""
             fecha3 = ""
-            Dim mdatatoday As DateTime = DateTime.Today
-            fechatoday = mdatatoday.ToString("yyyy/MM/dd")
+            fechatoday = DateTime.Today.ToString("yyyy/MM/dd")
             Dim fecha2 As Date = CDate(fechatoday)
             fecha2 = fecha2.AddMonths(-1)
             fecha3 = fecha2.ToString("yyyy/MM/dd")
@@ -1478,8 +1476,7 @@ Module MODrecibepago
         Dim fechatoday, fecha3 As String
         fechatoday = ""
         fecha3 = ""
-        Dim mdatatoday As DateTime = DateTime.Today
-        fechatoday = mdatatoday.ToString("yyyy/MM/dd")
+        fechatoday = DateTime.Today.ToString("yyyy/MM/dd")
         Dim fecha2 As Date = CDate(fechatoday)
         fecha2 = fecha2.AddMonths(-1)
         fecha3 = fecha2.ToString("yyyy/MM/dd")

@@ -92,9 +92,7 @@ Public Class RDYVentas
         End If
 
         ' The end date reaches the picker as text in yyyy/MM/dd form, not as a Date value.
-        Dim fechafin As String = fecha.ToString("yyyy/MM/dd")
-
-        tickets.DateTimePicker2.Text = fechafin
+        tickets.DateTimePicker2.Text = fecha.ToString("yyyy/MM/dd")
         tickets.Hide()
 
         monestatus()
@@ -139,9 +137,7 @@ Public Class RDYVentas
             fecha = Convert.ToDateTime(ano.ToString + "/" + mes1.ToString + "/" + "01").AddDays(-1)
         End If
 
-        Dim fechafin As String = fecha.ToString("yyyy/MM/dd")
-
-        remisiones.DateTimePicker2.Text = fechafin
+        remisiones.DateTimePicker2.Text = fecha.ToString("yyyy/MM/dd")
         monestatus()
 
         remisiones.MdiParent = MainMenu
@@ -177,9 +173,7 @@ Public Class RDYVentas
             fecha = Convert.ToDateTime(ano.ToString + "/" + mes1.ToString + "/" + "01").AddDays(-1)
         End If
 
-        Dim fechafin As String = fecha.ToString("yyyy/MM/dd")
-
-        facturas.DateTimePicker2.Text = fechafin
+        facturas.DateTimePicker2.Text = fecha.ToString("yyyy/MM/dd")
         factid = 0
         factdelettemp()
 
@@ -221,9 +215,7 @@ Public Class RDYVentas
             fecha = Convert.ToDateTime(ano.ToString + "/" + mes1.ToString + "/" + "01").AddDays(-1)
         End If
 
-        Dim fechafin As String = fecha.ToString("yyyy/MM/dd")
-
-        cotizaciones.DateTimePicker2.Text = fechafin
+        cotizaciones.DateTimePicker2.Text = fecha.ToString("yyyy/MM/dd")
 
 
         COTID = 0
@@ -267,9 +259,7 @@ Public Class RDYVentas
             fecha = Convert.ToDateTime(ano.ToString + "/" + mes1.ToString + "/" + "01").AddDays(-1)
         End If
 
-        Dim fechafin As String = fecha.ToString("yyyy/MM/dd")
-
-        ncredito.DateTimePicker2.Text = fechafin
+        ncredito.DateTimePicker2.Text = fecha.ToString("yyyy/MM/dd")
         monestatus()
 
         ncredito.MdiParent = MainMenu
