@@ -507,15 +507,15 @@ Module MODCANCELACIONES
         If CANTABO = 0 Then
             Dim FECHA2 As Date
             Dim FECHA1 As Date
-            Dim FAYER, FHOY As String
-            FAYER = ""
+            Dim FHACEUNMES, FHOY As String
+            FHACEUNMES = ""
             FHOY = ""
             ' Today's date is formatted, turned back into a Date and moved back one month.
             ' AddMonths clamps the day, so the 31st becomes the last day of a shorter month.
             FHOY = Date.Today.ToString("yyyy/MM/dd")
             FECHA1 = FHOY
             FECHA2 = FECHA1.AddMonths(-1)
-            FAYER = FECHA2.ToString("yyyy/MM/dd")
+            FHACEUNMES = FECHA2.ToString("yyyy/MM/dd")
             salirclick()
             MainMenu.TextBox1.Text = "tickets"
             MainMenu.Button1.Enabled = True
@@ -523,7 +523,7 @@ Module MODCANCELACIONES
             MainMenu.Button3.Enabled = False
             MainMenu.Button4.Enabled = True
             tickets.Hide()
-            tickets.DateTimePicker1.Text = FAYER
+            tickets.DateTimePicker1.Text = FHACEUNMES
             tickets.DateTimePicker2.Text = FHOY
             monestatus()
             tickets.MdiParent = MainMenu
@@ -912,13 +912,13 @@ Module MODCANCELACIONES
         If CANTABO = 0 Then
             Dim FECHA2 As Date
             Dim FECHA1 As Date
-            Dim FAYER, FHOY As String
-            FAYER = ""
+            Dim FHACEUNMES, FHOY As String
+            FHACEUNMES = ""
             FHOY = ""
             FHOY = Date.Today.ToString("yyyy/MM/dd")
             FECHA1 = FHOY
             FECHA2 = FECHA1.AddMonths(-1)
-            FAYER = FECHA2.ToString("yyyy/MM/dd")
+            FHACEUNMES = FECHA2.ToString("yyyy/MM/dd")
             salirclick()
             MainMenu.TextBox1.Text = "remisiones"
             MainMenu.Button1.Enabled = True
@@ -928,7 +928,7 @@ Module MODCANCELACIONES
             remid = 0
             remdelettemp()
             remisiones.Hide()
-            remisiones.DateTimePicker1.Text = FAYER
+            remisiones.DateTimePicker1.Text = FHACEUNMES
             remisiones.DateTimePicker2.Text = FHOY
             monestatus()
             remisiones.MdiParent = MainMenu
@@ -1300,13 +1300,13 @@ Module MODCANCELACIONES
         If CANTABO = 0 Then
             Dim FECHA2 As Date
             Dim FECHA1 As Date
-            Dim FAYER, FHOY As String
-            FAYER = ""
+            Dim FHACEUNMES, FHOY As String
+            FHACEUNMES = ""
             FHOY = ""
             FHOY = Date.Today.ToString("yyyy/MM/dd")
             FECHA1 = FHOY
             FECHA2 = FECHA1.AddMonths(-1)
-            FAYER = FECHA2.ToString("yyyy/MM/dd")
+            FHACEUNMES = FECHA2.ToString("yyyy/MM/dd")
             salirclick()
             MainMenu.TextBox1.Text = "facturas"
             MainMenu.Button1.Enabled = True
@@ -1316,7 +1316,7 @@ Module MODCANCELACIONES
             factid = 0
             factdelettemp()
             facturas.Hide()
-            facturas.DateTimePicker1.Text = FAYER
+            facturas.DateTimePicker1.Text = FHACEUNMES
             facturas.DateTimePicker2.Text = FHOY
             monestatus()
             facturas.MdiParent = MainMenu

@@ -228,7 +228,7 @@ Module MODclientes
         Dim cc As String
         Dim ee As String
         Dim estatus As String
-        Dim creddd As String
+        Dim limitecredito As String
         Dim nid As String
         Dim razo As String
         Dim calle As String
@@ -264,7 +264,7 @@ Module MODclientes
         mail = clientesalta.TextBox8.Text
         fax = clientesalta.TextBox9.Text
         ndescuento = clientesalta.ComboBox4.Text
-        creddd = clientesalta.TextBox10.Text
+        limitecredito = clientesalta.TextBox10.Text
         terminos = clientesalta.ComboBox5.Text
         refe = clientesalta.TextBox14.Text
 
@@ -347,8 +347,8 @@ Module MODclientes
         If ndescuento = "" Then
             ndescuento = "0"
         End If
-        If creddd = "" Then
-            creddd = "0"
+        If limitecredito = "" Then
+            limitecredito = "0"
         End If
         If terminos = "" Then
             terminos = "0"
@@ -372,7 +372,7 @@ Module MODclientes
             Exit Sub
         End If
 
-        If IsNumeric(creddd) = True Then
+        If IsNumeric(limitecredito) = True Then
         Else
             MsgBox("Solo valores numericos en CREDITO", MsgBoxStyle.Exclamation)
             clientesalta.TextBox10.Clear()
@@ -469,7 +469,7 @@ Module MODclientes
             oleCmd.Parameters.AddWithValue("@email", mail)
             oleCmd.Parameters.AddWithValue("@fax", fax)
             oleCmd.Parameters.AddWithValue("@ndescuento", ndescuento)
-            oleCmd.Parameters.AddWithValue("@limitecredito", creddd)
+            oleCmd.Parameters.AddWithValue("@limitecredito", limitecredito)
             oleCmd.Parameters.AddWithValue("@terminos", terminos)
             oleCmd.Parameters.AddWithValue("@activo", estatus)
             oleCmd.Parameters.AddWithValue("@nombrecomercial", nomc)
@@ -498,7 +498,7 @@ Module MODclientes
             sqlCmd.Parameters.AddWithValue("@email", mail)
             sqlCmd.Parameters.AddWithValue("@fax", fax)
             sqlCmd.Parameters.AddWithValue("@ndescuento", ndescuento)
-            sqlCmd.Parameters.AddWithValue("@limitecredito", creddd)
+            sqlCmd.Parameters.AddWithValue("@limitecredito", limitecredito)
             sqlCmd.Parameters.AddWithValue("@terminos", terminos)
             sqlCmd.Parameters.AddWithValue("@activo", estatus)
             sqlCmd.Parameters.AddWithValue("@nombrecomercial", nomc)
@@ -586,7 +586,7 @@ Module MODclientes
         Dim cc As String
         Dim ee As String
         Dim estatus As String
-        Dim creddd As String
+        Dim limitecredito As String
         Dim nid As String
         Dim razo As String
         Dim calle As String
@@ -623,7 +623,7 @@ Module MODclientes
         mail = clientesalta.TextBox8.Text
         fax = clientesalta.TextBox9.Text
         ndescuento = clientesalta.ComboBox4.Text
-        creddd = clientesalta.TextBox10.Text
+        limitecredito = clientesalta.TextBox10.Text
         terminos = clientesalta.ComboBox5.Text
         refe = clientesalta.TextBox14.Text
         nacu = clientesalta.TextBox15.Text
@@ -703,8 +703,8 @@ Module MODclientes
         If ndescuento = "" Then
             ndescuento = "0"
         End If
-        If creddd = "" Then
-            creddd = "0"
+        If limitecredito = "" Then
+            limitecredito = "0"
         End If
         If terminos = "" Then
             terminos = "0"
@@ -726,7 +726,7 @@ Module MODclientes
             Exit Sub
         End If
 
-        If IsNumeric(creddd) = True Then
+        If IsNumeric(limitecredito) = True Then
         Else
             MsgBox("Solo valores numericos en CREDITO", MsgBoxStyle.Exclamation)
             clientesalta.TextBox10.Clear()
@@ -829,7 +829,7 @@ Module MODclientes
             oleCmd.Parameters.AddWithValue("@email", mail)
             oleCmd.Parameters.AddWithValue("@fax", fax)
             oleCmd.Parameters.AddWithValue("@ndescuento", ndescuento)
-            oleCmd.Parameters.AddWithValue("@limitecredito", creddd)
+            oleCmd.Parameters.AddWithValue("@limitecredito", limitecredito)
             oleCmd.Parameters.AddWithValue("@terminos", terminos)
             oleCmd.Parameters.AddWithValue("@activo", estatus)
             oleCmd.Parameters.AddWithValue("@nombrecomercial", nomc)
@@ -856,7 +856,7 @@ Module MODclientes
             sqlCmd.Parameters.AddWithValue("@email", mail)
             sqlCmd.Parameters.AddWithValue("@fax", fax)
             sqlCmd.Parameters.AddWithValue("@ndescuento", ndescuento)
-            sqlCmd.Parameters.AddWithValue("@limitecredito", creddd)
+            sqlCmd.Parameters.AddWithValue("@limitecredito", limitecredito)
             sqlCmd.Parameters.AddWithValue("@terminos", terminos)
             sqlCmd.Parameters.AddWithValue("@activo", estatus)
             sqlCmd.Parameters.AddWithValue("@nombrecomercial", nomc)

@@ -111,7 +111,7 @@ Module MODembarques
         ' Fecha_Salida is saved as yyyy/MM/dd text, unlike the dd/MM/yyyy shown in TextBox3.
         Dim fechas As String = fecha.ToString("yyyy/MM/dd")
         Dim NombreCamioneta As String = CamionetasEmbarques.TextBox7.Text
-        Dim bdabono As Integer
+        Dim respuesta As Integer
         ' Closing needs a chosen van and at least one listed item. If either is missing, nothing
         ' is written.
         If NumCamioneta = "" Then
@@ -173,8 +173,8 @@ Module MODembarques
                 transfemb()
 
                 ' Cancel only skips printing, because the load is already saved by this point.
-                bdabono = MsgBox("Deseas que se muestre el formato para impresion del embarque?", MsgBoxStyle.OkCancel)
-                If bdabono = MsgBoxResult.Ok Then
+                respuesta = MsgBox("Deseas que se muestre el formato para impresion del embarque?", MsgBoxStyle.OkCancel)
+                If respuesta = MsgBoxResult.Ok Then
                     IDREpPrint = CamionetasEmbarques.TextBox4.Text
                     CajaRepPrint = SERIAL
                     SETreportEMBARQUECAMIONETAS()

@@ -378,7 +378,7 @@ Module MODreppagos
         Dim mxmidprod As String
         Dim newabon As Decimal
         Dim mytotal As Decimal
-        Dim tippye As String
+        Dim tipoventa As String
         mxmidprod = ""
         pagoscliente.ListView1.Items.Clear()
         For Each dr As DataRow In dtbprod.Rows
@@ -386,20 +386,20 @@ Module MODreppagos
             newabon = Math.Round(newabon, 2)
             mytotal = CDec(Val(dr.Item("Monto").ToString))
             mytotal = Math.Round(mytotal, 2)
-            tippye = dr.Item("ventatip").ToString
+            tipoventa = dr.Item("ventatip").ToString
             ' ventatip 0, 1 and 2 choose which ID column identifies the document: IDventa, IDRem
             ' or IDFact. TextBox9 later carries the matching text.
-            If tippye = 0 Then
+            If tipoventa = 0 Then
                 mxmidprod = dr.Item("IDventa").ToString
-                tippye = "TICKET"
-            ElseIf tippye = 1 Then
+                tipoventa = "TICKET"
+            ElseIf tipoventa = 1 Then
                 mxmidprod = dr.Item("IDRem").ToString
-                tippye = "REMISION"
-            ElseIf tippye = 2 Then
+                tipoventa = "REMISION"
+            ElseIf tipoventa = 2 Then
                 mxmidprod = dr.Item("IDFact").ToString
-                tippye = "FACTURA"
+                tipoventa = "FACTURA"
             End If
-            pagoscliente.ListView1.Items.Add(New System.Windows.Forms.ListViewItem(New String() {dr.Item("Caja").ToString, mxmidprod, tippye, newabon, mytotal, dr.Item("Fecha").ToString}))
+            pagoscliente.ListView1.Items.Add(New System.Windows.Forms.ListViewItem(New String() {dr.Item("Caja").ToString, mxmidprod, tipoventa, newabon, mytotal, dr.Item("Fecha").ToString}))
         Next
         ' The totals are blanked so makeabon cannot use amounts from a credit that is no longer
         ' selected.
@@ -678,7 +678,7 @@ Module MODreppagos
         Dim mxmidprod As String
         Dim newabon As Decimal
         Dim mytotal As Decimal
-        Dim tippye As String
+        Dim tipoventa As String
         Dim xxestado As String
         Dim xxcancelada As String
         mxmidprod = ""
@@ -688,7 +688,7 @@ Module MODreppagos
             newabon = Math.Round(newabon, 2)
             mytotal = CDec(Val(dr.Item("Monto").ToString))
             mytotal = Math.Round(mytotal, 2)
-            tippye = dr.Item("ventatip").ToString
+            tipoventa = dr.Item("ventatip").ToString
             xxestado = dr.Item("estado").ToString
             xxcancelada = dr.Item("cancelada").ToString
             ' Only a value of 0 shows as "NO". Any other stored value shows as "SI".
@@ -702,17 +702,17 @@ Module MODreppagos
             Else
                 xxcancelada = "SI"
             End If
-            If tippye = 0 Then
+            If tipoventa = 0 Then
                 mxmidprod = dr.Item("IDventa").ToString
-                tippye = "TICKET"
-            ElseIf tippye = 1 Then
+                tipoventa = "TICKET"
+            ElseIf tipoventa = 1 Then
                 mxmidprod = dr.Item("IDRem").ToString
-                tippye = "REMISION"
-            ElseIf tippye = 2 Then
+                tipoventa = "REMISION"
+            ElseIf tipoventa = 2 Then
                 mxmidprod = dr.Item("IDFact").ToString
-                tippye = "FACTURA"
+                tipoventa = "FACTURA"
             End If
-            pagoscliente.ListView3.Items.Add(New System.Windows.Forms.ListViewItem(New String() {dr.Item("Caja").ToString, mxmidprod, tippye, newabon, mytotal, dr.Item("Fecha").ToString, xxestado, xxcancelada}))
+            pagoscliente.ListView3.Items.Add(New System.Windows.Forms.ListViewItem(New String() {dr.Item("Caja").ToString, mxmidprod, tipoventa, newabon, mytotal, dr.Item("Fecha").ToString, xxestado, xxcancelada}))
         Next
         pagoscliente.TextBox5.Text = ""
         pagoscliente.TextBox6.Text = ""

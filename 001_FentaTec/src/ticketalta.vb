@@ -960,11 +960,11 @@ Public Class ticketalta
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        Dim kkk As String
-        kkk = MsgBox("Estas seguro de continuar con la cancelacion de esta venta?, la accion es irreversible.", MsgBoxStyle.OkCancel)
+        Dim respuesta As String
+        respuesta = MsgBox("Estas seguro de continuar con la cancelacion de esta venta?, la accion es irreversible.", MsgBoxStyle.OkCancel)
         ' MsgBox returns a MsgBoxResult that is stored here as text, so OK arrives as "1". Cancel
         ' or closing the box hides the panel without cancelling the sale.
-        If kkk = 1 Then
+        If respuesta = 1 Then
             canventalist()
         Else
             GroupBox5.Visible = False
