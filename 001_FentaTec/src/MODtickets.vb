@@ -136,18 +136,18 @@ Module MODtickets
 
         '********** Número Negativo ***********
         If Mid(numero, 1, 1) = "-" Then
-            numero = Mid(numero, 2, numero.ToString.Length - 1).ToString
+            numero = Mid(numero, 2, numero.Length - 1)
             palabras = "menos "
         End If
 
         ' The loop bound is fixed at the starting length, so every character can be dropped. A
         ' zero integer part such as "0.50" is left as ".50", which gives "PESOS 50/100 M.N.".
-        For x = 1 To numero.ToString.Length
+        For x = 1 To numero.Length
             If Mid(numero, 1, 1) = "0" Then
-                numero = Trim(Mid(numero, 2, numero.ToString.Length).ToString)
+                numero = Trim(Mid(numero, 2, numero.Length))
                 ' When only zeros were given the text becomes empty and "menos " is dropped too,
                 ' so "-0" yields "PESOS 00/100 M.N.".
-                If Trim(numero.ToString.Length) = 0 Then palabras = ""
+                If Trim(numero.Length) = 0 Then palabras = ""
             Else
                 Exit For
             End If
@@ -410,14 +410,14 @@ Module MODtickets
 
         '********** Número Negativo ***********
         If Mid(numero, 1, 1) = "-" Then
-            numero = Mid(numero, 2, numero.ToString.Length - 1).ToString
+            numero = Mid(numero, 2, numero.Length - 1)
             palabras = "menos "
         End If
 
-        For x = 1 To numero.ToString.Length
+        For x = 1 To numero.Length
             If Mid(numero, 1, 1) = "0" Then
-                numero = Trim(Mid(numero, 2, numero.ToString.Length).ToString)
-                If Trim(numero.ToString.Length) = 0 Then palabras = ""
+                numero = Trim(Mid(numero, 2, numero.Length))
+                If Trim(numero.Length) = 0 Then palabras = ""
             Else
                 Exit For
             End If
