@@ -260,7 +260,7 @@ Module MODTERMINAL
             Exit Sub
         End If
 
-        respuesta = CInt(MsgBox("Estas seguro de desligar el cliente de la terminal?", MsgBoxStyle.OkCancel, Nothing))
+        respuesta = MsgBox("Estas seguro de desligar el cliente de la terminal?", MsgBoxStyle.OkCancel, Nothing)
         ' Cancel or closing the box leaves the client linked.
         If respuesta = MsgBoxResult.Ok Then
 
