@@ -206,7 +206,7 @@ Module AAMODSQLSINTAX
         TABLEGET = "t_productos"
         UPDATEMAKE()
 
-        UPDATEWHERE = " WHERE ID = '1'"
+        UPDATEWHERE = " WHERE ID = 1"
 
         TIPOGET = "INTEGER"
         CAMPOGET = "ID"
