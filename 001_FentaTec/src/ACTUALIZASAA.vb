@@ -1300,8 +1300,12 @@ Module ACTUALIZASAA
         Dim da As New OleDb.OleDbDataAdapter
         da = New OleDb.OleDbDataAdapter(comand)
 
-        comand.CommandText = " DROP VIEW AAAPRUEBAS"
-        comand.ExecuteNonQuery()
+        Try
+            comand.CommandText = " DROP VIEW AAAPRUEBAS"
+            comand.ExecuteNonQuery()
+        Catch ex As Exception
+
+        End Try
 
         comand.CommandText = "CREATE VIEW AAAPRUEBAS AS " & _
     "SELECT t_impuestos.IDMOV, t_impuestos.Impuesto, t_medidas.Medida FROM t_impuestos " & _
