@@ -703,7 +703,7 @@ Public Class CLASS_DATOS
         Try
 
             ' This column holds the XML text itself, which LoadXml parses, not a file path.
-            ' Malformed text throws and reaches the outer Catch, which shows nothing.
+            ' Malformed text throws and reaches the outer Catch, which shows its message.
             Dim PathPdf As String = dt.Rows(0).Item("XMLCFID").ToString
 
             ' The file name is the series followed by the folio with no separator; for example,
@@ -741,7 +741,7 @@ Public Class CLASS_DATOS
             MsgBox("Se guardo con exito en: " + PathSave)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
