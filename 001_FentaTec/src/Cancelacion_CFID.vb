@@ -18,8 +18,9 @@ Public Class Cancelacion_CFID
             Return True
 
         Catch ex As Exception
-            ' Any failure is swallowed and the grid keeps its previous contents; callers ignore
+            ' Any failure is reported to the user and the grid keeps its previous contents; callers ignore
             ' the returned value.
+            MsgBox("No se han podido cargar las facturas: " & ex.Message, MsgBoxStyle.Critical)
             Return False
         End Try
 
