@@ -96,10 +96,15 @@ Public Class CorteXlist
         Dim XECAJE As Decimal
         Try
             ' The float comes from list column 1 through TextBox3. If the text cannot be
-            ' converted, the exception is swallowed and xfondouser keeps its previous value.
+            ' converted, the print is cancelled.
             cortes.xfondouser = CType(FormatCurrency(TextBox3.Text, , , , ), Decimal)
         Catch ex As Exception
-
+            MsgBox("Fondo de caja no valido: " & ex.Message, MsgBoxStyle.Exclamation)
+            e.Cancel = True
+            printFont.Dispose()
+            printFont2.Dispose()
+            printFont3.Dispose()
+            Exit Sub
         End Try
        
         e.Graphics.DrawString("Fondo de Caja: $" & cortes.xfondouser & "", printFont, System.Drawing.Brushes.Black, 0, lines) : lines = lines + lines2
@@ -231,6 +236,9 @@ Public Class CorteXlist
 
         End If
 
+        printFont.Dispose()
+        printFont2.Dispose()
+        printFont3.Dispose()
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' TextBox1 stays empty until a list row has been selected.
