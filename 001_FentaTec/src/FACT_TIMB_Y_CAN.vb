@@ -6,8 +6,8 @@ Public Class FACT_TIMB_Y_CAN
     End Sub
 
     ''' <summary>
-    ''' Loads the grid for whichever list option is checked. Any exception returns False with no
-    ''' message, and the grid keeps whatever it showed before. If no option is checked, nothing is
+    ''' Loads the grid for whichever list option is checked. Any exception shows its message and
+    ''' returns False, and the grid keeps whatever it showed before. If no option is checked, nothing is
     ''' loaded and it still returns True.
     ''' </summary>
     Private Function LlenarGrid() As Boolean
@@ -51,6 +51,7 @@ Public Class FACT_TIMB_Y_CAN
 
             Return True
         Catch ex As Exception
+            MsgBox(ex.Message)
             Return False
         End Try
 
@@ -89,7 +90,7 @@ Public Class FACT_TIMB_Y_CAN
     End Sub
 
     Private Sub btn_XML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_XML.Click
-        ' Only the stamped list saves XML. Errors here are swallowed with no message.
+        ' Only the stamped list saves XML. Errors here show their message.
         If Me.rb_Timbradas.Checked = True Then
             Dim classD As New CLASS_DATOS
             Try
@@ -99,7 +100,7 @@ Public Class FACT_TIMB_Y_CAN
                 End If
                 classD.MAKEXMLCFID(Me.dgv_facturas.CurrentRow.Cells(0).Value.ToString)
             Catch ex As Exception
-
+                MsgBox(ex.Message)
             End Try
         End If
     End Sub
@@ -107,7 +108,7 @@ Public Class FACT_TIMB_Y_CAN
     Private Sub VolverAEnviarAConsolaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VolverAEnviarAConsolaToolStripMenuItem.Click
         Try
 
-            ' Any failure here, including no current row, lands in the catch and shows the
+            ' Any failure here lands in the catch; with no current row it shows the
             ' select-a-row message.
             Dim FolioFact As String = Me.dgv_facturas.CurrentRow.Cells(0).Value.trim
 
@@ -147,7 +148,11 @@ Public Class FACT_TIMB_Y_CAN
                 End If
             End If
         Catch ex As Exception
-            MsgBox("Selecciona un registro primero", MsgBoxStyle.Exclamation)
+            If Me.dgv_facturas.CurrentRow Is Nothing Then
+                MsgBox("Selecciona un registro primero", MsgBoxStyle.Exclamation)
+            Else
+                MsgBox(ex.Message)
+            End If
         End Try
     End Sub
 
@@ -215,7 +220,7 @@ Public Class FACT_TIMB_Y_CAN
 
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -237,9 +242,10 @@ Public Class FACT_TIMB_Y_CAN
             ' The report receives the data under the name "DATA", with the table named as set
             ' above. Both names must match what the report reads.
             Dset.Tables.Add(Tabla)
-            Dim RPT As New Rep_CFDI
-            RPT.StiReport1.RegData("DATA", Dset)
-            RPT.ShowDialog()
+            Using RPT As New Rep_CFDI
+                RPT.StiReport1.RegData("DATA", Dset)
+                RPT.ShowDialog()
+            End Using
 
         End If
     End Sub
