@@ -6,8 +6,8 @@ Imports System.Data
 Public Class CLASS_GRID
 
     ''' <summary>
-    ''' Columns are styled by position, not by name. The grid needs at least 11 columns, in exactly
-    ''' this order, or the indexer throws.
+    ''' Columns are styled by position, not by name. The grid needs at least 10 columns, in exactly
+    ''' this order, or the indexer throws; an 11th, the status, is styled when the list has it.
     ''' </summary>
     Sub FORMATO_FACTURA_CFDI(ByVal FACTURA As DataGridView)
         With (FACTURA)
@@ -65,10 +65,12 @@ Public Class CLASS_GRID
             .Columns(9).Width = 80
             .Columns(9).ReadOnly = True
 
-            .Columns(10).HeaderText = "IDESTATUSCFDI"
-            .Columns(10).Width = 80
-            .Columns(10).ReadOnly = True
-            .Columns(10).Visible = False
+            If .Columns.Count > 10 Then
+                .Columns(10).HeaderText = "IDESTATUSCFDI"
+                .Columns(10).Width = 80
+                .Columns(10).ReadOnly = True
+                .Columns(10).Visible = False
+            End If
         End With
     End Sub
     ''' <summary>

@@ -11,13 +11,15 @@ Public Class Facturacion_CFID
 
         Try
             ' The pickers' Text is passed, formatted yyyy/MM/dd by the designer. If the query
-            ' throws, DataSource is not reassigned and the old rows stay.
+            ' throws, the grid is cleared and the error is shown.
             dgv_facturas.DataSource = Grid.Agregar_Columna_Check(rpo.ObtenerFacturas_Para_Timbrar(DateTimePicker1.Text, DateTimePicker2.Text))
 
             Grid.FORMATO_FACTURA_CFDI(dgv_facturas)
 
             Return True
         Catch ex As Exception
+            dgv_facturas.DataSource = Nothing
+            MsgBox("No se han podido cargar las facturas: " & ex.Message, MsgBoxStyle.Critical)
             Return False
         End Try
 
@@ -48,8 +50,11 @@ Public Class Facturacion_CFID
             MsgBox("No hay facturas seleccionadas.", MsgBoxStyle.Exclamation)
 
         Else
-            LlenarGrid()
-            MsgBox("Se ha completado la operacion, Puedes habrir la consola para timbrarlas.", MsgBoxStyle.Information)
+            If LlenarGrid() Then
+                MsgBox("Se ha completado la operacion, Puedes habrir la consola para timbrarlas.", MsgBoxStyle.Information)
+            Else
+                MsgBox("Se ha completado la operacion, pero no se pudo actualizar la lista. Puedes habrir la consola para timbrarlas.", MsgBoxStyle.Exclamation)
+            End If
         End If
 
     End Sub
