@@ -30,6 +30,7 @@ Module MODApartados
             IDAparta = Val(DBT.Rows(0).Item("IDApartados").ToString) + 1
 
         Catch ex As Exception
+            IDAparta = ""
             ERRCAP = "NO SE PUDO GENERAR ID DE VENTA-------- SUB generaidAparta"
             capturapantalla()
             EnvioError.Show()
@@ -68,6 +69,10 @@ Module MODApartados
             MsgBox("Solo valores numericos en el abono.", MsgBoxStyle.Exclamation)
             Exit Sub
         End Try
+        If Abonado_pag_inici < 0 Then
+            MsgBox("El abono no puede ser negativo", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
 
         If Apartados.ComboBox1.Text = "" Then
             MsgBox("Selecciona los dias de vencimiento para apartado.", MsgBoxStyle.Exclamation)
@@ -80,6 +85,9 @@ Module MODApartados
 
         'Vamos a generar el id del apartado:
         generaidAparta()
+        If IDAparta = "" Then
+            Exit Sub
+        End If
 
         If TIPCON = 1 Then
             Dim cmd As New OleDbCommand
@@ -572,6 +580,10 @@ Module MODApartados
             MsgBox("El abono no puede ser mayor al saldo restante", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
+        If Abono_actual < 0 Then
+            MsgBox("El abono no puede ser negativo", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
 
         'Mensajito informativo:
         Apartado_Abonos.TopMost = False
@@ -684,9 +696,17 @@ Module MODApartados
                 If Not imppos = "" Then
                     Apartado_Abonos.TopMost = False
                     IDApartadoPrint = ID_apart
-                    SETPOSApartadosmake()
+                    Try
+                        SETPOSApartadosmake()
 
-                    SETPOSMIX()
+                        SETPOSMIX()
+                    Catch ex As Exception
+                        ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
+                        ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
+                        ERRCAP = ERR3 & vbNewLine & ex.Message
+                        capturapantalla()
+                        EnvioError.Show()
+                    End Try
                     Apartado_Abonos.TopMost = True
                 End If
                 'LUEGO GUARDAMOS EL FOLIO DE LA VENTA QUE SE ACABA DE REALIZAR PARA QUE ASI NO SE PIERDA Y PUEDA SEGUIR TRABAJND
@@ -813,9 +833,17 @@ Module MODApartados
                 If Not imppos = "" Then
                     Apartado_Abonos.TopMost = False
                     IDApartadoPrint = ID_apart
-                    SETPOSApartadosmake()
+                    Try
+                        SETPOSApartadosmake()
 
-                    SETPOSMIX()
+                        SETPOSMIX()
+                    Catch ex As Exception
+                        ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
+                        ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
+                        ERRCAP = ERR3 & vbNewLine & ex.Message
+                        capturapantalla()
+                        EnvioError.Show()
+                    End Try
                     Apartado_Abonos.TopMost = True
                 End If
                 'LUEGO GUARDAMOS EL FOLIO DE LA VENTA QUE SE ACABA DE REALIZAR PARA QUE ASI NO SE PIERDA Y PUEDA SEGUIR TRABAJND
@@ -866,7 +894,7 @@ Module MODApartados
                 SQLMENU = "SELECT * from t_apartadosDetalle where saldada = '0' AND Cancelada = '0' order by FechaVencimiento asc"
             ElseIf Apartados_Lista.RadioButton2.Checked = True Then
                 'VENCIDAS
-                SQLMENU = "SELECT * from t_apartadosDetalle where FechaVencimiento <= '" & Fechahoy & "' AND Cancelada = '0' order by FechaVencimiento asc"
+                SQLMENU = "SELECT * from t_apartadosDetalle where FechaVencimiento <= '" & Fechahoy & "' AND saldada = '0' AND Cancelada = '0' order by FechaVencimiento asc"
             ElseIf Apartados_Lista.RadioButton3.Checked = True Then
                 'SALDADAS
                 SQLMENU = "SELECT * from t_apartadosDetalle where saldada = '1' AND Cancelada = '0' order by FechaVencimiento asc"
@@ -969,6 +997,29 @@ Module MODApartados
         Dim ID As String = Apartados_Lista.TextBox1.Text
         If ID = "" Then
             MsgBox("Selecciona un apartado para cancelar.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
+        Dim DTSaldada As New DataTable
+        If TIPCON = 1 Then
+            Dim cmdS As New OleDbCommand
+            cmdS.CommandText = "SELECT Saldada from t_apartadosDetalle where Caja = ? AND IDApartado = ?"
+            cmdS.Parameters.AddWithValue("@Caja", SERIAL)
+            cmdS.Parameters.AddWithValue("@IDApartado", ID)
+            cmdS.Connection = DBACC
+            Dim datS As New OleDbDataAdapter(cmdS)
+            datS.Fill(DTSaldada)
+        Else
+            Dim cmdS As New SqlCommand
+            cmdS.CommandText = "SELECT Saldada from t_apartadosDetalle where Caja = @Caja AND IDApartado = @IDApartado"
+            cmdS.Parameters.AddWithValue("@Caja", SERIAL)
+            cmdS.Parameters.AddWithValue("@IDApartado", ID)
+            cmdS.Connection = BDEXP
+            Dim datS As New SqlDataAdapter(cmdS)
+            datS.Fill(DTSaldada)
+        End If
+        If DTSaldada.Rows.Count > 0 AndAlso DTSaldada.Rows(0).Item("Saldada").ToString = "1" Then
+            MsgBox("No aplica esta opcion para los registros Saldados y los Cancelados")
             Exit Sub
         End If
 
