@@ -196,7 +196,7 @@ Module MODCategorias
                         '...y lo leemos con un contenedor binario
                         Dim br As New IO.BinaryReader(fs)
                         '...y pasamos todos los bytes leidos a nuestro arreglo de bytes
-                        Dim bytes() As Byte = New Byte(fs.Length) {}
+                        Dim bytes() As Byte = New Byte(fs.Length - 1) {}
                         br.Read(bytes, 0, fs.Length)
                         br.Close()
                         fs.Close()
@@ -243,7 +243,7 @@ Module MODCategorias
                         ' image shown in PictureBox1 in its own RawFormat, and Label18 only
                         ' decides whether an image is stored at all.
                         Categoriasalta.PictureBox1.BackgroundImage.Save(ms, Categoriasalta.PictureBox1.BackgroundImage.RawFormat)
-                        Dim data As Byte() = ms.GetBuffer()
+                        Dim data As Byte() = ms.ToArray()
                         Dim cmd = New SqlClient.SqlCommand("INSERT INTO t_categorias ([ID],[nombre],[ImagenWeb],[IDMaster],[WorkingName],[DescripcionCat],[CatActivoWeb],[TipoCat],[ImagenCat]) Values (@ID,@nombre,@ImagenWeb,@IDMaster,@WorkingName,@DescripcionCat,@CatActivoWeb,@TipoCat,@IMAGEN)", BDEXP)
                         With cmd
                             .Parameters.AddWithValue("@ID", IDARTESTO)
@@ -579,7 +579,7 @@ Module MODCategorias
         Dim GETCATSINCRO As New DataTable
         ' If the name is unchanged, the duplicate check is skipped, because the lookup would
         ' otherwise find the category itself.
-        If Categoriasalta.Label9.Text = Categoriasalta.TextBox1.Text Then
+        If UCase(Categoriasalta.Label9.Text) = namemb Then
         Else
             If TIPCON = 1 Then
                 Dim dbexpressmysqlCMD As New OleDb.OleDbCommand
@@ -643,7 +643,7 @@ Module MODCategorias
                     '...y lo leemos con un contenedor binario
                     Dim br As New IO.BinaryReader(fs)
                     '...y pasamos todos los bytes leidos a nuestro arreglo de bytes
-                    Dim bytes() As Byte = New Byte(fs.Length) {}
+                    Dim bytes() As Byte = New Byte(fs.Length - 1) {}
                     br.Read(bytes, 0, fs.Length)
                     br.Close()
                     fs.Close()
@@ -692,7 +692,7 @@ Module MODCategorias
                 Try
                     Dim ms As New System.IO.MemoryStream()
                     Categoriasalta.PictureBox1.BackgroundImage.Save(ms, Categoriasalta.PictureBox1.BackgroundImage.RawFormat)
-                    Dim data As Byte() = ms.GetBuffer()
+                    Dim data As Byte() = ms.ToArray()
                     Dim cmd = New SqlClient.SqlCommand("UPDATE t_categorias SET ImagenCat = @IMAGEN where ID = @ID", BDEXP)
                     With cmd
                         .Parameters.Add(New SqlClient.SqlParameter("@IMAGEN", SqlDbType.Image)).Value = data
