@@ -674,7 +674,7 @@ Module MODComisionistas
                     Existencias = True
                     Try
                         Name = drx.Item("Nombre").ToString
-                        ii &= dtAbonadosApar.Rows(0).Item(0).ToString
+                        ii = (If(ii = "", 0D, CDec(ii)) + CDec(dtAbonadosApar.Rows(0).Item(0))).ToString
                     Catch ex As Exception
 
                     End Try
