@@ -217,6 +217,7 @@ Module MODEmails
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+            Exit Sub
         End Try
         UserAltaCorreo.Dispose()
         MsgBox("Registro guardado correctamente", MsgBoxStyle.Information)
@@ -235,11 +236,18 @@ Module MODEmails
         Dim mailReceiver As String = COTEnvia.TextBox1.Text
         Dim mailBody As String = COTEnvia.TextBox3.Text
         Dim mailSubject As String = COTEnvia.TextBox2.Text
-        ' This parse runs outside both Try blocks. A stored port that is not numeric throws to the
-        ' caller before the panel is hidden.
-        Dim aMailPort As Int32 = Int32.Parse(SNDPuertoSMTP)
+        ' A stored port that is not numeric, or a missing sender, is shown here and hides the
+        ' panel before anything is sent.
+        Dim aMailPort As Int32
         Dim mailMessage As New MailMessage
-        mailMessage.From = New MailAddress(Remitente)
+        Try
+            aMailPort = Int32.Parse(SNDPuertoSMTP)
+            mailMessage.From = New MailAddress(Remitente)
+        Catch ex As Exception
+            COTEnvia.Panel1.Visible = False
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End Try
         mailMessage.Subject = mailSubject
         mailMessage.To.Add(mailReceiver)
         mailMessage.Body = mailBody
@@ -269,6 +277,11 @@ Module MODEmails
             COTEnvia.Panel1.Visible = False
             MsgBox(ex.Message)
             Exit Sub
+        Finally
+            ' Mono's MailMessage.Dispose leaves the attached file open, so the attachments are
+            ' disposed first.
+            mailMessage.Attachments.Dispose()
+            mailMessage.Dispose()
         End Try
         ' The form is disposed only after a successful send. On failure it stays open for another
         ' attempt.
@@ -311,6 +324,7 @@ Module MODEmails
     ''' otherwise it holds a file path.
     ''' </summary>
     Public Sub SendCorreo1()
+        Dim aMailMessage As New MailMessage
         Try
             Dim aMailHost As String = SendCorreo.TextBox1.Text
             Dim aMailFrom As String = SendCorreo.TextBox3.Text
@@ -319,7 +333,6 @@ Module MODEmails
             Dim aMailBody As String = SendCorreo.TextBox6.Text
             Dim aMailSubject As String = SendCorreo.TextBox7.Text
             Dim aMailPort As Int32 = Int32.Parse(SendCorreo.TextBox2.Text)
-            Dim aMailMessage As New MailMessage
             aMailMessage.From = New MailAddress(aMailFrom)
             aMailMessage.Subject = aMailSubject
             aMailMessage.To.Add(aMailTo)
@@ -339,6 +352,9 @@ Module MODEmails
         Catch ex As Exception
             MsgBox(ex.Message)
             Exit Sub
+        Finally
+            aMailMessage.Attachments.Dispose()
+            aMailMessage.Dispose()
         End Try
         MsgBox("Correo enviado con exito!!", MsgBoxStyle.Information)
     End Sub
