@@ -21,7 +21,7 @@ Module MODFECHAS
         ano = Date.Now.Year
         m2 = Date.Now.AddMonths(+1).Month
 
-        FechaINImes = Convert.ToDateTime(ano.ToString & "/" & m1.ToString & "/" & "01")
+        FechaINImes = New DateTime(ano, m1, 1).ToString("yyyy/MM/dd")
         If m1 = 1 Then
             Fecha2 = (Convert.ToDateTime(ano.ToString & "/" & m2.ToString & "/" & "01")).AddDays(-1)
         ElseIf m1 = 12 Then
@@ -63,7 +63,7 @@ Module MODFECHAS
         fecha1 = Fecha2.ToString("yyyy/MM/dd")
         ' Going back from the first of the month crosses the year too: January 1 becomes December
         ' 1 of the prior year.
-        FechaINImes2 = Convert.ToDateTime(ano.ToString & "/" & m1.ToString & "/" & "01").AddMonths(-1)
+        FechaINImes2 = New DateTime(ano, m1, 1).AddMonths(-1).ToString("yyyy/MM/dd")
         FechaFINmes2 = fecha1
         fechamesanteanterior()
     End Sub
@@ -89,7 +89,7 @@ Module MODFECHAS
         ' Same end-of-month step as in fechamesanterior, but two months back.
         Fecha2 = New DateTime(Fecha2.Year, Fecha2.Month, DateTime.DaysInMonth(Fecha2.Year, Fecha2.Month))
         fecha1 = Fecha2.ToString("yyyy/MM/dd")
-        FechaINImes3 = Convert.ToDateTime(ano.ToString & "/" & m1.ToString & "/" & "01").AddMonths(-2)
+        FechaINImes3 = New DateTime(ano, m1, 1).AddMonths(-2).ToString("yyyy/MM/dd")
         FechaFINmes3 = fecha1
 
     End Sub
