@@ -353,7 +353,7 @@ Module MODGastos
             capturapantalla()
 
             EnvioError.Show()
-            rempago.Dispose()
+            gastosalta.Dispose()
             MainMenu.Enabled = True
             Exit Sub
         End Try
@@ -410,7 +410,7 @@ Module MODGastos
                 capturapantalla()
 
                 EnvioError.Show()
-                ordencompraalta.Dispose()
+                gastosalta.Dispose()
                 MainMenu.Enabled = True
                 Exit Sub
             End Try
@@ -433,7 +433,7 @@ Module MODGastos
                 capturapantalla()
 
                 EnvioError.Show()
-                ordencompraalta.Dispose()
+                gastosalta.Dispose()
                 MainMenu.Enabled = True
                 Exit Sub
             End Try
@@ -499,7 +499,7 @@ Module MODGastos
                 capturapantalla()
 
                 EnvioError.Show()
-                ordencompraalta.Dispose()
+                gastosalta.Dispose()
                 MainMenu.Enabled = True
                 Exit Sub
             End Try
@@ -520,7 +520,7 @@ Module MODGastos
                 capturapantalla()
 
                 EnvioError.Show()
-                ordencompraalta.Dispose()
+                gastosalta.Dispose()
                 MainMenu.Enabled = True
                 Exit Sub
             End Try
