@@ -52,6 +52,7 @@ Module MODIMPORTAR
         ' data.
         Dim row As Integer = 1
         ' The form stays disabled while rows are read and is enabled again once Excel is closed.
+        Try
         ImportarArt.Enabled = False
         ImportarArt.ListView1.Items.Clear()
         vara = 0
@@ -97,17 +98,17 @@ Module MODIMPORTAR
                 ' Single quotes in code, description, category, unit and supplier become hyphens,
                 ' so a code entered with ' is stored and matched with - instead.
                 m1 = m1.Replace("'", "-")
-                m2 = m2.Replace("'", "-")
+                m2 = (m2 & "").Replace("'", "-")
                 ' Any other type, blank included, becomes "I" without an error entry.
                 If m3 = "S" Or m3 = "I" Or m3 = "NI" Or m3 = "G" Then
                 Else
                     m3 = "I"
                 End If
 
-                m4 = m4.Replace("'", "-")
+                m4 = (m4 & "").Replace("'", "-")
 
                 m4 = UCase(m4)
-                m5 = m5.Replace("'", "-")
+                m5 = (m5 & "").Replace("'", "-")
 
                 m5 = UCase(m5)
 
@@ -146,7 +147,7 @@ Module MODIMPORTAR
                 End Try
 
                 'impuesto debe de ser numerico solo numero 
-                m9 = m9.Replace("%", "")
+                m9 = (m9 & "").Replace("%", "")
                 ' "%" is removed first so that "16%" passes. The value then goes through an
                 ' Integer, so "16.4%" becomes 16.
                 If IsNumeric(m9) = True Then
@@ -167,7 +168,7 @@ Module MODIMPORTAR
                     IMPORTARERR.ListView1.Items.Add(New ListViewItem(New String() {row, m1, "LA COMISION DEBE SER NUMERICA"}))
                 End Try
 
-                m11 = m11.Replace("'", "-")
+                m11 = (m11 & "").Replace("'", "-")
                 'punto de reorden
                 If IsNumeric(m12) = True Then
                     ' Val keeps decimals here, but saveexcel stores the value in an Integer, so
@@ -211,9 +212,11 @@ Module MODIMPORTAR
         ' There is one list row per valid sheet row, and saveexcel advances the bar once per list
         ' row.
         ImportarArt.ProgressBar1.Maximum = desati
+        Finally
         Libro_Excel.Close()
         Aplicacion_Excel.Quit()
         ImportarArt.Enabled = True
+        End Try
 
         showimportalistaERR()
         showimportalista()
