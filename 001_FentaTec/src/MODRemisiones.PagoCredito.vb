@@ -88,6 +88,11 @@ Partial Module MODRemisiones
             cmdc.Parameters.AddWithValue("?", idcliente & "")
             dac.Fill(dtc)
 
+            If dtc.Rows.Count() = 0 Then
+                MsgBox("No se encontro el cliente", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
+
             ' A null Balance or LimiteCredito becomes "" through ToString and then 0 through Val.
             ' A null limit therefore leaves no credit for any positive amount.
             saldo = Val(dtc.Rows(0)("Balance").ToString)
@@ -344,7 +349,16 @@ Partial Module MODRemisiones
             ' Printing runs while this note's pending rows still exist in t_ventasTEMP. They are
             ' deleted only afterwards.
             idrem = remid
-            SETPRINTREM()
+            ' A print error is reported, and the held rows are still deleted and the counter advances.
+            Try
+                SETPRINTREM()
+            Catch ex As Exception
+                ERR2 = "La venta se registro correctamente pero no se pudo imprimir la remision, favor de contactar a soporte"
+                ERR3 = "Ocurrio un error al imprimir la remision " & remid
+                ERRCAP = ERR3 + ControlChars.NewLine + ex.Message
+                capturapantalla()
+                EnvioError.Show()
+            End Try
 
 
             'Aqui se ingresa toda la venta a registro y se borra de la temp
@@ -479,7 +493,16 @@ Partial Module MODRemisiones
                 EnvioError.Show()
             End Try
             idrem = remid
-            SETPRINTREM()
+            ' A print error is reported, and the held rows are still deleted and the counter advances.
+            Try
+                SETPRINTREM()
+            Catch ex As Exception
+                ERR2 = "La venta se registro correctamente pero no se pudo imprimir la remision, favor de contactar a soporte"
+                ERR3 = "Ocurrio un error al imprimir la remision " & remid
+                ERRCAP = ERR3 + ControlChars.NewLine + ex.Message
+                capturapantalla()
+                EnvioError.Show()
+            End Try
 
 
             'Aqui se ingresa toda la venta a registro y se borra de la temp
