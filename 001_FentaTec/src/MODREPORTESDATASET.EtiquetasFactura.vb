@@ -119,13 +119,20 @@ Partial Module MODREPORTESDATASET
                 ' The report is compiled before the variables are set, because the values are
                 ' assigned on the compiled report; setting them after Print would not affect this
                 ' label.
-                MainMenu.StiReport2.Compile()
-                MainMenu.StiReport2.Item("Codigo") = lis.SubItems(1).Text
-                ' Mid keeps at most the first 50 characters of the description; shorter text is
-                ' passed whole.
-                MainMenu.StiReport2.Item("Descripcion") = Mid(lis.SubItems(2).Text, 1, 50)
-                MainMenu.StiReport2.Item("Precio") = lis.SubItems(3).Text
-                MainMenu.StiReport2.Print()
+                Try
+                    MainMenu.StiReport2.Compile()
+                    MainMenu.StiReport2.Item("Codigo") = lis.SubItems(1).Text
+                    ' Mid keeps at most the first 50 characters of the description; shorter text is
+                    ' passed whole.
+                    MainMenu.StiReport2.Item("Descripcion") = Mid(lis.SubItems(2).Text, 1, 50)
+                    MainMenu.StiReport2.Item("Precio") = lis.SubItems(3).Text
+                    MainMenu.StiReport2.Print()
+                Catch ex As Exception
+                    MsgBox(ex.Message)
+                    Etiquetas.Button1.Enabled = True
+                    Etiquetas.ListView1.Enabled = True
+                    Exit Sub
+                End Try
 
 
             End If
