@@ -256,7 +256,11 @@ Partial Module MODREPORTESDATASET
             MainMenu.StiReport2.Load(Application.StartupPath + "\Reportes\REPMOD\Cotizacion.mrt")
             MainMenu.StiReport2.RegData(DataSet.DataSetName, DataSet)
             MainMenu.StiReport2.Dictionary.Synchronize()
-
+            MainMenu.StiReport2.Compile()
+            MainMenu.StiReport2("enombre") = tnombre
+            MainMenu.StiReport2("edireccion") = tdireccion + ",  " + tcolonia + ", " + tciudad + ", " + testado
+            MainMenu.StiReport2("etelefono") = ttelefono
+            MainMenu.StiReport2("erfc") = trfc
 
             MainMenu.StiReport2.Render()
             MainMenu.StiReport2.ExportDocument(Stimulsoft.Report.StiExportFormat.Pdf, Application.StartupPath + "\Reportes\Cotizacion.pdf")
