@@ -76,9 +76,9 @@ Partial Module MODREPORTESDATASET
         Dim CantidadD, CostoD As Decimal
         ' If several rows match, the values of the last one are used.
         For Each row As DataRow In tablven.Rows
-            ' The value passes through a currency-formatted string, so it is rounded to the
-            ' regional currency digits before being added.
-            CantidadD = FormatCurrency(row("Cantidad").ToString)
+            ' The cost passes through a currency-formatted string, so it is rounded to the
+            ' regional currency digits before being added; the quantity keeps all its decimals.
+            CantidadD = CDec(row("Cantidad").ToString)
             CostoD = FormatCurrency(row("CostoVentaTOT").ToString)
         Next
         CostoD = NetoI + CostoD
@@ -155,7 +155,7 @@ Partial Module MODREPORTESDATASET
         LoadGanancias.Refresh()
         For Each row As DataRow In tablven.Rows
             CodigoD = row("Codigo").ToString
-            CantidadD = FormatCurrency(row("Cantidad").ToString)
+            CantidadD = CDec(row("Cantidad").ToString)
             CostoNC = FormatCurrency(row("costo").ToString)
             CostoVentaD = FormatCurrency(row("CostoVentaTOT").ToString)
             ' Example: costo 12.50 × Cantidad 4 = CostoProvTOT 50. A CostoVentaTOT of 70 gives
@@ -210,14 +210,16 @@ Partial Module MODREPORTESDATASET
         If TIPCON = 1 Then
             Dim sqlcmd As New OleDbCommand
             Dim dataadp As New OleDbDataAdapter
-            sqlcmd.CommandText = "SELECT Codigo,descripcion,Cantidad,CostoProvTot,CostoVentaTOT,DiferenciaTOT from c_RepDif"
+            sqlcmd.CommandText = "SELECT Codigo,descripcion,Cantidad,CostoProvTot,CostoVentaTOT,DiferenciaTOT from c_RepDif where Maquina = ?"
+            sqlcmd.Parameters.AddWithValue("@Maquina", SERIAL)
             sqlcmd.Connection = DBACC
             dataadp = New OleDbDataAdapter(sqlcmd)
             dataadp.Fill(dt111)
         Else
             Dim sqlcmd As New SqlCommand
             Dim dataadp As New SqlDataAdapter
-            sqlcmd.CommandText = "SELECT Codigo,descripcion,Cantidad,CostoProvTot,CostoVentaTOT,DiferenciaTOT from c_RepDif"
+            sqlcmd.CommandText = "SELECT Codigo,descripcion,Cantidad,CostoProvTot,CostoVentaTOT,DiferenciaTOT from c_RepDif where Maquina = @Maquina"
+            sqlcmd.Parameters.AddWithValue("@Maquina", SERIAL)
             sqlcmd.Connection = BDEXP
             dataadp = New SqlDataAdapter(sqlcmd)
             dataadp.Fill(dt111)
@@ -365,7 +367,7 @@ Partial Module MODREPORTESDATASET
             Dim nuevastock2, nuevastock As Double
             For Each row45 As DataRow In tablncred.Rows
                 ' If several rows match, the last one's Vendidos is used.
-                nuevastock2 = FormatCurrency(row45("Vendidos").ToString)
+                nuevastock2 = CDbl(row45("Vendidos").ToString)
             Next
             nuevastock = nuevastock2 + conteoseleccionado
             If TIPCON = 1 Then
