@@ -143,11 +143,10 @@ Partial Module MODREPORTESDATASET
                 End If
             Else
 
-                ' FormatCurrency turns the quantity into a regional currency string, which is then
-                ' converted back to Decimal. The value is rounded to the currency's decimal places
+                ' The quantity text is converted to Decimal with all its decimal places kept
                 ' before it is added.
-                ACUMPRINCIPAL = FormatCurrency(row1("cantidad").ToString)
-                ACUMSECUNDA = FormatCurrency(tablaINS.Rows(0)("TOPCONTEO").ToString)
+                ACUMPRINCIPAL = CDec(row1("cantidad").ToString)
+                ACUMSECUNDA = CDec(tablaINS.Rows(0)("TOPCONTEO").ToString)
 
 
                 ACUMTOTAL = ACUMPRINCIPAL + ACUMSECUNDA
@@ -303,8 +302,8 @@ Partial Module MODREPORTESDATASET
 
 
     ''' <summary>
-    ''' This query reads c_toparticulo, which supplies descripcion and Medida, and it has no TOPCAJA
-    ''' filter.
+    ''' This query reads c_toparticulo, which supplies descripcion and Medida, filtered by TOPCAJA
+    ''' for the selected register.
     ''' </summary>
     Public Sub SETreportTOPproductosventas()
         Dim Conta As Integer = 0
@@ -325,14 +324,16 @@ Partial Module MODREPORTESDATASET
         If TIPCON = 1 Then
             Dim cmd As New OleDb.OleDbCommand
             Dim dad As New OleDb.OleDbDataAdapter
-            cmd.CommandText = "SELECT * from c_toparticulo order by TOPCONTEO DESC"
+            cmd.CommandText = "SELECT * from c_toparticulo where TOPCAJA = ? order by TOPCONTEO DESC"
+            cmd.Parameters.AddWithValue("@TOPCAJA", If(CajaReportesSelected, ""))
             cmd.Connection = DBACC
             dad = New OleDb.OleDbDataAdapter(cmd)
             dad.Fill(tabla)
         Else
             Dim cmd As New SqlClient.SqlCommand
             Dim dad As New SqlClient.SqlDataAdapter
-            cmd.CommandText = "SELECT * from c_toparticulo order by TOPCONTEO DESC"
+            cmd.CommandText = "SELECT * from c_toparticulo where TOPCAJA = @TOPCAJA order by TOPCONTEO DESC"
+            cmd.Parameters.AddWithValue("@TOPCAJA", If(CajaReportesSelected, ""))
             cmd.Connection = BDEXP
             dad = New SqlClient.SqlDataAdapter(cmd)
             dad.Fill(tabla)
