@@ -232,6 +232,7 @@ Partial Module MODREPORTESDATASET
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+            MainMenu.Enabled = True
             Exit Sub
         End Try
 
@@ -329,7 +330,7 @@ Partial Module MODREPORTESDATASET
         End Try
         For Each row As DataRow In datatable2.Rows
             CodigoI = row("codigoart").ToString
-            CantidadI = FormatCurrency(row("cantidad").ToString)
+            CantidadI = CDec(row("cantidad").ToString)
             NetoI = FormatCurrency(row("neto").ToString)
             ArtiUpdateI()
         Next
