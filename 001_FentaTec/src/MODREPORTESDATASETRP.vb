@@ -13,9 +13,8 @@ Partial Module MODReportes
     Public Sub CargarRem()
         Dim Cont As Integer = 0
         Dim Datos As New DataSet("DataSource1")
-        ' This relative path resolves against the current working directory, unlike the .mrt
-        ' files, which are found under Application.StartupPath.
-        Datos.ReadXmlSchema("DATAREPORTS.xsd")
+        ' Like the .mrt files, the schema is found under Application.StartupPath.
+        Datos.ReadXmlSchema(Application.StartupPath & "\DATAREPORTS.xsd")
 
         'Detalle de la venta
         MainMenu.StiReport2.Load(Application.StartupPath & "\Reportes\REPMOD\Remision.mrt")
@@ -31,7 +30,7 @@ Partial Module MODReportes
     Public Sub CargarFact()
         Dim Cont As Integer = 0
         Dim Datos As New DataSet("DataSource1")
-        Datos.ReadXmlSchema("DATAREPORTS.xsd")
+        Datos.ReadXmlSchema(Application.StartupPath & "\DATAREPORTS.xsd")
         Dim tablarep As New DataTable
 
         'Detalle de la venta
@@ -203,7 +202,7 @@ Partial Module MODReportes
     Public Sub CargarFactELECTRONICA()
         Dim Cont As Integer = 0
         Dim Datos As New DataSet("DataSource1")
-        Datos.ReadXmlSchema("DATAREPORTS.xsd")
+        Datos.ReadXmlSchema(Application.StartupPath & "\DATAREPORTS.xsd")
         Dim tablarep As New DataTable
 
         'Detalle de la venta
