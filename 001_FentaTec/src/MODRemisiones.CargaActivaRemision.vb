@@ -224,22 +224,38 @@ Partial Module MODRemisiones
         MainMenu.Enabled = False
     End Sub
     Public Sub activarem()
+        Dim trAcc As OleDb.OleDbTransaction = Nothing
+        Dim trSql As SqlClient.SqlTransaction = Nothing
         If TIPCON = 1 Then
             Dim sqlcmd23 As New OleDb.OleDbCommand
             sqlcmd23.Connection = DBACC
             ' The old rows are deleted before the copy back so the insert does not duplicate them.
-            ' This delete has no Try, so an error here stops before anything is copied.
+            ' An error here is rolled back and passed on before anything is copied.
             sqlcmd23.CommandText = "DELETE FROM t_ventasREG where caja = ? and IDRem = ?"
             sqlcmd23.Parameters.AddWithValue("@Caja", If(SERIAL, ""))
             sqlcmd23.Parameters.AddWithValue("@IDRem", CStr(remid))
-            sqlcmd23.ExecuteNonQuery()
+            trAcc = DBACC.BeginTransaction()
+            sqlcmd23.Transaction = trAcc
+            Try
+                sqlcmd23.ExecuteNonQuery()
+            Catch
+                trAcc.Rollback()
+                Throw
+            End Try
         Else
             Dim sqlcmd23 As New SqlClient.SqlCommand
             sqlcmd23.Connection = BDEXP
             sqlcmd23.CommandText = "DELETE FROM t_ventasREG where caja = @Caja and IDRem = @IDRem"
             sqlcmd23.Parameters.AddWithValue("@Caja", If(SERIAL, ""))
             sqlcmd23.Parameters.AddWithValue("@IDRem", CStr(remid))
-            sqlcmd23.ExecuteNonQuery()
+            trSql = BDEXP.BeginTransaction()
+            sqlcmd23.Transaction = trSql
+            Try
+                sqlcmd23.ExecuteNonQuery()
+            Catch
+                trSql.Rollback()
+                Throw
+            End Try
         End If
         If TIPCON = 1 Then
             Dim sqlcmd23 As New OleDb.OleDbCommand
@@ -248,17 +264,20 @@ Partial Module MODRemisiones
                 sqlcmd23.CommandText = "INSERT INTO t_ventasREG(Caja, IDRem, CorteX, codigoart, Tipo, cantidad, precio, subtotal, descuento, subdescuento, iva, neto, descliente, desglobal) SELECT Caja, IDRem, CorteX, codigoart, Tipo, cantidad, precio, subtotal, descuento, subdescuento, iva, neto, descliente, desglobal FROM t_ventasTEMP  where Caja = ? and IDRem = ?"
                 sqlcmd23.Parameters.AddWithValue("@Caja", If(SERIAL, ""))
                 sqlcmd23.Parameters.AddWithValue("@IDRem", CStr(remid))
+                sqlcmd23.Transaction = trAcc
                 sqlcmd23.ExecuteNonQuery()
             Catch err As Exception
+                trAcc.Rollback()
                 ERR2 = "Error al tratar de situar el registro para actualizar."
                 ERR3 = "Ocurrio un error al pasar los articulos de venta TEMPORAl a la ORIGINAL."
                 ERRCAP = ERR3 & vbNewLine & err.Message
                 capturapantalla()
                 EnvioError.Show()
-                ' Leaving here after the delete has succeeded leaves t_ventasREG with no items for
+                ' Leaving here rolls back the delete, so t_ventasREG keeps its items for
                 ' this note, and the totals update below is skipped.
                 Exit Sub
             End Try
+            trAcc.Commit()
         Else
             Dim sqlcmd23 As New SqlClient.SqlCommand
             sqlcmd23.Connection = BDEXP
@@ -266,8 +285,10 @@ Partial Module MODRemisiones
                 sqlcmd23.CommandText = "INSERT INTO t_ventasREG(Caja, IDRem, CorteX, codigoart, Tipo, cantidad, precio, subtotal, descuento, subdescuento, iva, neto, descliente, desglobal) SELECT Caja, IDRem, CorteX, codigoart, Tipo, cantidad, precio, subtotal, descuento, subdescuento, iva, neto, descliente, desglobal FROM t_ventasTEMP  where Caja = @Caja and IDRem = @IDRem"
                 sqlcmd23.Parameters.AddWithValue("@Caja", If(SERIAL, ""))
                 sqlcmd23.Parameters.AddWithValue("@IDRem", CStr(remid))
+                sqlcmd23.Transaction = trSql
                 sqlcmd23.ExecuteNonQuery()
             Catch err As Exception
+                trSql.Rollback()
                 ERR2 = "Error al tratar de situar el registro para actualizar."
                 ERR3 = "Ocurrio un error al pasar los articulos de venta TEMPORAl a la ORIGINAL."
                 ERRCAP = ERR3 & vbNewLine & err.Message
@@ -275,6 +296,7 @@ Partial Module MODRemisiones
                 EnvioError.Show()
                 Exit Sub
             End Try
+            trSql.Commit()
         End If
         If TIPCON = 1 Then
             Dim sqlcmd6 As New OleDb.OleDbCommand

@@ -20,6 +20,7 @@ Namespace Global.System.Data.OleDb
 
         Public Property CommandText As String Implements IDbCommand.CommandText
         Public Property Connection As OleDbConnection
+        Public Property Transaction As OleDbTransaction
 
         Public ReadOnly Property Parameters As OleDbParameterCollection
             Get
@@ -55,6 +56,8 @@ Namespace Global.System.Data.OleDb
                 Throw New OleDbException("No value given for one or more required parameters.")
             End If
             Dim cmd As New SqliteCommand(sql, Connection.Sqlite)
+            ' a committed or rolled back transaction has no connection any more, as the real command then has none
+            If Transaction IsNot Nothing AndAlso Transaction.Sqlite.Connection IsNot Nothing Then cmd.Transaction = Transaction.Sqlite
             For i As Integer = 0 To count - 1
                 cmd.Parameters.Add(New SqliteParameter("@p" & i, JetSql.ToSqliteValue(_parameters(i), i)))
             Next

@@ -61,6 +61,14 @@ Namespace Global.System.Data.OleDb
             Sqlite = cn
         End Sub
 
+        ''' <summary>A transaction on the SQLite database (BEGIN IMMEDIATE).</summary>
+        Public Function BeginTransaction() As OleDbTransaction
+            If Sqlite Is Nothing Then
+                Throw New InvalidOperationException("BeginTransaction requires an open and available Connection. The connection's current state is closed.")
+            End If
+            Return New OleDbTransaction(Sqlite.BeginTransaction())
+        End Function
+
         Public Sub Close()
             If Sqlite IsNot Nothing Then
                 Sqlite.Close()
@@ -79,6 +87,22 @@ Namespace Global.System.Data.OleDb
             Next
             Return ""
         End Function
+    End Class
+
+    Public Class OleDbTransaction
+        Friend Sqlite As SqliteTransaction
+
+        Friend Sub New(transaction As SqliteTransaction)
+            Sqlite = transaction
+        End Sub
+
+        Public Sub Commit()
+            Sqlite.Commit()
+        End Sub
+
+        Public Sub Rollback()
+            Sqlite.Rollback()
+        End Sub
     End Class
 
     ''' <summary>What the provider reports when a statement or a file fails.</summary>

@@ -1,7 +1,7 @@
 // Stand-in for SQL Server (see Program.cs): one client connection. PRELOGIN is answered without encryption;
 // LOGIN7 checks the user and password the server was started with and opens (or first creates) the catalog;
-// then SQL batches and sp_executesql RPCs run on the catalog and their results, row counts and errors go back
-// as TDS tokens.
+// then SQL batches, sp_executesql RPCs and transaction requests (BeginTransaction, Commit, Rollback) run on the
+// catalog and their results, row counts and errors go back as TDS tokens.
 using System;
 using System.Collections.Generic;
 using System.Globalization;
@@ -18,6 +18,7 @@ namespace SqlServer
         readonly TdsChannel channel;
         readonly Server server;
         Catalog catalog;
+        long transaction;
 
         public Session(TdsChannel channel, Server server)
         {
@@ -39,6 +40,7 @@ namespace SqlServer
                         case PacketType.Login7: if (!Login(message)) return; break;
                         case PacketType.SqlBatch: Batch(message); break;
                         case PacketType.Rpc: Rpc(message); break;
+                        case PacketType.TransactionManager: Transaction(message); break;
                         case PacketType.Attention:
                             var w = new TdsWriter();
                             w.Done(TdsWriter.TokenDone, TdsWriter.DoneAttention, 0, 0);
@@ -189,6 +191,30 @@ namespace SqlServer
                 }
             }
             Execute(stmt, parameters, true);
+        }
+
+        /// <summary>A transaction manager request, which SqlClient sends for BeginTransaction, Commit and Rollback: its type
+        /// (5 begin, 7 commit, 8 rollback) runs BEGIN, COMMIT or ROLLBACK on the catalog; the name, isolation level and
+        /// flags after it are not read. The reply tells the transaction's descriptor begun or ended.</summary>
+        void Transaction(byte[] m)
+        {
+            ushort request = new TdsReader(m, AfterHeaders(m)).UShort();
+            string sql = request == 5 ? "BEGIN" : request == 7 ? "COMMIT" : request == 8 ? "ROLLBACK" : null;
+            try
+            {
+                if (sql == null) throw new SqlError(4002, "The incoming tabular data stream (TDS) protocol stream is incorrect. Transaction manager request " + request + " is not supported.");
+                catalog.Execute(sql, new Dictionary<string, object>());
+            }
+            catch (SqlError e)
+            {
+                Fail(e);
+                return;
+            }
+            var w = new TdsWriter();
+            if (request == 5) w.EnvChange(8, BitConverter.GetBytes(++transaction), new byte[0]);
+            else w.EnvChange((byte)(request == 7 ? 9 : 10), new byte[0], BitConverter.GetBytes(transaction));
+            w.Done(TdsWriter.TokenDone, TdsWriter.DoneFinal, 0, 0);
+            channel.Send(w.ToArray());
         }
 
         void Fail(SqlError e, bool rpc = false)

@@ -10,7 +10,7 @@ namespace SqlServer
 {
     static class PacketType
     {
-        public const byte SqlBatch = 1, Rpc = 3, Reply = 4, Attention = 6, Login7 = 16, PreLogin = 18;
+        public const byte SqlBatch = 1, Rpc = 3, Reply = 4, Attention = 6, TransactionManager = 14, Login7 = 16, PreLogin = 18;
     }
 
     /// <summary>Reads whole messages from the client and writes replies.</summary>
@@ -168,6 +168,12 @@ namespace SqlServer
         public void EnvChange(byte type, string newValue, string oldValue)
         {
             Token(0xE3, w => { w.Byte(type); w.BVarChar(newValue); w.BVarChar(oldValue); });
+        }
+
+        /// <summary>A transaction's ENVCHANGE: its 8-byte descriptor (B_VARBYTE) as the new or the old value, the other empty.</summary>
+        public void EnvChange(byte type, byte[] newValue, byte[] oldValue)
+        {
+            Token(0xE3, w => { w.Byte(type); w.Byte((byte)newValue.Length); w.Bytes(newValue); w.Byte((byte)oldValue.Length); w.Bytes(oldValue); });
         }
 
         public void Done(byte token, ushort status, ushort command, long count)
