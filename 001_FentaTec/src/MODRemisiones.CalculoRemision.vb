@@ -126,6 +126,7 @@ Partial Module MODRemisiones
                 SUBDESCUENTO = Math.Round(SUBDESCUENTO, 2)
                 '
                 '----IVA-----
+                If IVA.Length = 1 Then IVA = "0" + IVA
                 IVA = "." + IVA
                 ' Tax text gets a leading dot, so "16" becomes 0.16. Unlike Val, CDec raises an
                 ' error when the text cannot be read as a number.
@@ -259,6 +260,7 @@ Partial Module MODRemisiones
                 SUBDESCUENTO = Math.Round(SUBDESCUENTO, 2)
                 '
                 '----IVA-----
+                If IVA.Length = 1 Then IVA = "0" + IVA
                 IVA = "." + IVA
                 DESCORDENADO = CDec(IVA)
                 MONIVA = SUBDESCUENTO * DESCORDENADO
