@@ -233,9 +233,16 @@ Partial Module MODRemisiones
             End Try
 
             MODREPORTESDATASET.idrem = remid
-            ' Not inside a Try. An exception here leaves the sub before the held rows are deleted
-            ' and the counter advances.
-            SETPRINTREM()
+            ' A print error is reported, and the held rows are still deleted and the counter advances.
+            Try
+                SETPRINTREM()
+            Catch ex As Exception
+                ERR2 = "La venta se registro correctamente pero no se pudo imprimir la remision, favor de contactar a soporte"
+                ERR3 = "Ocurrio un error al imprimir la remision " & remid
+                ERRCAP = ERR3 & vbNewLine & ex.Message
+                capturapantalla()
+                EnvioError.Show()
+            End Try
 
             Try
                 ' Runs only after the copy and the print. If it fails, the held rows remain in the
@@ -350,9 +357,16 @@ Partial Module MODRemisiones
             End Try
 
             MODREPORTESDATASET.idrem = remid
-            ' Not inside a Try. An exception here leaves the sub before the held rows are deleted
-            ' and the counter advances.
-            SETPRINTREM()
+            ' A print error is reported, and the held rows are still deleted and the counter advances.
+            Try
+                SETPRINTREM()
+            Catch ex As Exception
+                ERR2 = "La venta se registro correctamente pero no se pudo imprimir la remision, favor de contactar a soporte"
+                ERR3 = "Ocurrio un error al imprimir la remision " & remid
+                ERRCAP = ERR3 & vbNewLine & ex.Message
+                capturapantalla()
+                EnvioError.Show()
+            End Try
 
             Try
                 simon.CommandText = "DELETE FROM t_ventasTEMP where caja = '" & SERIAL & "' and IDRem = '" & remid & "'"
@@ -379,7 +393,7 @@ Partial Module MODRemisiones
         End If
 
 
-        ' Reached only when the header and row copy succeeded and printing did not throw.
+        ' Reached only when the header and row copy succeeded.
         acomvariablesventa()
 
         MainMenu.TextBox1.Text = "remisiones"
