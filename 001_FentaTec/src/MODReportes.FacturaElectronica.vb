@@ -16,9 +16,8 @@ Partial Module MODReportes
         Dim DataReport As New DataSet("DataSource1")
         Dim DataReport2 As New DataSet("DataSource2")
         ' The schema must be read before any NewRow call, because the target tables come only from
-        ' it. The path is relative, so it resolves against the current directory, not StartupPath
-        ' like the .mrt below.
-        DataReport.ReadXmlSchema("DATAREPORTS.xsd")
+        ' it. The path is built from StartupPath, like the .mrt below.
+        DataReport.ReadXmlSchema(Application.StartupPath & "\DATAREPORTS.xsd")
         Dim tblempleados As New DataTable
         Dim XmlDoc As New System.Xml.XmlDocument()
         ' Keeps the document from fetching external DTDs or entities when XML from the database is
@@ -195,11 +194,13 @@ Partial Module MODReportes
         Try
             ' Written to a fixed path, so each call overwrites the previous file.
             Dim Direccion = Application.StartupPath & "\Reportes\IMPRESION.xml"
-            XmlDoc.Save(Direccion)
-            ' The schema is inferred from the XML itself. IgnoreSchema then loads the data into
-            ' those inferred tables.
-            DataReport2.ReadXmlSchema(Direccion)
-            DataReport2.ReadXml(Direccion, XmlReadMode.IgnoreSchema)
+            If XmlDoc.DocumentElement IsNot Nothing Then
+                XmlDoc.Save(Direccion)
+                ' The schema is inferred from the XML itself. IgnoreSchema then loads the data into
+                ' those inferred tables.
+                DataReport2.ReadXmlSchema(Direccion)
+                DataReport2.ReadXml(Direccion, XmlReadMode.IgnoreSchema)
+            End If
             MainMenu.StiReport2.RegData(DataReport2.DataSetName, DataReport2)
         Catch ex As Exception
             ' DataSource1 is already registered, but the report is not shown when the XML step
