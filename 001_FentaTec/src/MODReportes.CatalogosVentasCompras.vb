@@ -30,9 +30,8 @@ Partial Module MODReportes
             Dim dts As DataSet
             Dim dtRows As DataRow
             dts = New DataSet("DataSource1")
-            ' The schema path has no folder, so it is resolved against the current working
-            ' directory, not Application.StartupPath like the .mrt files.
-            dts.ReadXmlSchema("DATAREPORTS.xsd")
+            ' The schema path is resolved against Application.StartupPath, like the .mrt files.
+            dts.ReadXmlSchema(Application.StartupPath & "\DATAREPORTS.xsd")
             dtRows = dts.Tables("REPVentasDetalle").NewRow
 
             ' A single row of fixed values is added so the designer has one record to preview.
@@ -300,14 +299,17 @@ Partial Module MODReportes
 
             ' This dataset is named REPVENTAS, while the designer path uses "DataSource1".
             dts = New DataSet("REPVENTAS")
-            ' This schema file is also found through the current working directory, not the
-            ' application folder.
-            dts.ReadXmlSchema("DATAREPORTS.xsd")
+            ' This schema file is also found through the application folder.
+            dts.ReadXmlSchema(Application.StartupPath & "\DATAREPORTS.xsd")
 
 
             FRM.StiReport2.Load(Application.StartupPath & "\Reportes\SQL\NOEDIT\REPVentasDetalle.mrt")
 
-            MainMenu.StiReport2.Dictionary.ImportXMLSchema(dts)
+            FRM.StiReport2.Dictionary.ImportXMLSchema(dts)
+
+            FRM.StiReport2("@Fini") = REPVentas.DateTimePicker1.Text
+            FRM.StiReport2("@Fin") = REPVentas.DateTimePicker2.Text
+            FRM.StiReport2("@caja") = SERIAL
 
             If impfact = "" Then
             Else
@@ -316,6 +318,9 @@ Partial Module MODReportes
 
             FRM.StiReport2.Compile()
 
+            FRM.StiReport2("Fechaini") = REPVentas.DateTimePicker1.Text
+            FRM.StiReport2("Fechafin") = REPVentas.DateTimePicker2.Text
+            FRM.StiReport2("Caja") = SERIAL
 
             FRM.StiReport2.Show()
         End If
