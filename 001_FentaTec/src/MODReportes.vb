@@ -12,8 +12,8 @@ Partial Module MODReportes
         Dim RepDSPol As New DataSet("DataSource1")
 
 
-        ' Relative path, resolved against the current directory, not the startup folder.
-        RepDSPol.ReadXmlSchema("DATAREPORTS.xsd")
+        ' Read from the startup folder, whatever the current directory is.
+        RepDSPol.ReadXmlSchema(Application.StartupPath & "\DATAREPORTS.xsd")
 
 
         MainMenu.StiReport2.Load(Application.StartupPath & "\Reportes\REPMOD\PolizaG.mrt")
@@ -28,7 +28,7 @@ Partial Module MODReportes
         Dim RepDSPol As New DataSet("DataSource1")
 
 
-        RepDSPol.ReadXmlSchema("DATAREPORTS.xsd")
+        RepDSPol.ReadXmlSchema(Application.StartupPath & "\DATAREPORTS.xsd")
 
 
         MainMenu.StiReport2.Load(Application.StartupPath & "\Reportes\REPMOD\Poliza.mrt")
@@ -43,7 +43,7 @@ Partial Module MODReportes
         Dim RepDSOC As New DataSet("DataSource1")
 
 
-        RepDSOC.ReadXmlSchema("DATAREPORTS.xsd")
+        RepDSOC.ReadXmlSchema(Application.StartupPath & "\DATAREPORTS.xsd")
 
 
         MainMenu.StiReport2.Load(Application.StartupPath & "\Reportes\REPMOD\OC.mrt")
@@ -57,7 +57,7 @@ Partial Module MODReportes
         Dim RepDSINV As New DataSet("DataSource1")
 
 
-        RepDSINV.ReadXmlSchema("DATAREPORTS.xsd")
+        RepDSINV.ReadXmlSchema(Application.StartupPath & "\DATAREPORTS.xsd")
 
 
         MainMenu.StiReport2.Load(Application.StartupPath & "\Reportes\REPMOD\ActualizaINV.mrt")
@@ -71,7 +71,7 @@ Partial Module MODReportes
         Dim RepDSOC As New DataSet("DataSource1")
 
 
-        RepDSOC.ReadXmlSchema("DATAREPORTS.xsd")
+        RepDSOC.ReadXmlSchema(Application.StartupPath & "\DATAREPORTS.xsd")
 
 
         MainMenu.StiReport2.Load(Application.StartupPath & "\Reportes\REPMOD\Cotizacion.mrt")
@@ -85,7 +85,7 @@ Partial Module MODReportes
         Dim RepDSOC As New DataSet("DataSource1")
 
 
-        RepDSOC.ReadXmlSchema("DATAREPORTS.xsd")
+        RepDSOC.ReadXmlSchema(Application.StartupPath & "\DATAREPORTS.xsd")
 
 
         MainMenu.StiReport2.Load(Application.StartupPath & "\Reportes\REPMOD\Monedero.mrt")
@@ -99,7 +99,7 @@ Partial Module MODReportes
         Dim RepDSOC As New DataSet("DataSource1")
 
 
-        RepDSOC.ReadXmlSchema("DATAREPORTS.xsd")
+        RepDSOC.ReadXmlSchema(Application.StartupPath & "\DATAREPORTS.xsd")
 
 
         MainMenu.StiReport2.Load(Application.StartupPath & "\Reportes\REPMOD\GRAFICA.mrt")
@@ -118,10 +118,10 @@ Partial Module MODReportes
         Dim cantRec As Integer = 0
 
         Dim RepDSZbat As New DataSet("DataSource1")
-        ' Relative path, so it resolves against the process's current directory, not StartupPath.
+        ' Read from StartupPath, whatever the process's current directory is.
         ' REPVentasDetalleCFDI and REPVentasREM must be defined here, or Tables(...) returns
         ' Nothing and NewRow throws.
-        RepDSZbat.ReadXmlSchema("DATAREPORTS.xsd")
+        RepDSZbat.ReadXmlSchema(Application.StartupPath & "\DATAREPORTS.xsd")
 
         Dim dt_Datos_Factura As New DataTable
         ' TIPCON 1 reads from Access through DBACC. Any other value reads from SQL Server through
