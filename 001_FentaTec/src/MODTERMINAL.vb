@@ -114,8 +114,12 @@ Module MODTERMINAL
             End If
 
             ' d_s keeps rows from earlier iterations, so Rows(0) is always the branch of the first
-            ' matching machine. With no branch row for that ID, Rows(0) throws.
-            TerminalCONFI.TextBox2.Text = d_s.Rows(0)("Nombre").ToString
+            ' matching machine. With no branch row for that ID, the branch name is left empty.
+            If d_s.Rows.Count > 0 Then
+                TerminalCONFI.TextBox2.Text = d_s.Rows(0)("Nombre").ToString
+            Else
+                TerminalCONFI.TextBox2.Clear()
+            End If
             ' The selected client is cleared so deleteclientter cannot act on a client picked
             ' under the previous terminal.
             TerminalCONFI.TextBox3.Clear()
