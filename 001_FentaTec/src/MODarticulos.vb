@@ -32,7 +32,7 @@ Module MODarticulos
     Dim articulostotales As Integer = 0
     Dim articuloscat As Integer = 0
     ''' <summary>
-    ''' Section number that artlist uses when paging is on. With 250 rows, section 2 shows rows 50
+    ''' Section number that artlist uses when paging is on. With 250 rows, section 2 shows rows 51
     ''' to 75.
     ''' </summary>
     Public IDSeccionArti As Integer = 0
@@ -150,7 +150,7 @@ Module MODarticulos
         Dim contadorseccion As Integer = 0
 
         ' Paging applies only when CheckBox1 is checked and there are more than 100 rows; the list
-        ' is cut into tenths. With 250 rows Seccion is 25, and IDSeccionArti 2 gives rows 50 to
+        ' is cut into tenths. With 250 rows Seccion is 25, and IDSeccionArti 2 gives rows 51 to
         ' 75, counting from 1. The Double-to-Integer conversion rounds half to even, so 105 rows
         ' give sections of 10.
         If articulos.CheckBox1.Checked = True Then
@@ -171,7 +171,7 @@ Module MODarticulos
         ' col is the 1-based position in the full result, and it increases for skipped rows too.
         For Each reg As DataRow In consultarticulo.Rows
             If ChecBoxSeccion = 1 Then
-                If col >= inicialseccion And col <= finalseccion Then
+                If col > inicialseccion And col <= finalseccion Then
                     activo = reg("Activo").ToString
                     ' Comparing the text with 1 converts it to a number, so Activo must hold a
                     ' numeric value; an empty (null) value raises an exception. Any number other
@@ -846,9 +846,9 @@ Module MODarticulos
                         Dim ms As New System.IO.MemoryStream
                         ' The picture is taken from PictureBox1's background image, not read again
                         ' from the file named in Label18.
-                        articulosalta.PictureBox1.BackgroundImage.Save(ms, articulosalta.BackgroundImage.RawFormat)
-                        Dim imageBytes As Byte() = ms.GetBuffer()
-                        Dim command As Object
+                        articulosalta.PictureBox1.BackgroundImage.Save(ms, articulosalta.PictureBox1.BackgroundImage.RawFormat)
+                        Dim imageBytes As Byte() = ms.ToArray()
+                        Dim command As SqlClient.SqlCommand
                         command = New SqlClient.SqlCommand("UPDATE t_productos SET IMAGEN = @IMAGEN where Codigo = @codigo", BDEXP)
                         command.Parameters.Add(New SqlClient.SqlParameter("@IMAGEN", SqlDbType.Image))
                         command.Parameters("@IMAGEN").Value = imageBytes
@@ -1211,9 +1211,9 @@ Module MODarticulos
                     ' product is not created and only the error message is shown.
                     Try
                         Dim ms As New System.IO.MemoryStream
-                        articulosalta.PictureBox1.BackgroundImage.Save(ms, articulosalta.BackgroundImage.RawFormat)
-                        Dim imageBytes As Byte() = ms.GetBuffer()
-                        Dim command As Object
+                        articulosalta.PictureBox1.BackgroundImage.Save(ms, articulosalta.PictureBox1.BackgroundImage.RawFormat)
+                        Dim imageBytes As Byte() = ms.ToArray()
+                        Dim command As SqlClient.SqlCommand
                         ' SqlClient binds by name, so @IMAGEN can be added first even though it
                         ' sits in the middle of the VALUES list. The OleDb inserts depend on order
                         ' instead.
@@ -2369,8 +2369,12 @@ Module MODarticulos
                     articulosalta.TextBox21.Focus()
                     Exit Sub
                 End If
-                ' The quantity must be numeric; text that does not convert to Decimal raises an
-                ' exception here.
+                ' The quantity must be numeric; other text is refused with a message.
+                If IsNumeric(articulosalta.TextBox21.Text) = False Then
+                    MsgBox("Solo valores numericos en la cantidad", MsgBoxStyle.Exclamation)
+                    articulosalta.TextBox21.Focus()
+                    Exit Sub
+                End If
                 cantidad = articulosalta.TextBox21.Text
             End If
 
