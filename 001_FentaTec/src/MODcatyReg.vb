@@ -397,7 +397,8 @@ Module MODcatyReg
             IMPUlist()
             MsgBox("Guardado Correctamente.", MsgBoxStyle.Information)
             'reseteamos el form'
-            CatyReg.TextBox2.Clear()
+            CatyReg.TextBox4.Clear()
+            CatyReg.TextBox5.Clear()
         Else
             MsgBox("El Impuesto ya se encuentra registrado", MsgBoxStyle.Information)
         End If
