@@ -375,8 +375,10 @@ Module MODcheques
             adaptador.Fill(dt)
         End If
 
-        ' If several rows match, the last IDOC wins. If none match, numOCpoli keeps whatever value
-        ' it held before.
+        ' If several rows match, the last IDOC wins. If none match, nothing is printed.
+        If dt.Rows.Count = 0 Then
+            Exit Sub
+        End If
         For Each row As DataRow In dt.Rows
             numOCpoli = row.Item("IDOC").ToString
         Next
@@ -513,6 +515,10 @@ Module MODcheques
             cmd.Connection = BDEXP
             adaptador = New SqlClient.SqlDataAdapter(cmd)
             adaptador.Fill(dt)
+        End If
+        If dt.Rows.Count = 0 Then
+            MsgBox("Selecciona un registro primero", MsgBoxStyle.Exclamation)
+            Exit Sub
         End If
         obs = dt.Rows(0).Item("Observaciones").ToString
         ' TextBox1 carries the policy number that escribecomentarioCH uses for both its query and
