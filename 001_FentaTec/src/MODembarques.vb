@@ -540,7 +540,7 @@ Module MODembarques
 
                 ' The parameters from the delete above are still attached and already in the Caja,
                 ' ID order this statement needs.
-                comando12.CommandText = "DELETE FROM t_embarquesTEMP where Caja = ? and ID = ?"
+                comando12.CommandText = "DELETE FROM t_embarquesCamionetaTEMP where Caja = ? and ID = ?"
                 comando12.ExecuteNonQuery()
             Else
                 Dim comando12 As New SqlClient.SqlCommand
@@ -550,7 +550,7 @@ Module MODembarques
                 comando12.Parameters.AddWithValue("@ID", ID)
                 comando12.ExecuteNonQuery()
 
-                comando12.CommandText = "DELETE FROM t_embarquesTEMP where Caja = @Caja and ID = @ID"
+                comando12.CommandText = "DELETE FROM t_embarquesCamionetaTEMP where Caja = @Caja and ID = @ID"
                 comando12.ExecuteNonQuery()
             End If
             MsgBox("Embarque N° " & ID & ", Cancelado Correctamente", MsgBoxStyle.Information)
@@ -686,18 +686,20 @@ Module MODembarques
         If TIPCON = 1 Then
             Dim comando12 As New OleDb.OleDbCommand
             comando12.Connection = DBACC
-            comando12.CommandText = "UPDATE t_embarquesCamioneta_detalle SET IDCamionetaE = ?, NombreCamioneta = ? where ID = ?"
+            comando12.CommandText = "UPDATE t_embarquesCamioneta_detalle SET IDCamionetaE = ?, NombreCamioneta = ? where ID = ? and Caja = ?"
             comando12.Parameters.AddWithValue("?", numcam)
             comando12.Parameters.AddWithValue("?", nomcam)
             comando12.Parameters.AddWithValue("?", ID)
+            comando12.Parameters.AddWithValue("?", SERIAL)
             comando12.ExecuteNonQuery()
         Else
             Dim comando12 As New SqlClient.SqlCommand
             comando12.Connection = BDEXP
-            comando12.CommandText = "UPDATE t_embarquesCamioneta_detalle SET IDCamionetaE = @IDCamioneta,  NombreCamioneta = @Nombre where ID = @ID"
+            comando12.CommandText = "UPDATE t_embarquesCamioneta_detalle SET IDCamionetaE = @IDCamioneta,  NombreCamioneta = @Nombre where ID = @ID and Caja = @Caja"
             comando12.Parameters.AddWithValue("@IDCamioneta", numcam)
             comando12.Parameters.AddWithValue("@Nombre", nomcam)
             comando12.Parameters.AddWithValue("@ID", ID)
+            comando12.Parameters.AddWithValue("@Caja", SERIAL)
             comando12.ExecuteNonQuery()
         End If
 
