@@ -147,10 +147,11 @@ Partial Module MODfacturas
             'obtener el valor del iva
             'calculo del iva
             neto1 = Math.Round(neto1, 2)
-            ' The tax rate is read as the digits after a decimal point, so "16" becomes 0.16. Tax
+            ' The tax rate is read as the digits after a decimal point, with a single digit padded
+            ' by a zero, so "16" becomes 0.16 and "8" becomes 0.08. Tax
             ' is charged on the net after all discounts, rounded to cents. Example: 76.95 * 0.16 =
             ' 12.312, so the total is 89.262, which rounds to 89.26.
-            IVAART = "." + IVAART
+            IVAART = If(IVAART.Length = 1, ".0", ".") + IVAART
             IVADEC = CDec(IVAART)
             IVAENT = neto1 * IVADEC
             'sumar el NETO + IVA
@@ -301,7 +302,7 @@ Partial Module MODfacturas
             'obtener el valor del iva
             'calculo del iva
             neto1 = Math.Round(neto1, 2)
-            IVAART = "." + IVAART
+            IVAART = If(IVAART.Length = 1, ".0", ".") + IVAART
             IVADEC = CDec(IVAART)
             IVAENT = neto1 * IVADEC
             'sumar el NETO + IVA
