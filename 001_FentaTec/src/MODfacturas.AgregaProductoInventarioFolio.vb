@@ -267,13 +267,13 @@ Partial Module MODfacturas
         End If
 
         For Each rowp As DataRow In ventas.Rows
-            Dim suc As Integer = 0
+            Dim suc As Decimal = 0
             Dim suc1 As Integer = 0
-            Dim sucfin As Integer = 0
+            Dim sucfin As Decimal = 0
             Dim codigopv As String = rowp("codigoart").ToString
-            ' Quantity is rounded to whole units here, so a weighed line of 0.25 kg subtracts 0
-            ' and one of 1.5 kg subtracts 2.
-            Dim cantpv As Integer = CInt(Val(rowp("cantidad").ToString))
+            ' Quantity keeps its fraction here, so a weighed line of 0.25 kg subtracts 0.25
+            ' and one of 1.5 kg subtracts 1.5.
+            Dim cantpv As Decimal = CDec(Val(rowp("cantidad").ToString))
 
             ' Clear drops the previous product's rows, so Rows(0) is always the current code.
             ventaspv.Clear()
@@ -300,7 +300,7 @@ Partial Module MODfacturas
 
             ' The code must still exist in t_productos. An empty result throws here and stops the
             ' loop, and stock already lowered for earlier lines stays lowered.
-            suc = CInt(Val(ventaspv.Rows(0)("suc" & idsucursal & "").ToString))
+            suc = CDec(Val(ventaspv.Rows(0)("suc" & idsucursal & "").ToString))
 
             ' Nothing keeps stock at or above zero: 3 in stock minus 5 sold stores -2.
             sucfin = suc - cantpv
