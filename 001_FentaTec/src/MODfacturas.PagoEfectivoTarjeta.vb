@@ -106,6 +106,7 @@ Partial Module MODfacturas
             ' This is reached when neither cash nor card is above zero, which the check above lets
             ' through only when the total is zero or less.
             MsgBox("Error con la forma de pago, Contactese con soporte.", vbExclamation)
+            factpago.Button2.Enabled = True
             Exit Sub
         End If
 
@@ -302,7 +303,15 @@ Partial Module MODfacturas
 
 
             idfact = factid
-            SETPRINTFACT()
+            Try
+                SETPRINTFACT()
+            Catch ex As Exception
+                ERR2 = "La venta se registro correctamente pero no se pudo imprimir la factura, favor de contactar a soporte"
+                ERR3 = "Ocurrio un error al imprimir la factura " & factid
+                ERRCAP = ERR3 & vbNewLine & ex.Message
+                capturapantalla()
+                EnvioError.Show()
+            End Try
 
             Try
 
@@ -445,7 +454,15 @@ Partial Module MODfacturas
 
 
             idfact = factid
-            SETPRINTFACT()
+            Try
+                SETPRINTFACT()
+            Catch ex As Exception
+                ERR2 = "La venta se registro correctamente pero no se pudo imprimir la factura, favor de contactar a soporte"
+                ERR3 = "Ocurrio un error al imprimir la factura " & factid
+                ERRCAP = ERR3 & vbNewLine & ex.Message
+                capturapantalla()
+                EnvioError.Show()
+            End Try
 
             Try
 
