@@ -93,6 +93,11 @@ Partial Module MODfacturas
             olecommand.CommandText = "SELECT * from t_clientes where ID = ?"
             olecommand.Parameters.AddWithValue("@ID", IDCLI)
             oleadapter.Fill(datagridassist)
+            If datagridassist.Rows.Count = 0 Then
+                MsgBox("No se encontro el cliente", MsgBoxStyle.Exclamation)
+                factpago.Button8.Enabled = True
+                Exit Sub
+            End If
             balancelocal = Val(datagridassist.Rows(0).Item("Balance").ToString)
             limitecreditodecimal = Val(datagridassist.Rows(0).Item("LimiteCredito").ToString)
             ' varhasta is the credit still free. With a limit of 5000 and a balance of 4200 it is
@@ -255,11 +260,11 @@ Partial Module MODfacturas
                 oleComand3.ExecuteNonQuery()
             Catch ex As Exception
                 ERR2 = "El error no produjo registros dañinos para su computadora el registro de ventas esta correcto, favor de contactar a soporte"
-                ERR3 = "La remision " & remid & ", no se registro en la base de datos"
+                ERR3 = "La factura " & factid & ", no se registro en la base de datos"
                 ERRCAP = ERR3 & vbCrLf & ex.Message
                 capturapantalla()
                 EnvioError.Show()
-                rempago.Dispose()
+                factpago.Dispose()
                 MainMenu.Enabled = True
                 Exit Sub
 
@@ -318,7 +323,15 @@ Partial Module MODfacturas
             ' idfact takes the number before printing. factid is zeroed only further down, once
             ' the delete and the number update have used it.
             idfact = factid
-            SETPRINTFACT()
+            Try
+                SETPRINTFACT()
+            Catch ex As Exception
+                ERR2 = "La venta se registro correctamente pero no se pudo imprimir la factura, favor de contactar a soporte"
+                ERR3 = "Ocurrio un error al imprimir la factura " & factid
+                ERRCAP = ERR3 & vbCrLf & ex.Message
+                capturapantalla()
+                EnvioError.Show()
+            End Try
 
             Try
                 oleComand3.Parameters.Clear()
@@ -369,11 +382,11 @@ Partial Module MODfacturas
                 Command3.ExecuteNonQuery()
             Catch ex As Exception
                 ERR2 = "El error no produjo registros dañinos para su computadora el registro de ventas esta correcto, favor de contactar a soporte"
-                ERR3 = "La remision " & remid & ", no se registro en la base de datos"
+                ERR3 = "La factura " & factid & ", no se registro en la base de datos"
                 ERRCAP = ERR3 & vbCrLf & ex.Message
                 capturapantalla()
                 EnvioError.Show()
-                rempago.Dispose()
+                factpago.Dispose()
                 MainMenu.Enabled = True
                 Exit Sub
 
@@ -424,7 +437,15 @@ Partial Module MODfacturas
             End Try
 
             idfact = factid
-            SETPRINTFACT()
+            Try
+                SETPRINTFACT()
+            Catch ex As Exception
+                ERR2 = "La venta se registro correctamente pero no se pudo imprimir la factura, favor de contactar a soporte"
+                ERR3 = "Ocurrio un error al imprimir la factura " & factid
+                ERRCAP = ERR3 & vbCrLf & ex.Message
+                capturapantalla()
+                EnvioError.Show()
+            End Try
 
             Try
                 Command3.Parameters.Clear()
