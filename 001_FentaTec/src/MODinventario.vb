@@ -471,8 +471,10 @@ Module MODinventario
             End If
         End If
 
-        inventario.TextBox9.Text = valiemp
-        inventario.TextBox7.Text = dato
+        If tbl.Rows.Count > 0 Then
+            inventario.TextBox9.Text = valiemp
+            inventario.TextBox7.Text = dato
+        End If
         inventario.TextBox5.Text = ""
         inventario.TextBox5.Focus()
         carglist()
@@ -676,7 +678,7 @@ Module MODinventario
             dta = New OleDbDataAdapter(cmd)
             dta.Fill(tbl)
 
-            datins = inventario.TextBox6.Text
+            datins = Val(inventario.TextBox6.Text)
             items = tbl.Rows(0)("Descripcion").ToString
             datori = tbl.Rows(0)("Cantidad").ToString
             suma = Val(datori) + Val(datins)
@@ -693,7 +695,7 @@ Module MODinventario
             dta = New SqlDataAdapter(cmd)
             dta.Fill(tbl)
 
-            datins = inventario.TextBox6.Text
+            datins = Val(inventario.TextBox6.Text)
             items = tbl.Rows(0)("Descripcion").ToString
             datori = tbl.Rows(0)("Cantidad").ToString
             suma = Val(datori) + Val(datins)
