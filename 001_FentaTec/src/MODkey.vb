@@ -486,6 +486,7 @@ Module MODkey
             USB_key_close = 1
             MessageBox.Show("Excepcion: " & ex.Message, "... Base Principal No Encontrada")
             Application.Exit()
+            Exit Sub
         Finally
 
         End Try
@@ -829,7 +830,7 @@ Module MODkey
             DA1 = New OleDb.OleDbDataAdapter(COM1)
             DA1.Fill(DTNEW)
 
-            If prueva = DTNEW.Rows(0)("Contra").ToString = True Then
+            If DTNEW.Rows.Count > 0 AndAlso prueva = DTNEW.Rows(0)("Contra").ToString Then
                 inicio.Hide()
                 MainCargando.Show()
                 MainCargando.Label1.Text = "FentaTec V." & VERSIONSYS
@@ -902,7 +903,7 @@ Module MODkey
             DA1 = New SqlClient.SqlDataAdapter(COM1)
             DA1.Fill(DTNEW)
 
-            If prueva = DTNEW.Rows(0)("Contra").ToString = True Then
+            If DTNEW.Rows.Count > 0 AndAlso prueva = DTNEW.Rows(0)("Contra").ToString Then
                 inicio.Hide()
                 MainCargando.Show()
                 MainCargando.Label1.Text = "FentaTec V." & VERSIONSYS
@@ -1080,7 +1081,6 @@ Module MODkey
             Dim DTWS As New DataTable
             CMDW.CommandText = "SELECT * from ADBDATA where ID= '1'"
             DAW = New SqlDataAdapter(CMDW)
-            DAW.Fill(DTWS)
             Try
                 DAW.Fill(DTWS)
                 If DTWS.Rows.Count = 0 Then
@@ -1368,8 +1368,8 @@ Module MODkey
     End Sub
     Public Sub makebackupSQL()
 
-        Dim Archivo As String = "C:\FentaTecWebV2Resp.BAK"
-        Dim base As String = "FentaTecWebV2"
+        Dim Archivo As String = "C:\" & BDEXP.Database & "Resp.BAK"
+        Dim base As String = BDEXP.Database
         Dim sql As String = "BACKUP DATABASE " & base & " TO DISK = '" & Archivo & "' WITH DESCRIPTION = 'Full backup for Sql'"
 
         Dim COM1 As New SqlCommand
