@@ -513,11 +513,17 @@ Module MODmonedero
             ' The update and the log insert are separate statements. An error in either shows its
             ' message and exits, leaving the form open and nothing printed.
             Try
-                cmd11.CommandText = "UPDATE t_monedero SET Saldo = ?, SaldoAbo = ? where Codigo = ?"
+                ' The row is only written if Saldo and SaldoAbo still hold the values read above.
+                cmd11.CommandText = "UPDATE t_monedero SET Saldo = ?, SaldoAbo = ? where Codigo = ? AND Saldo = ? AND SaldoAbo = ?"
                 cmd11.Parameters.AddWithValue("?", CStr(SaldoFINAL))
                 cmd11.Parameters.AddWithValue("?", CStr(cuanto))
                 cmd11.Parameters.AddWithValue("?", agregasaldomone.TextBox1.Text)
-                cmd11.ExecuteNonQuery()
+                cmd11.Parameters.AddWithValue("?", dats.Rows(0).Item("Saldo"))
+                cmd11.Parameters.AddWithValue("?", dats.Rows(0).Item("SaldoAbo"))
+                If cmd11.ExecuteNonQuery() = 0 Then
+                    MsgBox("El saldo del monedero cambio mientras se agregaba, intente de nuevo.", MsgBoxStyle.Exclamation)
+                    Exit Sub
+                End If
             Catch ex As Exception
                 MsgBox(ex.Message)
                 Exit Sub
@@ -552,11 +558,16 @@ Module MODmonedero
             Dim cmd2 As New SqlClient.SqlCommand
             cmd2.Connection = BDEXP
             Try
-                cmd2.CommandText = "UPDATE t_monedero SET Saldo = @saldo, SaldoAbo = @saldoabo where Codigo = @codigo"
+                cmd2.CommandText = "UPDATE t_monedero SET Saldo = @saldo, SaldoAbo = @saldoabo where Codigo = @codigo AND Saldo = @saldoprev AND SaldoAbo = @saldoaboprev"
                 cmd2.Parameters.AddWithValue("@saldo", CStr(SaldoFINAL))
                 cmd2.Parameters.AddWithValue("@saldoabo", CStr(cuanto))
                 cmd2.Parameters.AddWithValue("@codigo", agregasaldomone.TextBox1.Text)
-                cmd2.ExecuteNonQuery()
+                cmd2.Parameters.AddWithValue("@saldoprev", dats.Rows(0).Item("Saldo"))
+                cmd2.Parameters.AddWithValue("@saldoaboprev", dats.Rows(0).Item("SaldoAbo"))
+                If cmd2.ExecuteNonQuery() = 0 Then
+                    MsgBox("El saldo del monedero cambio mientras se agregaba, intente de nuevo.", MsgBoxStyle.Exclamation)
+                    Exit Sub
+                End If
             Catch ex As Exception
                 MsgBox(ex.Message)
                 Exit Sub
