@@ -147,7 +147,7 @@ Module MODncredito
             ncreditoalta.Button1.Visible = True
             ' A paid note opens fully locked. An unpaid note only lets the Paid checkbox change,
             ' because GroupBox1 is disabled in both branches.
-            If Esta = 1 Then
+            If Esta = "1" Then
                 ncreditoalta.CheckBox1.Checked = True
                 ncreditoalta.CheckBox1.Enabled = False
                 ncreditoalta.GroupBox1.Enabled = False
@@ -343,6 +343,7 @@ Module MODncredito
             ncreditoidupdate()
         Catch ex As Exception
             MsgBox(ex.Message)
+            Exit Sub
         End Try
         ncreditoalta.Dispose()
         salirclick()
