@@ -81,16 +81,16 @@ Module MODpresupuestos
             Dim da_ As New OleDb.OleDbDataAdapter
             delete.Connection = DBACC
             da_ = New OleDb.OleDbDataAdapter(delete)
-            ' Clears this terminal's temporary lines whose IDFact equals the new number before
+            ' Clears this terminal's temporary lines whose ID equals the new number before
             ' anything is added under it.
-            delete.CommandText = "DELETE FROM t_ventasCOTTEMP where caja = '" & SERIAL & "' and IDFact = '" & COTID & "'"
+            delete.CommandText = "DELETE FROM t_ventasCOTTEMP where caja = '" & SERIAL & "' and ID = '" & COTID & "'"
             delete.ExecuteNonQuery()
         Else
             Dim delete As New SqlClient.SqlCommand
             Dim da_ As New SqlClient.SqlDataAdapter
             delete.Connection = BDEXP
             da_ = New SqlClient.SqlDataAdapter(delete)
-            delete.CommandText = "DELETE FROM t_ventasCOTTEMP where caja = '" & SERIAL & "' and IDFact = '" & COTID & "'"
+            delete.CommandText = "DELETE FROM t_ventasCOTTEMP where caja = '" & SERIAL & "' and ID = '" & COTID & "'"
             delete.ExecuteNonQuery()
         End If
         Try
@@ -373,7 +373,11 @@ Module MODpresupuestos
                 ' The tax percent gets a dot prefix and goes through CDec rather than Val, so text
                 ' that is not a number makes CDec throw instead of yielding zero. Example: "16"
                 ' becomes 0.16, 85.50 × 0.16 = 13.68, and neto is 99.18.
-                sti = "." & sti
+                If sti.Length = 1 Then
+                    sti = ".0" & sti
+                Else
+                    sti = "." & sti
+                End If
                 iva = CDec(sti)
                 ivamonto = subde * iva
                 neto = subde + ivamonto
@@ -485,7 +489,11 @@ Module MODpresupuestos
                 descgloblalmonto = subde * pdesg
                 subde = subde - descgloblalmonto
                 subde = Math.Round(subde, 2)
-                sti = "." & sti
+                If sti.Length = 1 Then
+                    sti = ".0" & sti
+                Else
+                    sti = "." & sti
+                End If
                 iva = CDec(sti)
                 ivamonto = subde * iva
                 neto = subde + ivamonto
@@ -1361,8 +1369,9 @@ Module MODpresupuestos
             Try
                 ' The same name-to-column mapping as in saveCOT applies: Descuentos ← subtot,
                 ' Subtotal ← descuento, Impuesto ← neto, Neto ← sumtot. Fechaventa is left
-                ' unchanged. The positional ? order is name, phone, email, guarantee.
-                insertfact.CommandText = "UPDATE t_ventasCOTDetalle SET CantArticulos = '" & cantidad & "',Gramos = '" & gramo & "',Descuentos = '" & subtot & "',Subtotal = '" & descuento & "',Impuesto = '" & neto & "',Neto = '" & sumtot & "',Monedapago = '" & monedainsert & "',NombreCli = ?,TelefonoCli = ?,EmailCli = ?,Garantia = ? where Caja = '" & SERIAL & "' and ID = '" & COTID & "'"
+                ' unchanged. The positional ? order is amount in words, name, phone, email, guarantee.
+                insertfact.CommandText = "UPDATE t_ventasCOTDetalle SET CantArticulos = '" & cantidad & "',Gramos = '" & gramo & "',Descuentos = '" & subtot & "',Subtotal = '" & descuento & "',Impuesto = '" & neto & "',Neto = '" & sumtot & "',Monedapago = '" & monedainsert & "',ventaletra = ?,NombreCli = ?,TelefonoCli = ?,EmailCli = ?,Garantia = ? where Caja = '" & SERIAL & "' and ID = '" & COTID & "'"
+                insertfact.Parameters.AddWithValue("@ventaletra", letra)
                 insertfact.Parameters.AddWithValue("@nombre", cotizacionesalta.TextBox1.Text)
                 insertfact.Parameters.AddWithValue("@telefono", cotizacionesalta.TextBox2.Text)
                 insertfact.Parameters.AddWithValue("@email", cotizacionesalta.TextBox3.Text)
@@ -1406,7 +1415,8 @@ Module MODpresupuestos
             Dim insertfact = New SqlClient.SqlCommand
             insertfact.Connection = BDEXP
             Try
-                insertfact.CommandText = "UPDATE t_ventasCOTDetalle SET CantArticulos = '" & cantidad & "',Gramos = '" & gramo & "',Descuentos = '" & subtot & "',Subtotal = '" & descuento & "',Impuesto = '" & neto & "',Neto = '" & sumtot & "',Monedapago = '" & monedainsert & "',NombreCli = @nombre,TelefonoCli = @telefono,EmailCli = @email,Garantia = @garantia where Caja = '" & SERIAL & "' and ID = '" & COTID & "'"
+                insertfact.CommandText = "UPDATE t_ventasCOTDetalle SET CantArticulos = '" & cantidad & "',Gramos = '" & gramo & "',Descuentos = '" & subtot & "',Subtotal = '" & descuento & "',Impuesto = '" & neto & "',Neto = '" & sumtot & "',Monedapago = '" & monedainsert & "',ventaletra = @ventaletra,NombreCli = @nombre,TelefonoCli = @telefono,EmailCli = @email,Garantia = @garantia where Caja = '" & SERIAL & "' and ID = '" & COTID & "'"
+                insertfact.Parameters.AddWithValue("@ventaletra", letra)
                 insertfact.Parameters.AddWithValue("@nombre", cotizacionesalta.TextBox1.Text)
                 insertfact.Parameters.AddWithValue("@telefono", cotizacionesalta.TextBox2.Text)
                 insertfact.Parameters.AddWithValue("@email", cotizacionesalta.TextBox3.Text)
