@@ -406,7 +406,7 @@ Module MODproveedores
             cmd.Connection = DBACC
             ' OLE DB binds ? markers by position, not by name. The values must be added in SET
             ' order, with the ID last.
-            cmd.CommandText = "UPDATE t_proveedores SET Nombre = ?,Rfc = ?,Direccion = ?,Colonia = ?,Cp = ?,Ciudad = ?,Estado = ?,Pais = ?,Contacto = ?,Telefono = ?,Email = ?,Fax = ?,Credito = ?,Balance=0,Terminos = ?,Activo = ? where ID = ?"
+            cmd.CommandText = "UPDATE t_proveedores SET Nombre = ?,Rfc = ?,Direccion = ?,Colonia = ?,Cp = ?,Ciudad = ?,Estado = ?,Pais = ?,Contacto = ?,Telefono = ?,Email = ?,Fax = ?,Credito = ?,Terminos = ?,Activo = ? where ID = ?"
             cmd.Parameters.AddWithValue("@nombre", nombre)
             cmd.Parameters.AddWithValue("@rfc", rfc)
             cmd.Parameters.AddWithValue("@direccion", direccion)
@@ -427,7 +427,7 @@ Module MODproveedores
         Else
             cmd2 = New SqlCommand
             cmd2.Connection = BDEXP
-            cmd2.CommandText = "UPDATE t_proveedores SET Nombre = @nombre,Rfc = @rfc,Direccion = @direccion,Colonia = @colonia,Cp = @cp,Ciudad = @ciudad,Estado = @estado,Pais = @pais,Contacto = @contacto,Telefono = @telefono,Email = @email,Fax = @fax,Credito = @credito,Balance=0,Terminos = @terminos,Activo = @activo where ID = @id"
+            cmd2.CommandText = "UPDATE t_proveedores SET Nombre = @nombre,Rfc = @rfc,Direccion = @direccion,Colonia = @colonia,Cp = @cp,Ciudad = @ciudad,Estado = @estado,Pais = @pais,Contacto = @contacto,Telefono = @telefono,Email = @email,Fax = @fax,Credito = @credito,Terminos = @terminos,Activo = @activo where ID = @id"
             cmd2.Parameters.AddWithValue("@nombre", nombre)
             cmd2.Parameters.AddWithValue("@rfc", rfc)
             cmd2.Parameters.AddWithValue("@direccion", direccion)
