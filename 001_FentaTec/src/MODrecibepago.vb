@@ -173,7 +173,7 @@ Module MODrecibepago
             oleComando = New OleDb.OleDbCommand
             oleAdapta = New OleDb.OleDbDataAdapter
 
-            oleComando.CommandText = "SELECT * from t_OCDetalle where IDProv = ? and pagada = '0'"
+            oleComando.CommandText = "SELECT * from t_OCDetalle where IDProv = ? and cancelada = '0' and pagada = '0'"
             oleComando.Parameters.AddWithValue("?", pagoprov.idprov.Text)
             oleComando.Connection = DBACC
             oleAdapta = New OleDb.OleDbDataAdapter(oleComando)
@@ -182,7 +182,7 @@ Module MODrecibepago
             sqlcomando = New SqlClient.SqlCommand
             sqladapta = New SqlClient.SqlDataAdapter
 
-            sqlcomando.CommandText = "SELECT * from t_OCDetalle where IDProv = @idprov and pagada = '0'"
+            sqlcomando.CommandText = "SELECT * from t_OCDetalle where IDProv = @idprov and cancelada = '0' and pagada = '0'"
             sqlcomando.Parameters.AddWithValue("@idprov", pagoprov.idprov.Text)
             sqlcomando.Connection = BDEXP
             sqladapta = New SqlClient.SqlDataAdapter(sqlcomando)
@@ -909,7 +909,7 @@ Module MODrecibepago
 
     ''' <summary>
     ''' Pays the order from the supplier credit note in ComboBox2, comparing amounts in the note's
-    ''' currency. If the order total is larger than what is left on the note, the whole remainder is
+    ''' currency. If the amount still owed on the order is larger than what is left on the note, the whole remainder is
     ''' applied: the note is closed (Estado 1) and the order stays unpaid with UsoNcredito 2.
     ''' Otherwise the order is paid with UsoNcredito 1, and the note stays open only while a balance
     ''' remains.
@@ -938,6 +938,19 @@ Module MODrecibepago
             montoNC = FormatCurrency(pagoprov.TextBox9.Text)
             cantrestante = FormatCurrency(pagoprov.TextBox8.Text)
         End If
+        ' Label17 holds what earlier notes already covered, in the order's currency; it is
+        ' converted to the note's currency and taken off the amount still owed.
+        Dim ncprevio As Decimal = FormatCurrency(pagoprov.Label17.Text)
+        Dim ncprevioNota As Decimal = ncprevio
+        If ncprevio <> 0 AndAlso pagoprov.TextBox5.Text <> pagoprov.Label26.Text Then
+            Dim tcprevio As Decimal = FormatCurrency(pagoprov.TextBox6.Text)
+            If pagoprov.Label26.Text = "PESOS" Then
+                ncprevioNota = ncprevio / tcprevio
+            Else
+                ncprevioNota = ncprevio * tcprevio
+            End If
+        End If
+        cantrestante = cantrestante - ncprevioNota
         ' Example in one currency with 380 left on the note. An order of 500 takes this branch and
         ' raises CantUtilizada by 380. An order of 250 takes the Else branch, giving saldoNC 130,
         ' estadoNC 0 and CantUtilizada rising by 250.
@@ -963,7 +976,7 @@ Module MODrecibepago
             End If
         End If
         ' NCMonto is stored in the order's own currency. It is the order total when the note
-        ' covers it, otherwise the note remainder shown in the order's currency. selectventaOC
+        ' covers it, otherwise the credit applied so far, shown in the order's currency. selectventaOC
         ' shows it back in Label17 when UsoNCredito is 2.
         If pagoprov.Label26.Text = "PESOS" Then
             If staticondso = "1" Then
@@ -978,6 +991,7 @@ Module MODrecibepago
                 montoapagar = FormatCurrency(pagoprov.TextBox9.Text)
             End If
         End If
+        If staticondso = "2" Then montoapagar = montoapagar + ncprevio
         ' TextBox6 reads N/A when both currencies match. It is replaced with 0 before
         ' FormatCurrency reads it below, so same-currency use stores a rate of 0.
         If pagoprov.TextBox6.Text = "N/A" Then pagoprov.TextBox6.Text = "0"
