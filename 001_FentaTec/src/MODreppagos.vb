@@ -259,6 +259,11 @@ Module MODreppagos
                     cmdprod.Parameters.AddWithValue("@caja", pagoscliente.TextBox3.Text)
                     cmdprod.Parameters.AddWithValue("@id", pagoscliente.TextBox4.Text)
                     cmdprod.ExecuteNonQuery()
+                    cmdprod.CommandText = " UPDATE t_ventasDetalle SET Pagada = '1' where Caja = @caja AND ID = @id"
+                    cmdprod.Parameters.Clear()
+                    cmdprod.Parameters.AddWithValue("@caja", pagoscliente.TextBox3.Text)
+                    cmdprod.Parameters.AddWithValue("@id", pagoscliente.TextBox4.Text)
+                    cmdprod.ExecuteNonQuery()
                 ElseIf pagoscliente.TextBox9.Text = "REMISION" Then
                     cmdprod.CommandText = " INSERT INTO t_abonos ([Caja],[IDRem],[Abono], [Fecha]) Values (@caja,@id,@abono,@fecha)"
                     cmdprod.Parameters.Clear()
@@ -273,6 +278,11 @@ Module MODreppagos
                     cmdprod.Parameters.AddWithValue("@caja", pagoscliente.TextBox3.Text)
                     cmdprod.Parameters.AddWithValue("@id", pagoscliente.TextBox4.Text)
                     cmdprod.ExecuteNonQuery()
+                    cmdprod.CommandText = " UPDATE t_ventasDetalle SET Pagada = '1' where Caja = @caja AND IDRem = @id"
+                    cmdprod.Parameters.Clear()
+                    cmdprod.Parameters.AddWithValue("@caja", pagoscliente.TextBox3.Text)
+                    cmdprod.Parameters.AddWithValue("@id", pagoscliente.TextBox4.Text)
+                    cmdprod.ExecuteNonQuery()
                 ElseIf pagoscliente.TextBox9.Text = "FACTURA" Then
                     cmdprod.CommandText = " INSERT INTO t_abonos ([Caja],[IDFact],[Abono], [Fecha]) Values (@caja,@id,@abono,@fecha)"
                     cmdprod.Parameters.Clear()
@@ -284,6 +294,11 @@ Module MODreppagos
                     cmdprod.CommandText = " UPDATE t_creditoDetalle SET abonos = @abonos, estado = '1' where Caja = @caja AND IDFact = @id"
                     cmdprod.Parameters.Clear()
                     cmdprod.Parameters.AddWithValue("@abonos", CStr(mnuevoabon))
+                    cmdprod.Parameters.AddWithValue("@caja", pagoscliente.TextBox3.Text)
+                    cmdprod.Parameters.AddWithValue("@id", pagoscliente.TextBox4.Text)
+                    cmdprod.ExecuteNonQuery()
+                    cmdprod.CommandText = " UPDATE t_ventasDetalle SET Pagada = '1' where Caja = @caja AND IDFact = @id"
+                    cmdprod.Parameters.Clear()
                     cmdprod.Parameters.AddWithValue("@caja", pagoscliente.TextBox3.Text)
                     cmdprod.Parameters.AddWithValue("@id", pagoscliente.TextBox4.Text)
                     cmdprod.ExecuteNonQuery()
@@ -573,8 +588,7 @@ Module MODreppagos
             Dim cmdprod As New OleDbCommand
             Dim dataadaprod As New OleDbDataAdapter
             ' The lookup is by name, so when names repeat, the first returned row decides the
-            ' client. Text typed into the combo that matches no client leaves the table empty
-            ' before Rows(0) is read.
+            ' client. Text typed into the combo that matches no client leaves the table empty.
             cmdprod.CommandText = "SELECT * from t_clientes where nombre = ?"
             cmdprod.Parameters.AddWithValue("?", bcliente)
             cmdprod.Connection = DBACC
@@ -588,6 +602,10 @@ Module MODreppagos
             cmdprod.Connection = BDEXP
             dataadaprod = New SqlDataAdapter(cmdprod)
             dataadaprod.Fill(dataprod)
+        End If
+        If dataprod.Rows.Count = 0 Then
+            MsgBox("No se encontro cliente")
+            Exit Sub
         End If
         ' Label4 must be set before pagoslist, which reads the client ID from it.
         pagoscliente.Label4.Text = dataprod.Rows(0).Item("ID").ToString
@@ -761,13 +779,13 @@ Module MODreppagos
                 reallyid = dr.Item("IDFact").ToString
             Else
                 noactualizados = noactualizados + 1
-                Exit Sub
+                Continue For
             End If
             If TIPCON = 1 Then
                 Dim accequip As New OleDbCommand
                 accequip.Connection = DBACC
-                ' The sale row is flagged first. If that fails, the run stops before the credit
-                ' row or the balance is touched.
+                ' The sale row is flagged first. If that fails, this credit is skipped before its
+                ' credit row or the balance is touched.
                 Try
                     If numberring = "0" Then
                         ' Tickets match the sale table's ID column, while remisiones and facturas
@@ -792,7 +810,7 @@ Module MODreppagos
                     End If
                 Catch ex As Exception
                     noactualizados = noactualizados + 1
-                    Exit Sub
+                    Continue For
                 End Try
                 If numberring = "0" Then
                     ' Setting Abonos equal to Monto makes creditopaglist show a remaining balance
@@ -849,7 +867,7 @@ Module MODreppagos
                     End If
                 Catch ex As Exception
                     noactualizados = noactualizados + 1
-                    Exit Sub
+                    Continue For
                 End Try
                 If numberring = "0" Then
                     accequip.CommandText = " UPDATE t_creditoDetalle SET estado = '1', Abonos = @abonos  where Caja = @caja AND IDventa = @id"
