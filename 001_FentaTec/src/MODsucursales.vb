@@ -338,13 +338,13 @@ Module MODsucursales
                     ' branch 3 reads column suc3. The name is built into the SQL text because a
                     ' column name cannot be passed as a parameter. The IsNumeric check above
                     ' limits it to a number.
-                    dtComando.CommandText = ("SELECT Activo,categoria,codigo,Descripcion,pre_venta,pre_ventaDOLLAR,Medida,impuesto,punto_reorden," & SUCURSALID & " from t_productos where Codigo Like ? OR Descripcion Like ? AND Tipo = '2' order by descripcion asc")
+                    dtComando.CommandText = ("SELECT Activo,categoria,codigo,Descripcion,pre_venta,pre_ventaDOLLAR,Medida,impuesto,punto_reorden," & SUCURSALID & " from t_productos where (Codigo Like ? OR Descripcion Like ?) AND Tipo = '2' order by descripcion asc")
                     ' OleDb needs the search pattern added twice because each "?" is bound by
                     ' position. The SQL Server form can reuse one @Busqueda for both places.
                     dtComando.Parameters.AddWithValue("@Codigo", BUSCARSTOCKSUC & "%")
                     dtComando.Parameters.AddWithValue("@Descripcion", BUSCARSTOCKSUC & "%")
                 Else
-                    dtComando.CommandText = ("SELECT Activo,categoria,codigo,Descripcion,pre_venta,pre_ventaDOLLAR,Medida,impuesto,punto_reorden," & SUCURSALID & " from t_productos where Codigo Like ? OR Descripcion Like ? AND Tipo = '2' AND categoria = ? order by descripcion asc")
+                    dtComando.CommandText = ("SELECT Activo,categoria,codigo,Descripcion,pre_venta,pre_ventaDOLLAR,Medida,impuesto,punto_reorden," & SUCURSALID & " from t_productos where (Codigo Like ? OR Descripcion Like ?) AND Tipo = '2' AND categoria = ? order by descripcion asc")
                     dtComando.Parameters.AddWithValue("@Codigo", BUSCARSTOCKSUC & "%")
                     dtComando.Parameters.AddWithValue("@Descripcion", BUSCARSTOCKSUC & "%")
                     dtComando.Parameters.AddWithValue("@categoria", CATID)
@@ -358,10 +358,10 @@ Module MODsucursales
                 dtCommand = New SqlClient.SqlCommand
                 dtADAP = New SqlClient.SqlDataAdapter
                 If CATID = "-" Then
-                    dtCommand.CommandText = ("SELECT Activo,categoria,codigo,Descripcion,pre_venta,pre_ventaDOLLAR,Medida,impuesto,punto_reorden," & SUCURSALID & " from t_productos where Codigo Like @Busqueda OR Descripcion Like @Busqueda AND Tipo = '2' order by descripcion asc")
+                    dtCommand.CommandText = ("SELECT Activo,categoria,codigo,Descripcion,pre_venta,pre_ventaDOLLAR,Medida,impuesto,punto_reorden," & SUCURSALID & " from t_productos where (Codigo Like @Busqueda OR Descripcion Like @Busqueda) AND Tipo = '2' order by descripcion asc")
                     dtCommand.Parameters.AddWithValue("@Busqueda", BUSCARSTOCKSUC & "%")
                 Else
-                    dtCommand.CommandText = ("SELECT Activo,categoria,codigo,Descripcion,pre_venta,pre_ventaDOLLAR,Medida,impuesto,punto_reorden," & SUCURSALID & " from t_productos where Codigo Like @Busqueda OR Descripcion Like @Busqueda AND Tipo = '2' AND categoria = @categoria order by descripcion asc")
+                    dtCommand.CommandText = ("SELECT Activo,categoria,codigo,Descripcion,pre_venta,pre_ventaDOLLAR,Medida,impuesto,punto_reorden," & SUCURSALID & " from t_productos where (Codigo Like @Busqueda OR Descripcion Like @Busqueda) AND Tipo = '2' AND categoria = @categoria order by descripcion asc")
                     dtCommand.Parameters.AddWithValue("@Busqueda", BUSCARSTOCKSUC & "%")
                     dtCommand.Parameters.AddWithValue("@categoria", CATID)
                 End If
@@ -649,6 +649,7 @@ Module MODsucursales
             ERRCAP = ex.ToString + "ERROR EN sucursalesSTOCKADD"
             capturapantalla()
             EnvioError.Show()
+            Exit Sub
         End Try
         MsgBox("Actualizado correctamente", vbInformation, )
         SUCArtiMOD.Dispose()
@@ -693,6 +694,7 @@ Module MODsucursales
             ERRCAP = ex.ToString + "ERROR EN sucursalesSTOCKUPDATE"
             capturapantalla()
             EnvioError.Show()
+            Exit Sub
         End Try
         MsgBox("Actualizado correctamente", vbInformation, )
         SUCArtiMOD.Dispose()
