@@ -66,13 +66,13 @@ Module MODtouchart
         'TOTAL = 24 ----24 boton por pagina
         actuales = TOTALCAT - newnumcat
         ' actuales counts the rows after the start row. When it is under 24, the start moves to
-        ' TOTALCAT - 24 whatever newnumcat held, so a late page is filled from earlier rows
+        ' TOTALCAT - 23 whatever newnumcat held, so a late page is filled from earlier rows
         ' instead of being left short. With 60 rows and newnumcat 0, actuales is 59 and the page
         ' starts at row 0.
         If actuales < 24 Then
-            listandot = TOTALCAT - 24
+            listandot = TOTALCAT - 23
             ' A negative start means the whole list fits on one page. For example, 10 rows give 9
-            ' - 24 = -15, so the start becomes 0, T1 to T10 are filled and T11 to T24 are hidden.
+            ' - 23 = -14, so the start becomes 0, T1 to T10 are filled and T11 to T24 are hidden.
             If listandot <= 0 Then
                 listandot = 0
             End If
@@ -816,10 +816,10 @@ Module MODtouchart
         listandot = newnumcat
         'TOTAL = 24
         actuales = totalartrows - newnumcat
-        ' Same adjustment as in getcategory. With 12 products, 11 - 24 = -13 is clamped to 0, T1
+        ' Same adjustment as in getcategory. With 12 products, 11 - 23 = -12 is clamped to 0, T1
         ' to T12 are filled and T13 to T24 are hidden.
         If actuales < 24 Then
-            listandot = totalartrows - 24
+            listandot = totalartrows - 23
             If listandot <= 0 Then
                 listandot = 0
             End If
@@ -885,9 +885,10 @@ Module MODtouchart
                     PuntoVenta.T2.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
                 End Try
             Else
-                ' With any other TIPCON only the description is written; BackgroundImage is not
-                ' assigned in this branch.
+                ' With any other TIPCON only the description is written and BackgroundImage is
+                ' cleared in this branch.
                 PuntoVenta.T2.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T2.BackgroundImage = Nothing
             End If
 
             INFO2 = TablaCategorias.Rows(listandot)("codigo").ToString()
@@ -919,6 +920,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T3.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T3.BackgroundImage = Nothing
             End If
 
             ' T3 shows row s + 2 of the sorted products.
@@ -951,6 +953,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T4.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T4.BackgroundImage = Nothing
             End If
 
             ' With s = 5, INFO4 holds the codigo of row 8.
@@ -983,6 +986,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T5.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T5.BackgroundImage = Nothing
             End If
 
             ' T5 shows row s + 4.
@@ -1015,6 +1019,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T6.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T6.BackgroundImage = Nothing
             End If
 
             INFO6 = TablaCategorias.Rows(listandot)("codigo").ToString()
@@ -1045,6 +1050,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T7.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T7.BackgroundImage = Nothing
             End If
 
 
@@ -1077,6 +1083,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T8.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T8.BackgroundImage = Nothing
             End If
 
             INFO8 = TablaCategorias.Rows(listandot)("codigo").ToString()
@@ -1108,6 +1115,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T9.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T9.BackgroundImage = Nothing
             End If
 
             INFO9 = TablaCategorias.Rows(listandot)("codigo").ToString()
@@ -1139,6 +1147,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T10.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T10.BackgroundImage = Nothing
             End If
 
             INFO10 = TablaCategorias.Rows(listandot)("codigo").ToString()
@@ -1169,6 +1178,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T11.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T11.BackgroundImage = Nothing
             End If
 
             ' T11 shows row s + 10.
@@ -1200,6 +1210,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T12.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T12.BackgroundImage = Nothing
             End If
 
             ' T12 shows row s + 11; with s = 12 that is row 23.
@@ -1231,6 +1242,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T13.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T13.BackgroundImage = Nothing
             End If
 
             INFO13 = TablaCategorias.Rows(listandot)("codigo").ToString()
@@ -1262,6 +1274,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T14.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T14.BackgroundImage = Nothing
             End If
 
             INFO14 = TablaCategorias.Rows(listandot)("codigo").ToString()
@@ -1292,6 +1305,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T15.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T15.BackgroundImage = Nothing
             End If
 
             ' T15 shows row s + 14.
@@ -1323,6 +1337,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T16.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T16.BackgroundImage = Nothing
             End If
 
             INFO16 = TablaCategorias.Rows(listandot)("codigo").ToString()
@@ -1354,6 +1369,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T17.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T17.BackgroundImage = Nothing
             End If
 
             INFO17 = TablaCategorias.Rows(listandot)("codigo").ToString()
@@ -1384,6 +1400,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T18.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T18.BackgroundImage = Nothing
             End If
 
             ' T18 shows row s + 17.
@@ -1415,6 +1432,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T19.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T19.BackgroundImage = Nothing
             End If
 
             INFO19 = TablaCategorias.Rows(listandot)("codigo").ToString()
@@ -1446,6 +1464,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T20.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T20.BackgroundImage = Nothing
             End If
 
             INFO20 = TablaCategorias.Rows(listandot)("codigo").ToString()
@@ -1476,6 +1495,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T21.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T21.BackgroundImage = Nothing
             End If
 
             ' T21 shows row s + 20; with s = 4 that is row 24.
@@ -1507,6 +1527,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T22.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T22.BackgroundImage = Nothing
             End If
 
             INFO22 = TablaCategorias.Rows(listandot)("codigo").ToString()
@@ -1538,6 +1559,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T23.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T23.BackgroundImage = Nothing
             End If
 
             INFO23 = TablaCategorias.Rows(listandot)("codigo").ToString()
@@ -1569,6 +1591,7 @@ Module MODtouchart
                 End Try
             Else
                 PuntoVenta.T24.Text = TablaCategorias.Rows(listandot)("Descripcion").ToString()
+                PuntoVenta.T24.BackgroundImage = Nothing
             End If
 
             ' T24 shows row s + 23, the last row of the page.
