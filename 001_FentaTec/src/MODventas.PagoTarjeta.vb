@@ -25,6 +25,7 @@ Partial Module MODventas
         ' culture's date separator, so the stored string follows regional settings.
         Dim FechaVenta As String = Date.Now.Today.ToString("yyyy/MM/dd")
         Dim cambio As Decimal = 0
+        Dim copiaok As Boolean = True
         fpago = "T.CREDITO"
         efectivo = PagosMIXPV.TextBox6.Text
         referencia = PagosMIXPV.TextBox7.Text
@@ -204,6 +205,7 @@ Partial Module MODventas
                 cmd.Parameters.AddWithValue("@id", ventaid)
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
+                copiaok = False
                 ERR2 = "La venta aparecera en su sistema mas no tendra articulos enlazados, se puede cancelar la venta y seguir trabajando normalmente, pero reporte este error."
                 ERR3 = "Ocurrio un error al pasar los articulos de venta TEMPORAL a la original."
                 ERRCAP = ERR3 + "PAGOMIXTO" + vbCrLf + ex.Message
@@ -241,17 +243,25 @@ Partial Module MODventas
             ' Printing happens only when imppos is non-empty. The pending lines are deleted
             ' afterwards either way.
             If imppos <> "" Then
-                SETPOS1()
+                Try
+                    SETPOS1()
+                Catch ex As Exception
+                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
+                    ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
+                    ERRCAP = ERR3 & vbCrLf & ex.Message
+                    capturapantalla()
+                    EnvioError.Show()
+                End Try
             End If
 
 
             Try
                 cmd.Parameters.Clear()
-                ' This runs whether or not the copy into t_ventasREG succeeded.
+                ' This runs only when the copy into t_ventasREG succeeded.
                 cmd.CommandText = "DELETE FROM t_ventasTEMP where caja = ? and id = ?"
                 cmd.Parameters.AddWithValue("@caja", If(SERIAL, ""))
                 cmd.Parameters.AddWithValue("@id", ventaid)
-                cmd.ExecuteNonQuery()
+                If copiaok Then cmd.ExecuteNonQuery()
             Catch ex As Exception
                 ERR2 = "Pongase en contacto con soporte, hubo un error en la base de datos"
                 ERR3 = "Ocurrio un error al tratar de eliminar archivos temporales de T_ventasTEMP"
@@ -376,6 +386,7 @@ Partial Module MODventas
                 cmd.Parameters.AddWithValue("@id", ventaid)
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
+                copiaok = False
                 ERR2 = "La venta aparecera en su sistema mas no tendra articulos enlazados, se puede cancelar la venta y seguir trabajando normalmente, pero reporte este error."
                 ERR3 = "Ocurrio un error al pasar los articulos de venta TEMPORAL a la original."
                 ERRCAP = ERR3 + "PAGOMIXTO" + vbCrLf + ex.Message
@@ -410,7 +421,15 @@ Partial Module MODventas
             tusuario = Usuario
 
             If imppos <> "" Then
-                SETPOS1()
+                Try
+                    SETPOS1()
+                Catch ex As Exception
+                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
+                    ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
+                    ERRCAP = ERR3 & vbCrLf & ex.Message
+                    capturapantalla()
+                    EnvioError.Show()
+                End Try
             End If
 
             Try
@@ -418,7 +437,7 @@ Partial Module MODventas
                 cmd.CommandText = "DELETE FROM t_ventasTEMP where caja = @caja and id = @id"
                 cmd.Parameters.AddWithValue("@caja", If(SERIAL, ""))
                 cmd.Parameters.AddWithValue("@id", ventaid)
-                cmd.ExecuteNonQuery()
+                If copiaok Then cmd.ExecuteNonQuery()
             Catch ex As Exception
                 ERR2 = "Pongase en contacto con soporte, hubo un error en la base de datos"
                 ERR3 = "Ocurrio un error al tratar de eliminar archivos temporales de T_ventasTEMP"
