@@ -22,6 +22,7 @@ Partial Module MODventas
         Dim FECHAACTUAL As String
         Dim clienid As String
         Dim credicli, limitecreditodisp, saldo As Decimal
+        Dim copiado As Boolean = True
         ' In a custom format string, "/" is replaced by the current culture's date separator. The
         ' stored Fechaventa text therefore follows the machine's regional settings, not a fixed
         ' slash.
@@ -48,6 +49,10 @@ Partial Module MODventas
             consultacredcli.CommandText = "SELECT * from t_clientes where ID = ?"
             consultacredcli.Parameters.AddWithValue("@ID", clienid)
             comando_sel.Fill(regventas)
+            If regventas.Rows.Count = 0 Then
+                MsgBox("No se encontro el cliente", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
             saldo = Val(regventas.Rows(0).Item("Balance").ToString)
             limitecreditodisp = Val(regventas.Rows(0).Item("LimiteCredito").ToString)
             'cli se calcula
@@ -280,8 +285,8 @@ Partial Module MODventas
             RetVentaIID = ventaid
             Try
                 ' The lines are copied straight from t_ventasTEMP with INSERT ... SELECT, so this
-                ' must run before the DELETE further down. From here on, each failure is reported
-                ' and the following steps still run.
+                ' must run before the DELETE further down, which is skipped when this copy fails.
+                ' From here on, each failure is reported and the following steps still run.
                 consultacomand8.CommandText = "INSERT INTO t_ventasREG(Caja, ID, CorteX, codigoart, Tipo, cantidad, precio, subtotal, descuento, subdescuento, iva, neto, descliente, desglobal)" &
                 " SELECT Caja, ID, CorteX, codigoart, Tipo, cantidad, precio, subtotal, descuento, subdescuento, iva, neto, descliente, desglobal FROM t_ventasTEMP " &
                 " where Caja = ? and id = ?"
@@ -290,6 +295,7 @@ Partial Module MODventas
                 consultacomand8.Parameters.AddWithValue("@id", CStr(ventaid))
                 consultacomand8.ExecuteNonQuery()
             Catch ex As Exception
+                copiado = False
                 ERR2 = "La venta aparecera en su sistema mas no tendra articulos enlazados, se puede cancelar la venta y seguir trabajando normalmente, pero reporte este error."
                 ERR3 = "Ocurrio un error al pasar los articulos de venta TEMPORAL a la original."
                 ERRCAP = ERR3 & "PAGOMIXTO" & vbCrLf & ex.Message
@@ -344,7 +350,15 @@ Partial Module MODventas
             ' way, taken from the payment form labels and formatted as currency for the current
             ' culture.
             If Not imppos = "" Then
-                SETPOS1()
+                Try
+                    SETPOS1()
+                Catch ex As Exception
+                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
+                    ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
+                    ERRCAP = ERR3 & vbCrLf & ex.Message
+                    capturapantalla()
+                    EnvioError.Show()
+                End Try
             End If
             'ELIMINAR TEMPORALES
             Try
@@ -355,7 +369,7 @@ Partial Module MODventas
                 consultacomand8.Parameters.Clear()
                 consultacomand8.Parameters.AddWithValue("@caja", If(SERIAL, ""))
                 consultacomand8.Parameters.AddWithValue("@id", CStr(ventaid))
-                consultacomand8.ExecuteNonQuery()
+                If copiado Then consultacomand8.ExecuteNonQuery()
             Catch ex As Exception
                 ERR2 = "Pongase en contacto con soporte, hubo un error en la base de datos"
                 ERR3 = "Ocurrio un error al tratar de eliminar archivos temporales de T_ventasTEMP"
@@ -464,6 +478,7 @@ Partial Module MODventas
                 consultacomand8.Parameters.AddWithValue("@id", CStr(ventaid))
                 consultacomand8.ExecuteNonQuery()
             Catch ex As Exception
+                copiado = False
                 ERR2 = "La venta aparecera en su sistema mas no tendra articulos enlazados, se puede cancelar la venta y seguir trabajando normalmente, pero reporte este error."
                 ERR3 = "Ocurrio un error al pasar los articulos de venta TEMPORAL a la original."
                 ERRCAP = ERR3 & "PAGOMIXTO" & vbCrLf & ex.Message
@@ -513,7 +528,15 @@ Partial Module MODventas
             tfecha = Date.Now
             tusuario = Usuario
             If Not imppos = "" Then
-                SETPOS1()
+                Try
+                    SETPOS1()
+                Catch ex As Exception
+                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
+                    ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
+                    ERRCAP = ERR3 & vbCrLf & ex.Message
+                    capturapantalla()
+                    EnvioError.Show()
+                End Try
             End If
             'ELIMINAR TEMPORALES
             Try
@@ -521,7 +544,7 @@ Partial Module MODventas
                 consultacomand8.Parameters.Clear()
                 consultacomand8.Parameters.AddWithValue("@caja", If(SERIAL, ""))
                 consultacomand8.Parameters.AddWithValue("@id", CStr(ventaid))
-                consultacomand8.ExecuteNonQuery()
+                If copiado Then consultacomand8.ExecuteNonQuery()
             Catch ex As Exception
                 ERR2 = "Pongase en contacto con soporte, hubo un error en la base de datos"
                 ERR3 = "Ocurrio un error al tratar de eliminar archivos temporales de T_ventasTEMP"
