@@ -24,6 +24,7 @@ Partial Module MODventas
         Dim subd As Decimal = 0
         Dim impuest As Decimal = 0
         Dim fech As String
+        Dim lineasCopiadas As Boolean = True
         ' tipop is fixed here, so FormaPago is stored as CHEQUE and the payment text chosen
         ' further down is always "Cheque".
         tipop = "CHEQUE"
@@ -247,6 +248,7 @@ Partial Module MODventas
                 Consulta.Parameters.AddWithValue("?", CStr(ventaid))
                 Consulta.ExecuteNonQuery()
             Catch ex As Exception
+                lineasCopiadas = False
                 ERR2 = "La venta aparecera en su sistema mas no tendra articulos enlazados, se puede cancelar la venta y seguir trabajando normalmente, pero reporte este error."
                 ERR3 = "Ocurrio un error al pasar los articulos de venta TEMPORAL a la original."
                 ERRCAP = ERR3 & "PAGOMIXTO" + vbCrLf + ex.Message
@@ -286,9 +288,18 @@ Partial Module MODventas
             tusuario = Usuario
             ' Printing runs only when imppos holds a value; an empty imppos skips it.
             If imppos <> "" Then
-                SETPOS1()
+                Try
+                    SETPOS1()
+                Catch ex As Exception
+                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
+                    ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
+                    ERRCAP = ERR3 & vbCrLf & ex.Message
+                    capturapantalla()
+                    EnvioError.Show()
+                End Try
             End If
             'vaciando archivos temporales
+            If lineasCopiadas Then
             Try
                 ' Only the pending rows of this Caja and sale id are removed; rows of other cajas
                 ' or ids stay.
@@ -304,6 +315,7 @@ Partial Module MODventas
                 capturapantalla()
                 EnvioError.Show()
             End Try
+            End If
             Try
                 ' The sale number advances last, so ventaid still names this sale for every
                 ' insert, copy and delete above.
@@ -403,6 +415,7 @@ Partial Module MODventas
                 Consulta.Parameters.AddWithValue("@ID", CStr(ventaid))
                 Consulta.ExecuteNonQuery()
             Catch ex As Exception
+                lineasCopiadas = False
                 ERR2 = "La venta aparecera en su sistema mas no tendra articulos enlazados, se puede cancelar la venta y seguir trabajando normalmente, pero reporte este error."
                 ERR3 = "Ocurrio un error al pasar los articulos de venta TEMPORAL a la original."
                 ERRCAP = ERR3 & "PAGOMIXTO" + vbCrLf + ex.Message
@@ -440,8 +453,17 @@ Partial Module MODventas
             tfecha = Date.Now
             tusuario = Usuario
             If imppos <> "" Then
-                SETPOS1()
+                Try
+                    SETPOS1()
+                Catch ex As Exception
+                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
+                    ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
+                    ERRCAP = ERR3 & vbCrLf & ex.Message
+                    capturapantalla()
+                    EnvioError.Show()
+                End Try
             End If
+            If lineasCopiadas Then
             Try
                 Consulta.CommandText = "DELETE FROM t_ventasTEMP where caja = @Caja and id = @ID"
                 Consulta.Parameters.Clear()
@@ -455,6 +477,7 @@ Partial Module MODventas
                 capturapantalla()
                 EnvioError.Show()
             End Try
+            End If
             Try
                 Call actualizaventaid()
             Catch ex As Exception
