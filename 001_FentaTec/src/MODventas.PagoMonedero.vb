@@ -301,16 +301,18 @@ Partial Module MODventas
                 'exitorand id de caja y corte
 
                 'pasando datos de temporal a original
+                Dim copiado As Boolean = True
                 Try
                     ' This copy must run before the DELETE on t_ventasTEMP, because that delete
                     ' removes the rows being copied here. A failure here is logged but does not
-                    ' stop the sale: the header stays and the later delete still runs.
+                    ' stop the sale: the header stays and the later delete is skipped.
                     DATECON.CommandText = "INSERT INTO t_ventasREG(Caja, ID, CorteX, codigoart, Tipo, cantidad, precio, subtotal, descuento, subdescuento, iva, neto, descliente, desglobal) SELECT Caja, ID, CorteX, codigoart, Tipo, cantidad, precio, subtotal, descuento, subdescuento, iva, neto, descliente, desglobal FROM t_ventasTEMP  where Caja = ? and id = ?"
                     DATECON.Parameters.Clear()
                     DATECON.Parameters.AddWithValue("@caja", SERIAL & "")
                     DATECON.Parameters.AddWithValue("@id", ventaid & "")
                     DATECON.ExecuteNonQuery()
                 Catch ex As Exception
+                    copiado = False
                     ERR2 = "La venta aparecera en su sistema mas no tendra articulos enlazados, se puede cancelar la venta y seguir trabajando normalmente, pero reporte este error."
                     ERR3 = "Ocurrio un error al pasar los articulos de venta TEMPORAL a la original."
                     ERRCAP = ERR3 & "PAGOMIXTO" & vbCrLf & ex.Message
@@ -359,11 +361,20 @@ Partial Module MODventas
 
                 'FORMATOS AHORA DIPONIBLES
                 If Not imppos = "" Then
-                    SETPOS1()
+                    Try
+                        SETPOS1()
+                    Catch ex As Exception
+                        ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
+                        ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
+                        ERRCAP = ERR3 & vbCrLf & ex.Message
+                        capturapantalla()
+                        EnvioError.Show()
+                    End Try
                 End If
 
                 'Borrando articulos temporales
                 Try
+                    If Not copiado Then Exit Try
                     ' This runs after the copy into t_ventasREG. After it, the pending lines for
                     ' this register and id are gone.
                     DATECON.CommandText = "DELETE FROM t_ventasTEMP where caja = ? and id = ?"
@@ -534,6 +545,7 @@ Partial Module MODventas
 
 
                 'exitorand id de caja y corte
+                Dim copiado As Boolean = True
                 Try
                     DATECON.CommandText = "INSERT INTO t_ventasREG(Caja, ID, CorteX, codigoart, Tipo, cantidad, precio, subtotal, descuento, subdescuento, iva, neto, descliente, desglobal) SELECT Caja, ID, CorteX, codigoart, Tipo, cantidad, precio, subtotal, descuento, subdescuento, iva, neto, descliente, desglobal FROM t_ventasTEMP  where Caja = @caja and id = @id"
                     DATECON.Parameters.Clear()
@@ -541,6 +553,7 @@ Partial Module MODventas
                     DATECON.Parameters.AddWithValue("@id", ventaid & "")
                     DATECON.ExecuteNonQuery()
                 Catch ex As Exception
+                    copiado = False
                     ERR2 = "La venta aparecera en su sistema mas no tendra articulos enlazados, se puede cancelar la venta y seguir trabajando normalmente, pero reporte este error."
                     ERR3 = "Ocurrio un error al pasar los articulos de venta TEMPORAL a la original."
                     ERRCAP = ERR3 & "PAGOMIXTO" & vbCrLf & ex.Message
@@ -582,11 +595,20 @@ Partial Module MODventas
 
                 'FORMATOS AHORA DIPONIBLES
                 If Not imppos = "" Then
-                    SETPOS1()
+                    Try
+                        SETPOS1()
+                    Catch ex As Exception
+                        ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
+                        ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
+                        ERRCAP = ERR3 & vbCrLf & ex.Message
+                        capturapantalla()
+                        EnvioError.Show()
+                    End Try
                 End If
 
                 'Borrando articulos temporales
                 Try
+                    If Not copiado Then Exit Try
                     DATECON.CommandText = "DELETE FROM t_ventasTEMP where caja = @caja and id = @id"
                     DATECON.Parameters.Clear()
                     DATECON.Parameters.AddWithValue("@caja", SERIAL & "")
