@@ -93,6 +93,8 @@ Partial Module MODventas
         '***
         Listareg.ListView1.Items.Clear()
         For Each rvento As DataRow In ventaslista.Rows
+            ptem25 = ""
+            idven = ""
             canc = rvento("Cancelada").ToString
             pala = rvento("MonedaPago").ToString
             ' MonedaPago "1" means dollars; any other value, including empty, is counted as pesos.
