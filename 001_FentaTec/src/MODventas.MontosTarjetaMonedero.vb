@@ -88,7 +88,7 @@ siga:
         ' Cash is left out here so that it can exceed the total and produce change. Only the
         ' non-cash methods are capped at the sale total.
         sumapagos = credito2 + monederov2 + tcredito2 + cheque2
-        If sumapagos > totalapagar Then
+        If sumapagos > totalapagar Or credito2 < 0 Or monederov2 < 0 Or tcredito2 < 0 Or cheque2 < 0 Then
             MsgBox("No se puede revasar el monto de la venta mixta.", MsgBoxStyle.Exclamation)
             ' The card box is cleared even when another non-cash box caused the excess.
             PagosMIXPV.TextBox5.Text = "0"
@@ -97,11 +97,17 @@ siga:
             If monederov2 > 0 Then
                 ' TextBox10 holds the wallet balance. This check runs only after the non-cash sum
                 ' has passed the total check.
-                If monederov2 > FormatCurrency(PagosMIXPV.TextBox10.Text) Then
+                Try
+                    If monederov2 > FormatCurrency(PagosMIXPV.TextBox10.Text) Then
+                        MsgBox("EL valor no puede rebasar el limite de saldo que tiene el monedero", MsgBoxStyle.Exclamation)
+                        PagosMIXPV.TextBox8.Text = "0"
+                        Exit Sub
+                    End If
+                Catch ex As Exception
                     MsgBox("EL valor no puede rebasar el limite de saldo que tiene el monedero", MsgBoxStyle.Exclamation)
                     PagosMIXPV.TextBox8.Text = "0"
                     Exit Sub
-                End If
+                End Try
             End If
 
             ' Example: with a total of 100, a card amount of 40 and cash of 100, the amount paid
@@ -206,7 +212,7 @@ siga:
 siga:
         totalapagar = CDec(FormatCurrency(PagosMIXPV.Label1.Text))
         sumapagos = credito2 + monederov2 + tcredito2 + cheque2
-        If sumapagos > totalapagar Then
+        If sumapagos > totalapagar Or credito2 < 0 Or monederov2 < 0 Or tcredito2 < 0 Or cheque2 < 0 Then
             MsgBox("No se puede revasar el monto de la venta mixta.", MsgBoxStyle.Exclamation)
             ' Here the wallet box is the one cleared when the non-cash sum exceeds the total.
             PagosMIXPV.TextBox8.Text = "0"
