@@ -92,9 +92,9 @@ Partial Module MODventas
                 Dim xcant As Decimal
                 TIP = DTX.Rows(0).Item("Tipo").ToString()
                 If TIP = "4" Then
-                    ' Val reads only a period as the decimal point and gives 0 for empty text. For
-                    ' example, a stored "1.5" plus a granelpeso of 0.25 gives 1.75.
-                    xcant = CDec(Val(DTX.Rows(0).Item("cantidad").ToString()) + granelpeso)
+                    ' The stored text is read with the current culture's decimal separator, and an empty
+                    ' text counts as 0. For example, a stored "1.5" plus a granelpeso of 0.25 gives 1.75.
+                    xcant = If(DTX.Rows(0).Item("cantidad").ToString() = "", 0D, CDec(DTX.Rows(0).Item("cantidad").ToString())) + granelpeso
                 Else
                     ' Each repeat of a non-bulk article adds exactly one unit.
                     xcant = CDec(Val(DTX.Rows(0).Item("cantidad").ToString()) + 1)
@@ -173,7 +173,7 @@ Partial Module MODventas
                 Dim xcant As Decimal
                 TIP = DTX.Rows(0).Item("Tipo").ToString()
                 If TIP = "4" Then
-                    xcant = CDec(Val(DTX.Rows(0).Item("cantidad").ToString()) + granelpeso)
+                    xcant = If(DTX.Rows(0).Item("cantidad").ToString() = "", 0D, CDec(DTX.Rows(0).Item("cantidad").ToString())) + granelpeso
 
                 Else
                     xcant = CDec(Val(DTX.Rows(0).Item("cantidad").ToString()) + 1)
@@ -285,7 +285,7 @@ Partial Module MODventas
                 ' For an existing non-bulk line, the amount just computed is ignored and only 1 is
                 ' added.
                 If TIP = "4" Then
-                    xcant = CDec(Val(DTX.Rows(0).Item("cantidad").ToString()) + granelpeso)
+                    xcant = If(DTX.Rows(0).Item("cantidad").ToString() = "", 0D, CDec(DTX.Rows(0).Item("cantidad").ToString())) + granelpeso
                 Else
                     xcant = CDec(Val(DTX.Rows(0).Item("cantidad").ToString()) + 1)
                 End If
@@ -377,7 +377,7 @@ Partial Module MODventas
                 Dim xcant As Decimal
                 TIP = DTX.Rows(0).Item("Tipo").ToString()
                 If TIP = "4" Then
-                    xcant = CDec(Val(DTX.Rows(0).Item("cantidad").ToString()) + granelpeso)
+                    xcant = If(DTX.Rows(0).Item("cantidad").ToString() = "", 0D, CDec(DTX.Rows(0).Item("cantidad").ToString())) + granelpeso
 
                 Else
                     xcant = CDec(Val(DTX.Rows(0).Item("cantidad").ToString()) + 1)
@@ -466,6 +466,7 @@ Partial Module MODventas
             TIP = DTX.Rows(0).Item("Tipo").ToString()
             If TIP = "4" Then
                 PuntoVenta.Enabled = False
+                PVAdmin.Hide()
                 isgranel = "LIST"
                 Granel.Show()
 
