@@ -157,10 +157,12 @@ Partial Module MODventas
                     PagosMIXPV.Label16.Text = "0"
                     PuntoVenta.Label20.Text = "**"
                     PuntoVenta.Label21.Text = "**"
+                    PuntoVenta.Label27.Text = "0"
                     PuntoVenta.Label31.Text = "0"
+                    PVAdmin.ListView3.Enabled = True
                     PuntoVenta.Panel11.Enabled = True
                     PuntoVenta.Panel9.Enabled = True
-
+                    acompuntoventa()
                     PuntoVenta.TextBox3.Clear()
                     PuntoVenta.TextBox4.Clear()
                     PuntoVenta.TextBox1.Clear()
@@ -189,9 +191,12 @@ Partial Module MODventas
                 PagosMIXPV.Label16.Text = "0"
                 PuntoVenta.Label20.Text = "**"
                 PuntoVenta.Label21.Text = "**"
+                PuntoVenta.Label27.Text = "0"
                 PuntoVenta.Label31.Text = "0"
                 PuntoVenta.Panel11.Enabled = True
                 PuntoVenta.Panel9.Enabled = True
+                acompuntoventa()
+                PVAdmin.ListView3.Enabled = True
                 PuntoVenta.TextBox3.Clear()
                 PuntoVenta.TextBox4.Clear()
                 PuntoVenta.TextBox1.Clear()
