@@ -167,10 +167,11 @@ Partial Module MODventas
             ' ONLINE
             Dim cmd As New SqlClient.SqlCommand 'conexion 
             cmd.Connection = BDEXP 'DESTINO CONEXION
-            cmd.CommandText = "UPDATE t_ventasTEMP SET cantidad = @cantidad where caja = @caja and codigoart = @codigo"
+            cmd.CommandText = "UPDATE t_ventasTEMP SET cantidad = @cantidad where caja = @caja and codigoart = @codigo and ID = @id"
             cmd.Parameters.AddWithValue("@cantidad", CStr(conta))
             cmd.Parameters.AddWithValue("@caja", SERIAL)
             cmd.Parameters.AddWithValue("@codigo", PuntoVenta.TextBox3.Text)
+            cmd.Parameters.AddWithValue("@id", CStr(ventaid))
             cmd.ExecuteNonQuery()
         End If
 
