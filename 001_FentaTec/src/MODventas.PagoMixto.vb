@@ -16,6 +16,7 @@ Partial Module MODventas
         Dim subtotal As Decimal
         Dim iva As Decimal
         Dim contapat As Integer
+        Dim copiado As Boolean = True
 
         Nomcomple = ""
         contapat = 0
@@ -53,10 +54,11 @@ Partial Module MODventas
                 comandoelimina3.CommandText = "SELECT * from t_clientes where ID = ?"
                 AgregaParametro(comandoelimina3, "@ID", clavectecre3)
                 elimina3.Fill(tabla)
-                ' A missing client only shows a warning. The method does not exit, and the sale
-                ' goes on.
+                ' A missing client shows a warning and the method exits before anything is
+                ' written.
                 If tabla.Rows.Count = 0 Then
                     MsgBox("Cliente no Encontrado....", MsgBoxStyle.Exclamation)
+                    Exit Sub
                 Else
                     ' Val reads only the leading number, with a period as decimal mark. Text such
                     ' as "1,200.50" reads as 1, and non-numeric text reads as 0.
@@ -83,6 +85,7 @@ Partial Module MODventas
                 elimina3.Fill(tabla)
                 If tabla.Rows.Count = 0 Then
                     MsgBox("Cliente no Encontrado....", MsgBoxStyle.Exclamation)
+                    Exit Sub
                 Else
                     CreActual = Val(tabla.Rows(0)("Balance").ToString)
                     LimCre = Val(tabla.Rows(0)("LimiteCredito").ToString)
@@ -123,6 +126,54 @@ bmixto:
         ' Clear drops the client rows but keeps their columns. Fill adds the wallet columns, so
         ' Rows(0) below is the wallet row.
         tabla.Clear()
+
+        Dim cambio As Decimal
+        Try
+            ' FormatCurrency turns the label into currency text, which is then converted back to
+            ' Decimal under the current culture. If the label does not parse in the Windows region
+            ' format, the conversion throws, nothing has been written yet, and the form is
+            ' re-enabled for another try.
+            cambio = FormatCurrency(PagosMIXPV.Label16.Text)
+        Catch ex As Exception
+            MsgBox("Favor de checar la configuracion de region de windows.", MsgBoxStyle.Exclamation)
+            PagosMIXPV.Enabled = True
+            Exit Sub
+        End Try
+
+        Dim tabla2 As New DataTable
+        Try
+            If TIPCON = 1 Then
+                Dim comandoelimina1 As New OleDbCommand
+                Dim elimina4 As New OleDbDataAdapter
+                comandoelimina1.CommandText = "SELECT * from t_ventasDetalle where Caja = ? and id = ?"
+                AgregaParametro(comandoelimina1, "@Caja", SERIAL)
+                AgregaParametro(comandoelimina1, "@id", CStr(ventaid))
+                comandoelimina1.Connection = DBACC
+                elimina4 = New OleDbDataAdapter(comandoelimina1)
+                elimina4.Fill(tabla2)
+            Else
+                Dim comandoelimina1 As New SqlCommand
+                Dim elimina4 As New SqlDataAdapter
+                comandoelimina1.CommandText = "SELECT * from t_ventasDetalle where Caja = @Caja and id = @id"
+                AgregaParametro(comandoelimina1, "@Caja", SERIAL)
+                AgregaParametro(comandoelimina1, "@id", CStr(ventaid))
+                comandoelimina1.Connection = BDEXP
+                elimina4 = New SqlDataAdapter(comandoelimina1)
+                elimina4.Fill(tabla2)
+            End If
+        Catch ex As Exception
+            ERRCAP = "El error no produjo registros dañinos para su computadora el registro de ventas esta correcto, favor de contactar a soporte.-------- SUB pagofinalMIXTO" & vbNewLine & ex.Message
+            capturapantalla()
+            EnvioError.Show()
+            PuntoVenta.Dispose()
+            Exit Sub
+        End Try
+        ' An existing row with this Caja and id stops the sale before any insert, so no second
+        ' header is written under the same number.
+        If tabla2.Rows.Count <> 0 Then
+            MsgBox("Se encontro que el id de la venta ya existe, reinicie el punto de venta para su reparacion", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
 
         'SI UTILIZO MONEDERO, DEBEMOS RESTAR ESTOS PUNTOS, PORQUE NO SE BORRAN
         If PagosMIXPV.TextBox8.Text = "0" Then
@@ -226,53 +277,6 @@ MUYMIX:
             PagosMIXPV.Dispose()
             Exit Sub
         End Try
-        Dim cambio As Decimal
-        Try
-            ' FormatCurrency turns the label into currency text, which is then converted back to
-            ' Decimal under the current culture. If the label does not parse in the Windows region
-            ' format, the conversion throws, nothing has been written yet, and the form is
-            ' re-enabled for another try.
-            cambio = FormatCurrency(PagosMIXPV.Label16.Text)
-        Catch ex As Exception
-            MsgBox("Favor de checar la configuracion de region de windows.", MsgBoxStyle.Exclamation)
-            PagosMIXPV.Enabled = True
-            Exit Sub
-        End Try
-
-        Dim tabla2 As New DataTable
-        Try
-            If TIPCON = 1 Then
-                Dim comandoelimina1 As New OleDbCommand
-                Dim elimina4 As New OleDbDataAdapter
-                comandoelimina1.CommandText = "SELECT * from t_ventasDetalle where Caja = ? and id = ?"
-                AgregaParametro(comandoelimina1, "@Caja", SERIAL)
-                AgregaParametro(comandoelimina1, "@id", CStr(ventaid))
-                comandoelimina1.Connection = DBACC
-                elimina4 = New OleDbDataAdapter(comandoelimina1)
-                elimina4.Fill(tabla2)
-            Else
-                Dim comandoelimina1 As New SqlCommand
-                Dim elimina4 As New SqlDataAdapter
-                comandoelimina1.CommandText = "SELECT * from t_ventasDetalle where Caja = @Caja and id = @id"
-                AgregaParametro(comandoelimina1, "@Caja", SERIAL)
-                AgregaParametro(comandoelimina1, "@id", CStr(ventaid))
-                comandoelimina1.Connection = BDEXP
-                elimina4 = New SqlDataAdapter(comandoelimina1)
-                elimina4.Fill(tabla2)
-            End If
-        Catch ex As Exception
-            ERRCAP = "El error no produjo registros dañinos para su computadora el registro de ventas esta correcto, favor de contactar a soporte.-------- SUB pagofinalMIXTO" & vbNewLine & ex.Message
-            capturapantalla()
-            EnvioError.Show()
-            PuntoVenta.Dispose()
-            Exit Sub
-        End Try
-        ' An existing row with this Caja and id stops the sale before any insert, so no second
-        ' header is written under the same number.
-        If tabla2.Rows.Count <> 0 Then
-            MsgBox("Se encontro que el id de la venta ya existe, reinicie el punto de venta para su reparacion", MsgBoxStyle.Critical)
-            Exit Sub
-        End If
         If TIPCON = 1 Then
             Dim comando1 As New OleDbCommand
             comando1.Connection = DBACC
@@ -367,13 +371,15 @@ MUYMIX:
 
             Try
                 ' The pending lines are copied while they still exist; this must run before the
-                ' DELETE below. A failure only reports, leaving a header with no lines.
+                ' DELETE below. A failure only reports, leaving a header with no lines, and the
+                ' DELETE is then skipped so the lines stay in t_ventasTEMP.
                 comando1.CommandText = "INSERT INTO t_ventasREG(Caja, ID, CorteX, codigoart, Tipo, cantidad, precio, subtotal, descuento, subdescuento, iva, neto, descliente, desglobal) SELECT Caja, ID, CorteX, codigoart, Tipo, cantidad, precio, subtotal, descuento, subdescuento, iva, neto, descliente, desglobal FROM t_ventasTEMP  where Caja = ? and id = ?"
                 comando1.Parameters.Clear()
                 AgregaParametro(comando1, "@Caja", SERIAL)
                 AgregaParametro(comando1, "@id", CStr(ventaid))
                 comando1.ExecuteNonQuery()
             Catch ex As Exception
+                copiado = False
                 ERR2 = "La venta aparecera en su sistema mas no tendra articulos enlazados, se puede cancelar la venta y seguir trabajando normalmente, pero reporte este error."
                 ERR3 = "Ocurrio un error al pasar los articulos de venta TEMPORAL a la original."
                 ERRCAP = ERR3 & "PAGOMIXTO" & vbNewLine & ex.Message
@@ -413,7 +419,15 @@ MUYMIX:
             End If
             ' A ticket is printed only when a printer name is configured.
             If imppos <> "" Then
-                SETPOSMIX()
+                Try
+                    SETPOSMIX()
+                Catch ex As Exception
+                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
+                    ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
+                    ERRCAP = ERR3 & vbNewLine & ex.Message
+                    capturapantalla()
+                    EnvioError.Show()
+                End Try
             End If
             Try
                 ' The pending lines are removed last, after the copy and the stock, credit and
@@ -422,7 +436,7 @@ MUYMIX:
                 comando1.Parameters.Clear()
                 AgregaParametro(comando1, "@caja", SERIAL)
                 AgregaParametro(comando1, "@id", CStr(ventaid))
-                comando1.ExecuteNonQuery()
+                If copiado Then comando1.ExecuteNonQuery()
             Catch ex As Exception
                 ERR2 = "Pongase en contacto con soporte, hubo un error en la base de datos"
                 ERR3 = "Ocurrio un error al tratar de eliminar archivos temporales de T_ventasTEMP"
@@ -524,6 +538,7 @@ MUYMIX:
                 AgregaParametro(comando1, "@id", CStr(ventaid))
                 comando1.ExecuteNonQuery()
             Catch ex As Exception
+                copiado = False
                 ERR2 = "La venta aparecera en su sistema mas no tendra articulos enlazados, se puede cancelar la venta y seguir trabajando normalmente, pero reporte este error."
                 ERR3 = "Ocurrio un error al pasar los articulos de venta TEMPORAL a la original."
                 ERRCAP = ERR3 & "PAGOMIXTO" & vbNewLine & ex.Message
@@ -539,6 +554,7 @@ MUYMIX:
                 capturapantalla()
                 EnvioError.Show()
             End Try
+            If credito > 0 Then
             Try
                 actsaldocred()
             Catch ex As Exception
@@ -557,15 +573,24 @@ MUYMIX:
                 capturapantalla()
                 EnvioError.Show()
             End Try
+            End If
             If imppos <> "" Then
-                SETPOSMIX()
+                Try
+                    SETPOSMIX()
+                Catch ex As Exception
+                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
+                    ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
+                    ERRCAP = ERR3 & vbNewLine & ex.Message
+                    capturapantalla()
+                    EnvioError.Show()
+                End Try
             End If
             Try
                 comando1.CommandText = "DELETE FROM t_ventasTEMP where caja = @caja and id = @id"
                 comando1.Parameters.Clear()
                 AgregaParametro(comando1, "@caja", SERIAL)
                 AgregaParametro(comando1, "@id", CStr(ventaid))
-                comando1.ExecuteNonQuery()
+                If copiado Then comando1.ExecuteNonQuery()
             Catch ex As Exception
                 ERR2 = "Pongase en contacto con soporte, hubo un error en la base de datos"
                 ERR3 = "Ocurrio un error al tratar de eliminar archivos temporales de T_ventasTEMP"
