@@ -16,6 +16,7 @@ Partial Module MODventas
         Dim ivatotal As Decimal = 0
         Dim subtotal As Decimal = 0
         Dim desctotal As Decimal = 0
+        Dim copiado As Boolean = True
         ' In a custom format, "/" is replaced by the current culture's date separator, so the
         ' stored date text depends on the regional settings.
         Dim fecha As String = Date.Today.ToString("yyyy/MM/dd")
@@ -245,6 +246,7 @@ Partial Module MODventas
                 ERRCAP = ERR3 & "PAGOMIXTO" + Chr(13) + Chr(10) + var.Message
                 capturapantalla()
                 EnvioError.Show()
+                copiado = False
             End Try
             tdesccliente = descli
             tdescglobal = PuntoVenta.Label27.Text
@@ -266,7 +268,17 @@ Partial Module MODventas
             tfecha = Date.Now()
             tusuario = Usuario
             ' The receipt values above are all assigned before this call.
-            If imppos <> "" Then SETPOS1()
+            If imppos <> "" Then
+                Try
+                    SETPOS1()
+                Catch var As Exception
+                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
+                    ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
+                    ERRCAP = ERR3 & vbCrLf & var.Message
+                    capturapantalla()
+                    EnvioError.Show()
+                End Try
+            End If
 
             Try
                 actualizainv()
@@ -281,6 +293,7 @@ Partial Module MODventas
             ' The pending lines are removed only after they have been copied and stock has
             ' been updated.
             Try
+                If Not copiado Then Exit Try
                 With cmdapv
                     .CommandText = "DELETE FROM t_ventasTEMP where caja = ? and id = ?"
                     .Parameters.Clear()
@@ -411,6 +424,7 @@ Partial Module MODventas
                 ERRCAP = ERR3 & "PAGOMIXTO" + Chr(13) + Chr(10) + var.Message
                 capturapantalla()
                 EnvioError.Show()
+                copiado = False
             End Try
             tdesccliente = descli
             tdescglobal = PuntoVenta.Label27.Text
@@ -427,7 +441,17 @@ Partial Module MODventas
             tfpago = fpag
             tfecha = Date.Now()
             tusuario = Usuario
-            If imppos <> "" Then SETPOS1()
+            If imppos <> "" Then
+                Try
+                    SETPOS1()
+                Catch var As Exception
+                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
+                    ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
+                    ERRCAP = ERR3 & vbCrLf & var.Message
+                    capturapantalla()
+                    EnvioError.Show()
+                End Try
+            End If
 
             Try
                 actualizainv()
@@ -440,6 +464,7 @@ Partial Module MODventas
             End Try
 
             Try
+                If Not copiado Then Exit Try
                 With cmdapv
                     .CommandText = "DELETE FROM t_ventasTEMP where caja = @Caja and id = @id"
                     .Parameters.Clear()
