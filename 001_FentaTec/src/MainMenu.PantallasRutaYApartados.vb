@@ -234,7 +234,7 @@ Partial Public Class MainMenu
         Button3.Enabled = True
         Button4.Enabled = True
 
-        CamionetasRecepcion.Hide()
+        CamionetasRegistros.Hide()
         CamionetasRegistros.GroupBox1.Visible = True
         CamionetasRegistros.MdiParent = Me
         CamionetasRegistros.StartPosition = "0,0"
