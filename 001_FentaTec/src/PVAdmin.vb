@@ -138,6 +138,7 @@ Public Class PVAdmin
             PuntoVenta.TextBox2.Text = ListView1.Items(ListView1.FocusedItem.Index).SubItems(0).Text
             agregaprodtipo()
         Catch ex As Exception
+            If ListView1.FocusedItem IsNot Nothing Then MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -157,6 +158,7 @@ Public Class PVAdmin
                 PuntoVenta.TextBox2.Text = ListView1.Items(ListView1.FocusedItem.Index).SubItems(0).Text
                 agregaprodtipo()
             Catch ex As Exception
+                If ListView1.FocusedItem IsNot Nothing Then MsgBox(ex.Message, MsgBoxStyle.Critical)
             End Try
         End If
     End Sub
@@ -303,6 +305,7 @@ Public Class PVAdmin
             TextBox22.Text = ListView3.Items(ListView3.FocusedItem.Index).SubItems(0).Text
             buscacli2()
         Catch ex As Exception
+            If ListView3.FocusedItem IsNot Nothing Then MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
