@@ -137,6 +137,7 @@ Module cortes
         ' the amount: "1,250" gives 1. An empty box gives 0.
         montouser = Val(cortexfin.TextBox3.Text)
         montocalculadoX = 0
+        xcomision = 0
         montocalculado = 0
         xartucloscan = 0
         Xefectivo = 0
@@ -434,6 +435,7 @@ Module cortes
         Dim cantfinal As Decimal
         montouser = 0
         montocalculadoX = 0
+        xcomision = 0
         montocalculado = 0
         xartucloscan = 0
         Xefectivo = 0
@@ -671,6 +673,7 @@ Module cortes
             IDCorteXReimp = CorteXlist.TextBox1.Text
         End If
         montouser = FormatCurrency(CorteXlist.TextBox2.Text)
+        xcomision = 0
         montocalculadoX = 0
         montocalculado = 0
         xartucloscan = 0
@@ -1007,6 +1010,7 @@ Module cortes
             IDCorteXReimp = CorteXlist.TextBox1.Text
         End If
         montouser = FormatCurrency(CorteXlist.TextBox2.Text)
+        xcomision = 0
         montocalculadoX = 0
         montocalculado = 0
         xartucloscan = 0
