@@ -213,6 +213,9 @@ Public Class cortexfin
 
 
         End If
+        FuenteNormal.Dispose()
+        efectivo2.Dispose()
+        FuenteGrande.Dispose()
     End Sub
     Private Sub TextBox3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox3.KeyPress
         Dim tecla As Short = CShort(Asc(e.KeyChar))
