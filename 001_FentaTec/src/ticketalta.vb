@@ -321,6 +321,9 @@ Public Class ticketalta
         lugar += dist
 
 
+        fuente.Dispose()
+        fuente1.Dispose()
+        fuente2.Dispose()
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -536,6 +539,9 @@ Public Class ticketalta
         e.Graphics.DrawString("GRACIAS POR SU PREFERENCIA", fuente, Brushes.Black, 30, lugar)
         lugar += dist
 
+        fuente.Dispose()
+        fuente1.Dispose()
+        fuente2.Dispose()
     End Sub
 
     ''' <summary>
@@ -742,6 +748,9 @@ Public Class ticketalta
         e.Graphics.DrawString("GRACIAS POR SU PREFERENCIA", fuente, Brushes.Black, 30, lugar)
         lugar += dist
 
+        fuente.Dispose()
+        fuente1.Dispose()
+        fuente2.Dispose()
     End Sub
 
     ''' <summary>
@@ -946,6 +955,9 @@ Public Class ticketalta
         e.Graphics.DrawString("GRACIAS POR SU PREFERENCIA", fuente, Brushes.Black, 30, lugar)
         lugar += dist
 
+        fuente.Dispose()
+        fuente1.Dispose()
+        fuente2.Dispose()
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
