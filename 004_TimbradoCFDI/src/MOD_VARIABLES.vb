@@ -40,9 +40,10 @@ Module MOD_VARIABLES
 
 
             If cn.State = ConnectionState.Closed Then
-                ' Replace drops every "Timbrado" in the path, not only the last folder. For
+                ' Only the last "Timbrado" in the path is dropped. For
                 ' example, C:\Apps\Timbrado becomes C:\Apps\ and the file becomes C:\Apps\\DB.mdb.
-                DirBase = DirBase.Replace("Timbrado", "")
+                Dim idx As Integer = DirBase.LastIndexOf("Timbrado", StringComparison.Ordinal)
+                If idx >= 0 Then DirBase = DirBase.Remove(idx, "Timbrado".Length)
                 strConn = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DirBase & "\DB.mdb;Jet OLEDB:Database Password= <DB_PASSWORD>"
                 cn = New OleDb.OleDbConnection(strConn)
                 cn.Open()
@@ -66,9 +67,11 @@ Module MOD_VARIABLES
         Catch ex As Exception
             MsgBox(ex.Message)
             Return False
+        Finally
+            cn.Close()
         End Try
 
-        If TIPCON = 1 Then
+        If IsNumeric(TIPCON) AndAlso TIPCON = 1 Then
             For Each rowP As DataRow In DtP.Rows
                 ' When several rows match, the last one wins.
                 BDD = rowP.Item("Direccion").ToString
@@ -79,7 +82,7 @@ Module MOD_VARIABLES
             Else
                 Return ConnAcc(BDD)
             End If
-        ElseIf TIPCON = 2 Then
+        ElseIf IsNumeric(TIPCON) AndAlso TIPCON = 2 Then
             Dim ipcon As String = ""
             Dim portcon As String = ""
             Dim basecon As String = ""
