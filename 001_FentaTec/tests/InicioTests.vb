@@ -131,4 +131,15 @@ Public Class InicioTests
             Assert.Contains("IMGErr.jpg", sink.Messages.Single())
         End Using
     End Sub
+
+    ''' <summary>The terminal's last user has been deleted since: no name is chosen, and the login refuses.</summary>
+    <Fact>
+    Public Sub Login_LastUserDeleted_IsRefused()
+        usuariolastmaquina = "cajero"
+        loadlogin()
+        Forms.inicio.TextBox1.Text = "1234"
+        login()
+        Assert.Equal("Contraseña Incorrecta", Dialogs.Texts.Single())
+        Assert.False(Forms.MainCargando.Visible)
+    End Sub
 End Class
