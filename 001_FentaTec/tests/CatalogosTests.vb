@@ -254,4 +254,11 @@ Public Class CatalogosTests
         Clic(recargas.Button1)
         Assert.Equal(3, recargas.ListView1.Items.Count)
     End Sub
+
+    <Fact>
+    Public Sub StockDeSucursal_ListaSoloArticulosConInventario()
+        Query("SAA", "INSERT INTO t_productos (codigo, descripcion, Tipo, Medida, pre_venta, pre_ventaDOLLAR, impuesto, activo, suc1) VALUES ('7601', 'ATUN EN AGUA', '2', 'PIEZA', 18, 1, 16, '1', 30), ('9001', 'FLETE', '3', 'SERV', 100, 1, 16, '1', 0)")
+        Clic(Menu.menu1.Items("TaskItem25"))
+        Assert.Equal({"7601"}, Forms.StockSucursales.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+    End Sub
 End Class
