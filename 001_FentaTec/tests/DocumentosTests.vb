@@ -461,4 +461,16 @@ Public Class DocumentosTests
         Forms.MainMenu.Hide()
         MyBase.Dispose()
     End Sub
+
+    ''' <summary>An article taxed at 8 percent, a one-digit rate, is invoiced at its price plus 8 percent.</summary>
+    <Fact>
+    Public Sub Factura_ArticuloConIvaDeUnDigito()
+        Query("SAA", "INSERT INTO t_productos (codigo, Descripcion, Tipo, categoria, pre_venta, pre_ventaDOLLAR, impuesto, activo, suc1) VALUES ('1003', 'PINZAS', '2', '1', 100, 5, 8, '1', 10)")
+        Nuevo(Forms.MainMenu.d337)
+        Dim f As facturasalta = Forms.facturasalta
+        f.ComboBox1.SelectedIndex = 0
+        Articulo(f.TextBox12, f.TextBox15, f.Button1, "1003", "1")
+        Assert.Equal("108", f.TextBox23.Text)
+    End Sub
+
 End Class
