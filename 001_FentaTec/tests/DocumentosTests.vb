@@ -473,4 +473,18 @@ Public Class DocumentosTests
         Assert.Equal("108", f.TextBox23.Text)
     End Sub
 
+    ''' <summary>A weighed article invoiced by the gram (250 is 0.25 kg) lowers its stock by that weight.</summary>
+    <Fact>
+    Public Sub Factura_ArticuloAGranel_BajaElPesoDelStock()
+        Query("SAA", "INSERT INTO t_productos (codigo, Descripcion, Tipo, categoria, pre_venta, pre_ventaDOLLAR, impuesto, activo, suc1) VALUES ('2001', 'CLAVO', '4', '1', 40, 2, 0, '1', 10)")
+        Nuevo(Forms.MainMenu.d337)
+        Dim f As facturasalta = Forms.facturasalta
+        f.ComboBox1.SelectedIndex = 0
+        Articulo(f.TextBox12, f.TextBox15, f.Button1, "2001", "250")
+        Clic(f.Button3)
+        Forms.factpago.TextBox1.Text = "10"
+        Clic(Forms.factpago.Button2)
+        Assert.Equal("EFECTIVO", Venta("IDFact = '1'")("FormaPago"))
+        Assert.Equal(9.75D, Existencia("2001"))
+    End Sub
 End Class
