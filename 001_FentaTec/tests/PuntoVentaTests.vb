@@ -351,4 +351,13 @@ Public Class PuntoVentaTests
         Assert.Equal("25", Query("SAA", "SELECT Monto FROM t_monederoFIJO").Rows.Cast(Of DataRow).Single()(0).ToString)
         Assert.True(Forms.PuntoVenta.Enabled)
     End Sub
+
+    ''' <summary>An article taxed at 8 percent, a one-digit rate, is sold at its price plus 8 percent.</summary>
+    <Fact>
+    Public Sub Venta_ArticuloConIvaDeUnDigito()
+        Query("SAA", "INSERT INTO t_productos (codigo, Descripcion, Tipo, categoria, pre_venta, impuesto, activo, suc1) VALUES ('1003', 'JUGO 1L', '2', '3', 10, 8, '1', 10)")
+        AbreCaja()
+        Vende("1003")
+        Assert.Equal("10.8", Forms.PuntoVenta.Label14.Text)
+    End Sub
 End Class
