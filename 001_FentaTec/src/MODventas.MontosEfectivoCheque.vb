@@ -91,11 +91,17 @@ Partial Module MODventas
             ' This runs after the totals are computed but before they are shown. If the amount
             ' exceeds the balance in TextBox10, the e-wallet field resets and the screen keeps the
             ' previous totals.
-            If monedero > FormatCurrency(PagosMIXPV.TextBox10.Text) Then
+            Try
+                If monedero > FormatCurrency(PagosMIXPV.TextBox10.Text) Then
+                    MsgBox("EL valor no puede rebasar el limite de saldo que tiene el monedero", MsgBoxStyle.Exclamation)
+                    PagosMIXPV.TextBox8.Text = "0"
+                    Exit Sub
+                End If
+            Catch ex As Exception
                 MsgBox("EL valor no puede rebasar el limite de saldo que tiene el monedero", MsgBoxStyle.Exclamation)
                 PagosMIXPV.TextBox8.Text = "0"
                 Exit Sub
-            End If
+            End Try
         End If
 
         'cuanto hay que cobrar, es cuanto te falta para cubrir la totalidad del 
@@ -196,7 +202,7 @@ Partial Module MODventas
         ' Whichever field caused the excess, it is the cheque field that is reset and its words
         ' cleared. For example, a sale of 500 with card 300 and cheque 250 totals 550, so the
         ' cheque goes back to 0.
-        If totaldado > spagar Then
+        If totaldado > spagar Or creditos < 0 Or monedero < 0 Or ttarjeta < 0 Or chequess < 0 Then
             MsgBox("No se puede revasar el monto de la venta mixta.", MsgBoxStyle.Exclamation)
             PagosMIXPV.TextBox2.Text = "0"
             letrasD = Letras(0)
@@ -206,11 +212,17 @@ Partial Module MODventas
         'Nunca permito que se introduzca una cantidad mayor de la que tienen en 
         'el monedero electronico
         If monedero > 0 Then
-            If monedero > FormatCurrency(PagosMIXPV.TextBox10.Text) Then
+            Try
+                If monedero > FormatCurrency(PagosMIXPV.TextBox10.Text) Then
+                    MsgBox("EL valor no puede rebasar el limite de saldo que tiene el monedero", MsgBoxStyle.Exclamation)
+                    PagosMIXPV.TextBox8.Text = "0"
+                    Exit Sub
+                End If
+            Catch ex As Exception
                 MsgBox("EL valor no puede rebasar el limite de saldo que tiene el monedero", MsgBoxStyle.Exclamation)
                 PagosMIXPV.TextBox8.Text = "0"
                 Exit Sub
-            End If
+            End Try
         End If
 
         totaldado = totaldado + tefectivo
