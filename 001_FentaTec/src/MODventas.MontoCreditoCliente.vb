@@ -68,17 +68,23 @@ Partial Module MODventas
         ' Cash is left out here: only non-cash methods must not exceed the sale, while cash may go
         ' over and produce change.
         TotalP = crecliL + monL + tdcL + chequeL
-        If TotalP > pmonto Then
+        If TotalP > pmonto Or crecliL < 0 Or monL < 0 Or tdcL < 0 Or chequeL < 0 Then
             MsgBox("No se puede revasar el monto de la venta mixta.", MsgBoxStyle.Exclamation)
             PagosMIXPV.TextBox12.Text = "0"
             Exit Sub
         ElseIf monL > 0 Then
             ' The wallet amount cannot exceed the balance shown in TextBox10.
-            If monL > FormatCurrency(PagosMIXPV.TextBox10.Text, , , , ) Then
+            Try
+                If monL > FormatCurrency(PagosMIXPV.TextBox10.Text, , , , ) Then
+                    MsgBox("EL valor no puede rebasar el limite de saldo que tiene el monedero", MsgBoxStyle.Exclamation)
+                    PagosMIXPV.TextBox8.Text = "0"
+                    Exit Sub
+                End If
+            Catch ex As Exception
                 MsgBox("EL valor no puede rebasar el limite de saldo que tiene el monedero", MsgBoxStyle.Exclamation)
                 PagosMIXPV.TextBox8.Text = "0"
                 Exit Sub
-            End If
+            End Try
         End If
         TotalP = TotalP + efectivoL
         ' At most one of change and amount owed is above zero. Example: sale 100, card 40, cash 80
