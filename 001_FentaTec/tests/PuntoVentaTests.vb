@@ -360,4 +360,16 @@ Public Class PuntoVentaTests
         Vende("1003")
         Assert.Equal("10.8", Forms.PuntoVenta.Label14.Text)
     End Sub
+
+    <Fact>
+    Public Sub PagoMixto_UnMontoNegativoNoCompensaElTope()
+        AbreCaja()
+        Vende("1001")
+        Dim pago = Cobrar()
+        ' A negative cheque would let a card amount above the 17.40 total pass the non-cash cap.
+        Importe(pago.TextBox2, "-10")
+        Importe(pago.TextBox5, "27.40")
+        pago.Button1.PerformClick()
+        Assert.Equal(0, Query("SAA", "SELECT * FROM t_ventasDetalle").Rows.Count)
+    End Sub
 End Class
