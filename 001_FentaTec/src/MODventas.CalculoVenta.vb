@@ -158,6 +158,7 @@ Partial Module MODventas
 
                 ' The IVA rate is read as the digits after a decimal point, so "16" becomes .16.
                 ' For example, 153.90 * .16 = 24.624, and neto = 178.524, which rounds to 178.52.
+                If ivat.Length = 1 Then ivat = "0" & ivat
                 ivat = "." & ivat
                 iva = CDec(ivat)
 
@@ -173,10 +174,9 @@ Partial Module MODventas
                 ' This reuses the SELECT command object and its connection. The parameters must be
                 ' cleared first or the two SELECT parameters would still be bound.
                 Dim CMDs As OleDbCommand = DBCOMM
-                ' This matches on register and article code, not on sale id. Every row of this
-                ' register with that article code receives the values computed for the current
-                ' row.
-                CMDs.CommandText = "UPDATE t_ventasTEMP SET subtotal = ?,subdescuento = ?,neto = ? where caja = ? and codigoart = ?"
+                ' This matches on register, article code and sale id, so the lines of a parked sale
+                ' or of another document on this register keep their own values.
+                CMDs.CommandText = "UPDATE t_ventasTEMP SET subtotal = ?,subdescuento = ?,neto = ? where caja = ? and codigoart = ? and id = ?"
                 CMDs.Parameters.Clear()
                 ' OleDb parameters are positional, so the order of these AddWithValue calls must
                 ' follow the order of the ? marks.
@@ -185,6 +185,7 @@ Partial Module MODventas
                 CMDs.Parameters.AddWithValue("?", CStr(iva))
                 CMDs.Parameters.AddWithValue("?", If(SERIAL, ""))
                 CMDs.Parameters.AddWithValue("?", dr("codigoart").ToString)
+                CMDs.Parameters.AddWithValue("?", CStr(ventaid))
                 DBCOMM.ExecuteNonQuery()
             Next
         Else
@@ -322,6 +323,7 @@ Partial Module MODventas
 
                 subdesc = Math.Round(subdesc, 2)
 
+                If ivat.Length = 1 Then ivat = "0" & ivat
                 ivat = "." & ivat
                 iva = CDec(ivat)
 
@@ -333,13 +335,14 @@ Partial Module MODventas
                 iva = Math.Round(iva, 2)
 
                 Dim CMDs As SqlClient.SqlCommand = DBCOMM
-                CMDs.CommandText = "UPDATE t_ventasTEMP SET subtotal = @subtotal,subdescuento = @subdescuento,neto = @neto where caja = @caja and codigoart = @codigoart"
+                CMDs.CommandText = "UPDATE t_ventasTEMP SET subtotal = @subtotal,subdescuento = @subdescuento,neto = @neto where caja = @caja and codigoart = @codigoart and id = @id"
                 CMDs.Parameters.Clear()
                 CMDs.Parameters.AddWithValue("@subtotal", CStr(subtot))
                 CMDs.Parameters.AddWithValue("@subdescuento", CStr(subdesc))
                 CMDs.Parameters.AddWithValue("@neto", CStr(iva))
                 CMDs.Parameters.AddWithValue("@caja", If(SERIAL, ""))
                 CMDs.Parameters.AddWithValue("@codigoart", dr("codigoart").ToString)
+                CMDs.Parameters.AddWithValue("@id", CStr(ventaid))
                 DBCOMM.ExecuteNonQuery()
             Next
         End If
