@@ -6,7 +6,6 @@ Partial Module MODventas
     Public Sub agregapuntos()
         Dim DT55 As New DataTable
         Dim sumsaldo As Decimal
-        Dim sumsaldoacu As Decimal
         Dim saldo2 As Decimal
         'ACTUALIZA SALDO EN CUENTA
         If TIPCON = 1 Then
@@ -30,25 +29,26 @@ Partial Module MODventas
         ' moneid is searched as an empty code.
         saldo2 = Val(DT55.Rows(0).Item("Saldo").ToString)
         ' Points are added to both the spendable Saldo and the running SaldoAcu. Example: Saldo
-        ' 120, SaldoAcu 300, puntosotorg 15 gives 135 and 315. tnsaldo gets the new Saldo.
+        ' 120, SaldoAcu 300, puntosotorg 15 gives 135 and 315. tnsaldo gets the new Saldo for the
+        ' ticket; the row is updated by adding the points, so a change that another point of sale
+        ' made meanwhile is kept.
         sumsaldo = puntosotorg + saldo2
         tnsaldo = sumsaldo
 
-        sumsaldoacu = Val(DT55.Rows(0).Item("SaldoAcu").ToString) + puntosotorg
         If TIPCON = 1 Then
             Dim CM48 As New OleDb.OleDbCommand
             CM48.Connection = DBACC
-            CM48.CommandText = "UPDATE t_monedero SET Saldo = ?, SaldoAcu = ? where Codigo = ?"
-            CM48.Parameters.AddWithValue("@Saldo", CStr(sumsaldo))
-            CM48.Parameters.AddWithValue("@SaldoAcu", CStr(sumsaldoacu))
+            CM48.CommandText = "UPDATE t_monedero SET Saldo = Saldo + ?, SaldoAcu = SaldoAcu + ? where Codigo = ?"
+            CM48.Parameters.AddWithValue("@Saldo", puntosotorg)
+            CM48.Parameters.AddWithValue("@SaldoAcu", puntosotorg)
             CM48.Parameters.AddWithValue("@Codigo", If(moneid, ""))
             CM48.ExecuteNonQuery()
         Else
             Dim CM48 As New SqlClient.SqlCommand
             CM48.Connection = BDEXP
-            CM48.CommandText = "UPDATE t_monedero SET Saldo = @Saldo, SaldoAcu = @SaldoAcu where Codigo = @Codigo"
-            CM48.Parameters.AddWithValue("@Saldo", CStr(sumsaldo))
-            CM48.Parameters.AddWithValue("@SaldoAcu", CStr(sumsaldoacu))
+            CM48.CommandText = "UPDATE t_monedero SET Saldo = Saldo + @Saldo, SaldoAcu = SaldoAcu + @SaldoAcu where Codigo = @Codigo"
+            CM48.Parameters.AddWithValue("@Saldo", puntosotorg)
+            CM48.Parameters.AddWithValue("@SaldoAcu", puntosotorg)
             CM48.Parameters.AddWithValue("@Codigo", If(moneid, ""))
             CM48.ExecuteNonQuery()
         End If
@@ -305,21 +305,24 @@ Partial Module MODventas
             If TIPCON = 1 Then
                 Dim CM48 As New OleDb.OleDbCommand
                 CM48.Connection = DBACC
-                CM48.CommandText = "UPDATE t_monedero SET Saldo = ?, SaldoAcu = ?, SaldoAbo = ? where Codigo = ?"
+                CM48.CommandText = "UPDATE t_monedero SET Saldo = ?, SaldoAcu = ?, SaldoAbo = ? where Codigo = ? AND Saldo = ?"
                 CM48.Parameters.AddWithValue("@Saldo", CStr(sumsaldo))
                 CM48.Parameters.AddWithValue("@SaldoAcu", CStr(sumsaldoacu))
                 CM48.Parameters.AddWithValue("@SaldoAbo", CStr(saldoabogado))
                 CM48.Parameters.AddWithValue("@Codigo", If(moneid, ""))
-                CM48.ExecuteNonQuery()
+                CM48.Parameters.AddWithValue("@SaldoPrev", DTX.Rows(0).Item("Saldo"))
+                ' No row written: another terminal changed the balance since it was read.
+                If CM48.ExecuteNonQuery() = 0 Then monedvalidate = 1
             Else
                 Dim CM48 As New SqlClient.SqlCommand
                 CM48.Connection = BDEXP
-                CM48.CommandText = "UPDATE t_monedero SET Saldo = @Saldo, SaldoAcu = @SaldoAcu, SaldoAbo = @SaldoAbo where Codigo = @Codigo"
+                CM48.CommandText = "UPDATE t_monedero SET Saldo = @Saldo, SaldoAcu = @SaldoAcu, SaldoAbo = @SaldoAbo where Codigo = @Codigo AND Saldo = @SaldoPrev"
                 CM48.Parameters.AddWithValue("@Saldo", CStr(sumsaldo))
                 CM48.Parameters.AddWithValue("@SaldoAcu", CStr(sumsaldoacu))
                 CM48.Parameters.AddWithValue("@SaldoAbo", CStr(saldoabogado))
                 CM48.Parameters.AddWithValue("@Codigo", If(moneid, ""))
-                CM48.ExecuteNonQuery()
+                CM48.Parameters.AddWithValue("@SaldoPrev", DTX.Rows(0).Item("Saldo"))
+                If CM48.ExecuteNonQuery() = 0 Then monedvalidate = 1
             End If
         End If
 
@@ -427,8 +430,12 @@ Partial Module MODventas
             da50 = New SqlClient.SqlDataAdapter(cm50)
             da50.Fill(DTX)
         End If
-        ' A t_sucursales row with this ID must exist, or Rows(0) throws.
-        Listareg.TextBox2.Text = DTX.Rows(0).Item("Nombre").ToString
+        ' With no t_sucursales row for this ID, the branch name is left empty.
+        If DTX.Rows.Count > 0 Then
+            Listareg.TextBox2.Text = DTX.Rows(0).Item("Nombre").ToString
+        Else
+            Listareg.TextBox2.Clear()
+        End If
     End Sub
     ''' <summary>
     ''' Defaults the screen to this register and branch. Label4 is set before sucursalfill reads it.
