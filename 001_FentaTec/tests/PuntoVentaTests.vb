@@ -372,4 +372,18 @@ Public Class PuntoVentaTests
         pago.Button1.PerformClick()
         Assert.Equal(0, Query("SAA", "SELECT * FROM t_ventasDetalle").Rows.Count)
     End Sub
+
+    <Fact>
+    Public Sub Touch_LaPaginaSiguienteLlegaAlUltimoArticulo()
+        ' 25 articles in BEBIDAS; by description the last is REFRESCO COLA.
+        For n As Integer = 1 To 22
+            Query("SAA", "INSERT INTO t_productos (codigo, Descripcion, Tipo, categoria, pre_venta, impuesto, activo, suc1) VALUES (@p0, @p1, '2', '3', 10, 16, '1', 10)", CStr(3000 + n), "JUGO " & n.ToString("00"))
+        Next
+        AbreCaja()
+        Tecla(Forms.PuntoVenta.TextBox2, Keys.F4)
+        Forms.PuntoVenta.T1.PerformClick()
+        Forms.PuntoVenta.TRIGHT.PerformClick()
+        Assert.Equal("REFRESCO COLA", Forms.PuntoVenta.T24.Text)
+        Assert.Equal("1001", INFO24)
+    End Sub
 End Class
