@@ -386,4 +386,33 @@ Public Class PuntoVentaTests
         Assert.Equal("REFRESCO COLA", Forms.PuntoVenta.T24.Text)
         Assert.Equal("1001", INFO24)
     End Sub
+
+    <Fact>
+    Public Sub Apartado_SaldadoNoSeCancela()
+        AbreCaja()
+        Vende("1001", "1002")
+        Forms.PuntoVenta.Button7.PerformClick()
+        Forms.ApartadosMenu.Button1.PerformClick()
+        Forms.Apartados.TextBox1.Text = "MARIA LOPEZ"
+        Forms.Apartados.TextBox2.Text = "5559999"
+        Forms.Apartados.TextBox3.Text = "10"
+        Forms.Apartados.ComboBox1.Text = "30"
+        Forms.Apartados.Button1.PerformClick()
+        Espera(Function() Forms.PuntoVenta.Enabled)
+        Forms.PuntoVenta.Button7.PerformClick()
+        Forms.ApartadosMenu.Button2.PerformClick()
+        Forms.Apartado_Abonos.ListView1.Items(0).Selected = True
+        Forms.Apartado_Abonos.TextBox7.Text = "19"
+        Forms.Apartado_Abonos.Button1.PerformClick()
+        Assert.Equal("1", Query("SAA", "SELECT Saldada FROM t_apartadosDetalle").Rows(0)(0).ToString)
+        ' Sold: the main menu's Apartados list by date shows it, and Delete leaves it and the stock.
+        Forms.MainMenu.Show()
+        Clic(Forms.MainMenu.TaskItem40)
+        Forms.Apartados_Lista.chk_Fechas.Checked = True
+        Clic(Forms.Apartados_Lista.Button1)
+        Forms.Apartados_Lista.ListView1.Items(0).Selected = True
+        Clic(Forms.MainMenu.Button3)
+        Assert.Equal("0", Query("SAA", "SELECT Cancelada FROM t_apartadosDetalle").Rows(0)(0).ToString)
+        Assert.Equal({99D, 49D}, {Existencia("1001"), Existencia("1002")})
+    End Sub
 End Class
