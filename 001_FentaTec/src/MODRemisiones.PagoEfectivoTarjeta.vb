@@ -281,7 +281,16 @@ Public Sub pagoremfinal1()
             'Generacion del ticket de remsision
             MODREPORTESDATASET.idrem = remid
             ' The note is printed before the temporary rows for this Caja and IDRem are deleted.
-            MODREPORTESDATASET.SETPRINTREM()
+            ' A print error is reported, and the held rows are still deleted and the counter advances.
+            Try
+                MODREPORTESDATASET.SETPRINTREM()
+            Catch ex As Exception
+                ERR2 = "La venta se registro correctamente pero no se pudo imprimir la remision, favor de contactar a soporte"
+                ERR3 = "Ocurrio un error al imprimir la remision " & remid
+                ERRCAP = ERR3 & vbNewLine & ex.Message
+                capturapantalla()
+                EnvioError.Show()
+            End Try
             'GENERAR REPORTE--------------------------------------------------------------------------
 
             Try
@@ -378,7 +387,16 @@ Public Sub pagoremfinal1()
 
             'Generacion del ticket de remsision
             MODREPORTESDATASET.idrem = remid
-            MODREPORTESDATASET.SETPRINTREM()
+            ' A print error is reported, and the held rows are still deleted and the counter advances.
+            Try
+                MODREPORTESDATASET.SETPRINTREM()
+            Catch ex As Exception
+                ERR2 = "La venta se registro correctamente pero no se pudo imprimir la remision, favor de contactar a soporte"
+                ERR3 = "Ocurrio un error al imprimir la remision " & remid
+                ERRCAP = ERR3 & vbNewLine & ex.Message
+                capturapantalla()
+                EnvioError.Show()
+            End Try
             'GENERAR REPORTE--------------------------------------------------------------------------
 
             Try
