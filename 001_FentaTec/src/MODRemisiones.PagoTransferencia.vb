@@ -242,7 +242,16 @@ Partial Module MODRemisiones
             ' Set just before SETPRINTREM, which runs while the pending lines still exist in
             ' t_ventasTEMP.
             idrem = remid
-            SETPRINTREM()
+            ' A print error is reported, and the held rows are still deleted and the counter advances.
+            Try
+                SETPRINTREM()
+            Catch ex As Exception
+                ERR2 = "La venta se registro correctamente pero no se pudo imprimir la remision, favor de contactar a soporte"
+                ERR3 = "Ocurrio un error al imprimir la remision " & remid
+                ERRCAP = ERR3 & vbNewLine & ex.Message
+                capturapantalla()
+                EnvioError.Show()
+            End Try
             '-----------------------------------------------------------------------------------
             'ELIMINAR LA VENTA ACTUAL DE LA TEMP GLOBAL
             Try
@@ -369,7 +378,16 @@ Partial Module MODRemisiones
                 EnvioError.Show()
             End Try
             idrem = remid
-            SETPRINTREM()
+            ' A print error is reported, and the held rows are still deleted and the counter advances.
+            Try
+                SETPRINTREM()
+            Catch ex As Exception
+                ERR2 = "La venta se registro correctamente pero no se pudo imprimir la remision, favor de contactar a soporte"
+                ERR3 = "Ocurrio un error al imprimir la remision " & remid
+                ERRCAP = ERR3 & vbNewLine & ex.Message
+                capturapantalla()
+                EnvioError.Show()
+            End Try
             '-----------------------------------------------------------------------------------
             'ELIMINAR LA VENTA ACTUAL DE LA TEMP GLOBAL
             Try
