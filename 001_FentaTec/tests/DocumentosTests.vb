@@ -435,6 +435,18 @@ Public Class DocumentosTests
         Assert.False(Forms.remisionesalta.Visible Or Forms.facturasalta.Visible Or Forms.cotizacionesalta.Visible)
     End Sub
 
+    ''' <summary>An article taxed at 8 % adds 8 %, not 80 %.</summary>
+    <Fact>
+    Public Sub Remision_ArticuloConIvaDeUnDigito()
+        Query("SAA", "INSERT INTO t_productos (codigo, Descripcion, Tipo, categoria, pre_venta, pre_ventaDOLLAR, impuesto, activo, suc1) VALUES ('1003', 'PINZAS', '2', '1', 100, 5, 8, '1', 10)")
+        Nuevo(Forms.MainMenu.d336)
+        Dim f As remisionesalta = Forms.remisionesalta
+        f.ComboBox1.SelectedIndex = 0
+        f.CheckBox1.Checked = True
+        Articulo(f.TextBox12, f.TextBox15, f.Button1, "1003", "1")
+        Assert.Equal({"100", "8", "108"}, {f.TextBox21.Text, f.TextBox22.Text, f.TextBox23.Text})
+    End Sub
+
     Public Overrides Sub Dispose()
         For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(w) w.Name = "StiReportWindow").ToList()
             f.Close()
