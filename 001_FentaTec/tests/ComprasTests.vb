@@ -368,6 +368,25 @@ Public Class ComprasTests
         salirclick()
     End Sub
 
+    ''' <summary>A second credit note pays what the first one left of the order, not the whole order again.</summary>
+    <Fact>
+    Public Sub PagoConOtraNotaDeCredito_TomaSoloLoQueFaltaDeLaOrden()
+        NuevaOrden(Date.Today, {"750100", "10", "100"})
+        Query("SAA", "INSERT INTO t_notacreditoprov (Caja, ID, IDProv, NomProv, CantUtilizada, CantTotal, Estado, MonedaPago) VALUES " &
+              "(@p0, 'NC-1', '1', 'PAPELERIA DEL CENTRO', 0, 100, '0', '0'), (@p0, 'NC-2', '1', 'PAPELERIA DEL CENTRO', 0, 2000, '0', '0')", Terminal)
+        Clic(Forms.MainMenu.m32)
+        For Each nota In {"NC-1", "NC-2"}
+            Dim pago As pagoprov = Forms.pagoprov
+            pago.ComboBox1.SelectedIndex = 0
+            Selecciona(pago.ListView1, 0)
+            pago.ComboBox2.SelectedItem = nota
+            pago.Button4.PerformClick()
+        Next
+        Assert.Equal("1", Query("SAA", "SELECT Pagada FROM t_OCDetalle WHERE ID = '1'").Rows(0)(0))
+        Assert.Equal({"1060", "0"}, Campos(Query("SAA", "SELECT * FROM t_notacreditoprov WHERE ID = 'NC-2'").Rows(0), "CantUtilizada", "Estado"))
+        salirclick()
+    End Sub
+
     Public Overrides Sub Dispose()
         For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(w) w.Name = "StiReportWindow").ToList()
             f.Close()
