@@ -172,4 +172,20 @@ Public Class ReportesVentasTests
         Forms.MainMenu.Hide()
         MyBase.Dispose()
     End Sub
+
+    ''' <summary>The profit report counts a weighed article with all its decimals, and lists only this register's rows of t_RepDif.</summary>
+    <Fact>
+    Public Sub Ganancias_CantidadesDeTresDecimales_SoloDeEstaCaja()
+        Query("SAA", "UPDATE t_ventasREG SET cantidad = 0.125 WHERE codigoart = '750300'")
+        Query("SAA", "INSERT INTO t_RepDif (Maquina, Codigo, Cantidad, CostoProvTOT, CostoVentaTOT, DiferenciaTOT) VALUES ('CAJA2', '750200', 5, 50, 90, 40)")
+        Clic(Forms.MainMenu.TaskItem26)
+        Dim rep As REPVentas = Forms.REPVentas
+        Mayo(rep.DateTimePicker1, rep.DateTimePicker2)
+        Selecciona(rep.ListView1, 8)
+        rep.Button1.PerformClick()
+        Assert.Contains("Tabla t_GANANCIAS (3 filas)", Reporte())
+        Dim fila As DataRow = Query("SAA", "SELECT * FROM t_RepDif WHERE Maquina = @p0 AND Codigo = '750300'", Terminal).Rows(0)
+        Assert.Equal({0.25D, 1.25D}, {CDec(fila("Cantidad")), CDec(fila("CostoProvTOT"))})
+        salirclick()
+    End Sub
 End Class
