@@ -447,6 +447,24 @@ Public Class DocumentosTests
         Assert.Equal({"100", "8", "108"}, {f.TextBox21.Text, f.TextBox22.Text, f.TextBox23.Text})
     End Sub
 
+    ''' <summary>The e-mail lets go of the quotation's PDF, so the next one is written and sent.</summary>
+    <Fact>
+    Public Sub Cotizacion_EnviadaDosVeces()
+        Using sink As New SmtpSink()
+            Query("SAA", "UPDATE t_user SET Email = 'ventas@ferreteria.test', ServSMTP = '127.0.0.1', PuertoSMTP = @p0, PassSMTP = 'x', EnvioSMTP = '1', ConexionSSL = '0'", CStr(sink.Port))
+            checadatosCORREO()
+            CotizacionGuardada()
+            Abre(Forms.cotizaciones.ListView1)
+            For i As Integer = 1 To 2
+                Clic(Forms.cotizacionesalta.Button8)
+                Assert.True(Forms.COTEnvia.Visible)
+                Clic(Forms.COTEnvia.Button1)
+            Next
+            Assert.Equal({"Se ha enviado el Email con exito.", "Se ha enviado el Email con exito."}, Dialogs.Texts)
+            Assert.Equal(2, sink.Messages.Count)
+        End Using
+    End Sub
+
     Public Overrides Sub Dispose()
         For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(w) w.Name = "StiReportWindow").ToList()
             f.Close()
