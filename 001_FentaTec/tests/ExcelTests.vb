@@ -57,6 +57,32 @@ Public Class ExcelTests
         importar.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub Selectexcel_ARowWithoutDescription_IsListed_AndTheFormIsEnabledAgain()
+        IO.Directory.CreateDirectory(folder)
+        Dim file As String = IO.Path.Combine(folder, "sindescripcion.xls")
+        Dim book As New HSSFWorkbook
+        Dim row = book.CreateSheet("Articulos").CreateRow(0)
+        Dim cells As Object() = {"A100", Nothing, "I", "Abarrotes", "PZA", 18.5, 25, 1.5, 16, 0, "Granos SA", 5, 40}
+        For c As Integer = 0 To cells.Length - 1
+            If TypeOf cells(c) Is String Then row.CreateCell(c).SetCellValue(CStr(cells(c))) Else If cells(c) IsNot Nothing Then row.CreateCell(c).SetCellValue(CDbl(cells(c)))
+        Next
+        Using fs As New IO.FileStream(file, IO.FileMode.Create)
+            book.Write(fs)
+        End Using
+
+        Dim importar As ImportarArt = Forms.ImportarArt
+        importar.Show()
+        importar.TextBox2.Text = "Articulos"
+        Using ArchivoElegido(file)
+            importar.Button1.PerformClick()
+        End Using
+
+        Assert.Equal({"A100"}, importar.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+        Assert.True(importar.Enabled)
+        importar.Dispose()
+    End Sub
+
     Public Overrides Sub Dispose()
         MyBase.Dispose()
         If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
