@@ -104,6 +104,49 @@ Public Class SqlServerTests
         salirclick()
     End Sub
 
+    ''' <summary>An article with its picture, as in ArticulosTests, through the server branch of its save.</summary>
+    <Fact>
+    Public Sub Articulo_NuevoConImagen_SeGuardaEnElServidor()
+        Sql("INSERT INTO t_categorias (ID, nombre, IDMaster, TipoCat) VALUES (11, 'BEBIDAS', 'PRINCIPAL', 1), (12, 'REFRESCOS', '11', 2)")
+        Sql("INSERT INTO t_medidas (Medida) VALUES ('PIEZA')")
+        Sql("INSERT INTO t_impuestos (Impuesto) VALUES (16)")
+        Sql("INSERT INTO t_proveedores (ID, Nombre, Activo) VALUES ('1', 'BEBIDAS DEL NORTE', '1')")
+        Dim foto As String = IO.Path.Combine(IO.Path.GetTempPath(), Catalogo & ".png")
+        Using dibujo As New Drawing.Bitmap(24, 16)
+            dibujo.Save(foto, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Forms.MainMenu.Show()
+        Clic(Forms.MainMenu.menu5.Items("d8"))
+        Clic(Forms.MainMenu.Button1)
+        Dim alta As articulosalta = Forms.articulosalta
+        alta.ComboBox1.SelectedIndex = 1
+        alta.TextBox1.Text = "7501"
+        alta.TextBox2.Text = "REFRESCO COLA 600ML"
+        alta.ComboBox6.Text = "BEBIDAS"
+        alta.ComboBox2.Text = "REFRESCOS"
+        alta.ComboBox3.Text = "PIEZA"
+        alta.ComboBox4.Text = "16"
+        alta.ComboBox5.Text = "BEBIDAS DEL NORTE"
+        alta.TextBox3.Text = "10"
+        alta.TextBox4.Text = "15"
+        alta.TextBox5.Text = "0.9"
+        alta.TextBox6.Text = "5"
+        alta.TextBox7.Text = "24"
+        ' The web prices that only the server branch asks for.
+        alta.TextBox9.Text = "0"
+        alta.TextBox11.Text = "0"
+        Using ArchivoElegido(foto)
+            Clic(alta.Button8)
+        End Using
+        Clic(alta.Button2)
+        IO.File.Delete(foto)
+        Dim guardado As DataRow = Sql("SELECT * FROM t_productos WHERE codigo = '7501'").Rows.Cast(Of DataRow).Single()
+        Using imagen As Drawing.Image = Drawing.Image.FromStream(New IO.MemoryStream(CType(guardado("IMAGEN"), Byte())))
+            Assert.Equal(24, imagen.Width)
+        End Using
+        salirclick()
+    End Sub
+
     Public Overrides Sub Dispose()
         BDEXP.Close()
         MyBase.Dispose()
