@@ -43,6 +43,7 @@ Module MODCapturaErrores
         ' Refresh forces the status panel to paint now, because Send blocks the UI thread until
         ' the mail is delivered or fails.
         EnvioError.Refresh()
+        Dim email As MailMessage = New MailMessage
         Try
             Dim smtp As String = "mail.errores.example"
             Dim usuario_smtp As String = "sender@errores.example"
@@ -72,7 +73,6 @@ Module MODCapturaErrores
             strerr = strerr & vbNewLine & "Estado: " & testado
             strerr = strerr & vbNewLine & "Telefono: " & ttelefono
             msg = msg & vbNewLine & strerr
-            Dim email As MailMessage = New MailMessage
             email.From = New MailAddress(usuario_smtp)
             email.Subject = asunto
             email.To.Add(tomail)
@@ -100,6 +100,10 @@ Module MODCapturaErrores
             EnvioError.Panel1.Visible = False
             MsgBox(ex.Message)
             Exit Sub
+        Finally
+            ' The attached screenshot is let go, so the next capture can write IMGErr.jpg again.
+            email.Attachments.Dispose()
+            email.Dispose()
         End Try
         ' The form is disposed only after a successful send; on any failure it stays open with the
         ' panel hidden, so the user can retry.
