@@ -283,7 +283,15 @@ Partial Module MODfacturas
                 idfact = factid
                 ' Printing runs before the DELETE below, so the t_ventasTEMP rows for this Caja
                 ' and IDFact still exist while it prints.
-                SETPRINTFACT()
+                Try
+                    SETPRINTFACT()
+                Catch ex As Exception
+                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir la factura, favor de contactar a soporte"
+                    ERR3 = "Ocurrio un error al imprimir la factura " & factid
+                    ERRCAP = ERR3 & vbCrLf & ex.Message
+                    capturapantalla()
+                    EnvioError.Show()
+                End Try
 
                 ' A failed delete is only reported. The temporary rows for this Caja and IDFact
                 ' remain in t_ventasTEMP.
@@ -410,7 +418,15 @@ Partial Module MODfacturas
                 End Try
 
                 idfact = factid
-                SETPRINTFACT()
+                Try
+                    SETPRINTFACT()
+                Catch ex As Exception
+                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir la factura, favor de contactar a soporte"
+                    ERR3 = "Ocurrio un error al imprimir la factura " & factid
+                    ERRCAP = ERR3 & vbCrLf & ex.Message
+                    capturapantalla()
+                    EnvioError.Show()
+                End Try
 
 
                 Try
