@@ -222,9 +222,16 @@ Partial Module MODfacturas
             End Try
             '---------------------------------------SETPRINTFACT---------------------------------------------------
             idfact = factid
-            ' This call is not wrapped in Try, so an exception here skips the delete of pending
-            ' lines and the invoice-number step.
-            SETPRINTFACT()
+            ' A print error is reported, and the pending lines are still deleted and the number advances.
+            Try
+                SETPRINTFACT()
+            Catch ex As Exception
+                ERR2 = "La venta se registro correctamente pero no se pudo imprimir la factura, favor de contactar a soporte"
+                ERR3 = "Ocurrio un error al imprimir la factura " & factid
+                ERRCAP = ERR3 & vbCrLf & ex.Message
+                capturapantalla()
+                EnvioError.Show()
+            End Try
             '------------------------------------EliminarTRANSitoria---------------------------------------------------
             Try
                 ' This runs only after the lines were copied into t_ventasREG. A failure here is
@@ -332,7 +339,15 @@ Partial Module MODfacturas
             End Try
             '---------------------------------------SETPRINTFACT---------------------------------------------------
             idfact = factid
-            SETPRINTFACT()
+            Try
+                SETPRINTFACT()
+            Catch ex As Exception
+                ERR2 = "La venta se registro correctamente pero no se pudo imprimir la factura, favor de contactar a soporte"
+                ERR3 = "Ocurrio un error al imprimir la factura " & factid
+                ERRCAP = ERR3 & vbCrLf & ex.Message
+                capturapantalla()
+                EnvioError.Show()
+            End Try
             '------------------------------------EliminarTRANSitoria---------------------------------------------------
             Try
                 cmd.CommandText = "DELETE FROM t_ventasTEMP where caja = @caja and IDFact = @idfact"
