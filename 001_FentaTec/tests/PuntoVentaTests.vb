@@ -415,4 +415,20 @@ Public Class PuntoVentaTests
         Assert.Equal("0", Query("SAA", "SELECT Cancelada FROM t_apartadosDetalle").Rows(0)(0).ToString)
         Assert.Equal({99D, 49D}, {Existencia("1001"), Existencia("1002")})
     End Sub
+
+    ''' <summary>The ticket printer this terminal names is no CUPS queue, so printing the ticket throws: the sale is still closed.</summary>
+    <Fact>
+    Public Sub PagoEfectivo_SinImpresoraLaVentaSeCierra()
+        Query("SAA", "UPDATE t_maquinas SET ImpresoraPOS = 'NOEXISTE'")
+        cargimpresoraeti()
+        AbreCaja()
+        Vende("1001")
+        Dim pago = Cobrar()
+        Importe(pago.TextBox1, "20")
+        pago.Button1.PerformClick()
+        Assert.Equal("EFECTIVO", Venta("1")("FormaPago"))
+        Assert.Equal(0, Query("SAA", "SELECT * FROM t_ventasTEMP").Rows.Count)
+        Assert.Equal("2", Forms.PuntoVenta.Label11.Text)
+        Forms.EnvioError = Nothing
+    End Sub
 End Class
