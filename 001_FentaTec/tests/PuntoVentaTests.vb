@@ -431,4 +431,20 @@ Public Class PuntoVentaTests
         Assert.Equal("2", Forms.PuntoVenta.Label11.Text)
         Forms.EnvioError = Nothing
     End Sub
+
+    ''' <summary>A cash sale with the wallet read adds its points to the card's balance.</summary>
+    <Fact>
+    Public Sub PagoEfectivo_AbonaLosPuntosAlMonedero()
+        Query("SAA", "UPDATE t_empresa SET terminal = 1, moneporc = '2'")
+        monestatus()
+        AbreCaja()
+        Vende("1001")
+        Tecla(Forms.PuntoVenta.TextBox2, Keys.F11)
+        Forms.monederoleer.TextBox1.Text = "M001"
+        Forms.monederoleer.Button1.PerformClick()
+        Importe(Forms.PagosMIXPV.TextBox1, "20")
+        Forms.PagosMIXPV.Button1.PerformClick()
+        Dim tarjeta As DataRow = Query("SAA", "SELECT * FROM t_monedero WHERE Codigo = 'M001'").Rows(0)
+        Assert.Equal({50.348D, 50.348D}, {CDec(tarjeta("Saldo")), CDec(tarjeta("SaldoAcu"))})
+    End Sub
 End Class
