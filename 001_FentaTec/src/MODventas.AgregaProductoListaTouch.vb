@@ -87,7 +87,7 @@ Partial Module MODventas
                     ' The stored text is read with the current culture's decimal separator, and
                     ' an empty value counts as 0. Example: a stored "2.5" plus a granelpeso of
                     ' 0.75 gives 3.25.
-                    sumacant1 = If(smta1.Rows(0).Item("cantidad").ToString = "", 0D, CDec(smta1.Rows(0).Item("cantidad").ToString)) + CDec(granelpeso)
+                    sumacant1 = If(smta1.Rows(0).Item("cantidad").ToString = "", 0D, CDec(smta1.Rows(0).Item("cantidad").ToString)) + granelpeso
                 Else
                     ' A line that is not sold by weight always grows by exactly one unit, whatever
                     ' granelpeso holds.
@@ -166,7 +166,7 @@ Partial Module MODventas
                 Dim sumacant1 As Decimal
                 tpro = smta1.Rows(0).Item("Tipo").ToString
                 If tpro = "4" Then
-                    sumacant1 = If(smta1.Rows(0).Item("cantidad").ToString = "", 0D, CDec(smta1.Rows(0).Item("cantidad").ToString)) + CDec(granelpeso)
+                    sumacant1 = If(smta1.Rows(0).Item("cantidad").ToString = "", 0D, CDec(smta1.Rows(0).Item("cantidad").ToString)) + granelpeso
                 Else
                     sumacant1 = CDec(Val(smta1.Rows(0).Item("cantidad").ToString) + 1)
 
@@ -317,7 +317,7 @@ Partial Module MODventas
                 If tpro = "4" Then
                     ' The weighed quantity is added to the amount already on the line. Example:
                     ' 1.2 plus 0.8 gives 2.
-                    sumacant1 = If(smta1.Rows(0).Item("cantidad").ToString = "", 0D, CDec(smta1.Rows(0).Item("cantidad").ToString)) + CDec(granelpeso)
+                    sumacant1 = If(smta1.Rows(0).Item("cantidad").ToString = "", 0D, CDec(smta1.Rows(0).Item("cantidad").ToString)) + granelpeso
                 Else
                     sumacant1 = CDec(Val(smta1.Rows(0).Item("cantidad").ToString) + 1)
                 End If
@@ -389,7 +389,7 @@ Partial Module MODventas
                 Dim sumacant1 As Decimal
                 tpro = smta1.Rows(0).Item("Tipo").ToString
                 If tpro = "4" Then
-                    sumacant1 = If(smta1.Rows(0).Item("cantidad").ToString = "", 0D, CDec(smta1.Rows(0).Item("cantidad").ToString)) + CDec(granelpeso)
+                    sumacant1 = If(smta1.Rows(0).Item("cantidad").ToString = "", 0D, CDec(smta1.Rows(0).Item("cantidad").ToString)) + granelpeso
                 Else
                     sumacant1 = CDec(Val(smta1.Rows(0).Item("cantidad").ToString) + 1)
 
