@@ -288,15 +288,7 @@ Partial Module MODventas
             tusuario = Usuario
             ' Printing runs only when imppos holds a value; an empty imppos skips it.
             If imppos <> "" Then
-                Try
-                    SETPOS1()
-                Catch ex As Exception
-                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
-                    ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
-                    ERRCAP = ERR3 & vbCrLf & ex.Message
-                    capturapantalla()
-                    EnvioError.Show()
-                End Try
+                SETPOS1()
             End If
             'vaciando archivos temporales
             If lineasCopiadas Then
@@ -453,15 +445,7 @@ Partial Module MODventas
             tfecha = Date.Now
             tusuario = Usuario
             If imppos <> "" Then
-                Try
-                    SETPOS1()
-                Catch ex As Exception
-                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
-                    ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
-                    ERRCAP = ERR3 & vbCrLf & ex.Message
-                    capturapantalla()
-                    EnvioError.Show()
-                End Try
+                SETPOS1()
             End If
             If lineasCopiadas Then
             Try

@@ -350,15 +350,7 @@ Partial Module MODventas
             ' way, taken from the payment form labels and formatted as currency for the current
             ' culture.
             If Not imppos = "" Then
-                Try
-                    SETPOS1()
-                Catch ex As Exception
-                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
-                    ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
-                    ERRCAP = ERR3 & vbCrLf & ex.Message
-                    capturapantalla()
-                    EnvioError.Show()
-                End Try
+                SETPOS1()
             End If
             'ELIMINAR TEMPORALES
             Try
@@ -528,15 +520,7 @@ Partial Module MODventas
             tfecha = Date.Now
             tusuario = Usuario
             If Not imppos = "" Then
-                Try
-                    SETPOS1()
-                Catch ex As Exception
-                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
-                    ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
-                    ERRCAP = ERR3 & vbCrLf & ex.Message
-                    capturapantalla()
-                    EnvioError.Show()
-                End Try
+                SETPOS1()
             End If
             'ELIMINAR TEMPORALES
             Try

@@ -268,17 +268,7 @@ Partial Module MODventas
             tfecha = Date.Now()
             tusuario = Usuario
             ' The receipt values above are all assigned before this call.
-            If imppos <> "" Then
-                Try
-                    SETPOS1()
-                Catch var As Exception
-                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
-                    ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
-                    ERRCAP = ERR3 & vbCrLf & var.Message
-                    capturapantalla()
-                    EnvioError.Show()
-                End Try
-            End If
+            If imppos <> "" Then SETPOS1()
 
             Try
                 actualizainv()
@@ -441,17 +431,7 @@ Partial Module MODventas
             tfpago = fpag
             tfecha = Date.Now()
             tusuario = Usuario
-            If imppos <> "" Then
-                Try
-                    SETPOS1()
-                Catch var As Exception
-                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
-                    ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
-                    ERRCAP = ERR3 & vbCrLf & var.Message
-                    capturapantalla()
-                    EnvioError.Show()
-                End Try
-            End If
+            If imppos <> "" Then SETPOS1()
 
             Try
                 actualizainv()

@@ -361,15 +361,7 @@ Partial Module MODventas
 
                 'FORMATOS AHORA DIPONIBLES
                 If Not imppos = "" Then
-                    Try
-                        SETPOS1()
-                    Catch ex As Exception
-                        ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
-                        ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
-                        ERRCAP = ERR3 & vbCrLf & ex.Message
-                        capturapantalla()
-                        EnvioError.Show()
-                    End Try
+                    SETPOS1()
                 End If
 
                 'Borrando articulos temporales
@@ -595,15 +587,7 @@ Partial Module MODventas
 
                 'FORMATOS AHORA DIPONIBLES
                 If Not imppos = "" Then
-                    Try
-                        SETPOS1()
-                    Catch ex As Exception
-                        ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
-                        ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
-                        ERRCAP = ERR3 & vbCrLf & ex.Message
-                        capturapantalla()
-                        EnvioError.Show()
-                    End Try
+                    SETPOS1()
                 End If
 
                 'Borrando articulos temporales

@@ -243,15 +243,7 @@ Partial Module MODventas
             ' Printing happens only when imppos is non-empty. The pending lines are deleted
             ' afterwards either way.
             If imppos <> "" Then
-                Try
-                    SETPOS1()
-                Catch ex As Exception
-                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
-                    ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
-                    ERRCAP = ERR3 & vbCrLf & ex.Message
-                    capturapantalla()
-                    EnvioError.Show()
-                End Try
+                SETPOS1()
             End If
 
 
@@ -421,15 +413,7 @@ Partial Module MODventas
             tusuario = Usuario
 
             If imppos <> "" Then
-                Try
-                    SETPOS1()
-                Catch ex As Exception
-                    ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
-                    ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
-                    ERRCAP = ERR3 & vbCrLf & ex.Message
-                    capturapantalla()
-                    EnvioError.Show()
-                End Try
+                SETPOS1()
             End If
 
             Try

@@ -190,38 +190,48 @@ Module MODventasPOS
     ''' t_ventasREG.
     ''' </summary>
     Sub SETPOS1()
-        Dim DS As DataSet = ticketdataset()
-        If DS Is Nothing Then Exit Sub
-        Dim cliente As String = ""
-        If PuntoVenta.Label31.Text <> "" And PuntoVenta.Label31.Text <> "0" Then cliente = PuntoVenta.Label20.Text
-        ticketempresa(DS, cliente, CStr(tidrecibo), tfecha)
-        Dim descprod As Decimal = ticketarticulos(DS, CStr(tidrecibo))
-        If descprod <> 0 Or Val(tdescglobal) <> 0 Or Val(tdesccliente) <> 0 Then
-            ticketdato(DS, "Subt antes de descuento:", FormatCurrency(tsubtAC))
-        End If
-        If descprod <> 0 Then ticketdato(DS, "Descuento Producto:", FormatCurrency(descprod))
-        If Val(tdescglobal) <> 0 Then ticketdato(DS, "Descuento Global:", tdescglobal + "%")
-        If Val(tdesccliente) <> 0 Then ticketdato(DS, "Descuento Cliente:", tdesccliente + "%")
-        ticketdato(DS, "Subtotal:", FormatCurrency(tsubtotal))
-        ticketdato(DS, "Impuestos:", FormatCurrency(tiva))
-        ticketdato(DS, "Total:", FormatCurrency(ttotal))
-        ticketdato(DS, "Forma de Pago:", tfpago)
-        ticketdato(DS, "Pago con:", FormatCurrency(tpagocon))
-        If tfpago = "CHEQUE" Then
-            ticketdato(DS, "Cheque N°:", tchequenum)
-            ticketdato(DS, "Banco:", tchequebanc)
-        End If
-        ticketdato(DS, "Cambio:", FormatCurrency(tcambio))
-        ticketdato(DS, "", "[" + Letras(ttotal) + "]")
-        If tpcliente <> "" Then
-            ticketdato(DS, "<<<ABONO A MONEDERO DE CLIENTE>>>", "")
-            ticketdato(DS, "Cliente Monedero:", tpcliente)
-            ticketdato(DS, "Dinero electronico obtenido:", FormatCurrency(tpuntosobt))
-            ticketdato(DS, "Nuevo Saldo:", FormatCurrency(tnsaldo))
-        End If
-        ticketpie(DS, "Le atendio:", tusuario)
-        ticketpie(DS, "N° de Caja:", tserial)
-        ticketimprime(DS, "POS.mrt")
+        ' A print error is reported, and the sale that called it still ends: its held rows are
+        ' deleted and the counter advances.
+        Try
+            Dim DS As DataSet = ticketdataset()
+            If DS Is Nothing Then Exit Sub
+            Dim cliente As String = ""
+            If PuntoVenta.Label31.Text <> "" And PuntoVenta.Label31.Text <> "0" Then cliente = PuntoVenta.Label20.Text
+            ticketempresa(DS, cliente, CStr(tidrecibo), tfecha)
+            Dim descprod As Decimal = ticketarticulos(DS, CStr(tidrecibo))
+            If descprod <> 0 Or Val(tdescglobal) <> 0 Or Val(tdesccliente) <> 0 Then
+                ticketdato(DS, "Subt antes de descuento:", FormatCurrency(tsubtAC))
+            End If
+            If descprod <> 0 Then ticketdato(DS, "Descuento Producto:", FormatCurrency(descprod))
+            If Val(tdescglobal) <> 0 Then ticketdato(DS, "Descuento Global:", tdescglobal + "%")
+            If Val(tdesccliente) <> 0 Then ticketdato(DS, "Descuento Cliente:", tdesccliente + "%")
+            ticketdato(DS, "Subtotal:", FormatCurrency(tsubtotal))
+            ticketdato(DS, "Impuestos:", FormatCurrency(tiva))
+            ticketdato(DS, "Total:", FormatCurrency(ttotal))
+            ticketdato(DS, "Forma de Pago:", tfpago)
+            ticketdato(DS, "Pago con:", FormatCurrency(tpagocon))
+            If tfpago = "CHEQUE" Then
+                ticketdato(DS, "Cheque N°:", tchequenum)
+                ticketdato(DS, "Banco:", tchequebanc)
+            End If
+            ticketdato(DS, "Cambio:", FormatCurrency(tcambio))
+            ticketdato(DS, "", "[" + Letras(ttotal) + "]")
+            If tpcliente <> "" Then
+                ticketdato(DS, "<<<ABONO A MONEDERO DE CLIENTE>>>", "")
+                ticketdato(DS, "Cliente Monedero:", tpcliente)
+                ticketdato(DS, "Dinero electronico obtenido:", FormatCurrency(tpuntosobt))
+                ticketdato(DS, "Nuevo Saldo:", FormatCurrency(tnsaldo))
+            End If
+            ticketpie(DS, "Le atendio:", tusuario)
+            ticketpie(DS, "N° de Caja:", tserial)
+            ticketimprime(DS, "POS.mrt")
+        Catch ex As Exception
+            ERR2 = "La venta se registro correctamente pero no se pudo imprimir el ticket, favor de contactar a soporte"
+            ERR3 = "Ocurrio un error al imprimir el ticket " & ventaid
+            ERRCAP = ERR3 & vbNewLine & ex.Message
+            capturapantalla()
+            EnvioError.Show()
+        End Try
     End Sub
 
     ''' <summary>
