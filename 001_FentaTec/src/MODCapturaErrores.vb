@@ -47,9 +47,9 @@ Module MODCapturaErrores
         Try
             Dim smtp As String = "mail.errores.example"
             Dim usuario_smtp As String = "sender@errores.example"
-            Dim password As String = "SMTP_PASSWORD"
+            Dim password As String = ""
             ' FentaTec.exe.config (appSettings) can name another server and account; the values above
-            ' stay the defaults.
+            ' stay the defaults. The account's password is kept only there, not in the program.
             smtp = If(System.Configuration.ConfigurationManager.AppSettings("ErroresSMTP"), smtp)
             usuario_smtp = If(System.Configuration.ConfigurationManager.AppSettings("ErroresUsuario"), usuario_smtp)
             password = If(System.Configuration.ConfigurationManager.AppSettings("ErroresPassword"), password)
