@@ -4,8 +4,8 @@ Imports System.Data.SqlClient
 Module MODrecepcion
 
     ''' <summary>
-    ''' Caja1 holds the hidden Caja column of the van chosen in setprovrec. transfrec, modicantrec
-    ''' and RecepcionClose filter or print with it.
+    ''' Caja1 holds the hidden Caja column of the van chosen in setprovrec. transfrec, addlistrec,
+    ''' modicantrec and RecepcionClose filter or print with it.
     ''' </summary>
     Private embid As Integer
     Private veriopen As String
@@ -233,10 +233,10 @@ Module MODrecepcion
         Else
             cmd1 = New SqlCommand
             DA1 = New SqlDataAdapter
-            ' This lookup filters on SERIAL, not Caja1. The UPDATE below filters by code and ID
-            ' only.
+            ' This lookup also filters on Caja1, the Caja of the chosen van. The UPDATE below filters
+            ' by code and ID only.
             cmd1.CommandText = "SELECT * from t_embarquesCamioneta where Caja = @Caja and Codigo= @Codigo and ID = @ID"
-            cmd1.Parameters.AddWithValue("@Caja", If(SERIAL, ""))
+            cmd1.Parameters.AddWithValue("@Caja", If(Caja1, ""))
             cmd1.Parameters.AddWithValue("@Codigo", busc)
             cmd1.Parameters.AddWithValue("@ID", idemb)
             cmd1.Connection = BDEXP
