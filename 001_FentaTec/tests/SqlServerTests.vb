@@ -147,6 +147,21 @@ Public Class SqlServerTests
         salirclick()
     End Sub
 
+    ''' <summary>A van loaded at another station (CAJA2) and received here, as in InventarioTests: a scanned article of the load is counted.</summary>
+    <Fact>
+    Public Sub Recepcion_ArticuloDeOtraCaja_SeCuentaEnElServidor()
+        Sql("INSERT INTO t_embarquesCamioneta_detalle (Caja, ID, Embarco, Fecha_Salida, Verificado, IDCamionetaE, NombreCamioneta) VALUES ('CAJA2', '1', 'admin', '2024/01/01', '0', '1', 'RUTA NORTE')")
+        Sql("INSERT INTO t_embarquesCamioneta (Caja, ID, Codigo, Cantidad_Embarcada) VALUES ('CAJA2', '1', '1001', '3')")
+        Forms.MainMenu.Show()
+        Clic(Forms.MainMenu.TaskItem38)
+        DobleClic(Forms.CamionetasRecepcion.ListView2, 0)
+        Forms.CamionetasRecepcion.TextBox3.Text = "1001"
+        Tecla(Forms.CamionetasRecepcion.TextBox3, Keys.Enter)
+        Assert.Equal("1", Sql("SELECT Cantidad_Recibida FROM t_embarquesCamioneta").Rows(0)(0))
+        Forms.CamionetasRecepcion = Nothing
+        salirclick()
+    End Sub
+
     Public Overrides Sub Dispose()
         BDEXP.Close()
         MyBase.Dispose()
