@@ -243,6 +243,9 @@ Partial Module MODREPORTESDATASET
                     CANCELADO = ""
                 Else
                     CodigoAnt = ROW("codigo").ToString
+                    CantidadVendida = 0
+                    CostoTotal = 0
+                    PrecioTotal = 0
                 End If
             End If
 
