@@ -40,6 +40,21 @@ Public Class DatosJetTests
         Assert.Contains("REPVentasArticulos.mrt", Reporte())
     End Sub
 
+    <Fact>
+    Public Sub CodigoSinDescripcion_NoSeSumaAlSiguiente()
+        ' Article 7400 came from a sheet with an empty description, so its group gets no row of its own.
+        Query("SAA", "INSERT INTO t_productos (codigo, descripcion, Tipo, categoria, Medida, costo, pre_venta, impuesto, activo, suc1) VALUES ('7400', '', '2', '12', 'PIEZA', 300, 500, 16, '1', 10)")
+        Query("SAA", "INSERT INTO t_ventasDetalle (Caja, ID, IDRem, IDFact, Fechaventa, Neto, Cancelada) VALUES (@p0, '1', '', '', '2024/05/10', 3500, '0')", Terminal)
+        Query("SAA", "INSERT INTO t_ventasREG (Caja, ID, IDRem, IDFact, codigoart, cantidad, precio, subtotal, neto, Cancelada) VALUES (@p0, '1', '', '', '7400', 1, 500, 500, 500, '0'), (@p0, '1', '', '', '7501', 2, 1500, 3000, 3000, '0')", Terminal)
+        Clic(Forms.MainMenu.TaskItem23)
+        Forms.REPArticulos.dt_inicio.Value = New Date(2024, 5, 1)
+        Forms.REPArticulos.dt_final.Value = New Date(2024, 5, 31)
+        Forms.REPArticulos.Button3.PerformClick()
+        Dim fila As DataRow = Ticket().Tables("c_Articulos_Ventas").Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"7501", "2", "3000"}, Campos(fila, "codigo", "CantidadVendida", "TotaldeVenta"))
+        Reporte()
+    End Sub
+
     Public Overrides Sub Dispose()
         Forms.REPArticulos = Nothing
         Forms.articulosalta = Nothing
