@@ -447,4 +447,17 @@ Public Class PuntoVentaTests
         Dim tarjeta As DataRow = Query("SAA", "SELECT * FROM t_monedero WHERE Codigo = 'M001'").Rows(0)
         Assert.Equal({50.348D, 50.348D}, {CDec(tarjeta("Saldo")), CDec(tarjeta("SaldoAcu"))})
     End Sub
+
+    <Fact>
+    Public Sub VentaEnEspera_ConservaSusImportes()
+        ' A parked sale's lines stay in t_ventasTEMP under its ID; the next sale of the same article recalculates its own line only.
+        AbreCaja()
+        Vende("1001")
+        Tecla(Forms.PuntoVenta.TextBox2, Keys.F12)
+        Forms.Pagos.Button1.PerformClick()
+        Forms.PVPendientesmenu.Button1.PerformClick()
+        Forms.PVPendientes.Button1.PerformClick()
+        Vende("1001", "1001")
+        Assert.Equal({"17.4", "34.8"}, Query("SAA", "SELECT neto FROM t_ventasTEMP ORDER BY id").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString()))
+    End Sub
 End Class
