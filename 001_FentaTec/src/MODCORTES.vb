@@ -123,8 +123,8 @@ Module MODCORTES
 #Region "----CALCULAR VENTAS X CORTEX----"
     ''' <summary>
     ''' Adds to the CO totals without clearing them, so the caller must reset them first.
-    ''' FechaCorteZ is used only when CorteX is False, and t_cortex is read only when CorteX is
-    ''' True.
+    ''' FechaCorteZ is used only when CorteX is False. With CorteX True the shift's t_cortex row is
+    ''' read; with False COfondouser is set to the sum of the fondos of that date's shifts.
     ''' </summary>
     Sub calculaXventaCO(ByVal CorteX As Boolean, ByVal FechaCorteZ As String)
         Dim dt As New DataTable
@@ -213,6 +213,31 @@ Module MODCORTES
                     COfondouser = FormatCurrency(row("Fondo").ToString)
                 Next
 
+        Else
+            ' The Z fondo is the sum of the fondos of this register's shifts with sales on that date.
+            dt.Clear()
+            If TIPCON = 1 Then
+                Dim cmd3 As New OleDb.OleDbCommand
+                cmd3.Connection = DBACC
+                cmd3.CommandText = "SELECT * from t_cortex where Caja = ? AND NumCorteX IN (SELECT CorteX from t_ventasDetalle where caja = ? AND Fechaventa = ?)"
+                cmd3.Parameters.AddWithValue("@caja", If(SERIAL, ""))
+                cmd3.Parameters.AddWithValue("@caja2", If(SERIAL, ""))
+                cmd3.Parameters.AddWithValue("@fecha", If(FechaCorteZ, ""))
+                Dim da3 As New OleDb.OleDbDataAdapter(cmd3)
+                da3.Fill(dt)
+            Else
+                Dim cmdd3 As New SqlClient.SqlCommand
+                cmdd3.CommandText = "SELECT * from t_cortex where Caja = @caja AND NumCorteX IN (SELECT CorteX from t_ventasDetalle where caja = @caja AND Fechaventa = @fecha)"
+                cmdd3.Parameters.AddWithValue("@caja", If(SERIAL, ""))
+                cmdd3.Parameters.AddWithValue("@fecha", If(FechaCorteZ, ""))
+                cmdd3.Connection = BDEXP
+                Dim dd3 As New SqlClient.SqlDataAdapter(cmdd3)
+                dd3.Fill(dt)
+            End If
+            COfondouser = 0
+            For Each row As DataRow In dt.Rows
+                COfondouser += CDec(FormatCurrency(row("Fondo").ToString))
+            Next
         End If
     End Sub
 #End Region
@@ -1013,8 +1038,8 @@ Module MODCORTES
         row3("DATOS") = FormatCurrency(COApartadosEfectivo)
         row3("NombreDATO") = "Efectivo de Apartados: "
         dataSet.Tables("TICKETPOSVENTA").Rows.Add(row3)
-        ' Unlike the X ticket, no abonos total is added here. The Z path never reads t_cortex, so
-        ' COfondouser holds whatever the last X run in this session set, or 0 if none ran.
+        ' Unlike the X ticket, no abonos total is added here. COfondouser holds the fondos of the
+        ' shifts with sales on FechaCorteZ, summed by calculaXventaCO.
         Dim efectivoesperadoCO As Decimal = COefectivo + COfondouser
         row3 = dataSet.Tables("TICKETPOSVENTA").NewRow
         row3("DATOS") = FormatCurrency(efectivoesperadoCO)
