@@ -69,4 +69,23 @@ Public Class CortesTests
         Forms.CorteXlist = Nothing
         Forms.EnvioError = Nothing
     End Sub
+
+    <Fact>
+    Public Sub CorteZ_EfectivoEsperado_SumaLosFondosDeLosTurnosDelDia()
+        TurnoConUnaVenta()
+        CorteX("546.40")
+        Forms.cortex.TextBox1.Text = "200"
+        Forms.cortex.Button1.PerformClick()
+        Espera(Function() Forms.PuntoVenta.Visible)
+        Vende("1001", "1001", "1002")
+        Dim pago = Cobrar()
+        Importe(pago.TextBox1, "100")
+        pago.Button1.PerformClick()
+        Tecla(Forms.PuntoVenta.TextBox2, Keys.F6)
+        Forms.PVAdmin.Button75.PerformClick()
+        Forms.cortez.Button1.PerformClick()
+        ' Cash of both sales plus the fondos of both shifts, 500 and 200.
+        Assert.Equal(FormatCurrency(792.8), Renglones(Ticket())("Efectivo + Apartados: : "))
+        Forms.EnvioError = Nothing
+    End Sub
 End Class
