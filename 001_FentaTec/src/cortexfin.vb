@@ -39,8 +39,18 @@ Public Class cortexfin
     End Sub
 
     ''' <summary>
-    ''' Builds the whole closing receipt on one page. Each line moves down AltoLinea (15) from a
-    ''' start of 10.
+    ''' Index of the first item row that the next page prints; BeginPrint sets it back to 0.
+    ''' </summary>
+    Private FilaSiguiente As Integer = 0
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        FilaSiguiente = 0
+    End Sub
+
+    ''' <summary>
+    ''' Builds the closing receipt. Each line moves down AltoLinea (15) from a start of 10. Item
+    ''' rows that do not fit above the bottom margin go on the next page, which repeats the
+    ''' receipt above the item list and continues from FilaSiguiente.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim FuenteNormal As New Font("Arial", 7, FontStyle.Bold)
@@ -190,7 +200,14 @@ Public Class cortexfin
             Dim carti1 As String
             Dim carti7 As String
             Dim carti0 As Decimal
-            For Each fila1 In tabla.Rows
+            For i As Integer = FilaSiguiente To tabla.Rows.Count - 1
+                fila1 = tabla.Rows(i)
+                ' Each page prints at least one item row, so a page always moves the list on.
+                If i > FilaSiguiente AndAlso ContadorLinea + 2 * AltoLinea > e.MarginBounds.Bottom Then
+                    FilaSiguiente = i
+                    e.HasMorePages = True
+                    Exit For
+                End If
                 carti2 = Val(fila1("cantidad").ToString)
                 ' The description is split in two. Characters 1 to 30 go on the item row and
                 ' characters 31 to 80 go on the next row. Anything past 80 is not printed.
