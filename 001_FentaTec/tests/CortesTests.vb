@@ -88,4 +88,20 @@ Public Class CortesTests
         Assert.Equal(FormatCurrency(792.8), Renglones(Ticket())("Efectivo + Apartados: : "))
         Forms.EnvioError = Nothing
     End Sub
+
+    <Fact>
+    Public Sub CorteX_ReciboConMuchosArticulos_SigueEnOtraPagina()
+        AbreCaja()
+        For codigo = 1 To 80
+            Query("SAA", "INSERT INTO t_corteXDetalle (Maquina, ID, Cantidad, Codigo) VALUES (@p0, '1', 1, @p1)", Terminal, CStr(codigo))
+        Next
+        Dim vista As New Drawing.Printing.PreviewPrintController
+        Forms.cortexfin.CheckBox1.Checked = True
+        Forms.cortexfin.PrintDocument1.PrintController = vista
+        imppos = "POS58"
+        imprimircortex()
+        imppos = ""
+        ' The header and 80 rows of 15 points do not fit on one page.
+        Assert.True(vista.GetPreviewPageInfo().Length > 1)
+    End Sub
 End Class
