@@ -55,8 +55,17 @@ Public Class CorteXlist
 
 
     ''' <summary>
-    ''' Draws the whole ticket on one page. Nothing sets HasMorePages, so rows past the page bottom
-    ''' are not printed.
+    ''' Index of the first item row that the next page prints; BeginPrint sets it back to 0.
+    ''' </summary>
+    Private FilaSiguiente As Integer = 0
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        FilaSiguiente = 0
+    End Sub
+
+    ''' <summary>
+    ''' Draws the ticket. Item rows that do not fit above the bottom margin go on the next page,
+    ''' which repeats the ticket above the item list and continues from FilaSiguiente.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim printFont As Font = New Font("Arial", 7, FontStyle.Bold)
@@ -208,8 +217,14 @@ Public Class CorteXlist
             End If
 
 
-            For Each rss As DataRow In TAE_DATATABLE.Rows
-
+            For i As Integer = FilaSiguiente To TAE_DATATABLE.Rows.Count - 1
+                Dim rss As DataRow = TAE_DATATABLE.Rows(i)
+                ' Each page prints at least one item row, so a page always moves the list on.
+                If i > FilaSiguiente AndAlso lines + 2 * lines2 > e.MarginBounds.Bottom Then
+                    FilaSiguiente = i
+                    e.HasMorePages = True
+                    Exit For
+                End If
 
                 Artic = Val(rss("cantidad").ToString)
                 ' Mid is 1-based: characters 1–30 go on the item row and 31–80 on a second row. A
