@@ -90,7 +90,7 @@ Public Class CortesTests
     End Sub
 
     <Fact>
-    Public Sub CorteX_ReciboConMuchosArticulos_SigueEnOtraPagina()
+    Public Sub CorteX_ReciboYReimpresionConMuchosArticulos_SiguenEnOtraPagina()
         AbreCaja()
         For codigo = 1 To 80
             Query("SAA", "INSERT INTO t_corteXDetalle (Maquina, ID, Cantidad, Codigo) VALUES (@p0, '1', 1, @p1)", Terminal, CStr(codigo))
@@ -98,10 +98,18 @@ Public Class CortesTests
         Dim vista As New Drawing.Printing.PreviewPrintController
         Forms.cortexfin.CheckBox1.Checked = True
         Forms.cortexfin.PrintDocument1.PrintController = vista
+        Dim reimpresion As New Drawing.Printing.PreviewPrintController
+        Forms.CorteXlist.TextBox3.Text = "500"
+        Forms.CorteXlist.CheckBox1.Checked = True
+        Forms.CorteXlist.PrintDocument1.PrintController = reimpresion
+        IDCorteXReimp = "1"
         imppos = "POS58"
         imprimircortex()
+        imprimircortexREIMP()
         imppos = ""
+        Forms.CorteXlist = Nothing
         ' The header and 80 rows of 15 points do not fit on one page.
         Assert.True(vista.GetPreviewPageInfo().Length > 1)
+        Assert.True(reimpresion.GetPreviewPageInfo().Length > 1)
     End Sub
 End Class
