@@ -162,6 +162,22 @@ Public Class SqlServerTests
         salirclick()
     End Sub
 
+    ''' <summary>The sales detail report of the server template gets the chosen dates and this register, as the Access branch gives them.</summary>
+    <Fact>
+    Public Sub VentasDetalle_ReporteDelServidor_RecibeFechasYCaja()
+        Forms.MainMenu.Show()
+        Clic(Forms.MainMenu.TaskItem26)
+        Forms.REPVentas.DateTimePicker1.Value = New Date(2024, 5, 1)
+        Forms.REPVentas.DateTimePicker2.Value = New Date(2024, 5, 31)
+        makeREPVentasDetalle()
+        Dim texto As String = Reporte()
+        Assert.Contains("SQL/NOEDIT/REPVentasDetalle.mrt", texto.Replace("\", "/"))
+        Assert.Contains("@Fini = 2024/05/01", texto)
+        Assert.Contains("@Fin = 2024/05/31", texto)
+        Assert.Contains("@caja = " & SERIAL, texto)
+        salirclick()
+    End Sub
+
     Public Overrides Sub Dispose()
         BDEXP.Close()
         MyBase.Dispose()
