@@ -15,8 +15,8 @@ Public Class CamionetasRecepcion
     End Sub
 
     ''' <summary>
-    ''' setprovrec reads six columns of the focused row, which only busprovrec's list of open
-    ''' loads has.
+    ''' setprovrec reads six subitems of the focused row, which the open loads listed by
+    ''' busprovrec and by busprovfiltro both carry.
     ''' </summary>
     Private Sub ListView2_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView2.MouseDoubleClick
         Try

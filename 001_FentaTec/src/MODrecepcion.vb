@@ -394,10 +394,10 @@ Module MODrecepcion
             ' RadioButton1 selects a prefix match; otherwise the name may contain the text
             ' anywhere.
             If CamionetasRecepcion.RadioButton1.Checked = True Then
-                CMD.CommandText = "SELECT * from t_camionetasVR where NombreCamioneta Like ?"
+                CMD.CommandText = "SELECT * from t_embarquesCamioneta_detalle where Verificado = '0' and NombreCamioneta Like ?"
                 CMD.Parameters.AddWithValue("@Nombre", busc & "%")
             Else
-                CMD.CommandText = "SELECT * from t_camionetasVR where NombreCamioneta Like ?"
+                CMD.CommandText = "SELECT * from t_embarquesCamioneta_detalle where Verificado = '0' and NombreCamioneta Like ?"
                 CMD.Parameters.AddWithValue("@Nombre", "%" & busc & "%")
             End If
             DA = New OleDbDataAdapter(CMD)
@@ -407,10 +407,10 @@ Module MODrecepcion
             Dim DA As New SqlDataAdapter
             CMD.Connection = BDEXP
             If CamionetasRecepcion.RadioButton1.Checked = True Then
-                CMD.CommandText = "SELECT * from t_camionetasVR where NombreCamioneta Like @Nombre"
+                CMD.CommandText = "SELECT * from t_embarquesCamioneta_detalle where Verificado = '0' and NombreCamioneta Like @Nombre"
                 CMD.Parameters.AddWithValue("@Nombre", busc & "%")
             Else
-                CMD.CommandText = "SELECT * from t_camionetasVR where NombreCamioneta Like @Nombre"
+                CMD.CommandText = "SELECT * from t_embarquesCamioneta_detalle where Verificado = '0' and NombreCamioneta Like @Nombre"
                 CMD.Parameters.AddWithValue("@Nombre", "%" & busc & "%")
             End If
             DA = New SqlDataAdapter(CMD)
@@ -428,11 +428,15 @@ Module MODrecepcion
         CamionetasRecepcion.ListView2.Columns.Add(header1)
         CamionetasRecepcion.ListView2.Columns.Add(header2)
         CamionetasRecepcion.ListView2.View = View.Details
-        ' Items here carry only two subitems. setprovrec reads six, so it needs the list filled by
-        ' busprovrec.
+        ' Only the first two columns are shown, but each item carries the six subitems that
+        ' setprovrec reads, in busprovrec's order.
         For Each DR As DataRow In DT.Rows
-            CamionetasRecepcion.ListView2.Items.Add(New ListViewItem(New String() {DR("IDCamioneta").ToString(),
-                                                                                  DR("NombreCamioneta").ToString()}))
+            CamionetasRecepcion.ListView2.Items.Add(New ListViewItem(New String() {DR("IDCamionetaE").ToString(),
+                                                                                  DR("NombreCamioneta").ToString(),
+                                                                                  DR("Caja").ToString(),
+                                                                                  DR("ID").ToString(),
+                                                                                  DR("Embarco").ToString(),
+                                                                                  DR("Fecha_Salida").ToString()}))
         Next
     End Sub
     ''' <summary>
