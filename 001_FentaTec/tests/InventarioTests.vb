@@ -125,6 +125,17 @@ Public Class InventarioTests
     End Sub
 
     <Fact>
+    Public Sub Recepcion_CargaElegidaDeLaListaFiltrada()
+        CamionetaEnRuta()
+        Clic(Forms.MainMenu.TaskItem38)
+        Dim recepcion As CamionetasRecepcion = Forms.CamionetasRecepcion
+        recepcion.TextBox6.Text = "RUTA"
+        DobleClic(recepcion.ListView2, 0)
+        Assert.Equal({"RUTA NORTE", "1"}, {recepcion.TextBox7.Text, recepcion.TextBox1.Text})
+        salirclick()
+    End Sub
+
+    <Fact>
     Public Sub Registros_MuestraLoEmbarcadoYLoRecibido()
         CamionetaEnRuta()
         Query("SAA", "UPDATE t_embarquesCamioneta_detalle SET Verificado = '1', Recibio = 'admin'")
