@@ -4,8 +4,8 @@ Imports System.Data.SqlClient
 Module MODrecepcion
 
     ''' <summary>
-    ''' Caja1 holds the hidden Caja column of the van chosen in setprovrec. transfrec, addlistrec,
-    ''' modicantrec and RecepcionClose filter or print with it.
+    ''' Caja1 holds the hidden Caja column of the van chosen in setprovrec. CLEARRecepcionlist,
+    ''' Recepcionlist, transfrec, addlistrec, modicantrec and RecepcionClose filter or print with it.
     ''' </summary>
     Private embid As Integer
     Private veriopen As String
@@ -91,7 +91,7 @@ Module MODrecepcion
 
     End Sub
     ''' <summary>
-    ''' Sets Cantidad_Recibida to zero for every product of the shipment in TextBox1.
+    ''' Sets Cantidad_Recibida to zero for every product of the shipment in TextBox1 and Caja1.
     ''' </summary>
     Public Sub CLEARRecepcionlist()
         Dim idemb As String = CamionetasRecepcion.TextBox1.Text
@@ -103,13 +103,15 @@ Module MODrecepcion
         If TIPCON = 1 Then
             '////////////////////////////////////////////////////////////conexion con access///////////////////////////////////////////////////////////////////////////
             CMD = New OleDbCommand
-            CMD.CommandText = "UPDATE t_embarquesCamioneta SET Cantidad_Recibida = '0' where ID = ?"
+            CMD.CommandText = "UPDATE t_embarquesCamioneta SET Cantidad_Recibida = '0' where Caja = ? and ID = ?"
+            CMD.Parameters.AddWithValue("@Caja", If(Caja1, ""))
             CMD.Parameters.AddWithValue("@ID", idemb)
             CMD.Connection = DBACC
             CMD.ExecuteNonQuery()
         Else
             CMD1 = New SqlCommand
-            CMD1.CommandText = "UPDATE t_embarquesCamioneta SET Cantidad_Recibida = '0' where ID = @ID"
+            CMD1.CommandText = "UPDATE t_embarquesCamioneta SET Cantidad_Recibida = '0' where Caja = @Caja and ID = @ID"
+            CMD1.Parameters.AddWithValue("@Caja", If(Caja1, ""))
             CMD1.Parameters.AddWithValue("@ID", idemb)
             CMD1.Connection = BDEXP
             CMD1.ExecuteNonQuery()
@@ -128,7 +130,8 @@ Module MODrecepcion
             '////////////////////////////////////////////////////////////conexion con access///////////////////////////////////////////////////////////////////////////
             cmd = New OleDbCommand
             DA = New OleDbDataAdapter
-            cmd.CommandText = "SELECT * from c_embarques where ID = ?"
+            cmd.CommandText = "SELECT * from c_embarques where Caja = ? and ID = ?"
+            cmd.Parameters.AddWithValue("@Caja", If(Caja1, ""))
             cmd.Parameters.AddWithValue("@ID", idemb)
             cmd.Connection = DBACC
             DA = New OleDbDataAdapter(cmd)
@@ -137,7 +140,8 @@ Module MODrecepcion
         Else
             cmd1 = New SqlCommand
             DA1 = New SqlDataAdapter
-            cmd1.CommandText = "SELECT * from c_embarques where ID = @ID"
+            cmd1.CommandText = "SELECT * from c_embarques where Caja = @Caja and ID = @ID"
+            cmd1.Parameters.AddWithValue("@Caja", If(Caja1, ""))
             cmd1.Parameters.AddWithValue("@ID", idemb)
             cmd1.Connection = BDEXP
             DA1 = New SqlDataAdapter(cmd1)
@@ -197,7 +201,8 @@ Module MODrecepcion
             '////////////////////////////////////////////////////////////conexion con access///////////////////////////////////////////////////////////////////////////
             cmd = New OleDbCommand
             DA = New OleDbDataAdapter
-            cmd.CommandText = "SELECT * from t_embarquesCamioneta where Codigo= ? and ID = ?"
+            cmd.CommandText = "SELECT * from t_embarquesCamioneta where Caja = ? and Codigo= ? and ID = ?"
+            cmd.Parameters.AddWithValue("@Caja", If(Caja1, ""))
             cmd.Parameters.AddWithValue("@Codigo", busc)
             cmd.Parameters.AddWithValue("@ID", idemb)
             cmd.Connection = DBACC
@@ -223,8 +228,9 @@ Module MODrecepcion
                 aux = DT.Rows(0)("Cantidad_Recibida").ToString
                 aux = aux + 1
                 cmd.Parameters.Clear()
-                cmd.CommandText = "UPDATE t_embarquesCamioneta SET Cantidad_Recibida = ? where Codigo = ? and ID = ?"
+                cmd.CommandText = "UPDATE t_embarquesCamioneta SET Cantidad_Recibida = ? where Caja = ? and Codigo = ? and ID = ?"
                 cmd.Parameters.AddWithValue("@Cantidad", CStr(aux))
+                cmd.Parameters.AddWithValue("@Caja", If(Caja1, ""))
                 cmd.Parameters.AddWithValue("@Codigo", busc)
                 cmd.Parameters.AddWithValue("@ID", idemb)
                 cmd.ExecuteNonQuery()
@@ -233,8 +239,7 @@ Module MODrecepcion
         Else
             cmd1 = New SqlCommand
             DA1 = New SqlDataAdapter
-            ' This lookup also filters on Caja1, the Caja of the chosen van. The UPDATE below filters
-            ' by code and ID only.
+            ' This lookup and the UPDATE below also filter on Caja1, the Caja of the chosen van.
             cmd1.CommandText = "SELECT * from t_embarquesCamioneta where Caja = @Caja and Codigo= @Codigo and ID = @ID"
             cmd1.Parameters.AddWithValue("@Caja", If(Caja1, ""))
             cmd1.Parameters.AddWithValue("@Codigo", busc)
@@ -256,8 +261,9 @@ Module MODrecepcion
                 aux = DT.Rows(0)("Cantidad_Recibida").ToString
                 aux = aux + 1
                 cmd1.Parameters.Clear()
-                cmd1.CommandText = "UPDATE t_embarquesCamioneta SET Cantidad_Recibida = @Cantidad where Codigo = @Codigo and ID = @ID"
+                cmd1.CommandText = "UPDATE t_embarquesCamioneta SET Cantidad_Recibida = @Cantidad where Caja = @Caja and Codigo = @Codigo and ID = @ID"
                 cmd1.Parameters.AddWithValue("@Cantidad", CStr(aux))
+                cmd1.Parameters.AddWithValue("@Caja", If(Caja1, ""))
                 cmd1.Parameters.AddWithValue("@Codigo", busc)
                 cmd1.Parameters.AddWithValue("@ID", idemb)
                 cmd1.ExecuteNonQuery()
@@ -501,19 +507,21 @@ Module MODrecepcion
                 Dim CMD102 As New OleDbCommand
                 CMD102.Connection = DBACC
                 ' OleDb binds by position, so the values must be added in the order of the ?
-                ' marks: date, user, ID, van.
-                CMD102.CommandText = "UPDATE t_embarquesCamioneta_detalle SET Verificado = '1',Fecha_Entrada = ?,Recibio = ? where ID = ? and IDCamionetaE = ?"
+                ' marks: date, user, Caja, ID, van.
+                CMD102.CommandText = "UPDATE t_embarquesCamioneta_detalle SET Verificado = '1',Fecha_Entrada = ?,Recibio = ? where Caja = ? and ID = ? and IDCamionetaE = ?"
                 CMD102.Parameters.AddWithValue("@Fecha", fechaenb)
                 CMD102.Parameters.AddWithValue("@Recibio", user)
+                CMD102.Parameters.AddWithValue("@Caja", If(Caja1, ""))
                 CMD102.Parameters.AddWithValue("@ID", idemb)
                 CMD102.Parameters.AddWithValue("@IDCamionetaE", idcpr)
                 CMD102.ExecuteNonQuery()
             Else
                 Dim CMD102 As New SqlCommand
                 CMD102.Connection = BDEXP
-                CMD102.CommandText = "UPDATE t_embarquesCamioneta_detalle SET Verificado = '1',Fecha_Entrada = @Fecha,Recibio = @Recibio where ID = @ID and IDCamionetaE = @IDCamionetaE"
+                CMD102.CommandText = "UPDATE t_embarquesCamioneta_detalle SET Verificado = '1',Fecha_Entrada = @Fecha,Recibio = @Recibio where Caja = @Caja and ID = @ID and IDCamionetaE = @IDCamionetaE"
                 CMD102.Parameters.AddWithValue("@Fecha", fechaenb)
                 CMD102.Parameters.AddWithValue("@Recibio", user)
+                CMD102.Parameters.AddWithValue("@Caja", If(Caja1, ""))
                 CMD102.Parameters.AddWithValue("@ID", idemb)
                 CMD102.Parameters.AddWithValue("@IDCamionetaE", idcpr)
                 CMD102.ExecuteNonQuery()
