@@ -125,6 +125,21 @@ Public Class InventarioTests
     End Sub
 
     <Fact>
+    Public Sub Recepcion_CargaConElMismoIDEnOtraCaja_NoSeToca()
+        CamionetaEnRuta()
+        Query("SAA", "INSERT INTO t_embarquesCamioneta_detalle (Caja, ID, Embarco, Fecha_Salida, Verificado, IDCamionetaE, NombreCamioneta, Fecha_Entrada, Recibio) VALUES ('CAJA2', '1', 'admin', '2024/01/01', '1', '1', 'RUTA NORTE', '2024/01/02', 'luis')")
+        Query("SAA", "INSERT INTO t_embarquesCamioneta (Caja, ID, Codigo, Cantidad_Embarcada, Cantidad_Recibida) VALUES ('CAJA2', '1', '750100', '4', '4')")
+        Clic(Forms.MainMenu.TaskItem38)
+        Dim recepcion As CamionetasRecepcion = Forms.CamionetasRecepcion
+        DobleClic(recepcion.ListView2, 0)
+        Escanea(recepcion.TextBox3, "750100")
+        Assert.Equal(2, recepcion.ListView1.Items.Count)
+        recepcion.Button2.PerformClick()
+        Assert.Equal({"4", "luis"}, {Query("SAA", "SELECT Cantidad_Recibida FROM t_embarquesCamioneta WHERE Caja = 'CAJA2'").Rows(0)(0).ToString, Query("SAA", "SELECT Recibio FROM t_embarquesCamioneta_detalle WHERE Caja = 'CAJA2'").Rows(0)(0).ToString})
+        salirclick()
+    End Sub
+
+    <Fact>
     Public Sub Recepcion_CargaElegidaDeLaListaFiltrada()
         CamionetaEnRuta()
         Clic(Forms.MainMenu.TaskItem38)
