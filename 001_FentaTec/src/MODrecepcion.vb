@@ -4,8 +4,8 @@ Imports System.Data.SqlClient
 Module MODrecepcion
 
     ''' <summary>
-    ''' Caja1 holds the hidden Caja column of the van chosen in setprovrec. CLEARRecepcionlist,
-    ''' Recepcionlist, transfrec, addlistrec, modicantrec and RecepcionClose filter or print with it.
+    ''' Caja1 holds the hidden Caja column of the van chosen in setprovrec. Every query of the
+    ''' chosen load filters on it with the ID, and RecepcionClose prints with it.
     ''' </summary>
     Private embid As Integer
     Private veriopen As String
@@ -68,8 +68,8 @@ Module MODrecepcion
             CMD1 = New SqlCommand
             CMD1.Connection = BDEXP
             DA1 = New SqlDataAdapter
-            ' This query filters by ID only. The Access query above also filters by Caja.
-            CMD1.CommandText = "SELECT * from c_embarquesrecepcionupdate where ID = @ID"
+            CMD1.CommandText = "SELECT * from c_embarquesrecepcionupdate where Caja = @Caja AND ID = @ID"
+            CMD1.Parameters.AddWithValue("@Caja", If(Caja1, ""))
             CMD1.Parameters.AddWithValue("@ID", idemb)
             CMD1.Connection = BDEXP
             DA1 = New SqlDataAdapter(CMD1)
