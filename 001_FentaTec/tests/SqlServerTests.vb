@@ -178,6 +178,23 @@ Public Class SqlServerTests
         salirclick()
     End Sub
 
+    ''' <summary>Load 1 of CAJA2 received here while CAJA3's load 1 was received before: only this load's count goes back to stock.</summary>
+    <Fact>
+    Public Sub Recepcion_CargaConElMismoIDEnOtraCaja_NoSeSumaAlStock()
+        Sql("INSERT INTO t_productos (codigo, Descripcion, Tipo, categoria, pre_venta, impuesto, activo, suc1) VALUES ('1002', 'AGUA', '2', '1', 10, 16, '1', 50)")
+        Sql("INSERT INTO t_embarquesCamioneta_detalle (Caja, ID, Embarco, Fecha_Salida, Verificado, IDCamionetaE, NombreCamioneta) VALUES ('CAJA2', '1', 'admin', '2024/01/01', '0', '1', 'RUTA NORTE'), ('CAJA3', '1', 'admin', '2024/01/01', '1', '2', 'RUTA SUR')")
+        Sql("INSERT INTO t_embarquesCamioneta (Caja, ID, Codigo, Cantidad_Embarcada, Cantidad_Recibida) VALUES ('CAJA2', '1', '1001', '3', NULL), ('CAJA3', '1', '1002', '2', '2')")
+        Forms.MainMenu.Show()
+        Clic(Forms.MainMenu.TaskItem38)
+        DobleClic(Forms.CamionetasRecepcion.ListView2, 0)
+        Forms.CamionetasRecepcion.TextBox3.Text = "1001"
+        Tecla(Forms.CamionetasRecepcion.TextBox3, Keys.Enter)
+        Forms.CamionetasRecepcion.Button2.PerformClick()
+        Assert.Equal({101D, 50D}, {Sql("SELECT suc1 FROM t_productos WHERE codigo = '1001'").Rows(0)(0), Sql("SELECT suc1 FROM t_productos WHERE codigo = '1002'").Rows(0)(0)})
+        Forms.CamionetasRecepcion = Nothing
+        salirclick()
+    End Sub
+
     Public Overrides Sub Dispose()
         BDEXP.Close()
         MyBase.Dispose()
