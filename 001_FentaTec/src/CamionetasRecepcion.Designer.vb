@@ -62,7 +62,7 @@ Partial Class CamionetasRecepcion
         Me.GroupBox1.Controls.Add(Me.ListView2)
         Me.GroupBox1.Location = New System.Drawing.Point(8, 4)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(814, 290)
+        Me.GroupBox1.Size = New System.Drawing.Size(814, 315)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Embarques por recibir (doble click para seleccionar)"
