@@ -121,6 +121,8 @@ Public Class InventarioTests
         Dim llegada As DataRow = Query("SAA", "SELECT * FROM t_embarquesCamioneta_detalle").Rows(0)
         Assert.Equal({"1", "admin"}, Campos(llegada, "Verificado", "Recibio"))
         Assert.Contains("RecepcionCamioneta.mrt", Reporte())
+        ' Once closed, the chooser covers "Cerrar Recepcion", so the load cannot go back to stock twice.
+        Assert.Same(recepcion.GroupBox1, recepcion.GetChildAtPoint(New Drawing.Point(recepcion.Button2.Left + 10, recepcion.Button2.Bottom - 5)))
         salirclick()
     End Sub
 
