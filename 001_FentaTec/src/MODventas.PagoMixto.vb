@@ -361,8 +361,10 @@ MUYMIX:
                 ERRCAP = ERR3 & "PAGOMIXTO" & vbNewLine & ex.Message
                 capturapantalla()
                 EnvioError.Show()
-                ' The header was not written, so nothing else is attempted and the returned ids
-                ' keep their incoming values.
+                ' The header was not written, so the wallet part taken at seguimosMIXTO goes back
+                ' to the card, nothing else is attempted and the returned ids keep their incoming
+                ' values.
+                If PagosMIXPV.TextBox8.Text <> "0" Then regresapuntos()
                 Exit Sub
             End Try
             'DEBO RETORNAR LOS ID QUE ESTEN INVOLUCRADOS PARA PODER EMPEXAR A HACER EL PAGO
@@ -524,6 +526,7 @@ MUYMIX:
                 ERRCAP = ERR3 & "PAGOMIXTO" & vbNewLine & ex.Message
                 capturapantalla()
                 EnvioError.Show()
+                If PagosMIXPV.TextBox8.Text <> "0" Then regresapuntos()
                 PuntoVenta.Dispose()
                 Exit Sub
             End Try

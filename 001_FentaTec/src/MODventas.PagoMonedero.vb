@@ -288,8 +288,10 @@ Partial Module MODventas
                     ERRCAP = ERR3 & "PAGOMIXTO" & vbCrLf & ex.Message
                     capturapantalla()
                     EnvioError.Show()
-                    ' If the header insert fails, the form is disposed and the sale ends without
-                    ' copying lines, touching stock or advancing the counter.
+                    ' If the header insert fails, the points taken go back to the wallet, the form
+                    ' is disposed and the sale ends without copying lines, touching stock or
+                    ' advancing the counter.
+                    regresapuntos()
                     PuntoVenta.Dispose()
                     Exit Sub
                 End Try
@@ -527,6 +529,7 @@ Partial Module MODventas
                     ERRCAP = ERR3 & "PAGOMIXTO" & vbCrLf & ex.Message
                     capturapantalla()
                     EnvioError.Show()
+                    regresapuntos()
                     PuntoVenta.Dispose()
                     Exit Sub
                 End Try

@@ -328,6 +328,40 @@ Partial Module MODventas
 
     End Sub
 
+    ''' <summary>
+    ''' Gives back to the wallet what disminuyepunt took from each bucket (saldoABO, saldoACU), when the
+    ''' sale it paid could not be saved. The row is updated by adding, as agregapuntos does.
+    ''' </summary>
+    Public Sub regresapuntos()
+        Try
+            If TIPCON = 1 Then
+                Dim CM48 As New OleDb.OleDbCommand
+                CM48.Connection = DBACC
+                CM48.CommandText = "UPDATE t_monedero SET Saldo = Saldo + ?, SaldoAcu = SaldoAcu + ?, SaldoAbo = SaldoAbo + ? where Codigo = ?"
+                CM48.Parameters.AddWithValue("@Saldo", saldoABO + saldoACU)
+                CM48.Parameters.AddWithValue("@SaldoAcu", saldoACU)
+                CM48.Parameters.AddWithValue("@SaldoAbo", saldoABO)
+                CM48.Parameters.AddWithValue("@Codigo", If(moneid, ""))
+                CM48.ExecuteNonQuery()
+            Else
+                Dim CM48 As New SqlClient.SqlCommand
+                CM48.Connection = BDEXP
+                CM48.CommandText = "UPDATE t_monedero SET Saldo = Saldo + @Saldo, SaldoAcu = SaldoAcu + @SaldoAcu, SaldoAbo = SaldoAbo + @SaldoAbo where Codigo = @Codigo"
+                CM48.Parameters.AddWithValue("@Saldo", saldoABO + saldoACU)
+                CM48.Parameters.AddWithValue("@SaldoAcu", saldoACU)
+                CM48.Parameters.AddWithValue("@SaldoAbo", saldoABO)
+                CM48.Parameters.AddWithValue("@Codigo", If(moneid, ""))
+                CM48.ExecuteNonQuery()
+            End If
+        Catch ex As Exception
+            ERR2 = "Los puntos de la venta no se regresaron al monedero " & moneid & ", favor de contactar a soporte"
+            ERR3 = "Ocurrio un error al regresar los puntos al monedero"
+            ERRCAP = ERR3 & vbCrLf & ex.Message
+            capturapantalla()
+            EnvioError.Show()
+        End Try
+    End Sub
+
     Public Sub maquinacombos()
 
         Dim DTX As New DataTable
