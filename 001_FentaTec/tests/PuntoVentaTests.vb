@@ -263,6 +263,31 @@ Public Class PuntoVentaTests
         Assert.Equal(32.6D, CDec(Query("SAA", "SELECT Saldo FROM t_monedero WHERE Codigo = 'M001'").Rows(0)(0)))
     End Sub
 
+    ''' <summary>
+    ''' The database refuses the sale's header after the wallet part was taken from the card, paid whole
+    ''' or with cash beside it: no sale is saved, so the card keeps its balance.
+    ''' </summary>
+    <Theory>
+    <InlineData("0", "MONEDERO")>
+    <InlineData("10", "PAGO MIXTO")>
+    Public Sub PagoConMonedero_SiLaVentaNoSeGuarda_ElSaldoRegresa(efectivo As String, forma As String)
+        Query("SAA", "UPDATE t_empresa SET terminal = 1, moneporc = '0'")
+        monestatus()
+        AbreCaja()
+        Vende("1001")
+        Tecla(Forms.PuntoVenta.TextBox2, Keys.F11)
+        Forms.monederoleer.TextBox1.Text = "M001"
+        Forms.monederoleer.Button1.PerformClick()
+        Importe(Forms.PagosMIXPV.TextBox1, efectivo)
+        Importe(Forms.PagosMIXPV.TextBox8, CStr(17.4D - CDec(efectivo)))
+        Assert.Equal(forma, Forms.PagosMIXPV.Label45.Text)
+        Query("SAA", "CREATE TRIGGER falla BEFORE INSERT ON t_ventasDetalle BEGIN SELECT RAISE(ABORT, 'disco lleno'); END")
+        Forms.PagosMIXPV.Button1.PerformClick()
+        Assert.Equal(0, Query("SAA", "SELECT * FROM t_ventasDetalle").Rows.Count)
+        Assert.Equal(50D, CDec(Query("SAA", "SELECT Saldo FROM t_monedero WHERE Codigo = 'M001'").Rows(0)(0)))
+        Forms.EnvioError = Nothing
+    End Sub
+
     <Fact>
     Public Sub PagoMixto_EfectivoYTarjeta()
         AbreCaja()
